@@ -1,0 +1,11 @@
+using nsoftware.core.j2cs;
+
+namespace nsoftware.core {
+internal class StringPair {
+	public nsoftware.core.j2cs.ibq41n First;
+	public nsoftware.core.j2cs.ibq41n Second;
+	public StringPair(nsoftware.core.j2cs.ibq41n first, nsoftware.core.j2cs.ibq41n second) {
+		this.First = first;
+		this.Second = second;
+	}
+}}

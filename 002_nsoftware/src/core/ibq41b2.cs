@@ -1,0 +1,158 @@
+namespace nsoftware.core {
+    using nsoftware.core.j2cs;
+
+//!descr:Represents an invoice.
+
+    internal class ibq41b2
+        : ibq41da
+    {
+        //!descr:[Read-only] The total amount applied.
+        internal ibq41cr ue;
+        public int d()
+        {
+            return ue.a();
+        }
+
+        //!descr:[Read-only] Balance Remaining.
+        internal ibq41cr uf;
+        public int a()
+        {
+            return uf.a();
+        }
+
+        //!descr:[Read-only] Is finance charge.
+        //!descr:This will indicate if this invoice is a finance charge invoice.
+        internal ibq41dx ug;
+        public bool c()
+        {
+            return ug.a();
+        }
+
+        //!descr:[Read-only] The suggested payment discount amount. 
+        internal ibq41cr uh;
+
+        //!descr:[Read-only] The suggested discount date.
+        internal ibq41b7 e;
+
+        //!descr:[Read-only] Is invoice paid.
+        //!descr:True: Invoice is paid,<br> False: Invoice is not paid.
+        internal ibq41dx f;
+        public bool b()
+        {
+            return f.a();
+        }
+
+        //!descr:Originating sales order transaction id.
+        internal ibq41a8 g;
+
+        //!descr:Other.
+        internal ibq41a8 h;
+
+        //!descr:Is invoice sent by email?.
+        //!descr:True: Invoice is sent by e-mail,<br> False: Invoice is not sent.
+        internal ibq41dx i;
+
+        internal override j2cs.ibq41n c1()
+        {
+            return j2cs.ibq41n.a("Invoice");
+        }
+        internal override int b7()
+        {
+            return 37;
+        }
+        internal override int b6()
+        {
+            return -1;
+        }
+        protected internal override void c6()
+        {
+            base.c6();
+
+            ibq41a2 table = this;
+            ibq41cb record = this;
+            ibq41ex totals = this;
+            table.k = new ibq41w[43]; table.l = 43;
+            ue = new ibq41cr(this, 0, j2cs.ibq41n.a("AppliedAmount"), j2cs.ibq41n.a("AppliedAmount"), 2, 2, 0);
+            uf = new ibq41cr(this, 0, j2cs.ibq41n.a("BalanceRemaining"), j2cs.ibq41n.a("BalanceRemaining"), 2, 2, 0);
+            ug = new ibq41dx(this, false, j2cs.ibq41n.a("IsFinanceCharge"), j2cs.ibq41n.a("IsFinanceCharge"), 2, 2, 2);
+            uh = new ibq41cr(this, 0, j2cs.ibq41n.a("SuggestedDiscountAmount"), j2cs.ibq41n.a("SuggestedDiscountAmount"), 2, 2, 0);
+            e = new ibq41b7(this, j2cs.ibq41n.a(""), j2cs.ibq41n.a("SuggestedDiscountDate"), j2cs.ibq41n.a("SuggestedDiscountDate"), 2, 2, 0);
+            nn = new ibq41cu(this, j2cs.ibq41n.a("LinkedTxnList"), j2cs.ibq41n.a("LinkedTxn"), 2, 2, 0);
+            f = new ibq41dx(this, false, j2cs.ibq41n.a("IsPaid"), j2cs.ibq41n.a("IsPaid"), 2, 2, 0);
+            no = new ibq41ae(this, j2cs.ibq41n.a(""), j2cs.ibq41n.a("Template"), j2cs.ibq41n.a("TemplateRef"), 1, 1, 2);
+            g = new ibq41a8(this, j2cs.ibq41n.a(""), j2cs.ibq41n.a("LinkToTxnID"), j2cs.ibq41n.a("LinkToTxnID"), 1, 2, 2);
+            h = new ibq41a8(this, j2cs.ibq41n.a(""), j2cs.ibq41n.a("Other"), j2cs.ibq41n.a("Other"), 1, 1, 2);
+            i = new ibq41dx(this, false, j2cs.ibq41n.a("IsToBeEmailed"), j2cs.ibq41n.a("IsToBeEmailed"), 1, 1, 2);
+
+            g.p(j2cs.ibq41n.a("6.0"));
+            h.p(j2cs.ibq41n.a("6.0"));
+            i.p(j2cs.ibq41n.a("6.0"));
+            table.k[36] = g;
+            table.k[35] = h;
+            table.k[31] = i;
+
+            no.p(j2cs.ibq41n.a("3.0"));
+
+            ibq41b9 items = (ibq41b9)((ibq41e5)this).a;
+            items.c(j2cs.ibq41n.a("InvoiceLine"));
+            items.d(j2cs.ibq41n.a("InvoiceLineGroup"));
+            items.a = true;
+
+            table.k[0] = record.a;
+            table.k[1] = record.c;
+            table.k[2] = record.d;
+            table.k[3] = record.e;
+            table.k[4] = pb;
+            table.k[5] = record.f;
+            table.k[7] = ps;
+            table.k[10] = record.g;
+            table.k[9] = record.h;
+            table.k[20] = pc;
+            table.k[17] = pd;
+            table.k[37] = items;
+            table.k[12] = pe;
+            table.k[11] = pf;
+            table.k[21] = pg;
+            table.k[22] = ph;
+            table.k[23] = pi;
+            table.k[25] = pj;
+            table.k[26] = ue;
+            table.k[27] = uf;
+            table.k[28] = pk;
+            table.k[29] = pl;
+            table.k[30] = pm;
+            table.k[18] = pn;
+            table.k[13] = pt;
+            table.k[14] = ug;
+            table.k[15] = base.b;
+            table.k[16] = base.c;
+            table.k[33] = uh;
+            table.k[34] = e;
+            table.k[32] = po;
+            table.k[24] = pp;
+            table.k[19] = pq;
+            table.k[6] = pr;
+            table.k[38] = nn;
+            table.k[39] = f;
+            table.k[40] = totals.b;
+            table.k[41] = nb;
+            table.k[42] = totals.d;
+            table.k[8] = no;
+        }
+
+        public ibq41b2(object owner, object context) : base(context)
+        {
+            if (owner is ibq41e)
+                kv = (ibq41e)owner;
+            // Initialize elements
+            c6();
+        }
+        protected internal override void dd()
+        {
+            if (!ap(j2cs.ibq41n.a("2.1"))) {
+                throw new ibq41ao(752, j2cs.ibq41n.a("QBXMLVersion must be 2.1 or higher to modify invoices."));
+            }
+        }
+
+    }
+}

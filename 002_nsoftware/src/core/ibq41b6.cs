@@ -1,0 +1,213 @@
+using nsoftware.core.j2cs;
+namespace nsoftware.core
+{
+using System.Runtime.CompilerServices;
+
+	internal class ibq41b6 : ibq41a2
+	{
+		internal override ibq41n c1()
+		{
+			ibq41n result = ibq41n.a("Company");
+			return result;
+		}
+
+		internal override ibq41n c2()
+		{
+			return ibq41n.a("");
+		}
+
+		internal override ibq41n c3()
+		{
+			return ibq41n.a("");
+		}
+
+		internal override ibq41n c4()
+		{
+			return ibq41n.a("");
+		}
+
+		internal override ibq41n c5()
+		{
+			return ibq41n.a("");
+		}
+
+		protected internal override void c6()
+		{
+			this.l = (checked((short) 16));
+			this.k = new ibq41w[(checked((int) (unchecked((uint) this.l))))];
+			checked
+			{
+				int index = default(int);
+				pa = new ibq41dx(this, false, ibq41n.a("IsSampleCompany"), ibq41n.a("IsSampleCompany"), 2, 2, 0);
+				this.k[index++] = pa;
+				oj = new ibq41a8(this, ibq41n.a(""), ibq41n.a("CompanyName"), ibq41n.a("CompanyName"), 2, 2, 0);
+				this.k[index++] = oj;
+				ok = new ibq41a8(this, ibq41n.a(""), ibq41n.a("LegalName"), ibq41n.a("LegalCompanyName"), 2, 2, 0);
+				this.k[index++] = ok;
+				ol = new ibq41ar(this, ibq41n.a(""), ibq41n.a("Address"), ibq41n.a("Address"), 2, 2, 0);
+				this.k[index++] = ol;
+				om = new ibq41ar(this, ibq41n.a(""), ibq41n.a("LegalAddress"), ibq41n.a("LegalAddress"), 2, 2, 0);
+				this.k[index++] = om;
+				oo = new ibq41ar(this, ibq41n.a(""), ibq41n.a("ShipToAddress"), ibq41n.a("CompanyAddressForCustomer"), 2, 2, 0);
+				this.k[index++] = oo;
+				op = new ibq41a8(this, ibq41n.a(""), ibq41n.a("Phone"), ibq41n.a("Phone"), 2, 2, 0);
+				this.k[index++] = op;
+				oq = new ibq41a8(this, ibq41n.a(""), ibq41n.a("Fax"), ibq41n.a("Fax"), 2, 2, 0);
+				this.k[index++] = oq;
+				os = new ibq41a8(this, ibq41n.a(""), ibq41n.a("Email"), ibq41n.a("Email"), 2, 2, 0);
+				this.k[index++] = os;
+				ot = new ibq41a8(this, ibq41n.a(""), ibq41n.a("Website"), ibq41n.a("CompanyWebSite"), 2, 2, 0);
+				this.k[index++] = ot;
+				ou = new ibq41a8(this, ibq41n.a(""), ibq41n.a("FirstMonthFiscal"), ibq41n.a("FirstMonthFiscalYear"), 2, 2, 0);
+				this.k[index++] = ou;
+				ov = new ibq41a8(this, ibq41n.a(""), ibq41n.a("FirstMonthTax"), ibq41n.a("FirstMonthIncomeTaxYear"), 2, 2, 0);
+				this.k[index++] = ov;
+				ow = new ibq41a8(this, ibq41n.a(""), ibq41n.a("CompanyType"), ibq41n.a("CompanyType"), 2, 2, 0);
+				this.k[index++] = ow;
+				ox = new ibq41a8(this, ibq41n.a(""), ibq41n.a("EIN"), ibq41n.a("EIN"), 2, 2, 0);
+				this.k[index++] = ox;
+				oy = new ibq41a8(this, ibq41n.a(""), ibq41n.a("SSN"), ibq41n.a("SSN"), 2, 2, 0);
+				this.k[index++] = oy;
+				oz = new ibq41a8(this, ibq41n.a(""), ibq41n.a("TaxForm"), ibq41n.a("TaxForm"), 2, 2, 0);
+				this.k[index++] = oz;
+			}
+		}
+
+		public ibq41b6(object component, object parent) : base(parent)
+		{
+			if (component is ibq41dp)
+			{
+				kv = (ibq41dp) component;
+			}
+			c6();
+		}
+
+		public void n()
+		{
+			ibq41n request = ibq41n.a(ibq41n.a(this.bg(), ibq41n.a("<CompanyQueryRq />")), this.bw());
+			this.a(request, 3);
+		}
+
+		public ibq41n j()
+		{
+			ibq41n result = oj.a();
+			return result;
+		}
+
+		public ibq41n o()
+		{
+			ibq41n result = ok.a();
+			return result;
+		}
+
+		public ibq41n h()
+		{
+			ibq41n result = ol.c();
+			return result;
+		}
+
+		public ibq41n b()
+		{
+			ibq41n result = om.c();
+			return result;
+		}
+
+		public ibq41n d()
+		{
+			ibq41n result = oo.c();
+			return result;
+		}
+
+		public ibq41n f()
+		{
+			ibq41n result = op.a();
+			return result;
+		}
+
+		public ibq41n e()
+		{
+			ibq41n result = oq.a();
+			return result;
+		}
+
+		public ibq41n g()
+		{
+			ibq41n result = os.a();
+			return result;
+		}
+
+		public ibq41n l()
+		{
+			ibq41n result = ot.a();
+			return result;
+		}
+
+		public ibq41n m()
+		{
+			ibq41n result = ou.a();
+			return result;
+		}
+
+		public ibq41n a()
+		{
+			ibq41n result = ov.a();
+			return result;
+		}
+
+		public ibq41n k()
+		{
+			ibq41n result = ow.a();
+			return result;
+		}
+
+		public ibq41n c()
+		{
+			ibq41n result = ox.a();
+			return result;
+		}
+
+		public ibq41n p()
+		{
+			ibq41n result = oy.a();
+			return result;
+		}
+
+		public ibq41n i()
+		{
+			ibq41n result = oz.a();
+			return result;
+		}
+
+		internal ibq41a8 oj;
+
+		internal ibq41a8 ok;
+
+		internal ibq41ar ol;
+
+		internal ibq41ar om;
+
+		internal ibq41ar oo;
+
+		internal ibq41a8 op;
+
+		internal ibq41a8 oq;
+
+		internal ibq41a8 os;
+
+		internal ibq41a8 ot;
+
+		internal ibq41a8 ou;
+
+		internal ibq41a8 ov;
+
+		internal ibq41a8 ow;
+
+		internal ibq41a8 ox;
+
+		internal ibq41a8 oy;
+
+		internal ibq41a8 oz;
+
+		internal ibq41dx pa;
+	}
+}

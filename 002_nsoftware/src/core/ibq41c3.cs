@@ -1,0 +1,229 @@
+using System.Windows.Forms;
+using nsoftware.core.j2cs;
+
+namespace nsoftware.core  {
+internal class ibq41c3 : ibq41cb
+{
+	internal ibq41cr totalAmount;
+	internal ibq41ae depositToAccount;
+	internal ibq41a8 checkNumber;
+	internal ibq41ae paymentMethod;
+	internal ibq41dx isPending;
+	internal ibq41e1 creditCardTxnInfo;
+
+	internal override ibq41n c1()
+	{
+		ibq41n result = ibq41n.a("SalesReceipt");
+		return result;
+	}
+
+	internal override int b7()
+	{
+		int result = 31;
+		return result;
+	}
+
+	internal override int b6()
+	{
+		int result = -1;
+		return result;
+	}
+
+	protected internal override void c6()
+	{
+		base.c6();
+		((ibq41a2)this).k = new ibq41w[35];
+		((ibq41a2)this).l = 35;
+		base.f = new ibq41ae(this, ibq41n.a(""), ibq41n.a("Customer"), ibq41n.a("CustomerRef"), 1, 1, 2);
+		this.totalAmount = new ibq41cr(this, 0, ibq41n.a("TotalAmount"), ibq41n.a("TotalAmount"), 2, 2, 0);
+		this.depositToAccount = new ibq41ae(this, ibq41n.a(""), ibq41n.a("DepositToAccount"), ibq41n.a("DepositToAccountRef"), 1, 1, 2);
+		this.checkNumber = new ibq41a8(this, ibq41n.a(""), ibq41n.a("CheckNumber"), ibq41n.a("CheckNumber"), 1, 1, 2, 25);
+		this.paymentMethod = new ibq41ae(this, ibq41n.a(""), ibq41n.a("PaymentMethod"), ibq41n.a("PaymentMethodRef"), 1, 1, 2);
+		this.isPending = new ibq41dx(this, false, ibq41n.a("IsPending"), ibq41n.a("IsPending"), 1, 1, 2);
+		((ibq41e5)this).a = new ibq41b9(this, ibq41n.a("Items"), ibq41n.a("Items Tag Undefined"), 0, 0, 2);
+		this.creditCardTxnInfo = new ibq41e1(this, ibq41n.a("CreditCardTxnInfo"), ibq41n.a("CreditCardTxnInfo"), 1, 2, 2);
+		this.no = new ibq41ae(this, ibq41n.a(""), ibq41n.a("Template"), ibq41n.a("TemplateRef"), 1, 1, 2);
+		this.creditCardTxnInfo.p(ibq41n.a("4.1"));
+		this.creditCardTxnInfo.ad();
+		this.creditCardTxnInfo.o(ibq41n.a("EXCLUDE"));
+		this.no.p(ibq41n.a("3.0"));
+		((ibq41b9)((ibq41e5)this).a).c(ibq41n.a("SalesReceiptLine"));
+		((ibq41b9)((ibq41e5)this).a).d(ibq41n.a("SalesReceiptLineGroup"));
+		((ibq41b9)((ibq41e5)this).a).a = true;
+		((ibq41a2)this).k[0] = base.a;
+		((ibq41a2)this).k[1] = base.c;
+		((ibq41a2)this).k[2] = base.d;
+		((ibq41a2)this).k[3] = base.e;
+		((ibq41a2)this).k[4] = this.pb;
+		((ibq41a2)this).k[5] = base.f;
+		((ibq41a2)this).k[29] = this.depositToAccount;
+		((ibq41a2)this).k[9] = base.g;
+		((ibq41a2)this).k[8] = base.h;
+		((ibq41a2)this).k[17] = this.pc;
+		((ibq41a2)this).k[15] = this.pd;
+		((ibq41a2)this).k[31] = ((ibq41e5)this).a;
+		((ibq41a2)this).k[11] = this.pe;
+		((ibq41a2)this).k[10] = this.pf;
+		((ibq41a2)this).k[18] = this.pg;
+		((ibq41a2)this).k[20] = this.ph;
+		((ibq41a2)this).k[21] = this.pi;
+		((ibq41a2)this).k[23] = this.pj;
+		((ibq41a2)this).k[24] = this.totalAmount;
+		((ibq41a2)this).k[25] = this.pk;
+		((ibq41a2)this).k[26] = this.pl;
+		((ibq41a2)this).k[27] = this.pm;
+		((ibq41a2)this).k[16] = this.pn;
+		((ibq41a2)this).k[12] = this.isPending;
+		((ibq41a2)this).k[13] = this.checkNumber;
+		((ibq41a2)this).k[14] = this.paymentMethod;
+		((ibq41a2)this).k[28] = this.po;
+		((ibq41a2)this).k[22] = this.pp;
+		((ibq41a2)this).k[19] = this.pq;
+		((ibq41a2)this).k[6] = this.pr;
+		((ibq41a2)this).k[30] = this.creditCardTxnInfo;
+		((ibq41a2)this).k[32] = ((ibq41ex)this).b;
+		((ibq41a2)this).k[33] = this.nb;
+		((ibq41a2)this).k[34] = ((ibq41ex)this).d;
+		((ibq41a2)this).k[7] = this.no;
+	}
+
+	public ibq41c3(object owner, object context) : base(context)
+	{
+		if (owner is ibq41ad)
+		{
+			this.kv = (ibq41ad)owner;
+		}
+		this.c6();
+	}
+
+	public int c()
+	{
+		int result = this.totalAmount.a();
+		return result;
+	}
+
+	public ibq41n a()
+	{
+		ibq41n result = this.depositToAccount.a();
+		return result;
+	}
+
+	public ibq41n b()
+	{
+		ibq41n result = this.depositToAccount.b();
+		return result;
+	}
+
+	public ibq41n g()
+	{
+		ibq41n result = this.checkNumber.a();
+		return result;
+	}
+
+	public ibq41n f()
+	{
+		ibq41n result = this.paymentMethod.a();
+		return result;
+	}
+
+	public ibq41n d()
+	{
+		ibq41n result = this.paymentMethod.b();
+		return result;
+	}
+
+	public bool h()
+	{
+		bool result = this.isPending.a();
+		return result;
+	}
+
+	public ibq41n e()
+	{
+		ibq41n result = this.creditCardTxnInfo.az();
+		return result;
+	}
+
+	public void a(ibq41n value)
+	{
+		this.depositToAccount.b(value);
+	}
+
+	public void f(ibq41n value)
+	{
+		this.depositToAccount.a(value);
+	}
+
+	public void d(ibq41n value)
+	{
+		this.checkNumber.b(value);
+	}
+
+	public void h(ibq41n value)
+	{
+		this.paymentMethod.b(value);
+	}
+
+	public void g(ibq41n value)
+	{
+		this.paymentMethod.a(value);
+	}
+
+	public void a(bool value)
+	{
+		this.isPending.a(value);
+	}
+
+	public void e(ibq41n value)
+	{
+		this.creditCardTxnInfo.a(value);
+	}
+
+	protected internal override ibq41n dc(ibq41ei request)
+	{
+		if (request.a(ibq41n.a("CreditCardTxnInfo")))
+		{
+			if (request.a())
+			{
+				return this.e();
+			}
+			this.e(request.b());
+		}
+		else if (request.a(ibq41n.a("Update")))
+		{
+			this.aj();
+			return ibq41d8.d;
+		}
+		else if (request.f().g("CreditCardTxnInfo/CreditCardTxnInputInfo/"))
+		{
+			if (request.a())
+			{
+				return this.creditCardTxnInfo.m(ibq41n.a(request.f().a(41)));
+			}
+			this.creditCardTxnInfo.b(ibq41n.a(request.f().a(41)), request.b());
+		}
+		else if (request.f().g("CreditCardTxnInfo/CreditCardTxnResultInfo/"))
+		{
+			if (request.a())
+			{
+				return this.creditCardTxnInfo.m(ibq41n.a(request.f().a(42)));
+			}
+			this.creditCardTxnInfo.b(ibq41n.a(request.f().a(42)), request.b());
+		}
+		else
+		{
+			return base.dc(request);
+		}
+		return ibq41n.a("");
+	}
+
+	protected internal override void dd()
+	{
+		if (!this.ap(ibq41n.a("5.0")))
+		{
+			throw new ibq41ao(752, ibq41n.a("QBXMLVersion must be 5.0 or higher to modify Sales Receipts."));
+		}
+	}
+}
+
+}

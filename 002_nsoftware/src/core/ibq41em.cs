@@ -1,0 +1,316 @@
+namespace nsoftware.core {
+  using nsoftware.core.j2cs;
+
+  internal class ibq41em : ibq41e5 {
+    internal ibq41a8 yb;
+    internal ibq41bp yc;
+    internal ibq41a8 yd;
+    internal ibq41a8 ye;
+    internal ibq41a8 yf;
+    internal ibq41ae yg;
+    internal ibq41ae yh;
+    internal ibq41a8 yi;
+    internal ibq41b7 yj;
+    internal ibq41b7 yk;
+    internal ibq41b7 yl;
+    internal ibq41ar ym;
+    internal ibq41ar yn;
+    internal ibq41ae yo;
+    internal ibq41cr yp;
+    internal ibq41a8 yq;
+    internal ibq41a8 yr;
+    internal ibq41dx ys;
+    internal ibq41ae yt;
+    internal ibq41ae u;
+
+    internal ibq41a8 t;
+    internal override j2cs.ibq41n c1() {
+      j2cs.ibq41n result;
+      result = j2cs.ibq41n.a("PurchaseOrder");
+      return result;
+    }
+    
+    internal override int b6() {
+      int result;
+      result = -1;
+      return result;
+    }
+    
+    internal override int b7() {
+      int result;
+      result = 22;
+      return result;
+    }
+    
+    
+    
+    protected internal override void c6() {
+      ibq41a2 table = this;
+      ibq41ex totals = this;
+      table.k = new ibq41w[27];
+      table.l = 27;
+      yb = new ibq41a8(this, j2cs.ibq41n.a(""), j2cs.ibq41n.a("Id"), j2cs.ibq41n.a(""), 2, 0, 2);
+      yc = new ibq41bp(this, 0, j2cs.ibq41n.a("TransactionNumber"), j2cs.ibq41n.a("TxnNumber"), 2, 2, 0);
+      yg = new ibq41ae(this, j2cs.ibq41n.a(""), j2cs.ibq41n.a("Vendor"), j2cs.ibq41n.a("VendorRef"), 1, 1, 2);
+      yh = new ibq41ae(this, j2cs.ibq41n.a(""), j2cs.ibq41n.a("ShipTo"), j2cs.ibq41n.a("ShipToEntityRef"), 1, 1, 2);
+      yi = new ibq41a8(this, j2cs.ibq41n.a(""), j2cs.ibq41n.a("RefNumber"), j2cs.ibq41n.a("RefNumber"), 1, 1, 2, 20);
+      yj = new ibq41b7(this, j2cs.ibq41n.a(""), j2cs.ibq41n.a("TransactionDate"), j2cs.ibq41n.a("TxnDate"), 1, 1, 2);
+      yk = new ibq41b7(this, j2cs.ibq41n.a(""), j2cs.ibq41n.a("ExpectedDate"), j2cs.ibq41n.a("ExpectedDate"), 1, 1, 2);
+      yl = new ibq41b7(this, j2cs.ibq41n.a(""), j2cs.ibq41n.a("DueDate"), j2cs.ibq41n.a("DueDate"), 1, 1, 2);
+      base.a = new ibq41fj(this, j2cs.ibq41n.a("Items"), j2cs.ibq41n.a("Items Tag Undefined"), 0, 0, 2);
+      ym = new ibq41ar(this, j2cs.ibq41n.a(""), j2cs.ibq41n.a("ShippingAddress"), j2cs.ibq41n.a("ShipAddress"), 1, 1, 2);
+      yn = new ibq41ar(this, j2cs.ibq41n.a(""), j2cs.ibq41n.a("VendorAddress"), j2cs.ibq41n.a("VendorAddress"), 1, 1, 2);
+      yo = new ibq41ae(this, j2cs.ibq41n.a(""), j2cs.ibq41n.a("ShipMethod"), j2cs.ibq41n.a("ShipMethodRef"), 1, 1, 2);
+      yp = new ibq41cr(this, 0, j2cs.ibq41n.a("TotalAmount"), j2cs.ibq41n.a("TotalAmount"), 2, 2, 0);
+      yq = new ibq41a8(this, j2cs.ibq41n.a(""), j2cs.ibq41n.a("Memo"), j2cs.ibq41n.a("Memo"), 1, 1, 2, 4095);
+      yr = new ibq41a8(this, j2cs.ibq41n.a(""), j2cs.ibq41n.a("VendorMessage"), j2cs.ibq41n.a("VendorMsg"), 1, 1, 2, 99);
+      ys = new ibq41dx(this, true, j2cs.ibq41n.a("IsToBePrinted"), j2cs.ibq41n.a("IsToBePrinted"), 1, 1, 2);
+      yt = new ibq41ae(this, j2cs.ibq41n.a(""), j2cs.ibq41n.a("Terms"), j2cs.ibq41n.a("TermsRef"), 1, 1, 2);
+      yd = new ibq41a8(this, j2cs.ibq41n.a(""), j2cs.ibq41n.a("TimeCreated"), j2cs.ibq41n.a("TimeCreated"), 2, 2, 0);
+      ye = new ibq41a8(this, j2cs.ibq41n.a(""), j2cs.ibq41n.a("TimeModified"), j2cs.ibq41n.a("TimeModified"), 2, 2, 0);
+      yf = new ibq41a8(this, j2cs.ibq41n.a(""), j2cs.ibq41n.a("EditSequence"), j2cs.ibq41n.a("EditSequence"), 2, 0, 2, 16);
+
+
+      t = new ibq41a8(this, j2cs.ibq41n.a(""), j2cs.ibq41n.a("FOB"), j2cs.ibq41n.a("FOB"), 1, 1, 2, 13);
+      u = new ibq41ae(this, j2cs.ibq41n.a(""), j2cs.ibq41n.a("Class"), j2cs.ibq41n.a("ClassRef"), 1, 1, 2);
+
+      nn = new ibq41cu(this, j2cs.ibq41n.a("LinkedTxnList"), j2cs.ibq41n.a("LinkedTxn"), 2, 2, 0);
+      totals.b = new ibq41cr(this, 0, j2cs.ibq41n.a("Tax1Total"), j2cs.ibq41n.a("Tax1Total"), 1, 1, 2);
+      nb = new ibq41cr(this, 0, j2cs.ibq41n.a("Tax2Total"), j2cs.ibq41n.a("Tax2Total"), 1, 1, 2);
+      totals.d = new ibq41a8(this, j2cs.ibq41n.a(""), j2cs.ibq41n.a("ExchangeRate"), j2cs.ibq41n.a("ExchangeRate"), 1, 1, 2);
+      no = new ibq41ae(this, j2cs.ibq41n.a(""), j2cs.ibq41n.a("Template"), j2cs.ibq41n.a("TemplateRef"), 1, 1, 2);
+      no.p(j2cs.ibq41n.a("3.0"));
+      totals.b.p(j2cs.ibq41n.a("CA2.0"));
+      nb.p(j2cs.ibq41n.a("CA2.0"));
+      totals.d.p(j2cs.ibq41n.a("CA2.0"));
+      table.k[0] = yb;
+      table.k[4] = yc;
+      table.k[5] = yg;
+      table.k[7] = yh;
+      table.k[10] = yi;
+      table.k[9] = yj;
+      table.k[15] = yk;
+      table.k[14] = yl;
+      table.k[22] = base.a;
+      table.k[12] = ym;
+      table.k[11] = yn;
+      table.k[16] = yo;
+      table.k[18] = yp;
+      table.k[19] = yq;
+      table.k[20] = yr;
+      table.k[21] = ys;
+      table.k[13] = yt;
+      table.k[1] = yd;
+      table.k[2] = ye;
+      table.k[3] = yf;
+      
+
+      table.k[17] = t;
+      table.k[6] = u;
+      table.k[23] = nn;
+      table.k[24] = totals.b;
+      table.k[25] = nb;
+      table.k[26] = totals.d;
+      table.k[8] = no;
+    }
+    
+    public ibq41em(object component, object parent)  : base(parent) {
+      if (component is ibq41am) {
+        kv = (ibq41am)component;
+      }
+      c6();
+    }
+    
+    
+    public j2cs.ibq41n r() {
+      j2cs.ibq41n result;
+      result = yb.a();
+      return result;
+    }
+    
+    public j2cs.ibq41n e() {
+      j2cs.ibq41n result;
+      result = yg.a();
+      return result;
+    }
+    
+    public j2cs.ibq41n h() {
+      j2cs.ibq41n result;
+      result = yg.b();
+      return result;
+    }
+    
+    public j2cs.ibq41n b() {
+      j2cs.ibq41n result;
+      result = yh.a();
+      return result;
+    }
+    
+    public j2cs.ibq41n n() {
+      j2cs.ibq41n result;
+      result = yh.b();
+      return result;
+    }
+    
+    public j2cs.ibq41n k() {
+      j2cs.ibq41n result;
+      result = yi.a();
+      return result;
+    }
+    
+    public j2cs.ibq41n f() {
+      j2cs.ibq41n result;
+      result = yj.a();
+      return result;
+    }
+    
+    public j2cs.ibq41n m() {
+      j2cs.ibq41n result;
+      result = yk.a();
+      return result;
+    }
+    
+    public j2cs.ibq41n a() {
+      j2cs.ibq41n result;
+      result = yl.a();
+      return result;
+    }
+    
+    public j2cs.ibq41n c() {
+      j2cs.ibq41n result;
+      result = ym.c();
+      return result;
+    }
+    
+    public j2cs.ibq41n p() {
+      j2cs.ibq41n result;
+      result = yn.c();
+      return result;
+    }
+    
+    public j2cs.ibq41n i() {
+      j2cs.ibq41n result;
+      result = yo.a();
+      return result;
+    }
+    
+    public j2cs.ibq41n d() {
+      j2cs.ibq41n result;
+      result = yo.b();
+      return result;
+    }
+    
+    public int j() {
+      int result;
+      result = yp.a();
+      return result;
+    }
+    
+    public j2cs.ibq41n q() {
+      j2cs.ibq41n result;
+      result = yq.a();
+      return result;
+    }
+    
+    public j2cs.ibq41n o() {
+      j2cs.ibq41n result;
+      result = yr.a();
+      return result;
+    }
+    
+    public bool s() {
+      bool result;
+      result = ys.a();
+      return result;
+    }
+    
+    public j2cs.ibq41n l() {
+      j2cs.ibq41n result;
+      result = yt.a();
+      return result;
+    }
+    
+    public j2cs.ibq41n g() {
+      j2cs.ibq41n result;
+      result = yt.b();
+      return result;
+    }
+    
+    public void a(j2cs.ibq41n value) {
+      yg.b(value);
+    }
+    
+    public void f(j2cs.ibq41n value) {
+      yg.a(value);
+    }
+    
+    public void r(j2cs.ibq41n value) {
+      yh.b(value);
+    }
+    
+    public void e(j2cs.ibq41n value) {
+      yh.a(value);
+    }
+    
+    public void d(j2cs.ibq41n value) {
+      yi.ab(value);
+    }
+    
+    public void s(j2cs.ibq41n value) {
+      yj.ab(value);
+    }
+    
+    public void j(j2cs.ibq41n value) {
+      yk.ab(value);
+    }
+    
+    public void k(j2cs.ibq41n value) {
+      yl.ab(value);
+    }
+    
+    public void l(j2cs.ibq41n value) {
+      ym.b(value);
+    }
+    
+    public void n(j2cs.ibq41n value) {
+      yn.b(value);
+    }
+    
+    public void o(j2cs.ibq41n value) {
+      yo.b(value);
+    }
+    
+    public void h(j2cs.ibq41n value) {
+      yo.a(value);
+    }
+    
+    public void q(j2cs.ibq41n value) {
+      yq.ab(value);
+    }
+    
+    public void i(j2cs.ibq41n value) {
+      yr.ab(value);
+    }
+    
+    public void a(bool value) {
+      ys.b(value);
+    }
+    
+    public void m(j2cs.ibq41n value) {
+      yt.b(value);
+    }
+    
+    public void g(j2cs.ibq41n value) {
+      yt.a(value);
+    }
+
+
+    protected internal override void dd() {
+      if(!ap(j2cs.ibq41n.a("2.1"))) { 
+        throw new ibq41ao(752, j2cs.ibq41n.a("QBXMLVersion must be 2.1 or higher to modify Purchase Orders."));
+      }
+    }
+    
+
+  }
+}

@@ -1,0 +1,75 @@
+using System.Security.Cryptography.X509Certificates;
+namespace nsoftware.core {
+internal class ibq41er : ibq41aa {
+  internal override nsoftware.core.j2cs.ibq41n c1 () {
+    nsoftware.core.j2cs.ibq41n result = nsoftware.core.j2cs.ibq41n.a("VendorCredit");
+    return result;
+  }
+
+  /// <summary>
+  /// b6 and b7 return 11 and 12, the indexes of ny and ((ibq41e5)this).a in the field table below.
+  /// </summary>
+  internal override int b6 () {
+    int result = 11;
+    return result;
+  }
+
+  internal override int b7 () {
+    int result = 12;
+    return result;
+  }
+
+  /// <summary>
+  /// The base c6 runs first, then the table is replaced with a 17-slot one; fields set up by the
+  /// base are placed into it by index.
+  /// </summary>
+  protected internal override void c6 () {
+    base.c6();
+    ((ibq41a2)this).k = new ibq41w[17];
+    ((ibq41a2)this).l = 17;
+
+    // Amount and LinkedTxnList use access code 0, like TimeCreated and TimeModified in the vendor
+    // table.
+    nw = new ibq41cr((object)this, 0, nsoftware.core.j2cs.ibq41n.a("Amount"), nsoftware.core.j2cs.ibq41n.a("CreditAmount"), 2, 2, 0);
+    nn = new ibq41cu(this, nsoftware.core.j2cs.ibq41n.a("LinkedTxnList"), nsoftware.core.j2cs.ibq41n.a("LinkedTxn"), 2, 2, 0);
+
+    ((ibq41a2)this).k[0] = np;
+    ((ibq41a2)this).k[1] = nr;
+    ((ibq41a2)this).k[2] = ns;
+    ((ibq41a2)this).k[3] = nt;
+    ((ibq41a2)this).k[4] = nq;
+    ((ibq41a2)this).k[5] = a;
+    ((ibq41a2)this).k[6] = b;
+    ((ibq41a2)this).k[7] = nu;
+    ((ibq41a2)this).k[8] = nw;
+    ((ibq41a2)this).k[9] = nx;
+    ((ibq41a2)this).k[10] = nv;
+    ((ibq41a2)this).k[12] = ((ibq41e5)this).a;
+    ((ibq41a2)this).k[11] = ny;
+    ((ibq41a2)this).k[13] = nn;
+    ((ibq41a2)this).k[14] = ((ibq41ex)this).b;
+    ((ibq41a2)this).k[15] = nb;
+    ((ibq41a2)this).k[16] = ((ibq41ex)this).d;
+  }
+
+  public ibq41er (object parent, object component) : base(component) {
+    if (parent is ibq41dm) {
+      kv = (ibq41dm)parent;
+    }
+    // (Re)initialize all field attributes
+    c6();
+  }
+
+  /// <summary>
+  /// A vendor credit needs at least one item line or expense line; when both counts are zero it
+  /// throws error 999 before the base builds the request.
+  /// </summary>
+  protected internal override nsoftware.core.j2cs.ibq41n c9 (int action) {
+    if (((am() == 0) && (l() == 0))) {
+      throw new ibq41ao(999, nsoftware.core.j2cs.ibq41n.a("You must include Items or Expenses in a Vendor Credit."));
+    }
+    nsoftware.core.j2cs.ibq41n result = base.c9(action);
+    return result;
+  }
+}
+}
