@@ -1,8 +1,8 @@
 Imports System.Data.SqlClient
 
 ''' <summary>
-''' Holds one Schedule row with its location and schedule line names. An id of 0 means the row has
-''' not been stored yet.
+''' Holds one Schedule row with its location, schedule line and date block names. An id of 0
+''' means the row has not been stored yet.
 ''' </summary>
 Public Class Schedule
 #Region "Properties"
@@ -64,8 +64,8 @@ Public Class Schedule
         ' The left joins keep the schedule even when its line row is missing; the line name then
         ' loads as an empty string.
         Dim sql As String = <![CDATA[
-            SELECT Schedule.*,Location.Name AS LocationName,ISNULL(ScheduleLine.Name,'') AS ScheduleLineName
-            FROM Schedule LEFT JOIN Location ON Schedule.LocationID=Location.ID LEFT JOIN ScheduleLine ON Schedule.ScheduleLineID=ScheduleLine.ID
+            SELECT Schedule.*,Location.Name AS LocationName,ISNULL(ScheduleLine.Name,'') AS ScheduleLineName,ISNULL(DateBlock.Name,'') AS DateBlockName
+            FROM Schedule LEFT JOIN Location ON Schedule.LocationID=Location.ID LEFT JOIN ScheduleLine ON Schedule.ScheduleLineID=ScheduleLine.ID LEFT JOIN DateBlock ON Schedule.DateBlockID=DateBlock.ID
             WHERE Schedule.ID=@ID
             ]]>.Value
 
@@ -124,6 +124,12 @@ Public Class Schedule
         End If
 
         ScheduleLineName = dReader("ScheduleLineName")
+        If Not dReader("DateBlockID") Is DBNull.Value Then
+            DateBlockID = dReader("DateBlockID")
+        Else
+            DateBlockID = 0
+        End If
+        DateBlockName = dReader("DateBlockName")
         LocationID = dReader("LocationID")
         LocationName = dReader("LocationName")
         Status = dReader("Status")
@@ -139,6 +145,7 @@ Public Class Schedule
             With editLog
                 .LogIfChanged("Schedule Date", old.ScheduleDate, Me.ScheduleDate)
                 .LogIfChanged("Schedule Line", old.ScheduleLineName, Me.ScheduleLineName)
+                .LogIfChanged("Date Block", old.DateBlockName, Me.DateBlockName)
                 .LogIfChanged("Location", old.LocationName, Me.LocationName)
                 .LogIfChanged("Status", old.Status, Me.Status)
                 .LogIfChanged("Notes", old.Notes, Me.Notes)
@@ -151,12 +158,12 @@ Public Class Schedule
         ' Updates when a row with @ID exists and inserts otherwise. Either branch returns the
         ' row's ID, which replaces _id.
         Dim sql As String = <![CDATA[
-            UPDATE Schedule SET SchedDate=@SchedDate,LocationID=@LocationID,ScheduleLineID=@ScheduleLineID,Status=@Status,Notes=@Notes,EditedDate=GETDATE(),EditedBy=@EditedBy,Name=@Name WHERE ID=@ID;
+            UPDATE Schedule SET SchedDate=@SchedDate,LocationID=@LocationID,ScheduleLineID=@ScheduleLineID,DateBlockID=@DateBlockID,Status=@Status,Notes=@Notes,EditedDate=GETDATE(),EditedBy=@EditedBy,Name=@Name WHERE ID=@ID;
             IF @@ROWCOUNT > 0 BEGIN
                 SELECT @ID;
             END
             ELSE BEGIN
-                INSERT INTO Schedule (SchedDate,LocationID,ScheduleLineID,Status,Notes,EnteredDate,EnteredBy,EditedDate,EditedBy,Name) VALUES(@SchedDate,@LocationID,@ScheduleLineID,@Status,@Notes,GETDATE(),@EditedBy,GETDATE(),@EditedBy,@Name);
+                INSERT INTO Schedule (SchedDate,LocationID,ScheduleLineID,DateBlockID,Status,Notes,EnteredDate,EnteredBy,EditedDate,EditedBy,Name) VALUES(@SchedDate,@LocationID,@ScheduleLineID,@DateBlockID,@Status,@Notes,GETDATE(),@EditedBy,GETDATE(),@EditedBy,@Name);
                 SELECT @@IDENTITY;
             END
             ]]>.Value
@@ -172,6 +179,7 @@ Public Class Schedule
                     .AddWithValue("@SchedDate", Me.ScheduleDate)
                     .AddWithValue("@LocationID", Me.LocationID)
                     .AddWithValue("@ScheduleLineID", Me.ScheduleLineID)
+                    .AddWithValue("@DateBlockID", Me.DateBlockID)
                     .AddWithValue("@Status", Me.Status)
                     .AddWithValue("@Notes", Me.Notes)
                     .AddWithValue("@Name", Me.Name)
