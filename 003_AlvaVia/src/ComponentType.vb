@@ -17,7 +17,7 @@ Public Class ComponentType
         Dim sql As String = "DELETE FROM ComponentType WHERE ID=@ID;"
 
         'before we delete it we need to check to see if there are any dependencies
-        Dim usageSQL As String = "SELECT ISNULL(COUNT(ID),0) FROM Component WHERE ComponentTypeID=@ID"
+        Dim usageSQL As String = "SELECT ISNULL(COUNT(ID),0) FROM Component WHERE TypeID=@ID"
 
         Using cn As New SqlClient.SqlConnection(MDI.DBConnectionString)
             cn.Open()

@@ -1,0 +1,7 @@
+''' <summary>
+''' What ReportProcessQueue asks GalvaRia.Reporting to return: Document is code 2, the bound report,
+''' which every other caller passes as the number.
+''' </summary>
+Public Enum SV_ReportObjectType
+    Document = 2
+End Enum
