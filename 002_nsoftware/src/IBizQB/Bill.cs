@@ -7,7 +7,7 @@ namespace nsoftware.IBizQB {
 	using System.Web;
 	using System.Net;
 	using nsda = nsoftware.core;
-	using nscn = nsoftware.core.j2cs.JavaString;
+	using nscn = nsoftware.core.j2cs.ibq41n;
 	[LicenseProviderAttribute(typeof(BillExtraValues))]
 	[DefaultEvent("OnWarning")]
 	public class Bill : System.ComponentModel.Component, nsda.IBillEvents {

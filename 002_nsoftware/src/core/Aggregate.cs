@@ -68,7 +68,7 @@ namespace nsoftware.core {
 /// Converts the aggregate into an XML-tagged string based on its subfields.
 /// </summary>
    internal override nsoftware.core.j2cs.ibq41n ca() {
-      nsoftware.core.j2cs.ibq41b builder = (new nsoftware.core.j2cs.ibq41b());
+      nsoftware.core.j2cs.JStringBuilder builder = (new nsoftware.core.j2cs.JStringBuilder());
       // Mode 1 selects the alternate tags; by default they equal the normal tags unless a subclass
       // overrides them.
       if (me == 1) {

@@ -124,8 +124,8 @@ internal class CreditCardTxnInfo : ibq41a7 {
   /// fields in CreditCardTxnResultInfo. Fields whose a9() is false are left out.
   /// </summary>
   internal override nsoftware.core.j2cs.ibq41n ca() {
-    nsoftware.core.j2cs.ibq41b builder
-    = new nsoftware.core.j2cs.ibq41b();
+    nsoftware.core.j2cs.JStringBuilder builder
+    = new nsoftware.core.j2cs.JStringBuilder();
     builder.a(nsoftware.core.j2cs.ibq41n.a(nsoftware.core.j2cs.ibq41n.a(nsoftware.core.j2cs.ibq41n.a(nsoftware.core.j2cs.ibq41n.a("<"), ac()), nsoftware.core.j2cs.ibq41n.a(">"))));
     builder.a("<CreditCardTxnInputInfo>");
     int i

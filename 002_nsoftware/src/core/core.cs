@@ -246,7 +246,7 @@ namespace nsoftware.core
     }
   }
 
-  internal class Bill : VendorBillBase
+  internal class BillCore : VendorBillBase
   {
     internal ibq41b7 dueDateField;
     internal ibq41ae termsField;
@@ -302,7 +302,7 @@ namespace nsoftware.core
        ((ibq41a2)this).k[19] = nb;
        ((ibq41a2)this).k[20] = ((ibq41ex)this).d;
     }
-    public Bill(object component, object owner) : base(owner)
+    public BillCore(object component, object owner) : base(owner)
     {
       if (component is ibq41d1)
       {
@@ -433,14 +433,14 @@ namespace nsoftware.core
     }
   }
 
-  internal class CreditCardCharge : CreditCardTransaction
+  internal class Rcccharge : CreditCardTransaction
   {
     internal override nsoftware.core.j2cs.ibq41n c1()
     {
        nsoftware.core.j2cs.ibq41n result = nsoftware.core.j2cs.ibq41n.a("CreditCardCharge");
        return result;
     }
-    public CreditCardCharge(object component, object owner) : base(owner) {}
+    public Rcccharge(object component, object owner) : base(owner) {}
   }
 
   internal class CreditCardCredit : CreditCardTransaction

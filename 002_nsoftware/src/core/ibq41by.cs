@@ -2,7 +2,7 @@ using System.Windows.Forms;
 using nsoftware.core.j2cs;
 
 namespace nsoftware.core  {
-internal class ibq41by : ibq41ex
+internal class J2CS : ibq41ex
 {
 	internal ibq41a8 id;
 	internal ibq41a8 timeCreated;
@@ -77,7 +77,7 @@ internal class ibq41by : ibq41ex
 		base.k[13] = this.isBilled;
 	}
 
-	public ibq41by(object owner, object context) : base(context)
+	public J2CS(object owner, object context) : base(context)
 	{
 		this.c6();
 		if (owner is ibq41z)

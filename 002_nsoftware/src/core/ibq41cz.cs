@@ -176,16 +176,16 @@ finally{System.Threading.Monitor.Exit(monitor);}
 }
 private void EnsureProcessor() {int current=0;
 if (requestProcessor == null) {current=0;}
-else if (requestProcessor is ibq41e) {current=1;}
-else if (requestProcessor is ibq41r) {current=2;}
+else if (requestProcessor is RequestProcessorClient) {current=1;}
+else if (requestProcessor is RequestProcessorClientAlt) {current=2;}
 int required=1;
 if (ibq41ep.b(aev,ibq41n.a("3.0"))) {required=2;}
 if (current >= required) {
 return;
 }
 if (requestProcessor != null) {j();}
-if (required == 1) {requestProcessor=new ibq41e();}
-else if (required == 2) {requestProcessor=new ibq41r();}
+if (required == 1) {requestProcessor=new RequestProcessorClient();}
+else if (required == 2) {requestProcessor=new RequestProcessorClientAlt();}
 }
 public ibq41n g() {ibq41n result;
 EnsureProcessor();

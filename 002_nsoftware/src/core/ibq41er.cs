@@ -1,6 +1,6 @@
 using System.Security.Cryptography.X509Certificates;
 namespace nsoftware.core {
-internal class ibq41er : ibq41aa {
+internal class VendorcreditCore : ibq41aa {
   internal override nsoftware.core.j2cs.ibq41n c1 () {
     nsoftware.core.j2cs.ibq41n result = nsoftware.core.j2cs.ibq41n.a("VendorCredit");
     return result;
@@ -52,7 +52,7 @@ internal class ibq41er : ibq41aa {
     ((ibq41a2)this).k[16] = ((ibq41ex)this).d;
   }
 
-  public ibq41er (object parent, object component) : base(component) {
+  public VendorcreditCore (object parent, object component) : base(component) {
     if (parent is ibq41dm) {
       kv = (ibq41dm)parent;
     }

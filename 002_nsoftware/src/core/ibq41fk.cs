@@ -53,7 +53,7 @@ internal class ibq41fk :ibq41a2
 	private nsoftware.core.j2cs.ibq41n objectType = nsoftware.core.j2cs.ibq41n.a("List");
 
 	// Used in AddToQueue, this list stores all aggregates added.
-	internal nsoftware.core.j2cs.ibq41b queuedAggregates = new nsoftware.core.j2cs.ibq41b();
+	internal nsoftware.core.j2cs.JStringBuilder queuedAggregates = new nsoftware.core.j2cs.JStringBuilder();
 
 
 	public ibq41fk(Object owner,Object parent) :base(parent) {
@@ -204,7 +204,7 @@ internal class ibq41fk :ibq41a2
     /// before another QueryRq may be constructed.
     /// </summary>
     public override void da() {
-		queuedAggregates = new nsoftware.core.j2cs.ibq41b();
+		queuedAggregates = new nsoftware.core.j2cs.JStringBuilder();
 		ln.p();
 		base.da();
 	}
@@ -212,7 +212,7 @@ internal class ibq41fk :ibq41a2
     /// Initializes the QueueAggregate so a new set of requests can be added.
     /// </summary>
     public void b() {
-		queuedAggregates = new nsoftware.core.j2cs.ibq41b();
+		queuedAggregates = new nsoftware.core.j2cs.JStringBuilder();
 	}
 	/// <summary>
     /// Adds a QueryRq to the string that will be transmitted by Send. This is

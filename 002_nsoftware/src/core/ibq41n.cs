@@ -1,6 +1,6 @@
 namespace nsoftware.core
 {
-	internal class ibq41n : ibq41ex
+	internal class DepositCore : ibq41ex
 	{
 		private ibq41a8 idField;
 		private ibq41a8 timeCreatedField;
@@ -20,7 +20,7 @@ namespace nsoftware.core
 			return nsoftware.core.j2cs.ibq41n.a("Deposit");
 		}
 
-		public ibq41n(object events, object owner) : base(owner)
+		public DepositCore(object events, object owner) : base(owner)
 		{
 			if (events is ibq41eb)
 			{

@@ -7,7 +7,7 @@ namespace nsoftware.core.j2cs {
     /// String wrapper that compares and hashes by its text, so it matches plain strings with the
     /// same text.
     /// </summary>
-    internal class JavaString : System.IComparable {
+    internal partial class ibq41n : System.IComparable {
         
         private string text;
         
@@ -17,35 +17,35 @@ namespace nsoftware.core.j2cs {
             }
         }
         
-        internal JavaString(string value) {
+        internal ibq41n(string value) {
             this.text = value;
         }
         
         /// <summary>
         /// Decoding uses the system default code page, so results differ between machines.
         /// </summary>
-        internal JavaString(byte[] bytes) {
+        internal ibq41n(byte[] bytes) {
             this.text = System.Text.Encoding.Default.GetString(bytes, 0, bytes.Length);
         }
         
-        internal JavaString(byte[] bytes, int offset, int length) {
+        internal ibq41n(byte[] bytes, int offset, int length) {
             this.text = System.Text.Encoding.Default.GetString(bytes, offset, length);
         }
         
-        public static string Unwrap(JavaString str) {
+        public static string Unwrap(ibq41n str) {
             return ((str != null) 
                         ? str.text : null);
         }
         
-        public static JavaString Wrap(string str) {
+        public static ibq41n Wrap(string str) {
             return ((str != null) 
-                        ? new JavaString(str) : null);
+                        ? new ibq41n(str) : null);
         }
         
-        public static JavaString Concat(JavaString s1, JavaString s2) {
+        public static ibq41n Concat(ibq41n s1, ibq41n s2) {
              
             // A null side becomes the text "null". The result is never null.
-            return new JavaString(((s1 == null) 
+            return new ibq41n(((s1 == null) 
                             ? "null" : s1.text) 
                             + ((s2 == null) 
                             ? "null" : s2.text));
@@ -75,8 +75,8 @@ namespace nsoftware.core.j2cs {
             return this.text.ToLower();
         }
         
-        internal JavaString Trim() {
-            return JavaString.Wrap(this.text.Trim());
+        internal ibq41n Trim() {
+            return ibq41n.Wrap(this.text.Trim());
         }
         
         /// <summary>
@@ -114,8 +114,8 @@ namespace nsoftware.core.j2cs {
         public override bool Equals(object value) {
             
             // A wrapped string compares equal to a plain string with the same text.
-            if ((value is JavaString)) {
-                value = ((JavaString)(value)).text;
+            if ((value is ibq41n)) {
+                value = ((ibq41n)(value)).text;
             }
             return this.text.Equals(value);
         }
@@ -136,8 +136,8 @@ namespace nsoftware.core.j2cs {
         public int CompareTo(object value) {
             
             // A wrapped string compares like a plain string with the same text.
-            if ((value is JavaString)) {
-                value = ((JavaString)(value)).text;
+            if ((value is ibq41n)) {
+                value = ((ibq41n)(value)).text;
             }
             return this.text.CompareTo(value);
         }

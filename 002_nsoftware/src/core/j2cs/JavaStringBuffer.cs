@@ -2,7 +2,7 @@ namespace nsoftware.core.j2cs {
     using System.Text;
     
     
-    internal class JavaStringBuffer {
+    internal class JStringBuilder {
         
         private System.Text.StringBuilder builder;
         
@@ -18,16 +18,16 @@ namespace nsoftware.core.j2cs {
         /// <summary>
         /// The initial text is appended after the default capacity of 2048 is reserved.
         /// </summary>
-        internal JavaStringBuffer(string value) : 
+        internal JStringBuilder(string value) : 
                 this() {
             this.Append(value);
         }
         
-        internal JavaStringBuffer() : 
+        internal JStringBuilder() : 
                 this(2048) {
         }
         
-        internal JavaStringBuffer(int capacity) {
+        internal JStringBuilder(int capacity) {
             this.builder = new System.Text.StringBuilder(capacity);
         }
         
@@ -38,21 +38,21 @@ namespace nsoftware.core.j2cs {
             this.Length = newLength;
         }
         
-        public virtual JavaStringBuffer Append(object obj) {
+        public virtual JStringBuilder Append(object obj) {
             // A null argument throws here.
             return this.Append(obj.ToString());
         }
         
-        public virtual JavaStringBuffer Append(JavaStringBuffer sb) {
+        public virtual JStringBuilder Append(JStringBuilder sb) {
             return this.Append(JavaString.Unwrap(sb.ToJavaString()));
         }
         
-        public virtual JavaStringBuffer Append(string str) {
+        public virtual JStringBuilder Append(string str) {
             this.builder.Append(str);
             return this;
         }
         
-        public virtual JavaStringBuffer Append(char ch) {
+        public virtual JStringBuilder Append(char ch) {
             this.builder.Append(ch);
             return this;
         }

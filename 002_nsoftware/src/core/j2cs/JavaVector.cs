@@ -7,7 +7,7 @@ namespace nsoftware.core.j2cs {
     /// <summary>
     /// Java-style vector backed by an ArrayList. Items may be null.
     /// </summary>
-    internal class JavaVector {
+    internal class ibq41a {
         
         private System.Collections.ArrayList items = new System.Collections.ArrayList();
         

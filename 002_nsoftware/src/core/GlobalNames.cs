@@ -1,0 +1,22 @@
+// Other names the files use for one class: each reaches the class it stands for.
+global using ibq41n = nsoftware.core.j2cs.ibq41n;
+global using JavaString = nsoftware.core.j2cs.ibq41n;
+global using J2CSInterop = nsoftware.core.j2cs.ibq41n;
+global using StringUtils = nsoftware.core.j2cs.ibq41n;
+global using StringUtilities = nsoftware.core.j2cs.ibq41n;
+global using PortSockets = nsoftware.core.j2cs.ibq41n;
+global using ibq41b = nsoftware.core.j2cs.JStringBuilder;
+global using IBQException = nsoftware.core.ibq41ea;
+global using EngineException = nsoftware.core.ibq41ea;
+global using ComponentException = nsoftware.core.ibq41ao;
+global using AccountEngine = nsoftware.core.ibq41ba;
+global using CreditmemoImpl = nsoftware.core.ibq41c0;
+global using IBQErrOrg = nsoftware.core.ibq41em;
+global using ibq41az = nsoftware.core.CreditCardCredit;
+global using ibq41bi = nsoftware.core.IAccountHost;
+global using ibq41d1 = nsoftware.core.IBillEvents;
+global using ibq41fe = nsoftware.core.iCreditmemo;
+global using ibq41eb = nsoftware.core.IDepositEvents;
+global using ibq41am = nsoftware.core.IIBQComp;
+global using ibq41z = nsoftware.core.IComponentHost;
+global using ibq41dm = nsoftware.core.IVendorcreditEvents;

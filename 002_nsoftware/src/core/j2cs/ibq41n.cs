@@ -1,0 +1,62 @@
+namespace nsoftware.core.j2cs {
+    using System;
+
+    /// <summary>
+    /// The names the callers use for the members of the byte string: the short names of the
+    /// engines, and the conversions each component file names in its own words.
+    /// </summary>
+    internal partial class ibq41n {
+
+        internal static ibq41n a(string str) { return Wrap(str); }
+        internal static string a(ibq41n str) { return Unwrap(str); }
+        internal static ibq41n a(ibq41n s1, ibq41n s2) { return Concat(s1, s2); }
+
+        internal ibq41n a() { return Trim(); }
+        internal string a(int beginIndex) { return Substring(beginIndex); }
+        internal string a(int beginIndex, int endIndex) { return Substring(beginIndex, endIndex); }
+        internal int a(char ch) { return IndexOf(ch); }
+        internal int b() { return Length; }
+        internal char b(int index) { return CharAt(index); }
+        internal bool b(string suffix) { return EndsWith(suffix); }
+        internal bool b(ibq41n suffix) { return EndsWith(Unwrap(suffix)); }
+        internal string c() { return ToLowerCase(); }
+        internal bool c(string anObject) { return IsEqual(anObject); }
+        internal bool c(ibq41n anObject) { return IsEqual(Unwrap(anObject)); }
+        internal byte[] d() { return GetBytes(); }
+        internal int d(string str) { return LastIndexOf(str); }
+        internal int d(ibq41n str) { return LastIndexOf(Unwrap(str)); }
+        internal int f(string str) { return IndexOf(str); }
+        internal int f(ibq41n str) { return IndexOf(Unwrap(str)); }
+        internal bool g(string prefix) { return StartsWith(prefix); }
+        internal bool g(ibq41n prefix) { return StartsWith(Unwrap(prefix)); }
+
+        internal static ibq41n Convert(string str) { return Wrap(str); }
+        internal static ibq41n toByteArray(string str) { return Wrap(str); }
+        internal static string toJava(ibq41n str) { return Unwrap(str); }
+        internal static ibq41n fromJ2CString(string str) { return Wrap(str); }
+        internal static string fromJ2CString(ibq41n str) { return Unwrap(str); }
+        internal static ibq41n ToUTF16(string str) { return Wrap(str); }
+        internal static string FromUTF16(ibq41n str) { return Unwrap(str); }
+        internal static ibq41n toNativeString(string str) { return Wrap(str); }
+        internal static string fromNativeString(ibq41n str) { return Unwrap(str); }
+        internal static ibq41n getEncodedBytes(string str) { return Wrap(str); }
+        internal static string getDecodedString(ibq41n str) { return Unwrap(str); }
+        internal static byte[] GetBytes(string str) { return Wrap(str).GetBytes(); }
+    }
+
+    /// <summary>The byte string's conversions under the names Creditmemo and the licence code use.</summary>
+    internal static class StringUtil {
+        internal static ibq41n bytesFromString(string str) { return ibq41n.Wrap(str); }
+        internal static string stringFromBytes(ibq41n str) { return ibq41n.Unwrap(str); }
+        internal static string stringFromBytes(byte[] bytes) { return bytes == null ? null : ibq41n.Unwrap(new ibq41n(bytes)); }
+        internal static byte[] GetBytes(string str) { return ibq41n.GetBytes(str); }
+    }
+
+    internal static class TextBytes {
+        internal static byte[] FromString(string str) { return ibq41n.GetBytes(str); }
+    }
+
+    internal static class Str {
+        internal static byte[] toCString(string str) { return ibq41n.GetBytes(str); }
+    }
+}
