@@ -274,7 +274,7 @@ Public Class Reporting
 
     ''' <summary>
     ''' Builds the load sheet from two tables in one dataset. Besides codes 0 to 3 it accepts 4,
-    ''' which returns the Excel export as a byte array. The rows are chosen only by UserName or
+    ''' which returns the PDF export as a byte array. The rows are chosen only by UserName or
     ''' RecordID, as set out below.
     ''' </summary>
     Public Shared Function LoadSheetReportPrint(ByRef Setup As SetupClass, _
@@ -336,10 +336,10 @@ Public Class Reporting
             Return RV
         ElseIf ReturnObject = 4 Then
             'Export To Stream
-            Dim memStream As Stream = CR.ExportToStream(CrystalDecisions.Shared.ExportFormatType.Excel)
+            Dim memStream As Stream = CR.ExportToStream(CrystalDecisions.Shared.ExportFormatType.PortableDocFormat)
             'read dataset stream into Byte Array
             Dim datArray(CInt(memStream.Length) - 1) As Byte
-            ' Same export as StreamToByteArray, done inline. An empty export gives an empty array.
+            ' Read as in StreamToByteArray, done inline. An empty export gives an empty array.
             memStream.Read(datArray, 0, CInt(memStream.Length))
             'return byte array in place of stream
             Return datArray
@@ -633,6 +633,53 @@ Public Class Reporting
         DA.Connection.ConnectionString = Setup.CS
 
         DA.Fill(DS.VendorDataTable)
+
+        'report
+        CR.SetDataSource(DS)
+
+        'Heading Info
+        Dim Obj As CrystalDecisions.CrystalReports.Engine.TextObject
+        Obj = CR.ReportDefinition.ReportObjects.Item("txtHeader1")
+        Obj.Text = Setup.Header1
+        Obj = CR.ReportDefinition.ReportObjects.Item("txtHeader2")
+        Obj.Text = Setup.Header2
+        Obj = CR.ReportDefinition.ReportObjects.Item("txtHeader3")
+        Obj.Text = Setup.Header3
+        Obj = CR.ReportDefinition.ReportObjects.Item("txtHeader4")
+        Obj.Text = Setup.Header4
+
+        If ReturnObject = 0 And Preview = False Then
+            CR.PrintToPrinter(1, True, 0, 0)
+            Return Nothing
+        ElseIf ReturnObject = 1 Then
+            Return DS
+        ElseIf ReturnObject = 2 Then
+            Return CR
+        ElseIf ReturnObject = 3 Then
+            Dim RV As New ReportViewer
+            RV.CrystalReportViewer1.ReportSource = CR
+            Return RV
+        End If
+    End Function
+
+    ''' <summary>
+    ''' Lists the employees' punches, by department and employee, dated SD to ED inclusive. It
+    ''' uses codes 0 to 3. UserName is the user the report is run for; it selects no rows.
+    ''' </summary>
+    Public Shared Function EmployeePunchDetailReportPrint(ByRef Setup As SetupClass, _
+                                                          ByVal ReturnObject As Integer, _
+                                                          ByVal SD As Date, _
+                                                          ByVal ED As Date, _
+                                                          ByVal UserName As String, _
+                                                          ByVal Preview As Boolean) As Object
+        'Get Data
+        Dim DS As New dsEmployeePunchDetail
+        Dim DA As New dsEmployeePunchDetailTableAdapters.EmployeePunchDetailTableAdapter
+        Dim CR As New crptEmployeePunchDetailReport
+
+        DA.Connection.ConnectionString = Setup.CS
+
+        DA.Fill(DS.EmployeePunchDetailDataTable, SD, ED)
 
         'report
         CR.SetDataSource(DS)

@@ -1,0 +1,170 @@
+// Stand-in for CrystalDecisions.CrystalReports.Engine: report documents and classes, their sections and text objects. There are no report designs: a report shows the text objects its code sets and the rows of the DataSet bound to it, and leaves out what its code suppresses.
+using System;
+using System.Collections.Generic;
+using System.ComponentModel;
+using System.Data;
+using System.IO;
+using System.Linq;
+using System.Reflection;
+using CrystalDecisions.Shared;
+
+namespace CrystalDecisions.CrystalReports.Engine
+{
+    public class ReportDocument : Component
+    {
+        private ReportDefinition definition;
+        private DataSet dataSource;
+
+        public ReportDefinition ReportDefinition
+        {
+            get
+            {
+                if (definition == null)
+                {
+                    definition = new ReportDefinition();
+                    // The section properties of a report class fetch sections by position; their
+                    // names tell the report header (Section1) and the details (Section3,
+                    // DetailSectionN) apart.
+                    foreach (var p in GetType().GetProperties(BindingFlags.Public | BindingFlags.Instance)
+                                 .Where(p => p.PropertyType == typeof(Section) && p.GetIndexParameters().Length == 0)
+                                 .OrderBy(p => p.MetadataToken))
+                        ((Section)p.GetValue(this)).Name = p.Name;
+                }
+                return definition;
+            }
+        }
+
+        public void SetDataSource(DataSet dataSet)
+        {
+            dataSource = dataSet;
+        }
+
+        public Stream ExportToStream(ExportFormatType formatType)
+        {
+            var rendered = Render();
+            byte[] bytes = formatType == ExportFormatType.PortableDocFormat
+                ? PdfWriter.Write(rendered, 0, 0)
+                : SpreadsheetWriter.Write(rendered);
+            return new MemoryStream(bytes, false);
+        }
+
+        /// <summary>Writes the rendered report as PDF files, one a copy, to the spool folder
+        /// named by the CRYSTAL_SPOOL_FOLDER environment variable (default: CrystalSpool under the
+        /// temp path). Start and end page 0 take every page.</summary>
+        public void PrintToPrinter(int nCopies, bool collated, int startPageN, int endPageN)
+        {
+            string folder = Environment.GetEnvironmentVariable("CRYSTAL_SPOOL_FOLDER");
+            if (string.IsNullOrEmpty(folder))
+                folder = Path.Combine(Path.GetTempPath(), "CrystalSpool");
+            Directory.CreateDirectory(folder);
+            byte[] pdf = PdfWriter.Write(Render(), startPageN, endPageN);
+            string stem = GetType().Name + "-" + DateTime.Now.ToString("yyyyMMdd-HHmmss") + "-" + Guid.NewGuid().ToString("N").Substring(0, 8);
+            for (int copy = 1; copy <= Math.Max(nCopies, 1); copy++)
+                File.WriteAllBytes(Path.Combine(folder, stem + "-" + copy + ".pdf"), pdf);
+        }
+
+        internal RenderedReport Render()
+        {
+            var def = ReportDefinition;
+            var report = new RenderedReport { Title = GetType().Name };
+            if (!def.Sections.IsSuppressed("Section1"))
+                report.Headings.AddRange(def.ReportObjects.OfType<TextObject>()
+                    .Select(t => t.Text).Where(t => !string.IsNullOrEmpty(t)));
+            if (dataSource != null && !def.Sections.DetailsSuppressed)
+                report.Tables.AddRange(dataSource.Tables.Cast<DataTable>().Where(t => t.Rows.Count > 0));
+            return report;
+        }
+    }
+
+    public class ReportClass : ReportDocument
+    {
+        public virtual string ResourceName { get; set; }
+        public virtual bool NewGenerator { get; set; }
+        public virtual string FullResourceName { get; set; }
+    }
+
+    public class ReportDefinition
+    {
+        public Sections Sections { get; } = new Sections();
+        public ReportObjects ReportObjects { get; } = new ReportObjects();
+    }
+
+    public class Sections : IEnumerable<Section>
+    {
+        private readonly List<Section> items = new List<Section>();
+
+        public Section this[int index]
+        {
+            get
+            {
+                while (items.Count <= index)
+                    items.Add(new Section());
+                return items[index];
+            }
+        }
+
+        public int Count => items.Count;
+
+        internal bool IsSuppressed(string name) =>
+            items.Any(s => s.Name == name && s.SectionFormat.EnableSuppress);
+
+        internal bool DetailsSuppressed
+        {
+            get
+            {
+                var details = items.Where(s => s.Name == "Section3" || (s.Name ?? "").StartsWith("DetailSection")).ToList();
+                return details.Count > 0 && details.All(s => s.SectionFormat.EnableSuppress);
+            }
+        }
+
+        public IEnumerator<Section> GetEnumerator() => items.GetEnumerator();
+        System.Collections.IEnumerator System.Collections.IEnumerable.GetEnumerator() => items.GetEnumerator();
+    }
+
+    public class Section
+    {
+        public string Name { get; internal set; }
+        public SectionFormat SectionFormat { get; } = new SectionFormat();
+    }
+
+    public class SectionFormat
+    {
+        public bool EnableSuppress { get; set; }
+    }
+
+    /// <summary>The report's objects by name. With no design to hold them, a text object comes
+    /// into being when the code first asks for it, and the report shows it in that order.</summary>
+    public class ReportObjects : IEnumerable<ReportObject>
+    {
+        private readonly List<ReportObject> items = new List<ReportObject>();
+
+        public ReportObject this[string name]
+        {
+            get
+            {
+                var found = items.FirstOrDefault(o => string.Equals(o.Name, name, StringComparison.OrdinalIgnoreCase));
+                if (found == null)
+                {
+                    found = new TextObject(name);
+                    items.Add(found);
+                }
+                return found;
+            }
+        }
+
+        public IEnumerator<ReportObject> GetEnumerator() => items.GetEnumerator();
+        System.Collections.IEnumerator System.Collections.IEnumerable.GetEnumerator() => items.GetEnumerator();
+    }
+
+    public abstract class ReportObject
+    {
+        protected ReportObject(string name) { Name = name; }
+        public string Name { get; }
+    }
+
+    public class TextObject : ReportObject
+    {
+        internal TextObject(string name) : base(name) { }
+        public string Text { get; set; } = "";
+    }
+}
