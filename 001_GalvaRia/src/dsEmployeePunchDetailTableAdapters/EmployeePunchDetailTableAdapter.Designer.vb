@@ -113,7 +113,7 @@ Namespace dsEmployeePunchDetailTableAdapters
                 "EmployeePunches.PunchIn,EmployeePunches.PunchOut,LineEmployees.ID AS EmployeeID,EmployeePunches.ID AS PunchID" & vbCrLf & _
                 "FROM EmployeePunches" & vbCrLf & _
                 "LEFT JOIN LineEmployees ON EmployeePunches.EmployeeID=LineEmployees.ID" & vbCrLf & _
-                "LEFT JOIN EmployeeDepartments ON LineEmployees.DepartmentID=EmployeeDepartments.ID" & vbCrLf & _
+                "LEFT JOIN EmployeeDepartments ON EmployeePunches.DepartmentID=EmployeeDepartments.ID" & vbCrLf & _
                 "WHERE EmployeePunches.PunchDate BETWEEN @SD AND @ED" & vbCrLf & _
                 "ORDER BY EmployeeDepartments.Name,LineEmployees.Name,EmployeePunches.PunchDate,EmployeePunches.PunchIn"
             Me._commandCollection(0).CommandType = Global.System.Data.CommandType.Text

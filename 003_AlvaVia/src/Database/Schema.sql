@@ -412,3 +412,13 @@ CREATE TABLE LineEmployees (
     IsSupervisor bit NULL,
     InActive bit NULL
 );
+
+-- Punches for the employee punch detail report (GalvaRia EmployeePunchDetailReportPrint): one row a punch in and out.
+CREATE TABLE EmployeePunches (
+    ID bigint IDENTITY(1,1) NOT NULL PRIMARY KEY,
+    EmployeeID bigint NOT NULL,
+    DepartmentID bigint NOT NULL,
+    PunchDate date NOT NULL,
+    PunchIn datetime NOT NULL,
+    PunchOut datetime NULL
+);
