@@ -496,4 +496,11 @@ Public Class MDI
         CurrentReportProcessQueue.MdiParent = Me
         CurrentReportProcessQueue.Show()
     End Sub
+
+    Private Sub optReportEmployeePunchDetail_Click(sender As Object, e As EventArgs) Handles optReportEmployeePunchDetail.Click
+        EmployeePunchDetailReport.MdiParent = Me
+        EmployeePunchDetailReport.Show()
+        EmployeePunchDetailReport.WindowState = FormWindowState.Normal
+        EmployeePunchDetailReport.BringToFront()
+    End Sub
 End Class

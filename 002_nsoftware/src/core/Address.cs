@@ -3,13 +3,13 @@ using nsoftware.core.j2cs;
 
 namespace nsoftware.core
 {
-  internal class Address : QBElement
+  internal class ibq41ar : QBElement
   {
     private JString line1, line2, line3, line4, city, state, postalCode, country, label;
     private bool restrictLines = false;
     private bool noCountry = false;
 
-    public Address(object owner, object parent)
+    public ibq41ar(object owner, object parent)
     {
       // The label is set only here and not in Clear, so loading new XML never resets it.
       label = JString.Of("");
@@ -32,7 +32,7 @@ namespace nsoftware.core
     /// Every field, including the label, starts as the same supplied value instead of the empty
     /// string.
     /// </summary>
-    internal Address(object owner, JString value, JString tagName, JString parentTag, int kind, int maxLength, int flags)
+    internal ibq41ar(object owner, JString value, JString tagName, JString parentTag, int kind, int maxLength, int flags)
       : base(owner, tagName, parentTag, kind, maxLength, flags)
     {
       line1 = value;

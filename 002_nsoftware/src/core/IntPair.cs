@@ -13,5 +13,9 @@ internal class IntPair {
     Second = second;
   }
 
+  // The engines name the two values a and b.
+  public int a { get { return First; } set { First = value; } }
+  public int b { get { return Second; } set { Second = value; } }
+
 }
 }

@@ -8,4 +8,8 @@ internal class StringPair {
 		this.First = first;
 		this.Second = second;
 	}
+	// The engines name the two values a and b.
+	public nsoftware.core.j2cs.ibq41n a { get { return First; } set { First = value; } }
+	public nsoftware.core.j2cs.ibq41n b { get { return Second; } set { Second = value; } }
+
 }}

@@ -246,7 +246,7 @@ namespace nsoftware.core
     }
   }
 
-  internal class BillCore : VendorBillBase
+  internal partial class BillCore : VendorBillBase
   {
     internal ibq41b7 dueDateField;
     internal ibq41ae termsField;
@@ -433,7 +433,7 @@ namespace nsoftware.core
     }
   }
 
-  internal class Rcccharge : CreditCardTransaction
+  internal partial class Rcccharge : CreditCardTransaction
   {
     internal override nsoftware.core.j2cs.ibq41n c1()
     {

@@ -1,7 +1,7 @@
 using System;
 using nsoftware.core.j2cs;
 namespace nsoftware.core {
-    class ibq41ba : ibq41aj {
+    partial class ibq41ba : ibq41aj {
         internal ibq41a8 lq;
 
         internal ibq41a8 lr;

@@ -2,7 +2,7 @@ using System.Windows.Forms;
 using nsoftware.core.j2cs;
 
 namespace nsoftware.core  {
-internal class J2CS : ibq41ex
+internal partial class J2CS : ibq41ex
 {
 	internal ibq41a8 id;
 	internal ibq41a8 timeCreated;

@@ -3,7 +3,7 @@ namespace nsoftware.core
 {
 using System.Runtime.CompilerServices;
 
-	internal class ibq41c0 : ibq41da
+	internal partial class ibq41c0 : ibq41da
 	{
 		internal override ibq41n c1()
 		{

@@ -44,7 +44,7 @@ v.Start();
 }
 private ibq41n WaitForWorker() {ibq41n result;
 System.Threading.Monitor.Enter(o);try {
-ibq41j.a(o);while (q != 0) {
+JavaMonitor.NotifyAll(o);while (q != 0) {
 aey.ba(100);
 }
 }
@@ -169,7 +169,7 @@ break;
 }
 q=0;
 }
-ibq41j.a(o);ibq41j.a(o,100);
+JavaMonitor.NotifyAll(o);JavaMonitor.Wait(o,100);
 }
 }
 finally{System.Threading.Monitor.Exit(monitor);}

@@ -21,6 +21,8 @@ namespace nsoftware.core
 
 		public virtual ibq41n c0() { return b; }
 		public virtual int q() { return dy; }
+		internal int getCode() { return q(); }
+		internal string getMessage() { return Message; }
 		public override string Message { get { ibq41n m = c0(); return m == null ? base.Message : ibq41n.a(m); } }
 	}
 

@@ -1,7 +1,7 @@
 namespace nsoftware.core {
   using nsoftware.core.j2cs;
 
-  internal class ibq41em : ibq41e5 {
+  internal partial class ibq41em : ibq41e5 {
     internal ibq41a8 yb;
     internal ibq41bp yc;
     internal ibq41a8 yd;

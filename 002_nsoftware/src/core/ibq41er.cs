@@ -1,6 +1,6 @@
 using System.Security.Cryptography.X509Certificates;
 namespace nsoftware.core {
-internal class VendorcreditCore : ibq41aa {
+internal partial class VendorcreditCore : ibq41aa {
   internal override nsoftware.core.j2cs.ibq41n c1 () {
     nsoftware.core.j2cs.ibq41n result = nsoftware.core.j2cs.ibq41n.a("VendorCredit");
     return result;

@@ -1,6 +1,6 @@
 namespace nsoftware.core
 {
-	internal class DepositCore : ibq41ex
+	internal partial class DepositCore : ibq41ex
 	{
 		private ibq41a8 idField;
 		private ibq41a8 timeCreatedField;

@@ -2,7 +2,7 @@ namespace nsoftware.core.j2cs {
     using System.Text;
     
     
-    internal class JStringBuilder {
+    internal partial class JStringBuilder {
         
         private System.Text.StringBuilder builder;
         

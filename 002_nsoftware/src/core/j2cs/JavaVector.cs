@@ -7,7 +7,7 @@ namespace nsoftware.core.j2cs {
     /// <summary>
     /// Java-style vector backed by an ArrayList. Items may be null.
     /// </summary>
-    internal class ibq41a {
+    internal partial class ibq41a {
         
         private System.Collections.ArrayList items = new System.Collections.ArrayList();
         

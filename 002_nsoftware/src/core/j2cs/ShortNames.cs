@@ -42,6 +42,8 @@ namespace nsoftware.core.j2cs {
         internal static ibq41n getEncodedBytes(string str) { return Wrap(str); }
         internal static string getDecodedString(ibq41n str) { return Unwrap(str); }
         internal static byte[] GetBytes(string str) { return Wrap(str).GetBytes(); }
+        internal static byte[] z(string str) { return GetBytes(str); }
+        internal static byte[] ibqam(string str) { return GetBytes(str); }
     }
 
     /// <summary>The byte string's conversions under the names Creditmemo and the licence code use.</summary>
@@ -58,5 +60,27 @@ namespace nsoftware.core.j2cs {
 
     internal static class Str {
         internal static byte[] toCString(string str) { return ibq41n.GetBytes(str); }
+    }
+
+    /// <summary>The vector's members under the short names the engines call.</summary>
+    internal partial class ibq41a {
+        internal object a() { return LastElement(); }
+        internal void a(object obj, int index) { SetElementAt(obj, index); }
+        internal void a(int index, object element) { Set(index, element); }
+        internal object b(int index) { return ElementAt(index); }
+        internal int b(object obj) { return IndexOf(obj); }
+        internal int c() { return Size(); }
+        internal void c(int newSize) { SetSize(newSize); }
+        internal void d(object obj) { AddElement(obj); }
+        internal object e(int index) { return Get(index); }
+    }
+
+    /// <summary>The string buffer's members under the names its callers use.</summary>
+    internal partial class JStringBuilder {
+        internal JStringBuilder a(string str) { return Append(str); }
+        internal JStringBuilder a(char ch) { return Append(ch); }
+        internal JStringBuilder a(ibq41n str) { return Append(ibq41n.Unwrap(str)); }
+        internal ibq41n b() { return ToJavaString(); }
+        internal ibq41n ToJString() { return ToJavaString(); }
     }
 }
