@@ -68,6 +68,7 @@ Partial Class MDI
         Me.ToolTip = New System.Windows.Forms.ToolTip(Me.components)
         Me.tmrCheckDate = New System.Windows.Forms.Timer(Me.components)
         Me.optReportComponentListingWithOperations = New System.Windows.Forms.ToolStripMenuItem()
+        Me.optReportEmployeePunchDetail = New System.Windows.Forms.ToolStripMenuItem()
         Me.MenuStrip.SuspendLayout()
         Me.StatusStrip.SuspendLayout()
         Me.SuspendLayout()
@@ -237,7 +238,7 @@ Partial Class MDI
         '
         'ReportsToolStripMenuItem
         '
-        Me.ReportsToolStripMenuItem.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.AdministrativeToolStripMenuItem1})
+        Me.ReportsToolStripMenuItem.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.AdministrativeToolStripMenuItem1, Me.optReportEmployeePunchDetail})
         Me.ReportsToolStripMenuItem.Name = "ReportsToolStripMenuItem"
         Me.ReportsToolStripMenuItem.Size = New System.Drawing.Size(59, 20)
         Me.ReportsToolStripMenuItem.Text = "Reports"
@@ -340,6 +341,12 @@ Partial Class MDI
         Me.optReportComponentListingWithOperations.Size = New System.Drawing.Size(265, 22)
         Me.optReportComponentListingWithOperations.Text = "Component Listing With Operations"
         '
+        'optReportEmployeePunchDetail
+        '
+        Me.optReportEmployeePunchDetail.Name = "optReportEmployeePunchDetail"
+        Me.optReportEmployeePunchDetail.Size = New System.Drawing.Size(152, 22)
+        Me.optReportEmployeePunchDetail.Text = "Employee Punch Detail"
+        '
         'MDI
         '
         Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
@@ -406,4 +413,5 @@ Partial Class MDI
     Friend WithEvents optAdmin_ScheduleDayEntryEdit As ToolStripMenuItem
     Friend WithEvents optAdmin_ScheduleLineEntryEdit As ToolStripMenuItem
     Friend WithEvents optReportComponentListingWithOperations As ToolStripMenuItem
+    Friend WithEvents optReportEmployeePunchDetail As ToolStripMenuItem
 End Class
