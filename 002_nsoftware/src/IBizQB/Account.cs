@@ -327,7 +327,7 @@ obj.AccountNumber = J2CSInterop.fromJ2CString(value);
 /// <summary>
 /// The default enum member is value 0, which matches the AccountType = 0 set in the constructor.
 /// </summary>
-[System.ComponentModel.DefaultValue(AccountAccountTypes.actAccountsReceivable)]
+[System.ComponentModel.DefaultValue(AccountAccountTypes.atUnspecified)]
 [System.ComponentModel.Category("Account")]
 [System.ComponentModel.Browsable(true)]
 [System.ComponentModel.Description("The type of account.")]
@@ -532,7 +532,7 @@ return tmpQBOpenCompanyFile; }
 /// <summary>
 /// qcmAuto is value 0, which matches setQBConnectionMode(0) in the constructor.
 /// </summary>
-[System.ComponentModel.DefaultValue(AccountQBConnectionModes.qcmAuto)]
+[System.ComponentModel.DefaultValue(AccountQBConnectionModes.cmDontCare)]
 [System.ComponentModel.Category("Account")]
 [System.ComponentModel.Browsable(true)]
 [System.ComponentModel.Description("The mode of connection to QuickBooks.")]
@@ -697,6 +697,7 @@ obj.GetByName(J2CSInterop.fromJ2CString(fullName));
 /// The numeric values are what the engine stores, so they must not be renumbered. qcmNone is 2 even
 /// though it is listed first.
 /// </summary>
+#if NSOFTWARE_ENUM_REPEATS // repeated in Enums.cs, whose values the engines use
 public enum  AccountQBConnectionModes {
   /// <summary>
   /// Don't connect. Useful when running offline.
@@ -717,10 +718,12 @@ public enum  AccountQBConnectionModes {
 
 
 }
+#endif
 /// <summary>
 /// The numbers are the integer codes passed to and from the engine, so changing them changes the
 /// meaning of stored or sent values.
 /// </summary>
+#if NSOFTWARE_ENUM_REPEATS // repeated in Enums.cs, whose values the engines use
 public enum  AccountAccountTypes {
   /// <summary>
   /// Account holds or represents money owed to the company -- what its customers owe it.
@@ -795,6 +798,7 @@ public enum  AccountAccountTypes {
 
 
 }
+#endif
 /// <summary>
 /// The name does not say so, but this class is the LicenseProvider that the Account type declares.
 /// </summary>

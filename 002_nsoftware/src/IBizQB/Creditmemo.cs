@@ -13,10 +13,12 @@ namespace nsoftware.IBizQB
   /// The numeric values are what gets stored in the core. QBConnectionMode casts in both
   /// directions, so these numbers must not change.
   /// </summary>
+#if NSOFTWARE_ENUM_REPEATS // repeated in Enums.cs, whose values the engines use
   public enum CreditmemoQBConnectionModes
   {
     qbmUserList = 0, qbmSingleUser = 1, qbmMultiUser = 2, qbmWebConnection = 3, qbmQBA = 4
   }
+#endif
 
   /// <summary>
   /// Fields are internal so only this assembly fills them. Handlers see read-only values.

@@ -1271,6 +1271,7 @@ namespace nsoftware.IBizQB {
   /// <summary>
   ///   The mode of connection to QuickBooks.
   /// </summary>
+#if NSOFTWARE_ENUM_REPEATS // repeated in Enums.cs, whose values the engines use
   public enum PricelevelQBConnectionModes {
     /// <summary>
     ///   QuickBooks Web Connector Mode.
@@ -1285,6 +1286,7 @@ namespace nsoftware.IBizQB {
     /// </summary>
     cmQBFC = 2     //QBFC Mode.  PricelevelqbMajorVersion must be specified in QBConnectionString.
   }
+#endif
 
   #endregion
 
@@ -1293,6 +1295,7 @@ namespace nsoftware.IBizQB {
   /// <summary>
   ///   List of PriceLevelItemAdjustments.
   /// </summary>
+#if NSOFTWARE_ENUM_REPEATS // repeated in Enums.cs, whose values the engines use
   public enum PricelevelItemAdjustRelativeTos {
     /// <summary>
     ///   Standard Cost of item
@@ -1315,6 +1318,7 @@ namespace nsoftware.IBizQB {
     /// </summary>
     rtItemCustomPrice = 4     //Item Custom Price
   }
+#endif
 
   #endregion
 

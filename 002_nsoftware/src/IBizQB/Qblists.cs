@@ -847,7 +847,7 @@ namespace nsoftware.IBizQB
         [Browsable(true)]
         [Category("QBLists")]
         [Description("Indicates the type of List Object to add or query.")]
-        [DefaultValue(QblistsListTypes.qblistltBilingTage)]
+        [DefaultValue(QblistsListTypes.ltNotSet)]
         public QblistsListTypes ListType {
             get {
                 // The core int is cast straight to the enum; values outside the defined list pass
@@ -1099,7 +1099,7 @@ namespace nsoftware.IBizQB
         [Browsable(true)]
         [Category("QBLists")]
         [Description("The mode of connection to QuickBooks.")]
-        [DefaultValue(QblistsQBConnectionModes.cmRDS)]
+        [DefaultValue(QblistsQBConnectionModes.cmDontCare)]
         public QblistsQBConnectionModes QBConnectionMode {
             get {
                 return (QblistsQBConnectionModes) obj.bp();

@@ -237,7 +237,7 @@ namespace nsoftware.IBizQB{
 				obj.h(nsoftware.core.j2cs.ibq41n.a(""));
 				obj.db(nsoftware.core.j2cs.ibq41n.a(""));
 				obj.au(nsoftware.core.j2cs.ibq41n.a(""));
-				((nsoftware.core.ibq41ep)obj).an((int)SalesreceiptQBConnectionModes.qcmAutomatic);
+				((nsoftware.core.ibq41ep)obj).an((int)SalesreceiptQBConnectionModes.cmDontCare);
 				obj.q(nsoftware.core.j2cs.ibq41n.a(""));
 				obj.z(nsoftware.core.j2cs.ibq41n.a(""));
 				obj.t(nsoftware.core.j2cs.ibq41n.a(""));
@@ -2048,7 +2048,7 @@ namespace nsoftware.IBizQB{
 		[Browsable(true)]
 		[Category("SalesReceipt")]
 		[Description("The mode of connection to QuickBooks.")]
-		[DefaultValue(SalesreceiptQBConnectionModes.qcmAutomatic)]
+		[DefaultValue(SalesreceiptQBConnectionModes.cmDontCare)]
 		public SalesreceiptQBConnectionModes QBConnectionMode {
 			get { 
 				// The int from the inner object is cast to the enum without a range check. An
