@@ -56,5 +56,16 @@ namespace nsoftware.core
 			}
 			return true;
 		}
+
+		/// <summary>The key bytes a licence holds (the names two licence providers use).</summary>
+		internal static byte[] NewValidateLic(byte[] key)
+		{
+			return key;
+		}
+
+		internal static byte[] ibqd(byte[] key)
+		{
+			return key;
+		}
 	}
 }
