@@ -251,6 +251,8 @@ Public Class MDI
     End Sub
 
     Private Sub SwitchUserToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles SwitchUserToolStripMenuItem.Click
+        User.Logout()
+        MenuStrip.Enabled = False
         Login2.MdiParent = Me
         Login2.Show()
         Login2.WindowState = FormWindowState.Normal
