@@ -186,7 +186,9 @@ class Engine : IDisposable
                 {
                     var row = schema.Rows[i];
                     Database.Types.TryGetValue(row["BaseTableName"] + "." + row["BaseColumnName"], out var type);
-                    result.Columns.Add(new Column { Name = reader.GetName(i), Type = type });
+                    // an expression without an alias has no name in SQL Server
+                    string name = reader.GetName(i);
+                    result.Columns.Add(new Column { Name = Regex.IsMatch(name, @"^[\w ]*[A-Za-z_][\w ]*$") ? name : "", Type = type });
                 }
                 while (reader.Read())
                 {
@@ -234,7 +236,7 @@ class Engine : IDisposable
 
     static SqlError Translate(SqliteException e)
     {
-        string m = e.Message;
+        string m = Regex.Replace(e.Message, @"^SQLite Error \d+: '(.*)'\.$", "$1", RegexOptions.Singleline);
         int number = m.Contains("no such table") ? 208 : m.Contains("no such column") ? 207 : m.Contains("syntax error") ? 102
             : m.Contains("NOT NULL constraint") ? 515 : m.Contains("UNIQUE constraint") ? 2627 : 50000;
         return new SqlError(number, m);

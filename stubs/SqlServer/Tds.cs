@@ -109,7 +109,7 @@ class TdsSession
 
     void Login(TokenWriter w)
     {
-        w.EnvChange(1, W(B("AlvaVia")), W(B("master")));
+        w.EnvChange(1, B("AlvaVia"), B("master"));
         w.EnvChange(7, W((byte)Collation.Length, Collation), new byte[] { 0 });
         var ack = new MemoryStream();
         ack.WriteByte(1);
@@ -123,7 +123,6 @@ class TdsSession
 
     static byte[] B(string s) => W((byte)s.Length, Encoding.Unicode.GetBytes(s));
     static byte[] W(byte len, byte[] data) { var r = new byte[data.Length + 1]; r[0] = len; data.CopyTo(r, 1); return r; }
-    static byte[] W(byte[] data) => data;
 
     static int SkipHeaders(byte[] body) => body.Length >= 4 ? BitConverter.ToInt32(body, 0) : 0;
 
@@ -177,6 +176,7 @@ class TdsSession
         }
         catch (SqlError e)
         {
+            Console.WriteLine("error " + e.Number + ": " + e.Message + "\n  in: " + sql.Trim());
             w.Error(e.Number, e.Message);
             w.Done(rpc ? (byte)0xFE : (byte)0xFD, 0x0002, 0, 0);
         }
