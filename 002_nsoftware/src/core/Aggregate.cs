@@ -7,6 +7,10 @@ namespace nsoftware.core {
 
     public int FieldCount =  0;
 
+    // The subclasses name the field table a and its count pv.
+    internal ibq41w[] a { get { return Fields; } set { Fields = value; } }
+    internal int pv { get { return FieldCount; } set { FieldCount = value; } }
+
     internal Aggregate(Object parent, nsoftware.core.j2cs.ibq41n A_1, nsoftware.core.j2cs.ibq41n A_2,
          int A_3, int A_4, int A_5) : base(parent, A_1, A_2, A_3, A_4, A_5) {
     }

@@ -5,5 +5,7 @@ namespace nsoftware.core {internal class FieldDefinition:ibq41d2 { public int fi
 .modUsage;}else if(operation==7||operation==8){result=this
 .addUsage;}else{result=2;}return result;}public bool HasValue(nsoftware.core.j2cs.ibq41n value){bool result=!value.c("");return result;}
 // The engines read the name, the XML tag and the alternate tag as aeh, aei and i.
-internal nsoftware.core.j2cs.ibq41n aeh{get{return name;}}internal nsoftware.core.j2cs.ibq41n aei{get{return xmlTag;}}internal nsoftware.core.j2cs.ibq41n i{get{return option;}}
+internal nsoftware.core.j2cs.ibq41n aeh{get{return name;}}internal nsoftware.core.j2cs.ibq41n aei{get{return xmlTag;}}internal nsoftware.core.j2cs.ibq41n i{get{return option;}}internal nsoftware.core.j2cs.ibq41n h{get{return version;}}
+// and its members: c(v) version, b(v) alternate tag, a(xml[, owner]) formatted value, a(mode) usage, d(value) has a value.
+internal void c(nsoftware.core.j2cs.ibq41n value){SetVersion(value);}internal void b(nsoftware.core.j2cs.ibq41n value){SetOption(value);}internal nsoftware.core.j2cs.ibq41n a(nsoftware.core.j2cs.ibq41n xml){return FormatValue(xml);}internal nsoftware.core.j2cs.ibq41n a(nsoftware.core.j2cs.ibq41n xml,ibq41a2 owner){return FormatValue(xml,owner);}internal int a(int operation){return GetUsage(operation);}internal bool d(nsoftware.core.j2cs.ibq41n value){return HasValue(value);}
 }}
