@@ -1,0 +1,106 @@
+using System;
+using nsoftware.core;
+using nsoftware.core.j2cs;
+using Xunit;
+
+namespace nsoftware.Tests {
+    /// <summary>
+    /// One request through each host path, on engines constructed directly (behind the licence
+    /// check): the desktop program's request processor (in process), and the remote connector, the
+    /// online edition and the merchant service (stubs/AccountingHost, started by its start.sh).
+    /// </summary>
+    public class HostTests {
+        const string Connector = "http://127.0.0.1:18080/";
+        const string OnlineEdition = "http://127.0.0.1:18081/";
+        const string MerchantService = "http://127.0.0.1:18082/";
+
+        static string Unique(string name) { return name + " " + Guid.NewGuid().ToString("N").Substring(0, 8); }
+
+        static ibq41ca Customer(string connectionString) {
+            var engine = new ibq41ca(null, new object());
+            engine.au(ibq41n.a(connectionString));
+            return engine;
+        }
+
+        [Fact]
+        public void LocalProcessor_AddedCustomerIsReadBack() {
+            string name = Unique("ACME");
+            ibq41ca engine = Customer("CompanyFile=\"C:\\Hosts\\Local.QBW\" ApplicationName=\"Host tests\"");
+            engine.ae(ibq41n.a(name));
+            engine.h(ibq41n.a("555-1212"));
+            engine.ai();
+            string id = ibq41n.a(engine.e());
+            Assert.False(string.IsNullOrEmpty(id));
+
+            ibq41ca reader = Customer("CompanyFile=\"C:\\Hosts\\Local.QBW\" ApplicationName=\"Host tests\"");
+            reader.b(ibq41n.a(id));
+            Assert.Equal(name, ibq41n.a(reader.an()));
+            Assert.Equal("555-1212", ibq41n.a(reader.z()));
+        }
+
+        [Fact]
+        public void LocalProcessor_FailureIsMappedFromItsHResult() {
+            // While one connection keeps a session on a file, another file cannot be opened:
+            // the processor's HRESULT 0x8004040A reaches the caller as error 602.
+            ibq41ca holder = Customer("CompanyFile=\"C:\\Hosts\\First.QBW\" ApplicationName=\"Host tests\"");
+            holder.b1();
+            try {
+                ibq41ca other = Customer("CompanyFile=\"C:\\Hosts\\Second.QBW\" ApplicationName=\"Host tests\"");
+                other.ae(ibq41n.a(Unique("Other")));
+                ibq41ao error = Assert.Throws<ibq41ao>(() => other.ai());
+                Assert.Equal(602, error.q());
+                Assert.Contains("different file", error.Message);
+            } finally {
+                holder.b4();
+            }
+        }
+
+        [Fact]
+        public void RemoteConnector_AddsAndReportsStatusErrors() {
+            string name = Unique("Remote");
+            string connection = "URL=\"" + Connector + "\" CompanyFile=\"C:\\Hosts\\Remote.QBW\" User=\"tester\" Password=\"secret\"";
+            ibq41ca engine = Customer(connection);
+            engine.ae(ibq41n.a(name));
+            engine.ai();
+            Assert.False(string.IsNullOrEmpty(ibq41n.a(engine.e())));
+
+            // The same name again: the host answers status 3100, which the engine maps to 805.
+            ibq41ca again = Customer(connection);
+            again.ae(ibq41n.a(name));
+            ibq41ao error = Assert.Throws<ibq41ao>(() => again.ai());
+            Assert.Equal(805, error.q());
+        }
+
+        [Fact]
+        public void OnlineEdition_SignsOnWithTicketAndAdds() {
+            ibq41ca engine = Customer("QBOESessionTicket=\"preliminary\" QBOEConnectionTicket=\"connection\" ApplicationId=\"host-tests\"");
+            engine.bj(ibq41n.a("qboeposturl=" + OnlineEdition));
+            engine.bj(ibq41n.a("qboeloginurl=" + OnlineEdition + "connauth"));
+            engine.b1();
+            string name = Unique("Online");
+            engine.ae(ibq41n.a(name));
+            engine.ai();
+            Assert.False(string.IsNullOrEmpty(ibq41n.a(engine.e())));
+            Assert.Equal(name, ibq41n.a(engine.an()));
+        }
+
+        [Fact]
+        public void MerchantService_ExchangesTheSessionTicket() {
+            var engine = new QBMerchantSvcsEngine(null, new object());
+            engine.bj(ibq41n.a("QBMSServer=" + MerchantService));
+            engine.bj(ibq41n.a("SessionTicketUpdateURL=" + MerchantService + "connauth"));
+            engine.SetApplicationId(JString.Of("host-tests"));
+            engine.SetConnectionTicket(JString.Of("connection"));
+            engine.SetPreliminarySessionTicket(JString.Of("preliminary"));
+            engine.SetCardNumber(JString.Of("4111111111111111"));
+            engine.SetCardExpMonth(JString.Of("12"));
+            engine.SetCardExpYear(JString.Of((DateTime.Today.Year + 2).ToString()));
+            engine.SetAmount(JString.Of("10.00"));
+            // The card request itself leaves without its root element (the engine's header and
+            // footer strings are hidden), so the service refuses it; the ticket exchange before it
+            // goes through and fills the engine's session ticket.
+            Assert.ThrowsAny<ibq41ea>(() => engine.Charge());
+            Assert.StartsWith("V1-", JString.Str(engine.GetSessionTicket()));
+        }
+    }
+}
