@@ -229,8 +229,11 @@ class Engine : IDisposable
         {
             var v = row[i];
             if (v == null || v is DBNull) continue;
-            if (type == "datetime") row[i] = v is string s ? DateTime.Parse(s, CultureInfo.InvariantCulture) : DBNull.Value;
+            if (type == "datetime") row[i] = v is string s && DateTime.TryParse(s, CultureInfo.InvariantCulture, DateTimeStyles.None, out var d) ? d : DBNull.Value;
             else if (type == "varbinary" && v is string text) row[i] = Encoding.UTF8.GetBytes(text);
+            // a text value SQLite kept in a number column is what SQL Server would have converted on the way in ('' is 0)
+            else if (v is string t && (type == "int" || type == "bigint" || type == "bit" || type == "float"))
+                row[i] = double.TryParse(t, NumberStyles.Float, CultureInfo.InvariantCulture, out var n) ? n : 0.0;
         }
     }
 

@@ -164,20 +164,23 @@ class TdsSession
     void Respond(TokenWriter w, string sql, Dictionary<string, object> parameters, bool rpc)
     {
         byte done = rpc ? (byte)0xFF : (byte)0xFD;
+        var body = new TokenWriter();
         try
         {
             foreach (var result in engine.Execute(sql, parameters))
             {
-                if (result.Columns != null) w.Results(result);
-                w.Done(done, 0x0011, (ushort)(result.Columns != null ? 0xC1 : 0xC3), result.Count);
+                if (result.Columns != null) body.Results(result);
+                body.Done(done, 0x0011, (ushort)(result.Columns != null ? 0xC1 : 0xC3), result.Count);
             }
-            if (rpc) { w.Token(0x79, BitConverter.GetBytes(0)); w.Done(0xFE, 0, 0xE0, 0); }
-            else w.Done(0xFD, 0, 0, 0);
+            if (rpc) { body.Token(0x79, BitConverter.GetBytes(0)); body.Done(0xFE, 0, 0xE0, 0); }
+            else body.Done(0xFD, 0, 0, 0);
+            w.Append(body);
         }
-        catch (SqlError e)
+        catch (Exception e)
         {
-            Console.WriteLine("error " + e.Number + ": " + e.Message + "\n  in: " + sql.Trim());
-            w.Error(e.Number, e.Message);
+            int number = e is SqlError se ? se.Number : 50000;
+            Console.WriteLine("error " + number + ": " + e.Message + "\n  in: " + sql.Trim());
+            w.Error(number, e.Message);
             w.Done(rpc ? (byte)0xFE : (byte)0xFD, 0x0002, 0, 0);
         }
     }
@@ -218,6 +221,7 @@ class TokenWriter
     readonly BinaryWriter w;
     public TokenWriter() { w = new BinaryWriter(ms, Encoding.Unicode); }
     public byte[] ToArray() => ms.ToArray();
+    public void Append(TokenWriter other) => w.Write(other.ToArray());
 
     public void Token(byte token, byte[] data)
     {
