@@ -39,3 +39,4 @@ global using ibq41ac = nsoftware.core.JournalLineList;
 global using ibq41df = nsoftware.core.QBMerchantSvcsEngine;
 global using ibq41bz = nsoftware.core.CreditCardInfoAggregate;
 global using ibq41aa = nsoftware.core.VendorBillBase;
+global using j2cs = nsoftware.core.j2cs;

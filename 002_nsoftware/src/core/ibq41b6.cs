@@ -34,42 +34,42 @@ using System.Runtime.CompilerServices;
 		protected internal override void c6()
 		{
 			this.l = (checked((short) 16));
-			this.k = new ibq41w[(checked((int) (unchecked((uint) this.l))))];
+			((ibq41a2) this).k = new ibq41w[(checked((int) (unchecked((uint) this.l))))];
 			checked
 			{
 				int index = default(int);
 				pa = new ibq41dx(this, false, ibq41n.a("IsSampleCompany"), ibq41n.a("IsSampleCompany"), 2, 2, 0);
-				this.k[index++] = pa;
+				((ibq41a2) this).k[index++] = pa;
 				oj = new ibq41a8(this, ibq41n.a(""), ibq41n.a("CompanyName"), ibq41n.a("CompanyName"), 2, 2, 0);
-				this.k[index++] = oj;
+				((ibq41a2) this).k[index++] = oj;
 				ok = new ibq41a8(this, ibq41n.a(""), ibq41n.a("LegalName"), ibq41n.a("LegalCompanyName"), 2, 2, 0);
-				this.k[index++] = ok;
+				((ibq41a2) this).k[index++] = ok;
 				ol = new ibq41ar(this, ibq41n.a(""), ibq41n.a("Address"), ibq41n.a("Address"), 2, 2, 0);
-				this.k[index++] = ol;
+				((ibq41a2) this).k[index++] = ol;
 				om = new ibq41ar(this, ibq41n.a(""), ibq41n.a("LegalAddress"), ibq41n.a("LegalAddress"), 2, 2, 0);
-				this.k[index++] = om;
+				((ibq41a2) this).k[index++] = om;
 				oo = new ibq41ar(this, ibq41n.a(""), ibq41n.a("ShipToAddress"), ibq41n.a("CompanyAddressForCustomer"), 2, 2, 0);
-				this.k[index++] = oo;
+				((ibq41a2) this).k[index++] = oo;
 				op = new ibq41a8(this, ibq41n.a(""), ibq41n.a("Phone"), ibq41n.a("Phone"), 2, 2, 0);
-				this.k[index++] = op;
+				((ibq41a2) this).k[index++] = op;
 				oq = new ibq41a8(this, ibq41n.a(""), ibq41n.a("Fax"), ibq41n.a("Fax"), 2, 2, 0);
-				this.k[index++] = oq;
+				((ibq41a2) this).k[index++] = oq;
 				os = new ibq41a8(this, ibq41n.a(""), ibq41n.a("Email"), ibq41n.a("Email"), 2, 2, 0);
-				this.k[index++] = os;
+				((ibq41a2) this).k[index++] = os;
 				ot = new ibq41a8(this, ibq41n.a(""), ibq41n.a("Website"), ibq41n.a("CompanyWebSite"), 2, 2, 0);
-				this.k[index++] = ot;
+				((ibq41a2) this).k[index++] = ot;
 				ou = new ibq41a8(this, ibq41n.a(""), ibq41n.a("FirstMonthFiscal"), ibq41n.a("FirstMonthFiscalYear"), 2, 2, 0);
-				this.k[index++] = ou;
+				((ibq41a2) this).k[index++] = ou;
 				ov = new ibq41a8(this, ibq41n.a(""), ibq41n.a("FirstMonthTax"), ibq41n.a("FirstMonthIncomeTaxYear"), 2, 2, 0);
-				this.k[index++] = ov;
+				((ibq41a2) this).k[index++] = ov;
 				ow = new ibq41a8(this, ibq41n.a(""), ibq41n.a("CompanyType"), ibq41n.a("CompanyType"), 2, 2, 0);
-				this.k[index++] = ow;
+				((ibq41a2) this).k[index++] = ow;
 				ox = new ibq41a8(this, ibq41n.a(""), ibq41n.a("EIN"), ibq41n.a("EIN"), 2, 2, 0);
-				this.k[index++] = ox;
+				((ibq41a2) this).k[index++] = ox;
 				oy = new ibq41a8(this, ibq41n.a(""), ibq41n.a("SSN"), ibq41n.a("SSN"), 2, 2, 0);
-				this.k[index++] = oy;
+				((ibq41a2) this).k[index++] = oy;
 				oz = new ibq41a8(this, ibq41n.a(""), ibq41n.a("TaxForm"), ibq41n.a("TaxForm"), 2, 2, 0);
-				this.k[index++] = oz;
+				((ibq41a2) this).k[index++] = oz;
 			}
 		}
 

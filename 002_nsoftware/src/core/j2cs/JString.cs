@@ -17,6 +17,8 @@ namespace nsoftware.core.j2cs {
 
         public static implicit operator JString(ibq41n value) { return (value == null) ? null : new JString(value); }
 
+        public static explicit operator JString(string value) { return ibq41n.Wrap(value); }
+
         public static explicit operator string(JString value) { return ((object)value == null) ? null : ibq41n.Unwrap(value.text); }
 
         internal static JString Of(string str) { return ibq41n.Wrap(str); }

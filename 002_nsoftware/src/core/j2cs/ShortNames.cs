@@ -8,6 +8,7 @@ namespace nsoftware.core.j2cs {
     internal partial class ibq41n {
 
         public static implicit operator ibq41n(string str) { return Wrap(str); }
+        public static explicit operator string(ibq41n str) { return Unwrap(str); }
         public static ibq41n operator +(ibq41n s1, ibq41n s2) { return Concat(s1, s2); }
 
         internal static ibq41n a(string str) { return Wrap(str); }
