@@ -76,11 +76,14 @@ Public Class User
     End Property
     Public Property inactive As Boolean = False
 
-    Private _userType As String
-    Public ReadOnly Property userType As String
+    Private _userType As String = ""
+    Public Property userType As String
         Get
             Return _userType
         End Get
+        Set(value As String)
+            _userType = value
+        End Set
     End Property
 
     Private _permissions As HashSet(Of String)
@@ -275,6 +278,7 @@ Public Class User
                 .LogIfChanged("Middle Name", oldUser.middleName, Me.middleName)
                 .LogIfChanged("Last Name", oldUser.lastName, Me.lastName)
                 .LogIfChanged("Address", oldUser.address1, Me.address1)
+                .LogIfChanged("Address 2", oldUser.address2, Me.address2)
                 .LogIfChanged("City", oldUser.city, Me.city)
                 .LogIfChanged("State", oldUser.state, Me.state)
                 .LogIfChanged("Zip", oldUser.zip, Me.zip)
@@ -296,9 +300,9 @@ Public Class User
             }
 
         If (Me.id <= 0) Then
-            command.CommandText = "INSERT INTO [Employee] (FirstName,MiddleName,LastName,Address1,City,State,Zip,Phone1,Phone2,Fax,Email,UserTypeID,UserName,Password,EnteredBy,EnteredDate,EditedBy,EditedDate,InActive,JobTitle,ContractManager,ContractSpecialist,TCSEmployee,GmailAccount,GmailPassword,StaffPhoto) VALUES (@FirstName,@MiddleName,@LastName,@Address1,@City,@State,@Zip,@Phone1,@Phone2,@Fax,@Email,@UserTypeID,@UserName,@Password,@EnteredBy,GETDATE(),@EnteredBy,GETDATE(),@InActive,@JobTitle,@ContractManager,@ContractSpecialist,@TCSEmployee,@GmailAccount,@GmailPassword,@StaffPhoto);SELECT NEWID = @@IDENTITY"
+            command.CommandText = "INSERT INTO [Users] (FirstName,MiddleName,LastName,Address1,Address2,City,State,Zip,Email,UserType,UserName,Password,EnteredBy,EnteredDate,EditedBy,EditedDate,InActive) VALUES (@FirstName,@MiddleName,@LastName,@Address1,@Address2,@City,@State,@Zip,@Email,@UserType,@UserName,@Password,@EnteredBy,GETDATE(),@EnteredBy,GETDATE(),@InActive);SELECT NEWID = @@IDENTITY"
         Else
-            command.CommandText = "UPDATE Employee SET FirstName=@FirstName,MiddleName=@MiddleName,LastName=@LastName,Address1=@Address1,City=@City,State=@State,Zip=@Zip,Phone1=@Phone1,Phone2=@Phone2,Fax=@Fax,Email=@Email,UserTypeID=@UserTypeID,UserName=@UserName,Password=@Password,EditedBy=@EnteredBy,EditedDate=GETDATE(),InActive=@InActive,JobTitle=@JobTitle,ContractManager=@ContractManager,ContractSpecialist=@ContractSpecialist,TCSEmployee=@TCSEmployee,GmailAccount=@GmailAccount,GmailPassword=@GmailPassword,StaffPhoto=@StaffPhoto WHERE ID=@userId"
+            command.CommandText = "UPDATE [Users] SET FirstName=@FirstName,MiddleName=@MiddleName,LastName=@LastName,Address1=@Address1,Address2=@Address2,City=@City,State=@State,Zip=@Zip,Email=@Email,UserType=@UserType,UserName=@UserName,Password=@Password,EditedBy=@EnteredBy,EditedDate=GETDATE(),InActive=@InActive WHERE ID=@userId"
         End If
 
         With command.Parameters
@@ -308,6 +312,7 @@ Public Class User
             .AddWithValue("MiddleName", Me.middleName)
             .AddWithValue("LastName", Me.lastName)
             .AddWithValue("Address1", Me.address1)
+            .AddWithValue("Address2", Me.address2)
             .AddWithValue("City", Me.city)
             .AddWithValue("State", Me.state)
             .AddWithValue("Zip", Me.zip)
@@ -320,6 +325,8 @@ Public Class User
 
         If (Me.id = 0) Then
             _id = CInt(command.ExecuteScalar())
+            ' The permission rows below belong to the new user, not to ID 0.
+            command.Parameters("userId").Value = _id
         Else
             command.ExecuteNonQuery()
         End If
