@@ -70,8 +70,17 @@ namespace CrystalDecisions.CrystalReports.Engine
             if (!def.Sections.IsSuppressed("Section1"))
                 report.Headings.AddRange(def.ReportObjects.OfType<TextObject>()
                     .Select(t => t.Text).Where(t => !string.IsNullOrEmpty(t)));
-            if (dataSource != null && !def.Sections.DetailsSuppressed)
-                report.Tables.AddRange(dataSource.Tables.Cast<DataTable>().Where(t => t.Rows.Count > 0));
+            if (dataSource == null) return report;
+            // With no design to name group fields, group level N groups on the table's Nth
+            // column; with the details suppressed the report shows only its groups' values.
+            int groups = def.Sections.Count(s => (s.Name ?? "").StartsWith("GroupHeaderSection") && !s.SectionFormat.EnableSuppress);
+            foreach (var t in dataSource.Tables.Cast<DataTable>().Where(t => t.Rows.Count > 0))
+            {
+                if (!def.Sections.DetailsSuppressed)
+                    report.Tables.Add(t);
+                else if (groups > 0)
+                    report.Tables.Add(t.DefaultView.ToTable(true, t.Columns.Cast<DataColumn>().Take(groups).Select(c => c.ColumnName).ToArray()));
+            }
             return report;
         }
     }
