@@ -208,12 +208,23 @@ namespace AccountingHost {
             if (sequence != (string)record.Element("EditSequence"))
                 return Error(rs, 3200, "The provided edit sequence \"" + sequence + "\" is out-of-date.");
             var lineKinds = new HashSet<string>();
+            var oldLines = record.Elements().Where(e => e.Element("TxnLineID") != null).ToList();
             foreach (XElement c in mod.Elements()) {
                 if (c.Name == idName || c.Name == "EditSequence") continue;
                 XElement value = ToRet(c);
                 if (value.Element("TxnLineID") != null && c.Name.LocalName.EndsWith("Mod", StringComparison.Ordinal)) {
-                    // Lines sent replace the lines kept; a line left out of the request is removed.
+                    // Lines sent replace the lines kept, each keeping the fields it does not change;
+                    // a line left out of the request is removed.
                     if (lineKinds.Add(value.Name.LocalName)) record.Elements(value.Name).Remove();
+                    XElement oldLine = oldLines.FirstOrDefault(l => l.Name == value.Name && (string)l.Element("TxnLineID") == (string)value.Element("TxnLineID"));
+                    if (oldLine != null) {
+                        XElement merged = new XElement(oldLine);
+                        foreach (XElement field in value.Elements().Skip(1)) {
+                            XElement kept = merged.Element(field.Name);
+                            if (kept != null) kept.ReplaceWith(field); else merged.Add(field);
+                        }
+                        value = merged;
+                    }
                     record.Add(value);
                     continue;
                 }
