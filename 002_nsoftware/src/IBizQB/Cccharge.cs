@@ -831,6 +831,11 @@ namespace nsoftware.IBizQB {
       set { invoker = value; }
     }
 
+    // The engine fires its events through ibq41ap; they reach the handlers below.
+    void core.ibq41ap.b(int errorCode, core.j2cs.ibq41n description) { ((core.RInterface)this).Error(errorCode, description); }
+    void core.ibq41ap.a(core.j2cs.ibq41n message) { ((core.RInterface)this).Status(message); }
+    void core.ibq41ap.a(int code, core.j2cs.ibq41n description) { ((core.RInterface)this).Warning(code, description); }
+
     /// <summary>
     /// Raised by the core object. Nothing happens when no handler is attached.
     /// </summary>

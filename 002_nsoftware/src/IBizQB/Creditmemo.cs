@@ -323,6 +323,11 @@ namespace nsoftware.IBizQB
       }
     }
 
+    // The engine fires its events through ibq41ap; they reach the handlers below.
+    void ibq41ap.b(int errorCode, ibq41n description) { ((iCreditmemoEvents)this).fireError(errorCode, (description == null ? null : description.d())); }
+    void ibq41ap.a(ibq41n message) { ((iCreditmemoEvents)this).fireStatus((message == null ? null : message.d())); }
+    void ibq41ap.a(int code, ibq41n description) { ((iCreditmemoEvents)this).fireWarning(code, (description == null ? null : description.d())); }
+
     void nsoftware.core.iCreditmemoEvents.fireError(int errorCode, byte[] description)
     {
       // With no subscriber, nothing is converted or raised, and the error is left to the core

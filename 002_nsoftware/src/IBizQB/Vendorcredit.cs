@@ -6,6 +6,7 @@ using System.Windows.Forms;
 
 using nsoftware.core;
 using nsoftware.core.j2cs;
+using IEventSink = nsoftware.core.IVendorcreditEvents; // this file's event interface
 
 namespace nsoftware.IBizQB {
   #region Vendorcredit Class
@@ -310,6 +311,11 @@ namespace nsoftware.IBizQB {
       }
     }
     
+    // The engine fires its events through ibq41ap; they reach the handlers below.
+    void ibq41ap.b(int errorCode, ibq41n description) { ((IEventSink)this).fireError(errorCode, description); }
+    void ibq41ap.a(ibq41n message) { ((IEventSink)this).fireStatus(message); }
+    void ibq41ap.a(int code, ibq41n description) { ((IEventSink)this).fireWarning(code, description); }
+
     /// <summary>
     /// Raised by the native wrapper. When InvokeThrough is set and the caller is on another thread,
     /// the handler is marshalled to that control's thread and this thread waits until it has

@@ -2,6 +2,7 @@ using System;
 
 using nsoftware.core;
 using nsoftware.core.j2cs;
+using IEventSink = nsoftware.core.IComponentHost; // this file's event interface
 using System.ComponentModel;
 using System.Drawing.Design;
 using System.Windows.Forms;
@@ -441,6 +442,11 @@ namespace nsoftware.IBizQB {
       }
     }
 	
+		// The engine fires its events through ibq41ap; they reach the handlers below.
+		void ibq41ap.b(int errorCode, ibq41n description) { ((IEventSink)this).FireError(errorCode, description); }
+		void ibq41ap.a(ibq41n message) { ((IEventSink)this).FireStatus(message); }
+		void ibq41ap.a(int code, ibq41n description) { ((IEventSink)this).FireWarning(code, description); }
+
 		/// <summary>
 		/// Handlers run on the invoker's thread when needed. A handler's exception is wrapped and
 		/// rethrown unless the inner object is set to ignore event errors.

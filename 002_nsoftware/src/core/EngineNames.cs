@@ -536,6 +536,53 @@ namespace nsoftware.core
 		internal void SetQBResponseAggregate(ibq41n p0) { db(p0); }
 		internal bool SuppressEventErrors() { return c9(); }
 		internal void WebExport() { a4(); }
+		internal int GetDepositLineCount() { return i(); }
+		internal ibq41n GetDepositToAccountId() { return c(); }
+		internal ibq41n GetDepositToAccountName() { return g(); }
+		internal ibq41n GetMemo() { return e(); }
+		internal ibq41n GetRefId() { return m(); }
+		internal ibq41n GetTransactionDate() { return d(); }
+		internal int GetTotalDeposit() { return b(); }
+		internal ibq41n GetCashBackId() { return j(); }
+		internal ibq41n GetCashBackAccountName() { return k(); }
+		internal ibq41n GetCashBackAccountId() { return f(); }
+		internal ibq41n GetCashBackMemo() { return l(); }
+		internal int GetCashBackAmount() { return h(); }
+		internal void SetDepositToAccountId(ibq41n value) { a(value); }
+		internal void SetDepositToAccountName(ibq41n value) { i(value); }
+		internal void SetMemo(ibq41n value) { e(value); }
+		internal void SetTransactionDate(ibq41n value) { h(value); }
+		internal void SetCashBackAccountName(ibq41n value) { d(value); }
+		internal void SetCashBackAccountId(ibq41n value) { g(value); }
+		internal void SetCashBackMemo(ibq41n value) { f(value); }
+		internal void SetCashBackAmount(int value) { i(value); }
+		internal void SetDepositLineCount(int value) { j(value); }
+		internal void SetQBXMLVersion(ibq41n value) { ak(value); }
+		internal ibq41n GetDepositLinePaymentId(int index) { return e(index); }
+		internal ibq41n GetDepositLineId(int index) { return g(index); }
+		internal ibq41n GetDepositLineEntityName(int index) { return h(index); }
+		internal ibq41n GetDepositLineEntityId(int index) { return f(index); }
+		internal ibq41n GetDepositLineAccountName(int index) { return m(index); }
+		internal ibq41n GetDepositLineAccountId(int index) { return k(index); }
+		internal ibq41n GetDepositLineMemo(int index) { return l(index); }
+		internal ibq41n GetDepositLineCheckNumber(int index) { return c(index); }
+		internal ibq41n GetDepositLinePaymentMethodName(int index) { return b(index); }
+		internal ibq41n GetDepositLinePaymentMethodId(int index) { return d(index); }
+		internal ibq41n GetDepositLineClassName(int index) { return n(index); }
+		internal ibq41n GetDepositLineClassId(int index) { return a(index); }
+		internal int GetDepositLineAmount(int index) { return o(index); }
+		internal void SetDepositLinePaymentId(int index, ibq41n value) { e(index, value); }
+		internal void SetDepositLineEntityName(int index, ibq41n value) { h(index, value); }
+		internal void SetDepositLineEntityId(int index, ibq41n value) { c(index, value); }
+		internal void SetDepositLineAccountName(int index, ibq41n value) { b(index, value); }
+		internal void SetDepositLineAccountId(int index, ibq41n value) { i(index, value); }
+		internal void SetDepositLineMemo(int index, ibq41n value) { j(index, value); }
+		internal void SetDepositLineCheckNumber(int index, ibq41n value) { g(index, value); }
+		internal void SetDepositLinePaymentMethodName(int index, ibq41n value) { a(index, value); }
+		internal void SetDepositLinePaymentMethodId(int index, ibq41n value) { f(index, value); }
+		internal void SetDepositLineClassName(int index, ibq41n value) { d(index, value); }
+		internal void SetDepositLineClassId(int index, ibq41n value) { k(index, value); }
+		internal void SetDepositLineAmount(int index, int value) { a(index, value); }
 	}
 
 	/// <summary>The members Timetracking calls on its engine, under the names Timetracking.cs uses.</summary>
@@ -608,4 +655,21 @@ namespace nsoftware.core
 		internal ibq41n QBXMLVersion { get { return bz(); } set { ak(value); } }
 	}
 
+	/// <summary>The line interfaces Vendorcredit casts its engine to.</summary>
+	internal partial class VendorcreditCore : IExpenseLines, IItemLines
+	{
+		int IExpenseLines.getExpenseAmount(int index) { return g(index); }
+		ibq41n IExpenseLines.getExpenseCustomerName(int index) { return f(index); }
+		ibq41n IExpenseLines.getExpenseBillableStatus(int index) { return h(index); }
+		void IItemLines.setItemAmount(int index, int value) { e(index, value); }
+		void IItemLines.setItemCost(int index, int value) { g(index, value); }
+		ibq41n IItemLines.getItemGroupName(int index) { return k(index); }
+		void IItemLines.setItemQuantity(int index, int value) { b(index, value); }
+	}
+
+	/// <summary>The connection interface Deposit casts its engine to.</summary>
+	internal partial class DepositCore : IQBConnection
+	{
+		void IQBConnection.SetQBConnectionMode(int mode) { an(mode); }
+	}
 }

@@ -49,4 +49,9 @@ namespace nsoftware.core
 	internal interface IIBQComp : ibq41ap, IIBQEventSink { }
 	internal interface IComponentHost : ibq41ap { void FireError(int errorCode, ibq41n description); void FireStatus(ibq41n message); void FireWarning(int code, ibq41n description); }
 	internal interface IVendorcreditEvents : ibq41ap { void fireError(int errorCode, ibq41n description); void fireStatus(ibq41n message); void fireWarning(int code, ibq41n description); }
+
+	// Interfaces some components cast their engine to.
+	internal interface IQBConnection { void SetQBConnectionMode(int mode); }
+	internal interface IExpenseLines { int getExpenseAmount(int index); ibq41n getExpenseCustomerName(int index); ibq41n getExpenseBillableStatus(int index); }
+	internal interface IItemLines { void setItemAmount(int index, int value); void setItemCost(int index, int value); ibq41n getItemGroupName(int index); void setItemQuantity(int index, int value); }
 }

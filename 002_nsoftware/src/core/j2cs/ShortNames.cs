@@ -35,6 +35,7 @@ namespace nsoftware.core.j2cs {
         internal bool g(ibq41n prefix) { return StartsWith(Unwrap(prefix)); }
 
         internal static ibq41n Convert(string str) { return Wrap(str); }
+        internal static string Convert(ibq41n str) { return Unwrap(str); }
         internal static ibq41n toByteArray(string str) { return Wrap(str); }
         internal static string toJava(ibq41n str) { return Unwrap(str); }
         internal static ibq41n fromJ2CString(string str) { return Wrap(str); }
