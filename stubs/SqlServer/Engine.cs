@@ -38,13 +38,19 @@ static class Database
 class Engine : IDisposable
 {
     static readonly Regex DateLike = new Regex(@"^\d{4}-\d{2}-\d{2} \d{2}:\d{2}:\d{2}\.\d{3}$");
+    // The session whose open transaction has written, and so holds SQLite's only write lock. SQL Server
+    // locks rows, so there a write on another connection of the same client (EditLog rows written while
+    // User.Save's transaction is open) goes through; here it waits briefly and then runs inside that
+    // transaction (see Query).
+    static volatile Engine writer;
     readonly SqliteConnection db;
+    SqliteConnection current; // db, or the writer's connection for the rest of a batch
     bool inTransaction;
     long rowCount;
 
     public Engine()
     {
-        db = new SqliteConnection(Database.ConnectionString);
+        db = current = new SqliteConnection(Database.ConnectionString);
         db.Open();
         db.CreateFunction("GETDATE", () => DateText(DateTime.Now), isDeterministic: false);
     }
@@ -56,9 +62,10 @@ class Engine : IDisposable
     public static IEnumerable<string> SplitGo(string script) =>
         Regex.Split(script, @"^\s*GO\s*$", RegexOptions.Multiline | RegexOptions.IgnoreCase).Where(s => s.Trim().Length > 0);
 
-    public void Begin() { if (!inTransaction) Run("BEGIN"); inTransaction = true; }
-    public void Commit() { if (inTransaction) { inTransaction = false; Run("COMMIT"); } }
-    public void Rollback() { if (inTransaction) { inTransaction = false; Run("ROLLBACK"); } }
+    public void Begin() { lock (this) { if (!inTransaction) Run("BEGIN"); inTransaction = true; } }
+    public void Commit() { lock (this) { if (inTransaction) { End(); Run("COMMIT"); } } }
+    public void Rollback() { lock (this) { if (inTransaction) { End(); Run("ROLLBACK"); } } }
+    void End() { inTransaction = false; if (writer == this) writer = null; }
 
     void Run(string sql)
     {
@@ -73,7 +80,11 @@ class Engine : IDisposable
         var tokens = Lexer.Tokenize(sql);
         int pos = 0;
         var results = new List<Result>();
-        while (pos < tokens.Count) RunStatement(tokens, ref pos, parameters, results);
+        lock (this)
+        {
+            current = db;
+            while (pos < tokens.Count) RunStatement(tokens, ref pos, parameters, results);
+        }
         return results;
     }
 
@@ -115,6 +126,7 @@ class Engine : IDisposable
         var text = Translate(t, first, pos, p, out var parameters);
         var result = Query(text, parameters);
         rowCount = result.Columns != null ? result.Rows.Count : result.Count;
+        if (inTransaction && result.Columns == null) writer = this;
         results.Add(result);
     }
 
@@ -172,7 +184,21 @@ class Engine : IDisposable
 
     Result Query(string sql, Dictionary<string, object> parameters)
     {
-        using var cmd = new SqliteCommand(sql, db);
+        try { return Query(sql, parameters, current); }
+        catch (SqliteException e) when (e.SqliteErrorCode == 5 && !inTransaction && current == db && writer is Engine w && w != this)
+        {
+            lock (w)
+            {
+                if (!w.inTransaction) return Query(sql, parameters, db);
+                current = w.db;
+                return Query(sql, parameters, current);
+            }
+        }
+    }
+
+    Result Query(string sql, Dictionary<string, object> parameters, SqliteConnection connection)
+    {
+        using var cmd = new SqliteCommand(sql, connection) { CommandTimeout = connection == db && !inTransaction ? 2 : 10 };
         foreach (var kv in parameters) cmd.Parameters.AddWithValue(kv.Key, kv.Value);
         var result = new Result();
         try
@@ -200,7 +226,7 @@ class Engine : IDisposable
             }
             else result.Count = reader.RecordsAffected;
         }
-        catch (SqliteException e) { throw Translate(e); }
+        catch (SqliteException e) when (e.SqliteErrorCode != 5 || connection != db) { throw Translate(e); }
         return result;
     }
 
