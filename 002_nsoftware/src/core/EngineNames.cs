@@ -506,6 +506,42 @@ namespace nsoftware.core
 		internal void SetQBRequestId(ibq41n p0) { at(p0); }
 		internal void SetQBResponseAggregate(ibq41n p0) { db(p0); }
 		internal void SetQBXMLVersion(ibq41n p0) { ak(p0); }
+		internal ibq41n GetDueDate() { return a(); }
+		internal ibq41n GetExpectedDate() { return m(); }
+		internal bool GetIsToBePrinted() { return s(); }
+		internal ibq41n GetMemo() { return q(); }
+		internal ibq41n GetRefId() { return r(); }
+		internal ibq41n GetRefNumber() { return k(); }
+		internal ibq41n GetShipMethodId() { return d(); }
+		internal ibq41n GetShipMethodName() { return i(); }
+		internal ibq41n GetShipToId() { return n(); }
+		internal ibq41n GetShipToName() { return b(); }
+		internal ibq41n GetShippingAddress() { return c(); }
+		internal ibq41n GetTermsId() { return g(); }
+		internal ibq41n GetTermsName() { return l(); }
+		internal int GetTotalAmount() { return j(); }
+		internal ibq41n GetTransactionDate() { return f(); }
+		internal ibq41n GetVendorAddress() { return p(); }
+		internal ibq41n GetVendorId() { return h(); }
+		internal ibq41n GetVendorMessage() { return o(); }
+		internal ibq41n GetVendorName() { return e(); }
+		internal void SetDueDate(ibq41n value) { k(value); }
+		internal void SetExpectedDate(ibq41n value) { j(value); }
+		internal void SetIsToBePrinted(bool value) { a(value); }
+		internal void SetMemo(ibq41n value) { q(value); }
+		internal void SetRefNumber(ibq41n value) { d(value); }
+		internal void SetShipMethodId(ibq41n value) { h(value); }
+		internal void SetShipMethodName(ibq41n value) { o(value); }
+		internal void SetShipToId(ibq41n value) { e(value); }
+		internal void SetShipToName(ibq41n value) { r(value); }
+		internal void SetShippingAddress(ibq41n value) { l(value); }
+		internal void SetTermsId(ibq41n value) { g(value); }
+		internal void SetTermsName(ibq41n value) { m(value); }
+		internal void SetTransactionDate(ibq41n value) { s(value); }
+		internal void SetVendorAddress(ibq41n value) { n(value); }
+		internal void SetVendorId(ibq41n value) { f(value); }
+		internal void SetVendorMessage(ibq41n value) { i(value); }
+		internal void SetVendorName(ibq41n value) { a(value); }
 	}
 
 	/// <summary>The members Deposit calls on its engine, under the names Deposit.cs uses.</summary>
@@ -613,6 +649,32 @@ namespace nsoftware.core
 		internal void setQBRequestId(ibq41n p0) { at(p0); }
 		internal void setQBResponseAggregate(ibq41n p0) { db(p0); }
 		internal void setQBXMLVersion(ibq41n p0) { ak(p0); }
+		internal ibq41n getCustomerId() { return j(); }
+		internal ibq41n getCustomerName() { return m(); }
+		internal ibq41n getDuration() { return l(); }
+		internal ibq41n getEmployeeId() { return n(); }
+		internal ibq41n getEmployeeName() { return a(); }
+		internal bool getIsBillable() { return h(); }
+		internal bool getIsBilled() { return k(); }
+		internal ibq41n getNotes() { return e(); }
+		internal ibq41n getPayrollWageItemId() { return g(); }
+		internal ibq41n getPayrollWageItemName() { return i(); }
+		internal ibq41n getRefId() { return c(); }
+		internal ibq41n getServiceItemId() { return f(); }
+		internal ibq41n getServiceItemName() { return b(); }
+		internal ibq41n getTransactionDate() { return d(); }
+		internal void setCustomerId(ibq41n value) { g(value); }
+		internal void setCustomerName(ibq41n value) { m(value); }
+		internal void setDuration(ibq41n value) { h(value); }
+		internal void setEmployeeId(ibq41n value) { k(value); }
+		internal void setEmployeeName(ibq41n value) { a(value); }
+		internal void setIsBillable(bool value) { a(value); }
+		internal void setNotes(ibq41n value) { i(value); }
+		internal void setPayrollWageItemId(ibq41n value) { f(value); }
+		internal void setPayrollWageItemName(ibq41n value) { e(value); }
+		internal void setServiceItemId(ibq41n value) { d(value); }
+		internal void setServiceItemName(ibq41n value) { l(value); }
+		internal void setTransactionDate(ibq41n value) { j(value); }
 	}
 
 	/// <summary>The members Account calls on its engine, under the names Account.cs uses.</summary>
