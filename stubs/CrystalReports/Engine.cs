@@ -112,8 +112,6 @@ namespace CrystalDecisions.CrystalReports.Engine
             }
         }
 
-        public int Count => items.Count;
-
         internal bool IsSuppressed(string name) =>
             items.Any(s => s.Name == name && s.SectionFormat.EnableSuppress);
 
@@ -132,7 +130,7 @@ namespace CrystalDecisions.CrystalReports.Engine
 
     public class Section
     {
-        public string Name { get; internal set; }
+        internal string Name { get; set; }
         public SectionFormat SectionFormat { get; } = new SectionFormat();
     }
 
@@ -168,7 +166,7 @@ namespace CrystalDecisions.CrystalReports.Engine
     public abstract class ReportObject
     {
         protected ReportObject(string name) { Name = name; }
-        public string Name { get; }
+        internal string Name { get; }
     }
 
     public class TextObject : ReportObject
