@@ -59,6 +59,7 @@ namespace nsoftware.core
 		internal static string getKey(int product, Type type, ref int status) { return ibq41dh.a(product, type, ref status); }
 		internal static string getKey(int product, Type type, ref int status, ref string text, bool designTime) { return ibq41dh.a(product, type, ref status, ref text, designTime); }
 		internal static void setKey(int product, Type type, ibq41c1 license) { ibq41dh.a(product, type, license); }
+		internal static void setKey(int product, Type type, string initString) { ibq41dh.a(product, type, initString); }
 		internal static string getErrorMessage(int status) { return ibq41dh.a(status); }
 	}
 

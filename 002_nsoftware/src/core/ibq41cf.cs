@@ -1,3 +1,4 @@
+global using XmlParser = nsoftware.core.ibq41cf;
 using System;
 using System.IO;
 using System.Text;

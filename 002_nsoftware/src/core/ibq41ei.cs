@@ -1,3 +1,4 @@
+global using ConfigSetting = nsoftware.core.ibq41ei;
 using System;
 using nsoftware.core.j2cs;
 
@@ -103,5 +104,12 @@ namespace nsoftware.core
 		{
 			return value;
 		}
+
+		// The names the merchant-service engine calls these by.
+		public bool Is(ibq41n settingName) { return a(settingName); }
+		public bool IsQuery() { return a(); }
+		public ibq41n Value() { return b(); }
+		public int IntValue() { return d(); }
+		public bool BoolValue() { return g(); }
 	}
 }
