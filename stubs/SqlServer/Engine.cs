@@ -104,12 +104,11 @@ class Engine : IDisposable
             while (pos < t.Count && !t[pos].Is("BEGIN") && !Lexer.StartsStatement(t[pos])) pos++;
             var cond = Query("SELECT CASE WHEN " + Translate(t, start, pos, p, out var bound) + " THEN 1 ELSE 0 END", bound);
             bool yes = Convert.ToInt64(cond.Rows[0][0]) == 1;
-            var keep = rowCount;
             if (yes) RunStatement(t, ref pos, p, results); else Skip(t, ref pos);
             if (pos < t.Count && t[pos].Is("ELSE"))
             {
                 pos++;
-                if (!yes) { rowCount = keep; RunStatement(t, ref pos, p, results); } else Skip(t, ref pos);
+                if (!yes) RunStatement(t, ref pos, p, results); else Skip(t, ref pos);
             }
             return;
         }
@@ -121,6 +120,7 @@ class Engine : IDisposable
             else if (depth == 0 && (t[pos].Is(";") || t[pos].Is("ELSE") || t[pos].Is("IF") || t[pos].Is("BEGIN"))) break;
             pos++;
         }
+        if (pos == first) throw new SqlError(156, "Incorrect syntax near the keyword '" + t[pos].Text + "'.");
         if (t[first].Is("SET")) return; // session options
         if (t[first].Is("CREATE") && pos > first + 1 && t[first + 1].Is("TABLE")) { CreateTable(t, first, pos); return; }
         var text = Translate(t, first, pos, p, out var parameters);
