@@ -168,6 +168,11 @@ Public Module AppHarness
         Return UI(Function() Mdi.MdiChildren.OfType(Of T)().LastOrDefault())
     End Function
 
+    ''' <summary>The control of that name anywhere on the form; call it inside UI(...).</summary>
+    Public Function Ctl(Of T As Control)(form As Form, name As String) As T
+        Return CType(form.Controls.Find(name, True).Single(), T)
+    End Function
+
     ''' <summary>
     ''' Signs in through the program's Login2 (File > Switch User first when someone is signed in).
     ''' Returns whether a user is signed in afterwards.
