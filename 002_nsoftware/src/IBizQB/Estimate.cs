@@ -4,7 +4,6 @@ using System.ComponentModel;
 using nsoftware.core;
 using nsoftware.core.j2cs;
 using nsoftware.IBizQB;
-using j2cs = nsoftware.core.j2cs;
 
 
 

@@ -3,7 +3,6 @@ using System.Runtime.InteropServices;
 using System.Runtime.CompilerServices;
 using nsoftware.core;
 using nsoftware.core.j2cs;
-using j2cs = nsoftware.core.j2cs;
 using System.ComponentModel;
 using System.ComponentModel.Design;
 using System.Windows.Forms;

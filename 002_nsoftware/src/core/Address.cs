@@ -181,9 +181,9 @@ namespace nsoftware.core
       }
     }
 
-    internal override void SetInnerXml(JString xml) { Load(xml); }
+    internal void SetInnerXml(JString xml) { Load(xml); }
 
-    internal override JString GetInnerXml()
+    internal JString GetInnerXml()
     {
       JString s;
       s = GetXmlText();
@@ -270,7 +270,7 @@ namespace nsoftware.core
     /// <summary>
     /// Returns true if any address field other than the label is non-empty.
     /// </summary>
-    internal override bool HasValue()
+    internal bool HasValue()
     {
       bool s;
       if (!line1.Matches("")) {
@@ -438,7 +438,7 @@ namespace nsoftware.core
       return v;
     }
 
-    internal override JString GetAggregateXml()
+    internal JString GetAggregateXml()
     {
       JString s;
       s = JString.Concat(JString.Concat(JString.Concat(JString.Concat(JString.Concat(JString.Concat(JString.Of("<"), TagName()), JString.Of(">")), BuildXml()), JString.Of("</")), TagName()), JString.Of(">"));
@@ -460,5 +460,39 @@ namespace nsoftware.core
     protected virtual void OnRefresh(bool value)
     {
     }
+
+    // The engines reach the element through the base members; they hand on to the methods above.
+    internal override void cb(ibq41n xml) { SetInnerXml(xml); }
+    internal override ibq41n az() { return GetInnerXml(); }
+    internal override bool a9() { return HasValue(); }
+    internal override ibq41n ca() { return GetAggregateXml(); }
+
+    // The engines and the Address component call its members by these names.
+    internal void b(ibq41n xml) { SetValue(xml); }
+    internal void i(ibq41n xml) { Assign(xml); }
+    internal ibq41n c() { return GetValue(); }
+    internal ibq41n c(ibq41n name) { return GetField(name); }
+    internal bool k() { return HasValue(); }
+    internal void c(bool value) { SetRestrictLines(value); }
+    internal void a(bool value) { SetNoCountry(value); }
+    internal void g() { Refresh(); }
+    internal ibq41n h() { return GetXmlText(); }
+    internal void d(ibq41n xml) { Load(xml); }
+    internal ibq41n n() { return GetLine1(); }
+    internal void m(ibq41n value) { SetLine1(value); }
+    internal ibq41n l() { return GetLine2(); }
+    internal void g(ibq41n value) { SetLine2(value); }
+    internal ibq41n m() { return GetLine3(); }
+    internal void h(ibq41n value) { SetLine3(value); }
+    internal ibq41n p() { return GetLine4(); }
+    internal void f(ibq41n value) { SetLine4(value); }
+    internal ibq41n o() { return GetCity(); }
+    internal void j(ibq41n value) { SetCity(value); }
+    internal ibq41n j() { return GetState(); }
+    internal void e(ibq41n value) { SetState(value); }
+    internal ibq41n f() { return GetPostalCode(); }
+    internal void l(ibq41n value) { SetPostalCode(value); }
+    internal ibq41n i() { return GetCountry(); }
+    internal void k(ibq41n value) { SetCountry(value); }
   }
 }

@@ -15,6 +15,14 @@ namespace nsoftware.core {
 
     public ibq41a8 CreditCardPostalCode;
 
+    // The engines read the six fields as a to f, in this order.
+    internal new ibq41a8 a { get { return CreditCardNumber; } }
+    internal ibq41bp b { get { return ExpirationMonth; } }
+    internal ibq41bp c { get { return ExpirationYear; } }
+    internal ibq41a8 d { get { return NameOnCard; } }
+    internal ibq41a8 e { get { return CreditCardAddress; } }
+    internal ibq41a8 f { get { return CreditCardPostalCode; } }
+
     internal CreditCardInfoAggregate(Object parent, nsoftware.core.j2cs.ibq41n A_1, nsoftware.core.j2cs.ibq41n A_2,
          int A_3, int A_4, int A_5) : base(parent, A_1, A_2, A_3, A_4, A_5) {
       // Every field is built with the same trailing arguments 1, 1, 2 and uses its own name for

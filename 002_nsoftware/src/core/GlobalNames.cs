@@ -40,3 +40,7 @@ global using ibq41df = nsoftware.core.QBMerchantSvcsEngine;
 global using ibq41bz = nsoftware.core.CreditCardInfoAggregate;
 global using ibq41aa = nsoftware.core.VendorBillBase;
 global using j2cs = nsoftware.core.j2cs;
+global using QBElement = nsoftware.core.ibq41w;
+global using XmlParser = nsoftware.core.ibq41cf;
+global using XmlParseException = nsoftware.core.ibq41ao;
+global using XmlUtil = nsoftware.core.ibq41o;

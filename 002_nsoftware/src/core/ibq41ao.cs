@@ -25,6 +25,10 @@ namespace nsoftware.core
 		/// With only a code, the message comes from the table in a(int), so a code absent from that
 		/// table yields "Unknown.".
 		/// </summary>
+		// The callers that catch it as a parse error read its text as GetDescription() or Text.
+		internal nsoftware.core.j2cs.ibq41n GetDescription() { return c0(); }
+		internal nsoftware.core.j2cs.ibq41n Text { get { return c0(); } }
+
 		public ibq41ao(int errorCode) : base(a(errorCode))
 		{
 			dy = errorCode;

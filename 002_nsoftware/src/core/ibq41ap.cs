@@ -28,7 +28,7 @@ namespace nsoftware.core
 	internal interface ibq41e6 : ibq41ap { }
 	internal interface ibq41x : ibq41ap { }
 	internal interface ibq41v : ibq41ap { }
-	internal interface ibq41ah : ibq41ap { }
+	internal interface ibq41ah { }  // Address has no events
 	internal interface ibq41r : ibq41ap { }
 	internal interface ibq41ey : ibq41ap { }
 	internal interface ibq41dp : ibq41ap { }

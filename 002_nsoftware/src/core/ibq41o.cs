@@ -106,6 +106,10 @@ namespace nsoftware.core {
     }
     
     
+    // Address names the escaping d and the check a as Escape and CheckValue.
+    internal static j2cs.ibq41n Escape(j2cs.ibq41n text) { return d(text); }
+    internal static void CheckValue(j2cs.ibq41n text) { a(text); }
+
     public static void a(j2cs.ibq41n text) {
       j2cs.ibq41n encoded = d(text);
     }

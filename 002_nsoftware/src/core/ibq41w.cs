@@ -1,7 +1,7 @@
 using System;
 using nsoftware.core.j2cs;
 namespace nsoftware.core {
-    abstract class ibq41w : ibq41d2 {
+    abstract partial class ibq41w : ibq41d2 {
         ibq41n elementName;
 
         protected internal ibq41n mc;

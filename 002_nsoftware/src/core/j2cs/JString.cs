@@ -47,6 +47,8 @@ namespace nsoftware.core.j2cs {
 
         internal bool EqualsIgnoreCase(string str) { return text.EqualsIgnoreCase(str); }
 
+        internal bool IsAtLeast(JString version) { return ibq41ep.b(text, version); }
+
         internal byte[] GetBytes() { return text.GetBytes(); }
 
         public override bool Equals(object value) { return text.Equals(value is JString ? ((JString)value).text : value); }
