@@ -1,4 +1,3 @@
-global using XmlParser = nsoftware.core.ibq41cf;
 using System;
 using System.IO;
 using System.Text;
