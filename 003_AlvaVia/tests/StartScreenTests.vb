@@ -87,6 +87,47 @@ Public Class StartScreenTests
     End Sub
 
     <Fact>
+    Public Sub AssemblyComponentVendorAndCostGrids()
+        AppHarness.SignInAdmin()
+        Dim tag As String = Guid.NewGuid().ToString("N").Substring(0, 6)
+        AppHarness.Execute("INSERT INTO Component (Name,Description,TypeID,RawMaterialID,Qty,Length,Width,Thickness,RouterProgramCode,Instructions,InActive,EnteredDate,EnteredBy,EditedDate,EditedBy) VALUES (@p0,'',0,0,0,0,0,0,'','',0,GETDATE(),'t',GETDATE(),'t')", "Part " & tag)
+        AppHarness.Execute("INSERT INTO Vendor (Name,Address1,Address2,City,State,Zip,Phone,Email,InActive,EnteredDate,EnteredBy,EditedDate,EditedBy) VALUES (@p0,'','','','','','','',0,GETDATE(),'t',GETDATE(),'t')", "Vendor " & tag)
+        AppHarness.Execute("INSERT INTO Location (Name,Address1,Address2,City,State,Zip,Phone,Email,InActive,RawMaterialOHPercent,EnteredDate,EnteredBy,EditedDate,EditedBy) VALUES (@p0,'','','','','','','',0,0,GETDATE(),'t',GETDATE(),'t')", "Plant " & tag)
+        Dim pick = Sub(combo As ComboBox, text As String) combo.SelectedIndex = combo.Items.Cast(Of Object)().ToList().FindIndex(Function(i) i.ToString() = text)
+        Dim rows As Integer() = AppHarness.UI(Function()
+                                                  AppHarness.Mdi.optAssemblyEntryEdit.PerformClick()
+                                                  Dim f As AlvaVia.AssemblyEntryEdit = AppHarness.Mdi.MdiChildren.OfType(Of AlvaVia.AssemblyEntryEdit)().Last()
+                                                  f.btnNew.PerformClick()
+                                                  f.txtName.Text = "Frame " & tag
+                                                  f.btnSave.PerformClick()
+                                                  pick(f.cmbComponent, "Part " & tag)
+                                                  f.txtComponentQty.Text = "2"
+                                                  f.btnSaveComponent.PerformClick()
+                                                  f.TabControl1.SelectedTab = f.TabPage2
+                                                  pick(f.cmbLocationVendor, "Plant " & tag)
+                                                  pick(f.cmbVendor, "Vendor " & tag)
+                                                  f.txtVendorPrice.Text = "5.5"
+                                                  f.chkVendorPreferred.Checked = True
+                                                  f.btnSaveVendor.PerformClick()
+                                                  f.TabControl1.SelectedTab = f.TabPage1
+                                                  pick(f.cmbLocation, "Plant " & tag)
+                                                  f.txtStandardCost.Text = "9"
+                                                  f.btnCostSave.PerformClick()
+                                                  Dim counts As Integer() = {f.dgComponent.Rows.Cast(Of DataGridViewRow)().Count(Function(r) Not r.IsNewRow),
+                                                                             f.dgVendor.Rows.Cast(Of DataGridViewRow)().Count(Function(r) Not r.IsNewRow),
+                                                                             f.dgCost.Rows.Cast(Of DataGridViewRow)().Count(Function(r) Not r.IsNewRow)}
+                                                  f.Dispose()
+                                                  Return counts
+                                              End Function)
+        Assert.Empty(AppHarness.TakeMessages())
+        Assert.Equal({1, 1, 1}, rows)
+        Dim id As Object = AppHarness.Scalar("SELECT ID FROM Assembly WHERE Name=@p0", "Frame " & tag)
+        Assert.Equal(2.0, CDbl(AppHarness.Scalar("SELECT Qty FROM AssemblyComponentLink WHERE AssemblyID=@p0", id)))
+        Assert.Equal(5.5, CDbl(AppHarness.Scalar("SELECT Cost FROM AssemblyBuyVendorLink WHERE AssemblyID=@p0 AND Preferred=1", id)))
+        Assert.Equal(9.0, CDbl(AppHarness.Scalar("SELECT BuyCost FROM AssemblyCost WHERE AssemblyID=@p0", id)))
+    End Sub
+
+    <Fact>
     Public Sub WorkstationSetupSavesUserSettings()
         AppHarness.SignInAdmin()
         AppHarness.Execute("INSERT INTO Location (Name,Address1,Address2,City,State,Zip,Phone,Email,InActive,RawMaterialOHPercent,EnteredDate,EnteredBy,EditedDate,EditedBy) VALUES ('Workstation Plant','','','','','','','',0,0,GETDATE(),'t',GETDATE(),'t')")
