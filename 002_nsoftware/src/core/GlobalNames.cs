@@ -44,3 +44,6 @@ global using QBElement = nsoftware.core.ibq41w;
 global using XmlParser = nsoftware.core.ibq41cf;
 global using XmlParseException = nsoftware.core.ibq41ao;
 global using XmlUtil = nsoftware.core.ibq41o;
+global using ComponentOwner = nsoftware.core.ibq41r;
+global using EventSink = nsoftware.core.ibq41ap;
+global using InternalException = nsoftware.core.ibq41ao;

@@ -1,5 +1,5 @@
 namespace nsoftware.core {
-    internal class QBMerchantSvcsEngine : HttpEngine {
+    internal partial class QBMerchantSvcsEngine : HttpEngine {
         private nsoftware.core.j2cs.JString applicationId;
         private nsoftware.core.j2cs.JString applicationLogin;
         private nsoftware.core.j2cs.JString applicationVersion;

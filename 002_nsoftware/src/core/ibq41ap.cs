@@ -29,7 +29,7 @@ namespace nsoftware.core
 	internal interface ibq41x : ibq41ap { }
 	internal interface ibq41v : ibq41ap { }
 	internal interface ibq41ah { }  // Address has no events
-	internal interface ibq41r : ibq41ap { }
+	internal interface ibq41r : ibq41ap, ibq41ew { }  // Qbmsauthorize also takes the SSL events
 	internal interface ibq41ey : ibq41ap { }
 	internal interface ibq41dp : ibq41ap { }
 	internal interface ibq41be : ibq41ap { }
@@ -54,4 +54,11 @@ namespace nsoftware.core
 	internal interface IQBConnection { void SetQBConnectionMode(int mode); }
 	internal interface IExpenseLines { int getExpenseAmount(int index); ibq41n getExpenseCustomerName(int index); ibq41n getExpenseBillableStatus(int index); }
 	internal interface IItemLines { void setItemAmount(int index, int value); void setItemCost(int index, int value); ibq41n getItemGroupName(int index); void setItemQuantity(int index, int value); }
+
+	/// <summary>The sink's Status and Warning under the names the merchant-service engine calls.</summary>
+	internal static class EventSinkNames
+	{
+		internal static void FireStatus(this ibq41ap sink, ibq41n message) { sink.a(message); }
+		internal static void FireWarning(this ibq41ap sink, int code, ibq41n message) { sink.a(code, message); }
+	}
 }
