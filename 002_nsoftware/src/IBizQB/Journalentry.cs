@@ -1137,7 +1137,7 @@ namespace nsoftware.IBizQB {
     /// </summary>
     [Description("The mode of connection to QuickBooks.")]
     [Category("JournalEntry")]
-    [DefaultValue(JournalentryQBConnectionModes.qbcmPlain)]
+    [DefaultValue(JournalentryQBConnectionModes.cmDontCare)]
     [Browsable(true)]
     public JournalentryQBConnectionModes QBConnectionMode {
       get { JournalentryQBConnectionModes ret = (JournalentryQBConnectionModes)obj.bp(); return ret; }

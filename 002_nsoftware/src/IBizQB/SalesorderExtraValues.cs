@@ -1,5 +1,6 @@
 using System;
 using System.ComponentModel;
+using System.Runtime.InteropServices;
 using nsoftware.core;
 using nsoftware.core.j2cs;
 
@@ -47,7 +48,6 @@ namespace nsoftware.IBizQB {
 
 
     }
-    #region AboutSalesorderTypeEditor
     [ComVisible(false)]
     public class AboutSalesorderTypeEditor : System.Drawing.Design.UITypeEditor{
         public override Object EditValue(ITypeDescriptorContext context, IServiceProvider provider, Object value){

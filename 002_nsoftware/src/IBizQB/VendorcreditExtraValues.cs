@@ -30,7 +30,7 @@ namespace nsoftware.IBizQB {
                 }
                 if ((key != null)) {
                     // The key gets a trailing NUL character before it is wrapped and passed on.
-                    license = new nsoftware.core.ibq41c1(nsoftware.core.ibq41c8.b(nsoftware.core.j2cs.JavaString.Wrap((key + '\0'))));
+                    license = new nsoftware.core.ibq41c1(nsoftware.core.ibq41c8.b(nsoftware.core.j2cs.ibq41n.Wrap((key + '\0'))));
                 }
                 // This call runs whether or not a license was built, so it also receives null.
                 nsoftware.core.ibq41dh.a(41, type, license);

@@ -431,6 +431,7 @@ namespace nsoftware.core
 		internal void setTermsName(ibq41n p0) { e(p0); }
 		internal void setTransactionDate(ibq41n p0) { u(p0); }
 		internal bool fireDefault() { return c9(); }
+		internal int getTotalAmount() { return a(); }
 		internal void setIncludeLinkedTxns(bool p0) { c(p0); }
 		internal void setIsPending(bool p0) { a(p0); }
 		internal void setIsToBePrinted(bool p0) { b(p0); }
@@ -717,6 +718,21 @@ namespace nsoftware.core
 		internal ibq41n QBXMLVersion { get { return bz(); } set { ak(value); } }
 	}
 
+	/// <summary>The fields of the vendor-transaction base under the names ibq41er.cs uses.</summary>
+	internal partial class VendorcreditCore
+	{
+		internal ibq41a8 np { get { return idField; } }
+		internal ibq41a8 nr { get { return timeCreatedField; } }
+		internal ibq41a8 ns { get { return timeModifiedField; } }
+		internal ibq41a8 nt { get { return editSequenceField; } }
+		internal ibq41bp nq { get { return txnNumberField; } }
+		internal ibq41b7 nu { get { return txnDateField; } }
+		internal ibq41cr nw { get { return amountField; } set { amountField = value; } }
+		internal ibq41a8 nx { get { return refNumberField; } }
+		internal ibq41a8 nv { get { return memoField; } }
+		internal ibq41cg ny { get { return expensesField; } }
+	}
+
 	/// <summary>The line interfaces Vendorcredit casts its engine to.</summary>
 	internal partial class VendorcreditCore : IExpenseLines, IItemLines
 	{
@@ -727,6 +743,12 @@ namespace nsoftware.core
 		void IItemLines.setItemCost(int index, int value) { g(index, value); }
 		ibq41n IItemLines.getItemGroupName(int index) { return k(index); }
 		void IItemLines.setItemQuantity(int index, int value) { b(index, value); }
+	}
+
+	/// <summary>The connection interface Timetracking casts its engine to.</summary>
+	internal partial class J2CS : QBConnectionBase
+	{
+		void QBConnectionBase.setQBConnectionMode(int mode) { an(mode); }
 	}
 
 	/// <summary>The connection interface Deposit casts its engine to.</summary>

@@ -38,8 +38,8 @@ internal partial class VendorcreditCore : ibq41aa {
     ((ibq41a2)this).k[2] = ns;
     ((ibq41a2)this).k[3] = nt;
     ((ibq41a2)this).k[4] = nq;
-    ((ibq41a2)this).k[5] = a;
-    ((ibq41a2)this).k[6] = b;
+    ((ibq41a2)this).k[5] = vendorField;
+    ((ibq41a2)this).k[6] = apAccountField;
     ((ibq41a2)this).k[7] = nu;
     ((ibq41a2)this).k[8] = nw;
     ((ibq41a2)this).k[9] = nx;

@@ -19,7 +19,7 @@ namespace nsoftware.core.j2cs {
 
         public static explicit operator JString(string value) { return ibq41n.Wrap(value); }
 
-        public static explicit operator string(JString value) { return ((object)value == null) ? null : ibq41n.Unwrap(value.text); }
+        public static implicit operator string(JString value) { return ((object)value == null) ? null : ibq41n.Unwrap(value.text); }
 
         internal static JString Of(string str) { return ibq41n.Wrap(str); }
 
