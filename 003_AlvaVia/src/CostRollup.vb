@@ -88,8 +88,6 @@ Public Class CostRollup
                 dgCost.Columns(i).DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleRight
             Next
 
-            dgCost.AutoSizeRowsMode = DataGridViewAutoSizeRowsMode.AllCells
-            dgCost.AutoSizeColumnsMode = DataGridViewAutoSizeColumnsMode.AllCells
             dgCost.ColumnHeadersDefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleCenter
 
             cmd.CommandText = "SELECT Assembly.Name AS AssemblyName,Location.Name AS LocationName,ISNULL(AssemblyCost.MaterialCost,0) AS MaterialCost,ISNULL(AssemblyCost.MaterialOHCost,0) AS MaterialOHCost,ISNULL(AssemblyCost.LaborCost,0) AS LaborCost,ISNULL(AssemblyCost.LaborOHCost,0) AS LaborOHCost,ISNULL(AssemblyCost.TotalCost,0) AS TotalCost

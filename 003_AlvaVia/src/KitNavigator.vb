@@ -27,7 +27,6 @@ Public Class KitNavigator
             grid.AllowUserToAddRows = False
             grid.ReadOnly = True
             grid.SelectionMode = DataGridViewSelectionMode.FullRowSelect
-            grid.AutoSizeColumnsMode = DataGridViewAutoSizeColumnsMode.AllCells
             grid.ColumnHeadersDefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleCenter
 
             Dim dr As SqlDataReader = cmd.ExecuteReader
@@ -41,6 +40,7 @@ Public Class KitNavigator
                 dr.GetValues(values)
                 grid.Rows.Add(values)
             End While
+            grid.AutoResizeColumns()
             dr.Close()
             Cursor.Current = Cursors.Default
         Catch ex As Exception

@@ -61,8 +61,6 @@ Public Class ScheduleNavigator
             dgSchedule.Columns(6).HeaderText = "Status"
             dgSchedule.Columns(7).HeaderText = "Notes"
 
-            dgSchedule.AutoSizeRowsMode = DataGridViewAutoSizeRowsMode.AllCells
-            dgSchedule.AutoSizeColumnsMode = DataGridViewAutoSizeColumnsMode.AllCells
             dgSchedule.ColumnHeadersDefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleCenter
 
             cmd.CommandText = "SELECT Schedule.ID,Schedule.SchedDate,Location.Name AS LocationName,ISNULL(ScheduleLine.Name,'') AS ScheduleLineName,ISNULL(DateBlock.Name,'') AS DateBlockName,ISNULL(Schedule.Name,'') AS Name,Schedule.Status,Schedule.Notes
