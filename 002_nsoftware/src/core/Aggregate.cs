@@ -10,6 +10,9 @@ namespace nsoftware.core {
     // The subclasses name the field table a and its count pv.
     internal ibq41w[] a { get { return Fields; } set { Fields = value; } }
     internal int pv { get { return FieldCount; } set { FieldCount = value; } }
+    // and read and write a field by name as m and b.
+    internal nsoftware.core.j2cs.ibq41n m(nsoftware.core.j2cs.ibq41n fieldName) { return GetField(fieldName); }
+    internal void b(nsoftware.core.j2cs.ibq41n fieldName, nsoftware.core.j2cs.ibq41n value) { SetField(fieldName, value); }
 
     internal Aggregate(Object parent, nsoftware.core.j2cs.ibq41n A_1, nsoftware.core.j2cs.ibq41n A_2,
          int A_3, int A_4, int A_5) : base(parent, A_1, A_2, A_3, A_4, A_5) {

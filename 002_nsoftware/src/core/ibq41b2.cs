@@ -96,7 +96,7 @@ namespace nsoftware.core {
             ibq41b9 items = (ibq41b9)((ibq41e5)this).a;
             items.c(j2cs.ibq41n.a("InvoiceLine"));
             items.d(j2cs.ibq41n.a("InvoiceLineGroup"));
-            items.a = true;
+            items.useLineCount = true;
 
             table.k[0] = record.a;
             table.k[1] = record.c;

@@ -1035,7 +1035,7 @@ using nsoftware.core.j2cs;
 					
 					try
 					{
-						xq = Int32.Parse(parser.j("iteratorRemainingCount"));
+						xq = Int32.Parse(ibq41n.a(parser.j("iteratorRemainingCount")));
 					}
 					catch(Exception)
 					{
@@ -1152,7 +1152,7 @@ using nsoftware.core.j2cs;
 				ibq41n code = response.a(codeStart, codeEnd);
 
 				if (!code.c("0")) {
-					status = Int32.Parse(code);
+					status = Int32.Parse(ibq41n.a(code));
 					int messageStart = this.a(response.f("statusMessage=\"")) + 15;
 					int messageEnd = this.a(response.a("\"", messageStart));
 					xe = ibq41o.e(response.a(messageStart, messageEnd));

@@ -33,8 +33,8 @@ using System.Runtime.CompilerServices;
 
 		protected internal override void c6()
 		{
-			this.l = (checked((short) 16));
-			((ibq41a2) this).k = new ibq41w[(checked((int) (unchecked((uint) this.l))))];
+			((ibq41a2) this).l = (checked((short) 16));
+			((ibq41a2) this).k = new ibq41w[(checked((int) (unchecked((uint) ((ibq41a2) this).l))))];
 			checked
 			{
 				int index = default(int);

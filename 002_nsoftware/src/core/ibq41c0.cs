@@ -29,7 +29,7 @@ using System.Runtime.CompilerServices;
 			((ibq41a2) this).k = new ibq41w[36];
 			checked
 			{
-				this.l = (short) 36;
+				((ibq41a2) this).l = (short) 36;
 				pu = new ibq41cr(this, (short) 0, ibq41n.a("TotalAmount"), ibq41n.a("TotalAmount"), 2, 2, 0);
 				b = new ibq41cr(this, (short) 0, ibq41n.a("CreditRemaining"), ibq41n.a("CreditRemaining"), 2, 2, 0);
 				nn = new ibq41cu(this, ibq41n.a("LinkedTxnList"), ibq41n.a("LinkedTxn"), 2, 2, 0);

@@ -49,7 +49,7 @@ internal class ibq41c3 : ibq41cb
 		this.no.p(ibq41n.a("3.0"));
 		((ibq41b9)((ibq41e5)this).a).c(ibq41n.a("SalesReceiptLine"));
 		((ibq41b9)((ibq41e5)this).a).d(ibq41n.a("SalesReceiptLineGroup"));
-		((ibq41b9)((ibq41e5)this).a).a = true;
+		((ibq41b9)((ibq41e5)this).a).useLineCount = true;
 		((ibq41a2)this).k[0] = base.a;
 		((ibq41a2)this).k[1] = base.c;
 		((ibq41a2)this).k[2] = base.d;

@@ -302,7 +302,7 @@ namespace nsoftware.core {
 		/// Stored as the text "true" or "false", not as a bool.
 		/// </summary>
 		internal void b(bool value) {
-			sf.b(ibq41n.a("HoursResetEachYear"), ibq41n.a(value ? "true" : "false"));
+			sf.SetField(ibq41n.a("HoursResetEachYear"), ibq41n.a(value ? "true" : "false"));
 		}
 
 		internal void e(ibq41n value) {
@@ -310,7 +310,7 @@ namespace nsoftware.core {
 		}
 
 		internal void l(ibq41n value) {
-			sf.b(ibq41n.a("AccrualStartDate"), value);
+			sf.SetField(ibq41n.a("AccrualStartDate"), value);
 		}
 
 		internal void k(ibq41n value) {
@@ -330,7 +330,7 @@ namespace nsoftware.core {
 		}
 
 		internal void c(bool value) {
-			sg.b(ibq41n.a("HoursResetEachYear"), ibq41n.a(value ? "true" : "false"));
+			sg.SetField(ibq41n.a("HoursResetEachYear"), ibq41n.a(value ? "true" : "false"));
 		}
 
 		internal void b(ibq41n value) {
@@ -338,14 +338,14 @@ namespace nsoftware.core {
 		}
 
 		internal void c(ibq41n value) {
-			sg.b(ibq41n.a("AccrualStartDate"), value);
+			sg.SetField(ibq41n.a("AccrualStartDate"), value);
 		}
 
 		/// <summary>
 		/// The opening tag wraps ac() with a "Mod" suffix. For example, if ac() gives "X", the
 		/// result is "&lt;XMod&gt;".
 		/// </summary>
-		override public ibq41n am() {
+		override public ibq41n AltBeginTag() {
 			ibq41n result = ibq41n.a(ibq41n.a(ibq41n.a("<"), ac()), ibq41n.a("Mod>"));
 			return result;
 		}
@@ -353,7 +353,7 @@ namespace nsoftware.core {
 		/// <summary>
 		/// Must match am(). For the same "X", the result is "&lt;/XMod&gt;".
 		/// </summary>
-		override public ibq41n an() {
+		override public ibq41n AltEndTag() {
 			ibq41n result = ibq41n.a(ibq41n.a(ibq41n.a("</"), ac()), ibq41n.a("Mod>"));
 			return result;
 		}

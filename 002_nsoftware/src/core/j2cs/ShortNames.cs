@@ -10,6 +10,7 @@ namespace nsoftware.core.j2cs {
         public static implicit operator ibq41n(string str) { return Wrap(str); }
         public static explicit operator string(ibq41n str) { return Unwrap(str); }
         public static ibq41n operator +(ibq41n s1, ibq41n s2) { return Concat(s1, s2); }
+        public static ibq41n operator +(ibq41n s1, object o) { return Concat(s1, Wrap(o == null ? null : o.ToString())); }
 
         internal static ibq41n a(string str) { return Wrap(str); }
         internal static string a(ibq41n str) { return Unwrap(str); }
@@ -19,6 +20,8 @@ namespace nsoftware.core.j2cs {
         internal string a(int beginIndex) { return Substring(beginIndex); }
         internal string a(int beginIndex, int endIndex) { return Substring(beginIndex, endIndex); }
         internal int a(char ch) { return IndexOf(ch); }
+        internal int a(string str, int fromIndex) { return IndexOf(str, fromIndex); }
+        internal int a(ibq41n str, int fromIndex) { return IndexOf(Unwrap(str), fromIndex); }
         internal int b() { return Length; }
         internal char b(int index) { return CharAt(index); }
         internal bool b(string suffix) { return EndsWith(suffix); }
