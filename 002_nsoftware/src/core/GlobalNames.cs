@@ -47,3 +47,6 @@ global using XmlUtil = nsoftware.core.ibq41o;
 global using ComponentOwner = nsoftware.core.ibq41r;
 global using EventSink = nsoftware.core.ibq41ap;
 global using InternalException = nsoftware.core.ibq41ao;
+global using ibq41d0 = nsoftware.core.j2cs.JavaByteArrayOutputStream;
+global using ibq41u = nsoftware.core.j2cs.JavaFileInputStream;
+global using ibq41i = nsoftware.core.j2cs.JavaSystem;

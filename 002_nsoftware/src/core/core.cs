@@ -2,7 +2,7 @@ using nsoftware.core.j2cs;
 
 namespace nsoftware.core
 {
-  internal abstract class PurchaseTransaction : ibq41e5
+  internal abstract class PurchaseTransaction : ibq41e5, ibq41bm
   {
     internal ibq41a8 idField;
     internal ibq41bp txnNumberField;

@@ -53,6 +53,8 @@ namespace nsoftware.core
 	// Interfaces some components cast their engine to.
 	internal interface IQBConnection { void SetQBConnectionMode(int mode); }
 	internal interface QBConnectionBase { void setQBConnectionMode(int mode); }
+	// The expense-line getters Cccredit reads past its engine's same-named members.
+	internal interface ibq41bm { ibq41n a(int index); ibq41n d(int index); ibq41n e(int index); ibq41n f(int index); }
 	internal interface IExpenseLines { int getExpenseAmount(int index); ibq41n getExpenseCustomerName(int index); ibq41n getExpenseBillableStatus(int index); }
 	internal interface IItemLines { void setItemAmount(int index, int value); void setItemCost(int index, int value); ibq41n getItemGroupName(int index); void setItemQuantity(int index, int value); }
 

@@ -2,7 +2,7 @@ namespace nsoftware.core.j2cs {
     /// <summary>
     /// Memory-backed by the base default, so ToArray returns the bytes written.
     /// </summary>
-    internal class JavaByteArrayOutputStream : JavaStream {
+    internal partial class JavaByteArrayOutputStream : JavaStream {
         
         public byte[] ToArray() {
             return this.ToByteArray();

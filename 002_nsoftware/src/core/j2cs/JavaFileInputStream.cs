@@ -3,7 +3,7 @@ namespace nsoftware.core.j2cs {
     using System.IO;
     
     
-    internal class JavaFileInputStream : JavaStream {
+    internal partial class JavaFileInputStream : JavaStream {
         
         internal JavaFileInputStream(string name) {
             try {

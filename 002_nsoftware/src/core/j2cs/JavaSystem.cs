@@ -2,7 +2,7 @@ namespace nsoftware.core.j2cs {
     using System;
     
     
-    internal class JavaSystem {
+    internal partial class JavaSystem {
         
         internal static long CurrentTimeMillis() {
             // Ticks are 100 ns units. Subtracting the Unix epoch tick count and dividing by 10000

@@ -21,6 +21,7 @@ namespace nsoftware.core.j2cs {
         internal string a(int beginIndex, int endIndex) { return Substring(beginIndex, endIndex); }
         internal int a(char ch) { return IndexOf(ch); }
         internal int a(string str, int fromIndex) { return IndexOf(str, fromIndex); }
+        internal int a(char ch, int fromIndex) { return IndexOf(ch, fromIndex); }
         internal int a(ibq41n str, int fromIndex) { return IndexOf(Unwrap(str), fromIndex); }
         internal int b() { return Length; }
         internal char b(int index) { return CharAt(index); }
@@ -90,5 +91,25 @@ namespace nsoftware.core.j2cs {
         internal JStringBuilder a(ibq41n str) { return Append(ibq41n.Unwrap(str)); }
         internal ibq41n b() { return ToJavaString(); }
         internal ibq41n ToJString() { return ToJavaString(); }
+    }
+
+    /// <summary>The output buffer's members under the names the SAX handler of ibq41b5 calls.</summary>
+    internal partial class JavaByteArrayOutputStream {
+        internal void a(byte[] buffer) { Write(buffer); }
+        internal void a(byte oneByte) { WriteByte(oneByte); }
+        internal void e(byte[] buffer) { Write(buffer); }
+        internal byte[] c() { return ToArray(); }
+    }
+
+    /// <summary>The file stream's members under the names ibq41ep calls.</summary>
+    internal partial class JavaFileInputStream {
+        internal int b() { return Available(); }
+        internal int a(byte[] buffer, int offset, int count) { return Read(buffer, offset, count); }
+        internal void d() { Close(); }
+    }
+
+    /// <summary>The array copy under the name ibq41ds calls.</summary>
+    internal partial class JavaSystem {
+        internal static void a(System.Array a, int i, System.Array a2, int j, int len) { ArrayCopy(a, i, a2, j, len); }
     }
 }
