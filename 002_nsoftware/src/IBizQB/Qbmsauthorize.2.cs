@@ -15,7 +15,7 @@ namespace nsoftware.IBizQB {
     internal class QbmsauthorizeExtraValues : System.ComponentModel.LicenseProvider {
         public override System.ComponentModel.License GetLicense(System.ComponentModel.LicenseContext context, Type type, object instance, bool allowExceptions) {
       int licErr = 0;
-      nsoftware.core.ibq41c1 lic = null, dlic;
+      nsoftware.core.ibq41c1 lic = null; string dlic;
       if (context != null) {
         if (context.UsageMode == System.ComponentModel.LicenseUsageMode.Designtime) {
           string key = context.GetSavedLicenseKey(type, null);

@@ -564,7 +564,7 @@ internal class QbobjectExtraValues : System.ComponentModel.LicenseProvider {
   public override System.ComponentModel.License GetLicense(
     System.ComponentModel.LicenseContext context, 
     Type type, object instance, bool allowExceptions) {
-      int licErr = 0; nsoftware.core.ibq41c1 lic = null, dlic;
+      int licErr = 0; nsoftware.core.ibq41c1 lic = null; string dlic;
       if(context != null) {
       if(context.UsageMode == System.ComponentModel.LicenseUsageMode.Designtime) {
         string key =  context.GetSavedLicenseKey(type, null);
