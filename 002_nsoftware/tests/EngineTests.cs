@@ -51,6 +51,23 @@ namespace nsoftware.Tests {
         }
 
         [Fact]
+        public void Parser_HandsEachSearchResultToTheSearchHandler() {
+            // Without the document kept, the search engine's handler rebuilds each *Ret element
+            // from the start, text and end events, and reads the iterator from the third element.
+            string response = ItemResponse
+                .Replace("statusMessage=\"Status OK\">", "statusMessage=\"Status OK\" iteratorRemainingCount=\"3\" iteratorID=\"{it-1}\">")
+                .Replace("</ItemServiceRet>", "</ItemServiceRet><ItemInventoryRet><ListID>2-B</ListID><Name>Bolt</Name></ItemInventoryRet>");
+            ibq41b5.df handler = new ibq41b5.df();
+            Assert.Equal(0, handler.b(N(response), N("Item*Ret")));
+            Assert.Equal(2, handler.c.c());
+            Assert.Equal("<ItemInventoryRet><ListID>2-B</ListID><Name>Bolt</Name></ItemInventoryRet>", handler.c.b(1).ToString());
+            Assert.StartsWith("<ItemServiceRet><ListID>80000001-1</ListID><EditSequence>101</EditSequence><Name>Widget &amp; Co</Name>", handler.c.b(0).ToString());
+            Assert.Equal("80000001-1", handler.xg.b(0).ToString());
+            Assert.Equal("{it-1}", S(handler.xp));
+            Assert.Equal(3, handler.xq);
+        }
+
+        [Fact]
         public void Config_NameValueReachesTheFieldAndUnknownNamesAreRefused() {
             ibq41ce item = new ibq41ce(null, new object());
             item.bj(N("ItemName=Widget"));
