@@ -103,7 +103,7 @@ Namespace My
         
         <Global.System.Configuration.UserScopedSettingAttribute(),  _
          Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
-         Global.System.Configuration.DefaultSettingValueAttribute("LDAP://ldap1.example")>  _
+         Global.System.Configuration.DefaultSettingValueAttribute("LDAP://127.0.0.1:3890/dc=alvavia,dc=local")>  _
         Public Property LDAPPath() As String
             Get
                 Return CType(Me("LDAPPath"),String)
