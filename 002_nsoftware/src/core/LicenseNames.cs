@@ -40,6 +40,12 @@ namespace nsoftware.core
 		internal static string Check(int product, Type type, ref int status) { return ibq41dh.a(product, type, ref status); }
 	}
 
+	internal static class ComponentFactory
+	{
+		internal static void createValidation(int product, Type type, string initString) { ibq41dh.a(product, type, initString); }
+		internal static string createValidation(int product, Type type, ref int status) { return ibq41dh.a(product, type, ref status); }
+	}
+
 	internal static class Rcore
 	{
 		internal static void r(int product, Type type, string initString) { ibq41dh.a(product, type, initString); }
