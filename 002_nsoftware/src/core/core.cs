@@ -440,7 +440,7 @@ namespace nsoftware.core
        nsoftware.core.j2cs.ibq41n result = nsoftware.core.j2cs.ibq41n.a("CreditCardCharge");
        return result;
     }
-    public Rcccharge(object component, object owner) : base(owner) {}
+    public Rcccharge(object component, object owner) : base(owner) { if (component is RInterface) kv = (RInterface) component; }
   }
 
   internal class CreditCardCredit : CreditCardTransaction
@@ -450,7 +450,7 @@ namespace nsoftware.core
        nsoftware.core.j2cs.ibq41n result = nsoftware.core.j2cs.ibq41n.a("CreditCardCredit");
        return result;
     }
-    public CreditCardCredit(object component, object owner) : base(owner) {}
+    public CreditCardCredit(object component, object owner) : base(owner) { if (component is ibq41ay) kv = (ibq41ay) component; }
   }
 
   internal class Check : PurchaseTransaction
