@@ -12,7 +12,7 @@ namespace nsoftware.Tests {
     public class EngineTests {
         const string ItemResponse =
             "<?xml version=\"1.0\" ?>\n<QBXML><QBXMLMsgsRs>" +
-            "<ItemQueryRs requestID=\"7\" statusCode=\"0\" statusSeverity=\"Info\" statusMessage=\"Status OK\">" +
+            "<ItemQueryRs statusCode=\"0\" statusSeverity=\"Info\" statusMessage=\"Status OK\">" +
             "<ItemServiceRet><ListID>80000001-1</ListID><EditSequence>101</EditSequence><Name>Widget &amp; Co</Name>" +
             "<SalesOrPurchase><Desc>Install</Desc><Price>15.00</Price>" +
             "<AccountRef><ListID>A1</ListID><FullName>Sales</FullName></AccountRef></SalesOrPurchase>" +
@@ -32,9 +32,9 @@ namespace nsoftware.Tests {
             Assert.Equal("QBXML", S(doc.o()));
             doc.m(N("/QBXML/QBXMLMsgsRs/[1]"));
             Assert.Equal("ItemQueryRs", S(doc.o()));
-            Assert.Equal(4, doc.j());
-            Assert.Equal("statusCode", S(doc.c(2)));
-            Assert.Equal("0", S(doc.b(2)));
+            Assert.Equal(3, doc.j());
+            Assert.Equal("statusSeverity", S(doc.c(2)));
+            Assert.Equal("Info", S(doc.b(2)));
             Assert.Equal("Status OK", S(doc.j(N("statusMessage"))));
             Assert.Equal(1, doc.n());
 
