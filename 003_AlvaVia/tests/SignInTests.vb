@@ -1,7 +1,7 @@
 ' Issue 6: sign-in, switch user, directory sign-in, company setup and about, from the program's start.
 Public Class SignInTests
 
-    Private Shared Function NewUser(password As String, ParamArray permissions As String()) As String
+    Friend Shared Function NewUser(password As String, ParamArray permissions As String()) As String
         Dim name As String = "clerk" & Guid.NewGuid().ToString("N").Substring(0, 6)
         Dim encrypted As String = AppHarness.UI(Function() AlvaVia.MainMod.passwordEncrypt(password, AppHarness.Mdi.EncryptionKey))
         AppHarness.Execute("INSERT INTO Users (UserName,Password,FirstName,MiddleName,LastName,Address1,Address2,City,State,Zip,Email,InActive,UserType,EnteredDate,EnteredBy,EditedDate,EditedBy) VALUES (@p0,@p1,'','','','','','','','','',0,'User',GETDATE(),'t',GETDATE(),'t')", name, encrypted)

@@ -128,6 +128,20 @@ Public Class StartScreenTests
     End Sub
 
     <Fact>
+    Public Sub DeleteNeedsItsPermission()
+        Dim clerk As String = SignInTests.NewUser("pw2", "Component Type Entry/Edit")
+        Assert.True(AppHarness.SignIn(clerk, "pw2"))
+        Dim deleteEnabled As Boolean = AppHarness.UI(Function()
+                                                          AppHarness.Mdi.optComponentTypeEntryEdit.PerformClick()
+                                                          Dim f As AlvaVia.ComponentTypeEntryEdit = AppHarness.Mdi.MdiChildren.OfType(Of AlvaVia.ComponentTypeEntryEdit)().Last()
+                                                          Dim enabled As Boolean = f.btnDelete.Enabled
+                                                          f.Dispose()
+                                                          Return enabled
+                                                      End Function)
+        Assert.False(deleteEnabled)
+    End Sub
+
+    <Fact>
     Public Sub WorkstationSetupSavesUserSettings()
         AppHarness.SignInAdmin()
         AppHarness.Execute("INSERT INTO Location (Name,Address1,Address2,City,State,Zip,Phone,Email,InActive,RawMaterialOHPercent,EnteredDate,EnteredBy,EditedDate,EditedBy) VALUES ('Workstation Plant','','','','','','','',0,0,GETDATE(),'t',GETDATE(),'t')")
