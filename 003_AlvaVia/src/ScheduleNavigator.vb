@@ -28,6 +28,30 @@ Public Class ScheduleNavigator
         cmb.SelectedIndex = 0
     End Sub
 
+    ''' <summary>
+    ''' Lists the schedules as the Schedule Entry/Edit screen does, by date, location and name.
+    ''' </summary>
+    Private Sub LoadSchedules()
+        Dim cmd As New SqlCommand
+        Try
+            cmbSchedule.Items.Clear()
+            cmbSchedule.Items.Add(New ListItem("0", "(All)"))
+            cmd.Connection = MDI.DBConn
+            OpenDBConnection()
+            cmd.CommandText = "SELECT Schedule.ID,Schedule.SchedDate,ISNULL(Schedule.Name,'') AS Name,Location.Name AS LocationName FROM Schedule LEFT JOIN Location ON Schedule.LocationID=Location.ID ORDER BY Schedule.SchedDate DESC,Schedule.ID DESC"
+            Dim dr As SqlDataReader = cmd.ExecuteReader
+            While dr.Read = True
+                cmbSchedule.Items.Add(New ListItem(dr("ID"), Format(dr("SchedDate"), "MM/dd/yyyy") & " - " & dr("LocationName") & " - " & dr("Name")))
+            End While
+            dr.Close()
+        Catch ex As Exception
+            MessageBox.Show(ex.ToString)
+        Finally
+            CloseDBConnection()
+        End Try
+        cmbSchedule.SelectedIndex = 0
+    End Sub
+
     Private Function _FilterID(cmb As ComboBox) As String
         If cmb.SelectedIndex < 0 Then Return "0"
         Return CType(cmb.SelectedItem, ListItem).ID.ToString
@@ -99,7 +123,7 @@ Public Class ScheduleNavigator
         ' The workstation's location, from Workstation Setup, is the starting filter.
         LoadItemInCombo(cmbLocation, My.Settings.DefaultLocation, False)
         LoadList(cmbScheduleLine, "SELECT ID,Name FROM ScheduleLine ORDER BY Name")
-        LoadList(cmbSchedule, "SELECT ID,ISNULL(Name,'') AS Name FROM Schedule ORDER BY SchedDate DESC,ID DESC")
+        LoadSchedules()
         RefreshGridViewSchedule()
     End Sub
 

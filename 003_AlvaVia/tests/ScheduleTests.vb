@@ -125,8 +125,15 @@ Public Class ScheduleTests
                           Assert.Equal("Day" & t, f.dgScheduleItem.Rows(0).Cells(4).Value)
                           Click(f.dgScheduleItem, 0)
                           Assert.Equal(2, f.dgAssembly.Rows.Count)
+                          ' Ticking Make on the bought assembly, as the mouse does, makes it.
+                          Dim row As DataGridViewRow = f.dgAssembly.Rows.Cast(Of DataGridViewRow)().First(Function(r) CStr(r.Cells(1).Value) = "Asm" & t & "b")
+                          f.dgAssembly.CurrentCell = row.Cells(3)
+                          f.dgAssembly.BeginEdit(False)
+                          CType(row.Cells(3), IDataGridViewEditingCell).EditingCellFormattedValue = True
+                          f.dgAssembly.GetType().GetMethod("OnCellContentClick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(f.dgAssembly, {New DataGridViewCellEventArgs(3, row.Index)})
                           f.Dispose()
                       End Sub)
+        Assert.True(CBool(AppHarness.Scalar("SELECT Make FROM ScheduleItemAssembly WHERE ScheduleID=@p0 AND AssemblyID=@p1", id, bought)))
     End Sub
 
     <Fact>
