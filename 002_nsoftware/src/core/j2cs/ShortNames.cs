@@ -98,7 +98,7 @@ namespace nsoftware.core.j2cs {
         internal void a(byte[] buffer) { Write(buffer); }
         internal void a(byte oneByte) { WriteByte(oneByte); }
         internal void e(byte[] buffer) { Write(buffer); }
-        internal byte[] c() { return ToArray(); }
+        internal ibq41n c() { return new ibq41n(ToArray()); }
     }
 
     /// <summary>The file stream's members under the names ibq41ep calls.</summary>
