@@ -3,6 +3,10 @@ using nsoftware.core;
 using nsoftware.core.j2cs;
 using Xunit;
 
+// The desktop program is one per machine: its open company file is shared by every connection, so
+// tests that reach it do not run at the same time.
+[assembly: CollectionBehavior(DisableTestParallelization = true)]
+
 namespace nsoftware.Tests {
     /// <summary>
     /// One request through each host path, on engines constructed directly (behind the licence
