@@ -141,13 +141,15 @@ namespace AccountingHost {
             return records.FirstOrDefault(r => (type == null || TypeOf(r) == type) && (string)r.Element(IdName(TypeOf(r))) == id);
         }
 
-        /// <summary>Copies request children into a record: XLineAdd/XLineMod become XLineRet with a TxnLineID.</summary>
+        /// <summary>Copies request children into a record: XLineAdd/XLineMod become XLineRet with a TxnLineID,
+        /// another XMod block becomes X.</summary>
         XElement ToRet(XElement child) {
             string n = child.Name.LocalName;
             if (!child.HasElements) return new XElement(child);
-            bool line = n.EndsWith("Add", StringComparison.Ordinal) || n.EndsWith("Mod", StringComparison.Ordinal);
-            var ret = new XElement(line ? n.Substring(0, n.Length - 3) + "Ret" : n);
-            if (line && n.Contains("Line")) {
+            bool mod = n.EndsWith("Mod", StringComparison.Ordinal);
+            bool line = n.Contains("Line") && (mod || n.EndsWith("Add", StringComparison.Ordinal));
+            var ret = new XElement(line ? n.Substring(0, n.Length - 3) + "Ret" : mod ? n.Substring(0, n.Length - 3) : n);
+            if (line) {
                 string lineId = (string)child.Element("TxnLineID");
                 ret.Add(new XElement("TxnLineID", string.IsNullOrEmpty(lineId) || lineId == "-1" ? NewId() : lineId));
             }
@@ -157,7 +159,8 @@ namespace AccountingHost {
         }
 
         string FullNameOf(XElement record) {
-            string own = (string)record.Element("Name");
+            // A sales rep is named by its initials.
+            string own = (string)record.Element("Name") ?? (string)record.Element("Initial");
             if (own == null) {
                 string first = (string)record.Element("FirstName"), last = (string)record.Element("LastName");
                 if (first == null && last == null) return null;
