@@ -1046,7 +1046,7 @@ namespace nsoftware.core
 			}
 			else if ((setting.a(ibq41n.a("sendrawxml")) && !setting.a()))
 			{
-				return c(ibq41n.a(setting.b().a(11).Trim()), 0);
+				return c(setting.b(), 0);
 			}
 			else if ((setting.f().g(ibq41n.a("import-")) && setting.a()))
 			{
