@@ -192,12 +192,27 @@ namespace AccountingHost {
                 new XElement("TimeModified", stamp),
                 new XElement("EditSequence", (nextEditSequence++).ToString(CultureInfo.InvariantCulture)));
             foreach (XElement c in add.Elements()) record.Add(ToRet(c));
+            foreach (XElement line in record.Elements("InventoryAdjustmentLineRet")) Adjust(line);
             SetFullName(record);
             string fullName = (string)record.Element("FullName");
             if (fullName != null && records.Any(r => TypeOf(r) == type && string.Equals((string)r.Element("FullName"), fullName, StringComparison.OrdinalIgnoreCase)))
                 return Error(rs, 3100, "The name \"" + fullName + "\" of the list element is already in use.");
             records.Add(record);
             return Status(rs, 0, new XElement(record));
+        }
+
+        /// <summary>An inventory adjustment line answers with the difference it makes to the item's quantity on hand,
+        /// which it changes.</summary>
+        void Adjust(XElement line) {
+            XElement adjustment = line.Element("QuantityAdjustment");
+            if (adjustment == null) return;
+            string itemName = (string)line.Element("ItemRef")?.Element("FullName");
+            XElement item = records.FirstOrDefault(r => TypeOf(r).StartsWith("ItemInventory", StringComparison.Ordinal)
+                && string.Equals((string)r.Element("FullName"), itemName, StringComparison.OrdinalIgnoreCase));
+            decimal onHand = (decimal?)item?.Element("QuantityOnHand") ?? 0;
+            decimal difference = (decimal?)adjustment.Element("QuantityDifference") ?? ((decimal?)adjustment.Element("NewQuantity") ?? onHand) - onHand;
+            adjustment.ReplaceWith(new XElement("QuantityDifference", difference));
+            item?.SetElementValue("QuantityOnHand", onHand + difference);
         }
 
         XElement Modify(XElement rq, XElement rs, string type) {
