@@ -98,5 +98,45 @@ namespace nsoftware.Tests {
             ibq41ao gone = Assert.Throws<ibq41ao>(() => Engine(job).b(N(id)));
             Assert.Equal(702, gone.q());
         }
+
+        [Fact]
+        public void ListRecord_RequiredFieldsAndIdsAreCheckedBeforeSending() {
+            ibq41ca customer = (ibq41ca)Engine(jobs["Customer"]);
+            ibq41ao noName = Assert.Throws<ibq41ao>(() => customer.ai());
+            Assert.Equal(201, noName.q());
+            Assert.Contains("CustomerName", noName.Message);
+            Assert.Equal(110, Assert.Throws<ibq41ao>(() => customer.b(N(" "))).q());
+            Assert.Equal(110, Assert.Throws<ibq41ao>(() => customer.c(N(""))).q());
+        }
+
+        [Fact]
+        public void ListRecord_UpdateGates() {
+            // Accounts are never updated; of the other lists only sales reps are, from version 3.0.
+            Assert.Equal(421, Assert.Throws<ibq41ao>(() => Engine(jobs["Account"]).aj()).q());
+            var jobType = new ibq41f(null, new object());
+            jobType.b(3);
+            Assert.Equal(999, Assert.Throws<ibq41ao>(() => jobType.aj()).q());
+            ibq41a2 salesRep = Engine(jobs["Qblists"]);
+            salesRep.ak(N("2.0"));
+            Assert.Equal(752, Assert.Throws<ibq41ao>(() => salesRep.aj()).q());
+        }
+
+        [Fact]
+        public void ListRecord_UpdateOfAnOutdatedCopyIsRefusedWithTheMappedStatus() {
+            // Two copies of one record: once the first is updated, the second's edit sequence is out
+            // of date; the host's status 3200 reaches the caller as 811.
+            Job job = jobs["Customer"];
+            string name = "Customer " + Guid.NewGuid().ToString("N").Substring(0, 8);
+            ibq41a2 added = Engine(job);
+            job.SetName(added, name);
+            added.ai();
+            ibq41a2 first = Engine(job), second = Engine(job);
+            first.b(N(job.Id(added)));
+            second.b(N(job.Id(added)));
+            job.Change(first);
+            first.aj();
+            job.Change(second);
+            Assert.Equal(811, Assert.Throws<ibq41ao>(() => second.aj()).q());
+        }
     }
 }

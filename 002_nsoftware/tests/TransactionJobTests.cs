@@ -101,5 +101,28 @@ namespace nsoftware.Tests {
             Assert.Equal("Pat", S(engine.bj(N("EmployeeName"))));
             Assert.Equal("Acme", S(engine.bj(N("CustomerName"))));
         }
+
+        [Fact]
+        public void Transaction_RequiredFieldsAndVersionGate() {
+            // Billable time needs its customer and service item; time that is not billable does not.
+            var time = new J2CS(null, new object());
+            foreach (string setting in new[] { "TransactionDate=2024-01-02", "EmployeeName=Pat", "Duration=PT1H" })
+                time.bj(N(setting));
+            ibq41ao billable = Assert.Throws<ibq41ao>(() => time.ai());
+            Assert.Equal(201, billable.q());
+            Assert.Contains("required in this context", billable.Message);
+            time.bj(N("IsBillable=false"));
+            time.au(N(Connection));
+            time.ai();
+            Assert.StartsWith("<TimeTrackingRet>", S(time.a6()));
+
+            var bill = new BillCore(null, new object());
+            bill.bj(N("VendorName=Acme"));
+            ibq41ao noDate = Assert.Throws<ibq41ao>(() => bill.ai());
+            Assert.Equal(201, noDate.q());
+            Assert.Contains("TransactionDate", noDate.Message);
+
+            Assert.Equal(999, Assert.Throws<ibq41ao>(() => new DepositCore(null, new object()).ak(N("1.1"))).q());
+        }
     }
 }
