@@ -39,18 +39,18 @@ namespace nsoftware.Tests {
         static readonly Dictionary<string, Job> jobs = new Dictionary<string, Job> {
             { "Customer", Of(() => new ibq41ca(null, new object()), (e, v) => e.ae(N(v)), e => S(e.an()), e => S(e.e()),
                 e => e.h(N("555-1212")), e => S(e.z()), "555-1212") },
-            { "Vendor", Of(() => new ibq41e3(null, new object()), (e, v) => e.a(N(v)), e => S(e.d()), e => S(e.bj(N("Id"))),
+            { "Vendor", Of(() => new ibq41e3(null, new object()), (e, v) => e.a(N(v)), e => S(e.d()), e => S(e.v()),
                 e => e.o(N("555-1313")), e => S(e.u()), "555-1313") },
             { "Employee", Of(() => new ibq41an(null, new object()), (e, v) => e.j(N(v)), e => S(e.c()), e => S(e.ad()),
                 e => e.g(N("555-1414")), e => S(e.ab()), "555-1414") },
             { "Account", Of(() => { var e = new ibq41ba(null, new object()); e.AccountType = 1; return e; },
                 (e, v) => e.AccountName = N(v), e => S(e.AccountName), e => S(e.RefId),
                 null, e => S(e.Description), "") },
-            { "Pricelevel", Of(() => new ibq41dd(null, new object()), (e, v) => e.d(N(v)), e => S(e.b()), e => S(e.bj(N("Id"))),
+            { "Pricelevel", Of(() => new ibq41dd(null, new object()), (e, v) => e.d(N(v)), e => S(e.b()), e => S(e.f()),
                 e => e.a(false), e => e.d().ToString(), "False") },
             // Of the list types only sales reps (8) take an Update; a sales rep is named by its initials.
             { "Qblists", Of(() => { var e = new ibq41f(null, new object()); e.b(8); e.e(N("Rep Employee")); return e; }, (e, v) => e.a(N(v)), e => S(e.e()),
-                e => S(e.bj(N("Id"))), e => e.b(false), e => e.j().ToString(), "False") },
+                e => S(e.m()), e => e.b(false), e => e.j().ToString(), "False") },
             { "Item", Of(() => { var e = new ibq41ce(null, new object()); e.e(1); return e; }, (e, v) => e.k(N(v)), e => S(e.h()),
                 e => S(e.aa()), e => e.j(N("Install")), e => S(e.v()), "Install") },
         };
