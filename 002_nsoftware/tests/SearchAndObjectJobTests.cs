@@ -28,11 +28,12 @@ namespace nsoftware.Tests {
         [Fact]
         public void Search_PagesThroughResultsOnAnOpenConnection() {
             string file = NewFile();
-            foreach (string name in new[] { "Able", "Baker", "Charlie" }) AddCustomer(file, name);
+            foreach (string name in new[] { "Able", "Baker", "Other", "Charlie" }) AddCustomer(file, name);
 
             var search = new ibq41b5(null, new object());
             search.au(N(file));
             search.h(12);           // QueryType: customers
+            search.g(N("a"));       // NameContains
             search.e(2);            // MaxResults
             search.ak(N("5.0"));
             search.b1();

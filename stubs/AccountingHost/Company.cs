@@ -280,6 +280,16 @@ namespace AccountingHost {
             } else {
                 string active = (string)rq.Element("ActiveStatus") ?? "ActiveOnly";
                 selected.AddRange(found.Where(r => active == "All" || ((string)r.Element("IsActive") == "0" || (string)r.Element("IsActive") == "false") == (active == "InactiveOnly")));
+                XElement nameFilter = rq.Element("NameFilter");
+                if (nameFilter != null) {
+                    string criterion = (string)nameFilter.Element("MatchCriterion"), part = (string)nameFilter.Element("Name") ?? "";
+                    selected = selected.Where(r => {
+                        string n = (string)r.Element("FullName") ?? (string)r.Element("Name") ?? "";
+                        return criterion == "StartsWith" ? n.StartsWith(part, StringComparison.OrdinalIgnoreCase)
+                            : criterion == "EndsWith" ? n.EndsWith(part, StringComparison.OrdinalIgnoreCase)
+                            : n.IndexOf(part, StringComparison.OrdinalIgnoreCase) >= 0;
+                    }).ToList();
+                }
             }
             if (iterator == "Start") {
                 string iteratorId = "{" + Guid.NewGuid().ToString() + "}";
