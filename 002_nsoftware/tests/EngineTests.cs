@@ -118,6 +118,10 @@ namespace nsoftware.Tests {
         public void Licence_ComponentWithoutAValidKeyIsRefused() {
             Assert.Throws<LicenseException>(() => new nsoftware.IBizQB.Item());
             Assert.Throws<LicenseException>(() => new nsoftware.IBizQB.Item(new string('A', 128)));
+            // The providers of the generic object, the lists and the card payments check at run time too.
+            Assert.Throws<LicenseException>(() => new nsoftware.IBizQB.Qbobject());
+            Assert.Throws<LicenseException>(() => new nsoftware.IBizQB.Qblists());
+            Assert.Throws<LicenseException>(() => new nsoftware.IBizQB.Qbmsauthorize());
         }
     }
 }

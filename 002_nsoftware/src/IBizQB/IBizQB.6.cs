@@ -8,7 +8,7 @@ namespace nsoftware.IBizQB {
 			int rcode = 0;
 			ComponentLicense license = null;
 			if (context != null) {
-				if (context.UsageMode == System.ComponentModel.LicenseUsageMode.Designtime) {
+				if (context.UsageMode == System.ComponentModel.LicenseUsageMode.Runtime) {
 					String key = context.GetSavedLicenseKey(type, null);
 					// A saved key is used first. The helper lookup runs only when none is saved
 					// and there is no entry assembly, as in a designer host.
@@ -26,7 +26,7 @@ namespace nsoftware.IBizQB {
 						return license;
 					}
 				}
-				// This is reached at run time, or when design time found no key. A key found here
+				// This is reached at design time, or when run time found no key. A key found here
 				// is saved into the context.
 				if (license == null) {
 					String cipher = null;

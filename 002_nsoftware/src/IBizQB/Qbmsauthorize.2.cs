@@ -9,7 +9,7 @@ namespace nsoftware.IBizQB {
 
     /// <summary>
     /// Same flow as QbobjectExtraValues, but with code 89. A saved or fetched key is returned at
-    /// design time. Otherwise a key is saved if one can be fetched, and an empty license is
+    /// run time. Otherwise a key is saved if one can be fetched, and an empty license is
     /// returned. A null context returns null.
     /// </summary>
     internal class QbmsauthorizeExtraValues : System.ComponentModel.LicenseProvider {
@@ -17,7 +17,7 @@ namespace nsoftware.IBizQB {
       int licErr = 0;
       nsoftware.core.ibq41c1 lic = null; string dlic;
       if (context != null) {
-        if (context.UsageMode == System.ComponentModel.LicenseUsageMode.Designtime) {
+        if (context.UsageMode == System.ComponentModel.LicenseUsageMode.Runtime) {
           string key = context.GetSavedLicenseKey(type, null);
           if (key == null && System.Reflection.Assembly.GetEntryAssembly() == null)
             key = ibq41dh.a(89, type, ref licErr);

@@ -556,7 +556,7 @@ public class Qbobject : System.ComponentModel.Component, ibq41v {
 }
 
 /// <summary>
-/// Design time: use the saved key, or when there is no entry assembly, one fetched with code 88. If
+/// Run time: use the saved key, or when there is no entry assembly, one fetched with code 88. If
 /// neither exists, a fetched key is saved and an empty license is returned. A null context returns
 /// null.
 /// </summary>
@@ -566,7 +566,7 @@ internal class QbobjectExtraValues : System.ComponentModel.LicenseProvider {
     Type type, object instance, bool allowExceptions) {
       int licErr = 0; nsoftware.core.ibq41c1 lic = null; string dlic;
       if(context != null) {
-      if(context.UsageMode == System.ComponentModel.LicenseUsageMode.Designtime) {
+      if(context.UsageMode == System.ComponentModel.LicenseUsageMode.Runtime) {
         string key =  context.GetSavedLicenseKey(type, null);
         if(key == null && System.Reflection.Assembly.GetEntryAssembly() == null)
           key = ibq41dh.a(88, type, ref licErr);
@@ -585,7 +585,7 @@ internal class QbobjectExtraValues : System.ComponentModel.LicenseProvider {
         if(dlic != null)
           context.SetSavedLicenseKey(type, dlic);
       }
-      // Reached whenever no design-time license was returned, including at runtime.
+      // Reached whenever no run-time license was returned, including at design time.
       return new ibq41c1(null);
       }
       return lic;
