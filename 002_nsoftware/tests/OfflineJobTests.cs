@@ -14,7 +14,6 @@ namespace nsoftware.Tests {
 
         static string S(ibq41n value) { return ibq41n.a(value); }
         static ibq41n N(string value) { return ibq41n.a(value); }
-        static ibq41n Dump(ibq41n v) { System.IO.File.AppendAllText("/tmp/nsjobs-dump.txt", S(v) + "\n----\n"); return v; }
         static string Unique(string name) { return name + " " + Guid.NewGuid().ToString("N").Substring(0, 8); }
 
         static ibq41ca Customer(string connectionString) {
