@@ -2,9 +2,7 @@
 import socketserver
 import sys
 
-# response tag for each request this stand-in refuses: modify, add, delete, modify DN, compare, extended
-RESPONSES = {0x66: 0x67, 0x68: 0x69, 0x4A: 0x6B, 0x6C: 0x6D, 0x6E: 0x6F, 0x77: 0x78}
-SUCCESS, OPERATIONS_ERROR, PROTOCOL_ERROR, NO_SUCH_OBJECT, INVALID_CREDENTIALS, INSUFFICIENT_ACCESS, UNWILLING = 0, 1, 2, 32, 49, 50, 53
+SUCCESS, OPERATIONS_ERROR, INVALID_CREDENTIALS, UNWILLING = 0, 1, 49, 53
 
 
 def load_entries(path):
@@ -95,37 +93,11 @@ class Directory:
         return None
 
     def matches(self, entry, flt):
+        """The one filter the sign-in check sends: attribute=value (equality match)."""
         tag, value = flt
-        if tag == 0xA0:
-            return all(self.matches(entry, f) for f in children(value))
-        if tag == 0xA1:
-            return any(self.matches(entry, f) for f in children(value))
-        if tag == 0xA2:
-            return not self.matches(entry, children(value)[0])
-        if tag == 0x87:
-            return value.decode().lower() in entry["attrs"] or value.decode().lower() == "objectclass"
-        if tag in (0xA3, 0xA8):
+        if tag == 0xA3:
             (_, attr), (_, wanted) = children(value)
             return wanted.decode().lower() in (v.lower() for v in entry["attrs"].get(attr.decode().lower(), []))
-        if tag == 0xA4:
-            (_, attr), (_, subs) = children(value)
-            for v in entry["attrs"].get(attr.decode().lower(), []):
-                v, pos, ok = v.lower(), 0, True
-                for stag, part in children(subs):
-                    part = part.decode().lower()
-                    if stag == 0x80:
-                        ok = v.startswith(part)
-                        pos = len(part)
-                    elif stag == 0x81:
-                        i = v.find(part, pos)
-                        ok, pos = i >= 0, i + len(part)
-                    else:
-                        ok = v.endswith(part) and len(v) - len(part) >= pos
-                    if not ok:
-                        break
-                if ok:
-                    return True
-            return False
         return False
 
     def search(self, base, scope, flt, wanted):
@@ -172,24 +144,18 @@ class Handler(socketserver.BaseRequestHandler):
                     bound = self.bind(msg_id, op)
                 elif op_tag == 0x63:
                     self.search(msg_id, op, bound)
-                elif op_tag == 0x50:  # abandon: no answer
-                    pass
-                else:
-                    self.request.sendall(message(msg_id, result(RESPONSES.get(op_tag, 0x78), UNWILLING, "only bind and search")))
 
     def bind(self, msg_id, op):
         (_, version), (_, name), (auth_tag, password) = children(op)[:3]
         name, password = name.decode("utf-8"), password.decode("utf-8")
         if auth_tag != 0x80:
             code, text = UNWILLING, "only simple bind"
-        elif not name and not password:
-            code, text = SUCCESS, ""  # anonymous: may bind, may not search
         else:
             entry = DIRECTORY.find_account(name)
             ok = entry is not None and password != "" and password in entry["attrs"].get("userpassword", [])
             code, text = (SUCCESS, "") if ok else (INVALID_CREDENTIALS, "invalid credentials")
         self.request.sendall(message(msg_id, result(0x61, code, text)))
-        return code == SUCCESS and name != ""
+        return code == SUCCESS
 
     def search(self, msg_id, op, bound):
         parts = children(op)
