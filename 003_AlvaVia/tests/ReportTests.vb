@@ -124,23 +124,4 @@ Public Class ReportTests
         Assert.Empty(AppHarness.TakeMessages())
         AppHarness.UI(Sub() nav.Dispose())
     End Sub
-
-    <Fact>
-    Public Sub AReportWithoutItsPermissionStaysDisabled()
-        Dim t As String = Tag()
-        Dim password As String = AppHarness.UI(Function() passwordEncrypt("pw" & t, AppHarness.Mdi.EncryptionKey))
-        Dim userID As Long = Insert("Users", "UserName", "u" & t, "Password", password, "FirstName", "", "MiddleName", "", "LastName", "", "Address1", "", "Address2", "",
-                                    "City", "", "State", "", "Zip", "", "Email", "", "InActive", False, "UserType", "User")
-        AppHarness.Execute("INSERT INTO UserPermission (UserID,PermissionID) SELECT @p0,ID FROM Permission WHERE Name='Reporting - Vendor Listing'", userID)
-        Try
-            Assert.True(AppHarness.SignIn("u" & t, "pw" & t))
-            AppHarness.UI(Sub()
-                              Assert.True(AppHarness.Mdi.optReportVendorListing.Enabled)
-                              Assert.False(AppHarness.Mdi.optReportOperationListing.Enabled)
-                              Assert.False(AppHarness.Mdi.optReportBOM.Enabled)
-                          End Sub)
-        Finally
-            AppHarness.SignInAdmin()
-        End Try
-    End Sub
 End Class

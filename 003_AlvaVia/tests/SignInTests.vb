@@ -13,13 +13,15 @@ Public Class SignInTests
 
     <Fact>
     Public Sub RightPasswordOpensTheMenuByPermission()
-        Dim name As String = NewUser("pw1", "Company Settings")
+        Dim name As String = NewUser("pw1", "Company Settings", "Reporting - Vendor Listing")
         Assert.True(AppHarness.SignIn(name, "pw1"), String.Join(" | ", AppHarness.TakeMessages()))
         AppHarness.UI(Sub()
                           Dim m As AlvaVia.MDI = AppHarness.Mdi
                           Assert.True(m.MenuStrip.Enabled)
                           Assert.True(m.optCompanySetup.Enabled)
                           Assert.False(m.optUserEntryEdit.Enabled)
+                          Assert.True(m.optReportVendorListing.Enabled)
+                          Assert.False(m.optReportOperationListing.Enabled)
                           Assert.Equal(name, m.CURRENTUSER)
                           Assert.Equal(m.DBConnectionString, m.AlvaViaReportingSetup.CS)
                           Assert.Equal(m.COMPANYNAME1, m.AlvaViaReportingSetup.Header1)
