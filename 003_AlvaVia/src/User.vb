@@ -278,7 +278,6 @@ Public Class User
                 .LogIfChanged("Middle Name", oldUser.middleName, Me.middleName)
                 .LogIfChanged("Last Name", oldUser.lastName, Me.lastName)
                 .LogIfChanged("Address", oldUser.address1, Me.address1)
-                .LogIfChanged("Address 2", oldUser.address2, Me.address2)
                 .LogIfChanged("City", oldUser.city, Me.city)
                 .LogIfChanged("State", oldUser.state, Me.state)
                 .LogIfChanged("Zip", oldUser.zip, Me.zip)
