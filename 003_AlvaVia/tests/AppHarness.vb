@@ -16,8 +16,7 @@
 ' - Touch the program's forms and classes only inside UI(...): its default instances
 '   (My.Forms, e.g. MDI in the models) are per thread, so from a test thread they would be other objects.
 '   Inside UI(...), Global.AlvaVia.My.MyProject.Forms.X is the program's own default instance.
-' - Message boxes are closed and recorded; YesNoPrompt gets the queued answers; any other modal
-'   form goes to DialogHandler (set it before the click, reset it after).
+' - Message boxes are closed and recorded; YesNoPrompt gets the queued answers.
 ' - Controls are Friend: the app grants this assembly access (InternalsVisibleTo).
 ' - Needs the SQL Server stand-in (and stubs/Directory for directory sign-in): bash stubs/start-all.sh
 Imports System.Configuration
@@ -37,9 +36,6 @@ Public Module AppHarness
     Private ReadOnly _answers As New Queue(Of Boolean)
     Private ReadOnly _messages As New List(Of String)
     Private _dialogTimer As System.Windows.Forms.Timer
-
-    ''' <summary>Called on the UI thread for a modal form that is neither a message box nor a YesNoPrompt.</summary>
-    Public DialogHandler As Action(Of Form)
 
     Public ReadOnly Property Mdi As MDI
         Get
@@ -115,8 +111,6 @@ Public Module AppHarness
                     _messages.Add(CStr(text))
                 End SyncLock
                 f.Close()
-            ElseIf DialogHandler IsNot Nothing Then
-                DialogHandler(f)
             End If
         Next
     End Sub
