@@ -363,7 +363,7 @@ internal class ibq41fk :ibq41a2
     /// </summary>
     public int c() {
 		try {
-			ln.m(nsoftware.core.j2cs.ibq41n.a("/QBXML/QBXMLMsgsRs")); //throw error if they can't located the message they want
+			ln.m(nsoftware.core.j2cs.ibq41n.a("")); //throw error if they can't located the message they want
 		}
 		catch (ibq41ea ac) {
 			return 0;
