@@ -535,7 +535,7 @@ obj.QBConnectionString = J2CSInterop.fromJ2CString(value);
 return tmpQBOpenCompanyFile; }
 }
 /// <summary>
-/// qcmAuto is value 0, which matches setQBConnectionMode(0) in the constructor.
+/// cmDontCare is value 0, which matches setQBConnectionMode(0) in the constructor.
 /// </summary>
 [System.ComponentModel.DefaultValue(AccountQBConnectionModes.cmDontCare)]
 [System.ComponentModel.Category("Account")]

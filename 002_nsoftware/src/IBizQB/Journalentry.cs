@@ -1133,7 +1133,7 @@ namespace nsoftware.IBizQB {
     }
     /// <summary>
     /// The getter reads through bp(), while the setter casts obj to ibq41ep and calls an(); the
-    /// constructor uses the same call with 0, which is qbcmPlain.
+    /// constructor uses the same call with 0, which is cmDontCare.
     /// </summary>
     [Description("The mode of connection to QuickBooks.")]
     [Category("JournalEntry")]
