@@ -10,8 +10,9 @@ using Xunit;
 namespace nsoftware.Tests {
     /// <summary>
     /// One request through each host path, on engines constructed directly (behind the licence
-    /// check): the desktop program's request processor (in process), and the remote connector, the
-    /// online edition and the merchant service (stubs/AccountingHost, started by its start.sh).
+    /// check): the desktop program's request processor (in process; its requests are the list and
+    /// transaction jobs' own), and the remote connector, the online edition and the merchant service
+    /// (stubs/AccountingHost, started by its start.sh).
     /// </summary>
     public class HostTests {
         const string Connector = "http://127.0.0.1:18080/";
@@ -24,22 +25,6 @@ namespace nsoftware.Tests {
             var engine = new ibq41ca(null, new object());
             engine.au(ibq41n.a(connectionString));
             return engine;
-        }
-
-        [Fact]
-        public void LocalProcessor_AddedCustomerIsReadBack() {
-            string name = Unique("ACME");
-            ibq41ca engine = Customer("CompanyFile=\"C:\\Hosts\\Local.QBW\" ApplicationName=\"Host tests\"");
-            engine.ae(ibq41n.a(name));
-            engine.h(ibq41n.a("555-1212"));
-            engine.ai();
-            string id = ibq41n.a(engine.e());
-            Assert.False(string.IsNullOrEmpty(id));
-
-            ibq41ca reader = Customer("CompanyFile=\"C:\\Hosts\\Local.QBW\" ApplicationName=\"Host tests\"");
-            reader.b(ibq41n.a(id));
-            Assert.Equal(name, ibq41n.a(reader.an()));
-            Assert.Equal("555-1212", ibq41n.a(reader.z()));
         }
 
         [Fact]
