@@ -26,17 +26,16 @@ namespace AccountingHost {
         readonly List<XElement> records = new List<XElement>();
         readonly Dictionary<string, Queue<XElement>> iterators = new Dictionary<string, Queue<XElement>>();
         readonly Dictionary<string, XElement> messageSets = new Dictionary<string, XElement>();
-        readonly string name;
         int nextId = 0x10000;
         long nextEditSequence = DateTimeOffset.UtcNow.ToUnixTimeSeconds();
 
-        Company(string name) { this.name = name; }
+        Company() { }
 
         public static Company Open(string fileName) {
             lock (files) {
                 Company company;
                 if (!files.TryGetValue(fileName, out company)) {
-                    company = new Company(fileName);
+                    company = new Company();
                     files.Add(fileName, company);
                 }
                 return company;
@@ -103,7 +102,6 @@ namespace AccountingHost {
             var rs = new XElement(op + "Rs");
             if (op == "ListDel" || op == "TxnDel") return Delete(rq, rs, op.Substring(0, op.Length - 3));
             if (op == "TxnVoid") return Void(rq, rs);
-            if (op == "CompanyQuery") return Status(rs, 0, new XElement("CompanyRet", new XElement("CompanyName", System.IO.Path.GetFileNameWithoutExtension(name.Replace('\\', '/')))));
             if (op.StartsWith("DataExt", StringComparison.Ordinal)) return DataExt(rq, rs, op.Substring(7));
             if (op.EndsWith("Add", StringComparison.Ordinal)) return Add(rq, rs, op.Substring(0, op.Length - 3));
             if (op.EndsWith("Mod", StringComparison.Ordinal)) return Modify(rq, rs, op.Substring(0, op.Length - 3));
