@@ -105,7 +105,6 @@ namespace nsoftware.core
 		}
 
 		internal static byte[] DecodeKey(byte[] key) { return key; }
-		internal static byte[] DecodeKey(ibq41n key) { return ibq41c8.b(key); }
 	}
 
 	// Key text to the bytes a licence holds.

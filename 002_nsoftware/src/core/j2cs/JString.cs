@@ -49,8 +49,6 @@ namespace nsoftware.core.j2cs {
 
         internal bool IsAtLeast(JString version) { return ibq41ep.b(text, version); }
 
-        internal byte[] GetBytes() { return text.GetBytes(); }
-
         public override bool Equals(object value) { return text.Equals(value is JString ? ((JString)value).text : value); }
 
         public override int GetHashCode() { return text.GetHashCode(); }

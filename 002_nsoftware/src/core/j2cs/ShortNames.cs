@@ -32,7 +32,6 @@ namespace nsoftware.core.j2cs {
         internal bool c(ibq41n anObject) { return IsEqual(Unwrap(anObject)); }
         internal byte[] d() { return GetBytes(); }
         internal int d(string str) { return LastIndexOf(str); }
-        internal int d(ibq41n str) { return LastIndexOf(Unwrap(str)); }
         internal int f(string str) { return IndexOf(str); }
         internal int f(ibq41n str) { return IndexOf(Unwrap(str)); }
         internal bool g(string prefix) { return StartsWith(prefix); }
@@ -88,7 +87,6 @@ namespace nsoftware.core.j2cs {
     internal partial class JStringBuilder {
         internal JStringBuilder a(string str) { return Append(str); }
         internal JStringBuilder a(char ch) { return Append(ch); }
-        internal JStringBuilder a(ibq41n str) { return Append(ibq41n.Unwrap(str)); }
         internal ibq41n b() { return ToJavaString(); }
         internal ibq41n ToJString() { return ToJavaString(); }
     }
