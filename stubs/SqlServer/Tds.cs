@@ -319,7 +319,7 @@ static class TypeReader
         byte type = r.ReadByte();
         switch (type)
         {
-            case 0x26: case 0x68: case 0x6D: case 0x6F: case 0x6E: case 0x24:
+            case 0x26: case 0x68: case 0x6D: case 0x6F:
                 {
                     r.ReadByte();
                     int len = r.ReadByte();
@@ -330,49 +330,23 @@ static class TypeReader
                         case 0x26: return len == 1 ? b[0] : len == 2 ? BitConverter.ToInt16(b) : len == 4 ? BitConverter.ToInt32(b) : BitConverter.ToInt64(b);
                         case 0x68: return b[0] != 0 ? 1L : 0L;
                         case 0x6D: return len == 4 ? BitConverter.ToSingle(b) : BitConverter.ToDouble(b);
-                        case 0x24: return new Guid(b).ToString().ToUpperInvariant();
-                        case 0x6E: return len == 4 ? BitConverter.ToInt32(b) / 10000.0 : (((long)BitConverter.ToInt32(b, 0) << 32) | BitConverter.ToUInt32(b, 4)) / 10000.0;
                         default:
                             if (len == 4) return Engine.DateText(new DateTime(1900, 1, 1).AddDays(BitConverter.ToUInt16(b, 0)).AddMinutes(BitConverter.ToUInt16(b, 2)));
                             return Engine.DateText(new DateTime(1900, 1, 1).AddDays(BitConverter.ToInt32(b, 0)).AddMilliseconds(Math.Round(BitConverter.ToUInt32(b, 4) / 0.3)));
                     }
                 }
             case 0x28: { int len = r.ReadByte(); return len == 0 ? DBNull.Value : Engine.DateText(DateFromDays(r.ReadBytes(3))); }
-            case 0x29: case 0x2A: case 0x2B:
-                {
-                    int scale = r.ReadByte();
-                    int len = r.ReadByte();
-                    if (len == 0) return DBNull.Value;
-                    var b = r.ReadBytes(len);
-                    int timeLen = scale <= 2 ? 3 : scale <= 4 ? 4 : 5;
-                    long units = 0;
-                    for (int i = timeLen - 1; i >= 0; i--) units = units * 256 + b[i];
-                    var time = TimeSpan.FromTicks(units * (long)Math.Pow(10, 7 - scale));
-                    if (type == 0x29) return time.ToString();
-                    return Engine.DateText(DateFromDays(b.Skip(timeLen).Take(3).ToArray()) + time);
-                }
-            case 0x6A: case 0x6C:
-                {
-                    r.ReadByte(); r.ReadByte(); int scale = r.ReadByte();
-                    int len = r.ReadByte();
-                    if (len == 0) return DBNull.Value;
-                    bool positive = r.ReadByte() == 1;
-                    var mag = r.ReadBytes(len - 1);
-                    var n = new System.Numerics.BigInteger(mag, isUnsigned: true);
-                    double value = (double)n / Math.Pow(10, scale);
-                    return positive ? value : -value;
-                }
-            case 0xE7: case 0xA7: case 0xEF: case 0xAF: case 0xA5: case 0xAD:
+            case 0xE7: case 0xA7: case 0xA5:
                 {
                     int max = r.ReadUInt16();
-                    bool text = type != 0xA5 && type != 0xAD;
+                    bool text = type != 0xA5;
                     if (text) r.ReadBytes(5);
                     byte[] data;
                     if (max == 0xFFFF) data = ReadPlp(r);
                     else { int len = r.ReadUInt16(); data = len == 0xFFFF ? null : r.ReadBytes(len); }
                     if (data == null) return DBNull.Value;
                     if (!text) return data;
-                    return type == 0xE7 || type == 0xEF ? Encoding.Unicode.GetString(data) : Encoding.Latin1.GetString(data);
+                    return type == 0xE7 ? Encoding.Unicode.GetString(data) : Encoding.Latin1.GetString(data);
                 }
             default: throw new SqlError(50000, "Unsupported parameter type 0x" + type.ToString("X2"));
         }
