@@ -243,13 +243,7 @@ class Engine : IDisposable
             else if (values.Count > 0 && values.All(v => v is byte[])) type = "varbinary";
             else type = "nvarchar";
         }
-        switch (type)
-        {
-            case "tinyint": case "smallint": type = "int"; break;
-            case "real": case "decimal": case "numeric": case "money": type = "float"; break;
-            case "date": case "datetime2": case "smalldatetime": type = "datetime"; break;
-            case "binary": case "image": type = "varbinary"; break;
-        }
+        if (type == "date") type = "datetime";
         r.Columns[i].Type = type;
         foreach (var row in r.Rows)
         {
