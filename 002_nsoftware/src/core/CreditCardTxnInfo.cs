@@ -119,13 +119,13 @@ internal class CreditCardTxnInfo : ibq41a7 {
     p(nsoftware.core.j2cs.ibq41n.a("4.1"));
     ad();
   }
+  // The engines set the whole aggregate from its XML, outer element included, as a(value).
+  internal void a(nsoftware.core.j2cs.ibq41n value) { ParseXml(value); }
+
   /// <summary>
   /// Builds the element XML, with the input fields wrapped in CreditCardTxnInputInfo and the result
   /// fields in CreditCardTxnResultInfo. Fields whose a9() is false are left out.
   /// </summary>
-  // The engines set the whole aggregate from its XML, outer element included, as a(value).
-  internal void a(nsoftware.core.j2cs.ibq41n value) { ParseXml(value); }
-
   internal override nsoftware.core.j2cs.ibq41n ca() {
     nsoftware.core.j2cs.JStringBuilder builder
     = new nsoftware.core.j2cs.JStringBuilder();

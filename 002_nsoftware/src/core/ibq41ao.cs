@@ -21,14 +21,14 @@ namespace nsoftware.core
 			dy = errorCode;
 			this.xs = details;
 		}
-		/// <summary>
-		/// With only a code, the message comes from the table in a(int), so a code absent from that
-		/// table yields "Unknown.".
-		/// </summary>
 		// The callers that catch it as a parse error read its text as GetDescription() or Text.
 		internal nsoftware.core.j2cs.ibq41n GetDescription() { return c0(); }
 		internal nsoftware.core.j2cs.ibq41n Text { get { return c0(); } }
 
+		/// <summary>
+		/// With only a code, the message comes from the table in a(int), so a code absent from that
+		/// table yields "Unknown.".
+		/// </summary>
 		public ibq41ao(int errorCode) : base(a(errorCode))
 		{
 			dy = errorCode;

@@ -54,15 +54,15 @@ internal class NameParts : ibq41d2 {
     lastName=A_4;
     salutation=A_1;
   }
+  // The engines read and set the full name as a() and a(value).
+  internal nsoftware.core.j2cs.ibq41n a() { return GetFullName(); }
+  internal void a(nsoftware.core.j2cs.ibq41n value) { SetFullName(value); }
+
   /// <summary>
   /// Returns the stored full name when it is set. Otherwise it joins the non-empty parts with
   /// single spaces. Example: "Dr", "Ann", "", "Lee" gives "Dr Ann Lee". The last name is always
   /// appended, so an empty last name leaves a trailing space.
   /// </summary>
-  // The engines read and set the full name as a() and a(value).
-  internal nsoftware.core.j2cs.ibq41n a() { return GetFullName(); }
-  internal void a(nsoftware.core.j2cs.ibq41n value) { SetFullName(value); }
-
   internal nsoftware.core.j2cs.ibq41n GetFullName() {
     nsoftware.core.j2cs.ibq41n name;
     nsoftware.core.j2cs.ibq41n result;
