@@ -302,7 +302,7 @@ namespace nsoftware.core {
 		/// Stored as the text "true" or "false", not as a bool.
 		/// </summary>
 		internal void b(bool value) {
-			sf.SetField(ibq41n.a("HoursResetEachYear"), ibq41n.a(value ? "true" : "false"));
+			sf.b(ibq41n.a("HoursResetEachYear"), ibq41n.a(value ? "true" : "false"));
 		}
 
 		internal void e(ibq41n value) {
@@ -310,7 +310,7 @@ namespace nsoftware.core {
 		}
 
 		internal void l(ibq41n value) {
-			sf.SetField(ibq41n.a("AccrualStartDate"), value);
+			sf.b(ibq41n.a("AccrualStartDate"), value);
 		}
 
 		internal void k(ibq41n value) {
@@ -330,7 +330,7 @@ namespace nsoftware.core {
 		}
 
 		internal void c(bool value) {
-			sg.SetField(ibq41n.a("HoursResetEachYear"), ibq41n.a(value ? "true" : "false"));
+			sg.b(ibq41n.a("HoursResetEachYear"), ibq41n.a(value ? "true" : "false"));
 		}
 
 		internal void b(ibq41n value) {
@@ -338,7 +338,7 @@ namespace nsoftware.core {
 		}
 
 		internal void c(ibq41n value) {
-			sg.SetField(ibq41n.a("AccrualStartDate"), value);
+			sg.b(ibq41n.a("AccrualStartDate"), value);
 		}
 
 		/// <summary>
@@ -351,7 +351,7 @@ namespace nsoftware.core {
 		}
 
 		/// <summary>
-		/// Must match am(). For the same "X", the result is "&lt;/XMod&gt;".
+		/// Must match AltBeginTag(). For the same "X", the result is "&lt;/XMod&gt;".
 		/// </summary>
 		override public ibq41n AltEndTag() {
 			ibq41n result = ibq41n.a(ibq41n.a(ibq41n.a("</"), ac()), ibq41n.a("Mod>"));
