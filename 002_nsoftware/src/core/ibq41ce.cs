@@ -219,7 +219,7 @@ namespace nsoftware.core
 		// Queries ask for an item of any type.
 		internal override ibq41n c2()
 		{
-			return ibq41n.a(ibq41n.a("<ItemQueryRq><ListID>"), ibq41n.a(""));
+			return ibq41n.a("<ItemQueryRq><ListID>");
 		}
 
 		internal override ibq41n c3()
