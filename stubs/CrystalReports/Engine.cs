@@ -23,8 +23,7 @@ namespace CrystalDecisions.CrystalReports.Engine
                 {
                     definition = new ReportDefinition();
                     // The section properties of a report class fetch sections by position; their
-                    // names tell the report header (Section1) and the details (Section3,
-                    // DetailSectionN) apart.
+                    // names tell the details (Section3) and the group headers apart.
                     foreach (var p in GetType().GetProperties(BindingFlags.Public | BindingFlags.Instance)
                                  .Where(p => p.PropertyType == typeof(Section) && p.GetIndexParameters().Length == 0)
                                  .OrderBy(p => p.MetadataToken))
@@ -67,9 +66,8 @@ namespace CrystalDecisions.CrystalReports.Engine
         {
             var def = ReportDefinition;
             var report = new RenderedReport { Title = GetType().Name };
-            if (!def.Sections.IsSuppressed("Section1"))
-                report.Headings.AddRange(def.ReportObjects.OfType<TextObject>()
-                    .Select(t => t.Text).Where(t => !string.IsNullOrEmpty(t)));
+            report.Headings.AddRange(def.ReportObjects.OfType<TextObject>()
+                .Select(t => t.Text).Where(t => !string.IsNullOrEmpty(t)));
             if (dataSource == null) return report;
             // With no design to name group fields, group level N groups on the table's Nth
             // column; with the details suppressed the report shows only its groups' values.
@@ -112,17 +110,7 @@ namespace CrystalDecisions.CrystalReports.Engine
             }
         }
 
-        internal bool IsSuppressed(string name) =>
-            items.Any(s => s.Name == name && s.SectionFormat.EnableSuppress);
-
-        internal bool DetailsSuppressed
-        {
-            get
-            {
-                var details = items.Where(s => s.Name == "Section3" || (s.Name ?? "").StartsWith("DetailSection")).ToList();
-                return details.Count > 0 && details.All(s => s.SectionFormat.EnableSuppress);
-            }
-        }
+        internal bool DetailsSuppressed => items.Any(s => s.Name == "Section3" && s.SectionFormat.EnableSuppress);
 
         public IEnumerator<Section> GetEnumerator() => items.GetEnumerator();
         System.Collections.IEnumerator System.Collections.IEnumerable.GetEnumerator() => items.GetEnumerator();
