@@ -117,7 +117,7 @@ namespace nsoftware.Tests {
         [Fact]
         public void Licence_ComponentWithoutAValidKeyIsRefused() {
             Assert.Throws<LicenseException>(() => new nsoftware.IBizQB.Item());
-            Assert.Throws<LicenseException>(() => new nsoftware.IBizQB.Item(new string('A', 128)));
+            Assert.Contains("not valid", Assert.Throws<LicenseException>(() => new nsoftware.IBizQB.Item(new string('A', 128))).Message);
             // The providers of the generic object, the lists and the card payments check at run time too.
             Assert.Throws<LicenseException>(() => new nsoftware.IBizQB.Qbobject());
             Assert.Throws<LicenseException>(() => new nsoftware.IBizQB.Qblists());

@@ -16,12 +16,6 @@ namespace nsoftware.core
 			this.key = key;
 		}
 
-		/// <summary>The key bytes as given (with their closing 0).</summary>
-		internal byte[] a()
-		{
-			return key;
-		}
-
 		public override string LicenseKey
 		{
 			get
