@@ -82,7 +82,7 @@ namespace nsoftware.Tests {
         }
 
         [Fact]
-        public void CustomField_IsSetOnAStoredRecordAndReadBack() {
+        public void CustomField_IsSetReadBackAndCleared() {
             ibq41ca customer = Customer(LocalFile);
             customer.ae(N(Unique("Custom")));
             customer.ai();
@@ -94,6 +94,10 @@ namespace nsoftware.Tests {
             ibq41ca reader = Customer(LocalFile);
             reader.b(N(id));
             Assert.Equal("South", S(reader.al(N("Region"))));
+
+            customer.b(N("Region"), N(""));
+            Assert.Equal("", S(customer.al(N("Region"))));
+            Assert.Equal("", S(customer.al(N("Tier"))));
 
             // Custom fields need QBXML 3.0.
             reader.ak(N("2.1"));

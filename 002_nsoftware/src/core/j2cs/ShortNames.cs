@@ -80,6 +80,7 @@ namespace nsoftware.core.j2cs {
         internal int c() { return Size(); }
         internal void c(int newSize) { SetSize(newSize); }
         internal void d(object obj) { AddElement(obj); }
+        internal void d(int index) { RemoveElementAt(index); }
         internal object e(int index) { return Get(index); }
     }
 
