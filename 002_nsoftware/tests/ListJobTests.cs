@@ -138,5 +138,13 @@ namespace nsoftware.Tests {
             job.Change(second);
             Assert.Equal(811, Assert.Throws<ibq41ao>(() => second.aj()).q());
         }
+
+        [Theory]
+        [InlineData("5.0", 0)]
+        [InlineData("3.0", 752)]
+        public void Pricelevel_TakesQBXMLVersion4AndHigher(string version, int status) {
+            Exception refused = Record.Exception(() => new ibq41dd(null, new object()).ak(N(version)));
+            Assert.Equal(status, refused == null ? 0 : ((ibq41ao)refused).q());
+        }
     }
 }

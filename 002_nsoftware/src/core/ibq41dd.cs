@@ -73,9 +73,10 @@ namespace nsoftware.core
 		
 		public override void ak(nsoftware.core.j2cs.ibq41n version)
 		{
-			// Accepts any version string containing "4.", so "4.0" and "14.0" both pass while
-			// "5.0" fails with 752.
-			if (version.f("4.") == -1)
+			// Accepts QBXMLVersion 4.0 and higher (after any country prefix), compared as a number;
+			// a lower one fails with 752.
+			double number;
+			if (!double.TryParse(nsoftware.core.j2cs.ibq41n.a(version).TrimStart("CAOZUK".ToCharArray()), System.Globalization.NumberStyles.Float, System.Globalization.CultureInfo.InvariantCulture, out number) || number < 4.0)
 			{
 				throw new ibq41ao(752, nsoftware.core.j2cs.ibq41n.a("The PriceLevel component requires that QBXMLVersion be 4.0 or higher."));
 			}
