@@ -56,8 +56,6 @@ Public Class MDI
         optScheduleEntryEdit.Enabled = permFunc.Invoke("Schedule Entry/Edit") Or permFunc.Invoke("Schedule View")
         optPartNavigator.Enabled = permFunc.Invoke("Part Navigator")
         optCompanySetup.Enabled = permFunc.Invoke("Company Settings")
-        ' The click handler also checks ValidatePermission("Workstation Setup"), a different name,
-        ' so having this item enabled does not by itself let the screen open.
         optWorkstationSetup.Enabled = permFunc.Invoke("Workstation Settings")
 
         optUserEntryEdit.Enabled = permFunc.Invoke("User Entry/Edit")
@@ -241,7 +239,7 @@ Public Class MDI
     End Sub
 
     Private Sub WorkstationSetupToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles optWorkstationSetup.Click
-        If ValidatePermission("Workstation Setup") Then
+        If ValidatePermission("Workstation Settings") Then
             WorkstationSetup.MdiParent = Me
             WorkstationSetup.Show()
             WorkstationSetup.WindowState = FormWindowState.Normal

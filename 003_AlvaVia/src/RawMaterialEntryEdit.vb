@@ -42,7 +42,7 @@ Public Class RawMaterialEntryEdit
         txtLength.Text = ""
         txtWidth.Text = ""
         txtThickness.Text = ""
-        cmbUOM.Text = ""
+        cmbUOM.SelectedIndex = -1
         chkInActive.Checked = False
         txtEntered.Text = ""
         txtEdited.Text = ""

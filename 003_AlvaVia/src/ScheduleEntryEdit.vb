@@ -85,7 +85,7 @@ Public Class ScheduleEntryEdit
     Private Sub ClearScheduleItem()
         txtScheduleItemID.Text = ""
         cmbMasterKit.SelectedIndex = -1
-        cmbScheduleDay.Text = ""
+        cmbScheduleDay.SelectedIndex = -1
         txtQuantity.Text = ""
         dgAssembly.Rows.Clear()
     End Sub

@@ -58,6 +58,7 @@ Public Class EntryScreenTests
 
         AppHarness.UI(Sub()
                           f.btnNew.PerformClick()
+                          Assert.Equal(-1, f.cmbUOM.SelectedIndex)
                           Pick(f.cmbItem, id)
                           Assert.Equal("A36", f.txtGrade.Text)
                           Assert.Equal(96.5, CDbl(f.txtLength.Text))

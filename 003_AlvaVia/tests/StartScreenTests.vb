@@ -143,7 +143,9 @@ Public Class StartScreenTests
 
     <Fact>
     Public Sub WorkstationSetupSavesUserSettings()
-        AppHarness.SignInAdmin()
+        ' The permission that enables the menu item also opens the screen.
+        AppHarness.TakeMessages()
+        Assert.True(AppHarness.SignIn(SignInTests.NewUser("pw3", "Workstation Settings"), "pw3"))
         AppHarness.Execute("INSERT INTO Location (Name,Address1,Address2,City,State,Zip,Phone,Email,InActive,RawMaterialOHPercent,EnteredDate,EnteredBy,EditedDate,EditedBy) VALUES ('Workstation Plant','','','','','','','',0,0,GETDATE(),'t',GETDATE(),'t')")
         Dim locationId As String = CStr(AppHarness.Scalar("SELECT ID FROM Location WHERE Name='Workstation Plant'"))
         AppHarness.UI(Sub()

@@ -13,7 +13,6 @@ INSERT INTO Permission (Name) VALUES ('Schedule View');
 INSERT INTO Permission (Name) VALUES ('Part Navigator');
 INSERT INTO Permission (Name) VALUES ('Company Settings');
 INSERT INTO Permission (Name) VALUES ('Workstation Settings');
-INSERT INTO Permission (Name) VALUES ('Workstation Setup');
 INSERT INTO Permission (Name) VALUES ('User Entry/Edit');
 INSERT INTO Permission (Name) VALUES ('Raw Material Entry/Edit');
 INSERT INTO Permission (Name) VALUES ('Vendor Entry/Edit');
