@@ -23,6 +23,15 @@ namespace AccountingHost {
             "StatementCharge", "Transfer", "ARRefundCreditCard", "BuildAssembly", "VehicleMileage"
         };
 
+        // The totals of each transaction type the engines add, each the sum of the transaction's line amounts.
+        static readonly Dictionary<string, string[]> totals = new Dictionary<string, string[]> {
+            { "Bill", new[] { "AmountDue" } }, { "CreditCardCharge", new[] { "Amount" } }, { "CreditCardCredit", new[] { "Amount" } },
+            { "VendorCredit", new[] { "CreditAmount" } }, { "PurchaseOrder", new[] { "TotalAmount" } }, { "Deposit", new[] { "DepositTotal" } },
+            { "Invoice", new[] { "Subtotal", "BalanceRemaining" } }, { "CreditMemo", new[] { "Subtotal", "TotalAmount", "CreditRemaining" } },
+            { "Estimate", new[] { "Subtotal", "TotalAmount" } }, { "SalesOrder", new[] { "Subtotal", "TotalAmount" } },
+            { "SalesReceipt", new[] { "Subtotal", "TotalAmount" } }
+        };
+
         readonly List<XElement> records = new List<XElement>();
         readonly Dictionary<string, Queue<XElement>> iterators = new Dictionary<string, Queue<XElement>>();
         readonly Dictionary<string, XElement> messageSets = new Dictionary<string, XElement>();
@@ -140,13 +149,13 @@ namespace AccountingHost {
         }
 
         /// <summary>Copies request children into a record: XLineAdd/XLineMod become XLineRet with a TxnLineID,
-        /// another XMod block becomes X.</summary>
+        /// a price level's PriceLevelPerItem becomes PriceLevelPerItemRet, another XMod block becomes X.</summary>
         XElement ToRet(XElement child) {
             string n = child.Name.LocalName;
             if (!child.HasElements) return new XElement(child);
             bool mod = n.EndsWith("Mod", StringComparison.Ordinal);
             bool line = n.Contains("Line") && (mod || n.EndsWith("Add", StringComparison.Ordinal));
-            var ret = new XElement(line ? n.Substring(0, n.Length - 3) + "Ret" : mod ? n.Substring(0, n.Length - 3) : n);
+            var ret = new XElement(line ? n.Substring(0, n.Length - 3) + "Ret" : mod ? n.Substring(0, n.Length - 3) : n == "PriceLevelPerItem" ? n + "Ret" : n);
             if (line) {
                 string lineId = (string)child.Element("TxnLineID");
                 ret.Add(new XElement("TxnLineID", string.IsNullOrEmpty(lineId) || lineId == "-1" ? NewId() : lineId));
@@ -191,12 +200,24 @@ namespace AccountingHost {
                 new XElement("EditSequence", (nextEditSequence++).ToString(CultureInfo.InvariantCulture)));
             foreach (XElement c in add.Elements()) record.Add(ToRet(c));
             foreach (XElement line in record.Elements("InventoryAdjustmentLineRet")) Adjust(line);
+            Compute(record);
             SetFullName(record);
             string fullName = (string)record.Element("FullName");
             if (fullName != null && records.Any(r => TypeOf(r) == type && string.Equals((string)r.Element("FullName"), fullName, StringComparison.OrdinalIgnoreCase)))
                 return Error(rs, 3100, "The name \"" + fullName + "\" of the list element is already in use.");
             records.Add(record);
             return Status(rs, 0, new XElement(record));
+        }
+
+        /// <summary>A price level is per item when it has per-item lines. A transaction's totals are the sum of its
+        /// line amounts, nothing applied to it yet; an invoice or bill with an amount to pay is not paid.</summary>
+        void Compute(XElement record) {
+            string type = TypeOf(record);
+            if (type == "PriceLevel") record.Add(new XElement("PriceLevelType", record.Element("PriceLevelPerItemRet") != null ? "PerItem" : "FixedPercentage"));
+            if (!totals.ContainsKey(type)) return;
+            decimal sum = record.Elements().Where(e => e.Name.LocalName.EndsWith("LineRet", StringComparison.Ordinal)).Sum(l => (decimal?)l.Element("Amount") ?? 0);
+            foreach (string total in totals[type]) record.Add(new XElement(total, sum.ToString("F2", CultureInfo.InvariantCulture)));
+            if (type == "Invoice" || type == "Bill") record.Add(new XElement("IsPaid", sum == 0 ? "true" : "false"));
         }
 
         /// <summary>An inventory adjustment line answers with the difference it makes to the item's quantity on hand,
