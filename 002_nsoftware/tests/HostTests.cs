@@ -45,6 +45,29 @@ namespace nsoftware.Tests {
         }
 
         [Fact]
+        public void LocalProcessor_ReadsBackPerItemPricesAndInvoiceTotals() {
+            string connection = "CompanyFile=\"C:\\Hosts\\Totals.QBW\" ApplicationName=\"Host tests\"";
+            var level = new ibq41dd(null, new object());
+            level.au(ibq41n.a(connection));
+            level.d(ibq41n.a(Unique("Level")));
+            level.a(1);
+            level.c(0, ibq41n.a("Widget"));
+            level.a(0, 1250);
+            level.ai();
+            Assert.Equal(2, level.e());
+            Assert.Equal("Widget 1250", ibq41n.a(level.g(0)) + " " + level.c(0));
+
+            var invoice = new ibq41b2(null, new object());
+            invoice.au(ibq41n.a(connection));
+            invoice.bj(ibq41n.a("CustomerName=Acme"));
+            invoice.m(1);
+            invoice.t(0, ibq41n.a("Widget"));
+            invoice.e(0, 2500);
+            invoice.ai();
+            Assert.Equal(2500, invoice.l());
+        }
+
+        [Fact]
         public void RemoteConnector_AddsAndReportsStatusErrors() {
             string name = Unique("Remote");
             string connection = "URL=\"" + Connector + "\" CompanyFile=\"C:\\Hosts\\Remote.QBW\" User=\"tester\" Password=\"secret\"";
@@ -81,10 +104,6 @@ namespace nsoftware.Tests {
             engine.SetApplicationId(JString.Of("host-tests"));
             engine.SetConnectionTicket(JString.Of("connection"));
             engine.SetPreliminarySessionTicket(JString.Of("preliminary"));
-            engine.SetCardNumber(JString.Of("4111111111111111"));
-            engine.SetCardExpMonth(JString.Of("12"));
-            engine.SetCardExpYear(JString.Of((DateTime.Today.Year + 2).ToString()));
-            engine.SetAmount(JString.Of("10.00"));
             // The card request itself leaves without its root element (the engine's header and
             // footer strings are hidden), so the service refuses it; the ticket exchange before it
             // goes through and fills the engine's session ticket.
