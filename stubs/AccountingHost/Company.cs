@@ -171,7 +171,7 @@ namespace AccountingHost {
             if (own == null) {
                 string first = (string)record.Element("FirstName"), last = (string)record.Element("LastName");
                 if (first == null && last == null) return null;
-                own = string.Join(" ", new[] { first, last }.Where(s => !string.IsNullOrEmpty(s)));
+                own = string.Join(" ", new[] { first, (string)record.Element("MiddleName"), last }.Where(s => !string.IsNullOrEmpty(s)));
             }
             XElement parent = record.Element("ParentRef");
             string parentName = parent == null ? null : (string)parent.Element("FullName")
