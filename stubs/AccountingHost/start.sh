@@ -3,9 +3,9 @@
 # and the merchant service (18082) in the background; returns once all three listen.
 set -e
 cd "$(dirname "$0")"
-dotnet build Server/Server.csproj -c Release -v q -nologo >/tmp/accountinghost-build.log 2>&1 || { cat /tmp/accountinghost-build.log; exit 1; }
+dotnet build Server/Server.csproj -c Release -v q -nologo >build.log 2>&1 || { cat build.log; exit 1; }
 if [ -f server.pid ] && kill -0 "$(cat server.pid)" 2>/dev/null; then exit 0; fi
-nohup mono Server/bin/Release/net48/AccountingHostServer.exe >/tmp/accountinghost.log 2>&1 &
+nohup mono Server/bin/Release/net48/AccountingHostServer.exe >server.log 2>&1 &
 echo $! > server.pid
 for i in $(seq 1 60); do
   if (exec 3<>/dev/tcp/127.0.0.1/18080) 2>/dev/null && (exec 3<>/dev/tcp/127.0.0.1/18081) 2>/dev/null && (exec 3<>/dev/tcp/127.0.0.1/18082) 2>/dev/null; then
@@ -13,4 +13,4 @@ for i in $(seq 1 60); do
   fi
   sleep 0.5
 done
-echo "AccountingHost stand-in did not start:"; cat /tmp/accountinghost.log; exit 1
+echo "AccountingHost stand-in did not start:"; cat server.log; exit 1
