@@ -286,12 +286,13 @@ namespace AccountingHost {
             IEnumerable<XElement> found = records.Where(r => TypeOf(r) == type || (type == "Item" && TypeOf(r).StartsWith("Item", StringComparison.Ordinal)));
             var ids = rq.Elements("ListID").Concat(rq.Elements("TxnID")).Select(e => e.Value).ToList();
             var names = rq.Elements("FullName").Select(e => e.Value).ToList();
-            var refNumbers = rq.Elements("RefNumber").Select(e => e.Value).ToList();
+            var refNumbers = rq.Elements("RefNumber").Concat(rq.Elements("RefNumberCaseSensitive")).ToList();
             var selected = new List<XElement>();
             if (ids.Count + names.Count + refNumbers.Count > 0) {
                 foreach (string id in ids) selected.AddRange(found.Where(r => (string)r.Element(IdName(TypeOf(r))) == id));
                 foreach (string n in names) selected.AddRange(found.Where(r => string.Equals((string)r.Element("FullName"), n, StringComparison.OrdinalIgnoreCase)));
-                foreach (string n in refNumbers) selected.AddRange(found.Where(r => (string)r.Element("RefNumber") == n));
+                foreach (XElement n in refNumbers) selected.AddRange(found.Where(r => string.Equals((string)r.Element("RefNumber"), n.Value,
+                    n.Name == "RefNumber" ? StringComparison.OrdinalIgnoreCase : StringComparison.Ordinal)));
                 string missing = ids.Concat(names).FirstOrDefault(k => !selected.Any(r => (string)r.Element(IdName(TypeOf(r))) == k
                     || string.Equals((string)r.Element("FullName"), k, StringComparison.OrdinalIgnoreCase)));
                 if (missing != null)
@@ -299,16 +300,7 @@ namespace AccountingHost {
             } else {
                 string active = (string)rq.Element("ActiveStatus") ?? "ActiveOnly";
                 selected.AddRange(found.Where(r => active == "All" || ((string)r.Element("IsActive") == "0" || (string)r.Element("IsActive") == "false") == (active == "InactiveOnly")));
-                XElement nameFilter = rq.Element("NameFilter");
-                if (nameFilter != null) {
-                    string criterion = (string)nameFilter.Element("MatchCriterion"), part = (string)nameFilter.Element("Name") ?? "";
-                    selected = selected.Where(r => {
-                        string n = (string)r.Element("FullName") ?? (string)r.Element("Name") ?? "";
-                        return criterion == "StartsWith" ? n.StartsWith(part, StringComparison.OrdinalIgnoreCase)
-                            : criterion == "EndsWith" ? n.EndsWith(part, StringComparison.OrdinalIgnoreCase)
-                            : n.IndexOf(part, StringComparison.OrdinalIgnoreCase) >= 0;
-                    }).ToList();
-                }
+                selected = selected.Where(r => Passes(rq, r)).ToList();
             }
             if (iterator == "Start") {
                 string iteratorId = "{" + Guid.NewGuid().ToString() + "}";
@@ -320,6 +312,47 @@ namespace AccountingHost {
             if (max > 0 && selected.Count > max) selected = selected.Take(max).ToList();
             if (selected.Count == 0) return Status(rs, 1);
             return Status(rs, 0, selected.Select(r => new XElement(r)).ToArray());
+        }
+
+        /// <summary>Whether a record passes each filter a query carries: modified and transaction dates, name and
+        /// reference number (a match or a range), entity, account, total balance and paid status.</summary>
+        bool Passes(XElement rq, XElement r) {
+            Func<string, string> f = n => (string)rq.Descendants(n).FirstOrDefault();
+            XElement entity = rq.Element("EntityFilter"), worker = rq.Element("TimeTrackingEntityFilter"), account = rq.Element("AccountFilter"), balance = rq.Element("TotalBalanceFilter");
+            string name = (string)r.Element("FullName") ?? (string)r.Element("Name"), refNumber = (string)r.Element("RefNumber"), paid = f("PaidStatus");
+            decimal open = (decimal?)r.Element("OpenBalance") ?? 0, limit = (decimal?)balance?.Element("Amount") ?? 0;
+            return InRange((string)r.Element("TimeModified"), f("FromModifiedDate"), f("ToModifiedDate"))
+                && InRange((string)r.Element("TxnDate"), f("FromTxnDate"), f("ToTxnDate"))
+                && InRange(name, f("FromName"), f("ToName")) && InRange(refNumber, f("FromRefNumber"), f("ToRefNumber"))
+                && Matches(name, rq.Element("NameFilter"), "Name") && Matches(refNumber, rq.Element("RefNumberFilter"), "RefNumber")
+                && (entity == null || r.Descendants().Any(e => new[] { "CustomerRef", "VendorRef", "PayeeEntityRef", "EntityRef" }.Contains(e.Name.LocalName) && Refers(e, entity)))
+                && (worker == null || Refers(r.Element("EntityRef"), worker))
+                && (account == null || r.Descendants().Any(e => e.Name.LocalName.EndsWith("AccountRef", StringComparison.Ordinal) && Refers(e, account)))
+                && (balance == null || ((string)balance.Element("Operator") == "GreaterThanEqual" ? open >= limit : open <= limit))
+                && (paid == null || ((string)r.Element("IsPaid") == "true") == (paid == "PaidOnly"));
+        }
+
+        /// <summary>Whether a value lies between from and to, each compared over its own length (a date takes in
+        /// every time of that day).</summary>
+        static bool InRange(string value, string from, string to) {
+            return (from == null || value != null && string.Compare(value, 0, from, 0, from.Length, StringComparison.OrdinalIgnoreCase) >= 0)
+                && (to == null || value != null && string.Compare(value, 0, to, 0, to.Length, StringComparison.OrdinalIgnoreCase) <= 0);
+        }
+
+        static bool Matches(string value, XElement filter, string partName) {
+            if (filter == null) return true;
+            string criterion = (string)filter.Element("MatchCriterion"), part = (string)filter.Element(partName) ?? "";
+            value = value ?? "";
+            return criterion == "StartsWith" ? value.StartsWith(part, StringComparison.OrdinalIgnoreCase)
+                : criterion == "EndsWith" ? value.EndsWith(part, StringComparison.OrdinalIgnoreCase)
+                : value.IndexOf(part, StringComparison.OrdinalIgnoreCase) >= 0;
+        }
+
+        /// <summary>Whether a reference names the record a filter names, by full name or by list ID.</summary>
+        bool Refers(XElement reference, XElement filter) {
+            string id = (string)filter.Element("ListID"), fullName = (string)filter.Element("FullName") ?? (string)Find(null, id)?.Element("FullName");
+            return reference != null && (id != null && (string)reference.Element("ListID") == id
+                || fullName != null && string.Equals((string)reference.Element("FullName"), fullName, StringComparison.OrdinalIgnoreCase));
         }
 
         static int MaxReturned(XElement rq) {
