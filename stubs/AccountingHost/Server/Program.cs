@@ -13,10 +13,7 @@ using System.Xml.Linq;
 namespace AccountingHost {
     static class Program {
         static readonly HashSet<string> sessionTickets = new HashSet<string>();
-        static readonly Dictionary<string, CardTransaction> cardTransactions = new Dictionary<string, CardTransaction>();
         static int counter;
-
-        class CardTransaction { public decimal Amount; public bool Voided; public bool Captured; }
 
         static int Main(string[] args) {
             var servers = new List<Thread> {
@@ -146,8 +143,7 @@ namespace AccountingHost {
         }
 
         /// <summary>
-        /// The merchant service: a GET exchanges a preliminary ticket; a POST signs on and answers each card request
-        /// of QBMSXMLMsgsRq with the result computed from the card data it carries.
+        /// The merchant service: a GET exchanges a preliminary ticket; a POST answers the sign-on it carries.
         /// </summary>
         static string MerchantService(HttpListenerRequest request, string body) {
             if (request.HttpMethod == "GET") return ExchangeTicket(request);
@@ -155,82 +151,7 @@ namespace AccountingHost {
             var response = new XElement("QBMSXML");
             XElement signonRs = SignOn(doc.Descendants("SignonMsgsRq").FirstOrDefault());
             response.Add(signonRs);
-            XElement messages = doc.Descendants("QBMSXMLMsgsRq").FirstOrDefault();
-            if (messages != null && (string)signonRs.Elements().First().Attribute("statusCode") == "0") {
-                var results = new XElement("QBMSXMLMsgsRs");
-                lock (cardTransactions)
-                    foreach (XElement rq in messages.Elements()) results.Add(Card(rq));
-                response.Add(results);
-            }
             return "<?xml version=\"1.0\"?>\n" + response.ToString(SaveOptions.DisableFormatting);
-        }
-
-        static XElement Card(XElement rq) {
-            string name = rq.Name.LocalName;
-            string rsName = name.EndsWith("Rq", StringComparison.Ordinal) ? name.Substring(0, name.Length - 2) + "Rs" : name + "Rs";
-            string transId = (string)rq.Element("CreditCardTransID");
-            decimal amount;
-            decimal.TryParse((string)rq.Element("Amount") ?? "0", NumberStyles.Number, CultureInfo.InvariantCulture, out amount);
-            CardTransaction previous = null;
-            if (transId != null && !cardTransactions.TryGetValue(transId, out previous))
-                return Status(rsName, 10312, "ERROR", "The transaction ID \"" + transId + "\" is not valid.");
-            if (name == "CustomerCreditCardTxnVoidRq") {
-                if (previous.Voided) return Status(rsName, 10406, "ERROR", "The transaction has already been voided.");
-                previous.Voided = true;
-                return Result(Status(rsName, 0, "INFO", "Status OK"), transId, null, amount, rq);
-            }
-            if (name == "CustomerCreditCardCaptureRq") {
-                if (previous.Voided || previous.Captured) return Status(rsName, 10406, "ERROR", "The authorization can no longer be captured.");
-                if (amount == 0) amount = previous.Amount;
-                if (amount > previous.Amount) return Status(rsName, 10409, "ERROR", "The capture amount exceeds the authorized amount.");
-                previous.Captured = true;
-                return Result(Status(rsName, 0, "INFO", "Status OK"), NewTransaction(amount), AuthorizationCode(), amount, rq);
-            }
-            string number = ((string)rq.Element("CreditCardNumber") ?? "").Replace(" ", "");
-            if (!Luhn(number)) return Status(rsName, 10301, "ERROR", "This credit card number is invalid.");
-            int month, year;
-            if (!int.TryParse((string)rq.Element("ExpirationMonth"), out month) || !int.TryParse((string)rq.Element("ExpirationYear"), out year)
-                || new DateTime(year, Math.Max(1, Math.Min(12, month)), 1).AddMonths(1) <= DateTime.Today)
-                return Status(rsName, 10302, "ERROR", "This credit card has expired.");
-            if (amount <= 0) return Status(rsName, 10303, "ERROR", "The amount must be greater than zero.");
-            string authorization = name == "CustomerCreditCardVoiceAuthRq" ? (string)rq.Element("AuthorizationCode") : AuthorizationCode();
-            return Result(Status(rsName, 0, "INFO", "Status OK"), NewTransaction(amount), name == "CustomerCreditCardRefundRq" ? null : authorization, amount, rq);
-        }
-
-        static XElement Result(XElement rs, string transId, string authorization, decimal amount, XElement rq) {
-            rs.Add(new XElement("CreditCardTransID", transId));
-            if (authorization != null) rs.Add(new XElement("AuthorizationCode", authorization));
-            if (rq.Element("CreditCardNumber") != null) {
-                rs.Add(new XElement("AVSStreet", rq.Element("CreditCardAddress") != null ? "Pass" : "NotAvailable"));
-                rs.Add(new XElement("AVSZip", rq.Element("CreditCardPostalCode") != null ? "Pass" : "NotAvailable"));
-                rs.Add(new XElement("CardSecurityCodeMatch", rq.Element("CardSecurityCode") != null ? "Pass" : "NotAvailable"));
-            }
-            rs.Add(new XElement("ReconBatchID", DateTime.Today.ToString("yyyyMMdd", CultureInfo.InvariantCulture)));
-            rs.Add(new XElement("PaymentStatus", "Completed"));
-            rs.Add(new XElement("TxnAuthorizationTime", DateTime.Now.ToString("s", CultureInfo.InvariantCulture)));
-            rs.Add(new XElement("TxnAuthorizationStamp", DateTimeOffset.UtcNow.ToUnixTimeSeconds().ToString(CultureInfo.InvariantCulture)));
-            return rs;
-        }
-
-        static string NewTransaction(decimal amount) {
-            string id = (100000000 + Interlocked.Increment(ref counter)).ToString(CultureInfo.InvariantCulture);
-            cardTransactions[id] = new CardTransaction { Amount = amount };
-            return id;
-        }
-
-        static string AuthorizationCode() {
-            return (Interlocked.Increment(ref counter) % 1000000).ToString("D6", CultureInfo.InvariantCulture);
-        }
-
-        static bool Luhn(string number) {
-            if (number.Length < 12 || !number.All(char.IsDigit)) return false;
-            int sum = 0;
-            for (int i = 0; i < number.Length; i++) {
-                int d = number[number.Length - 1 - i] - '0';
-                if (i % 2 == 1) { d *= 2; if (d > 9) d -= 9; }
-                sum += d;
-            }
-            return sum % 10 == 0;
         }
     }
 }
