@@ -110,5 +110,17 @@ namespace nsoftware.Tests {
             Assert.ThrowsAny<ibq41ea>(() => engine.Charge());
             Assert.StartsWith("V1-", JString.Str(engine.GetSessionTicket()));
         }
+
+        [Fact]
+        public void RemoteConnector_ReadsBackANonAsciiName() {
+            string name = Unique("Kaf\u00e9");
+            string connection = "URL=\"" + Connector + "\" CompanyFile=\"C:\\Hosts\\Remote.QBW\" User=\"tester\" Password=\"secret\"";
+            ibq41ca added = Customer(connection);
+            added.ae(ibq41n.a(name));
+            added.ai();
+            ibq41ca got = Customer(connection);
+            got.b(added.e());
+            Assert.Equal(name, ibq41n.a(got.an()));
+        }
     }
 }

@@ -315,9 +315,9 @@ data=client.a7();
 if (IsVerbose()) {Log(ibq41n.a("" + (data)));
 }
 if (data.Length > 1 && data[data.Length - 1] == 10 && data[data.Length - 2] == 13) {
-return ibq41c8.b(data,0,data.Length - 2);
+return ibq41n.a(System.Text.Encoding.UTF8.GetString(data,0,data.Length - 2));
 }
-return ibq41c8.b(data);
+return ibq41n.a(System.Text.Encoding.UTF8.GetString(data));
 }
 catch (ibq41ea ex) {message=ex.c0();
 prefix=ibq41n.a("517 Server Error: ");
@@ -358,7 +358,7 @@ if (IsVerbose()) {
 Log(ibq41n.a("Received Response."));
 Log(ibq41c8.b(client.a7()));
 }
-return ibq41c8.b(client.a7());
+return ibq41n.a(System.Text.Encoding.UTF8.GetString(client.a7()));
 }
 catch (ibq41ea ex) {ibq41n body=ibq41c8.b(client.a7());
 if (body.b() > 500) {
