@@ -60,11 +60,14 @@ namespace nsoftware.Tests {
             var invoice = new ibq41b2(null, new object());
             invoice.au(ibq41n.a(connection));
             invoice.bj(ibq41n.a("CustomerName=Acme"));
-            invoice.m(1);
+            invoice.m(2);
             invoice.t(0, ibq41n.a("Widget"));
             invoice.e(0, 2500);
+            invoice.t(1, ibq41n.a("Widget"));
+            invoice.b(1, 4);
+            invoice.c(1, 2995);
             invoice.ai();
-            Assert.Equal(2500, invoice.l());
+            Assert.Equal(2500 + 4 * 2995, invoice.l());
         }
 
         [Fact]

@@ -210,12 +210,16 @@ namespace AccountingHost {
         }
 
         /// <summary>A price level is per item when it has per-item lines. A transaction's totals are the sum of its
-        /// line amounts, nothing applied to it yet; an invoice or bill with an amount to pay is not paid.</summary>
+        /// line amounts, a line sent without one answering its quantity times its rate (or cost), nothing applied to
+        /// it yet; an invoice or bill with an amount to pay is not paid.</summary>
         void Compute(XElement record) {
             string type = TypeOf(record);
             if (type == "PriceLevel") record.Add(new XElement("PriceLevelType", record.Element("PriceLevelPerItemRet") != null ? "PerItem" : "FixedPercentage"));
             if (!totals.ContainsKey(type)) return;
-            decimal sum = record.Elements().Where(e => e.Name.LocalName.EndsWith("LineRet", StringComparison.Ordinal)).Sum(l => (decimal?)l.Element("Amount") ?? 0);
+            var lines = record.Elements().Where(e => e.Name.LocalName.EndsWith("LineRet", StringComparison.Ordinal)).ToList();
+            foreach (XElement l in lines.Where(l => l.Element("Amount") == null && l.Element("Quantity") != null && (l.Element("Rate") ?? l.Element("Cost")) != null))
+                l.Add(new XElement("Amount", ((decimal)l.Element("Quantity") * (decimal)(l.Element("Rate") ?? l.Element("Cost"))).ToString("F2", CultureInfo.InvariantCulture)));
+            decimal sum = lines.Sum(l => (decimal?)l.Element("Amount") ?? 0);
             foreach (string total in totals[type]) record.Add(new XElement(total, sum.ToString("F2", CultureInfo.InvariantCulture)));
             if (type == "Invoice" || type == "Bill") record.Add(new XElement("IsPaid", sum == 0 ? "true" : "false"));
         }
