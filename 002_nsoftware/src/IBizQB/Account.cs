@@ -220,9 +220,7 @@ set {
         if (invoker != null && invoker.InvokeRequired) {
           IAsyncResult ia = invoker.BeginInvoke(OnError, this,e);
           while (!ia.IsCompleted) {
-            // Monitor.Wait needs this thread to hold the lock on this instance. Without it, Wait
-            // throws SynchronizationLockException, which ends up in the catch below.
-            System.Threading.Monitor.Wait(this,10);
+            lock (this) { System.Threading.Monitor.Wait(this,10); }
           }
           invoker.EndInvoke(ia);
         }
@@ -250,7 +248,7 @@ set {
         if (invoker != null && invoker.InvokeRequired) {
           IAsyncResult ia = invoker.BeginInvoke(OnStatus, this,e);
           while (!ia.IsCompleted) {
-            System.Threading.Monitor.Wait(this,10);
+            lock (this) { System.Threading.Monitor.Wait(this,10); }
           }
           invoker.EndInvoke(ia);
         }
@@ -277,7 +275,7 @@ set {
         if (invoker != null && invoker.InvokeRequired) {
           IAsyncResult ia = invoker.BeginInvoke(OnWarning, this,e);
           while (!ia.IsCompleted) {
-            System.Threading.Monitor.Wait(this,10);
+            lock (this) { System.Threading.Monitor.Wait(this,10); }
           }
           invoker.EndInvoke(ia);
         }
