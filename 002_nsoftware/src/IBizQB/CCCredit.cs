@@ -288,7 +288,7 @@ namespace nsoftware.IBizQB {
           // The raising thread blocks, polling every 10 ms, until the UI thread has run the
           // handler, so events stay in order with the work that raised them.
           while (!iar.IsCompleted) {
-            System.Threading.Monitor.Wait(this, 10);
+            System.Threading.Thread.Sleep(10);
           }
           // EndInvoke rethrows any exception the handler threw on the UI thread.
           invoker.EndInvoke(iar);
@@ -319,7 +319,7 @@ namespace nsoftware.IBizQB {
         if ((invoker != null) && invoker.InvokeRequired) {
           IAsyncResult iar = invoker.BeginInvoke(onStatusHandler, new object[] {(object)this, e});
           while (!iar.IsCompleted) {
-            System.Threading.Monitor.Wait(this, 10);
+            System.Threading.Thread.Sleep(10);
           }
           invoker.EndInvoke(iar);
         }
@@ -348,7 +348,7 @@ namespace nsoftware.IBizQB {
         if ((invoker != null) && invoker.InvokeRequired) {
           IAsyncResult iar = invoker.BeginInvoke(onWarningHandler, new object[] {(object)this, e});
           while (!iar.IsCompleted) {
-            System.Threading.Monitor.Wait(this, 10);
+            System.Threading.Thread.Sleep(10);
           }
           invoker.EndInvoke(iar);
         }
