@@ -853,7 +853,7 @@ namespace nsoftware.IBizQB {
 	    IAsyncResult res = invoker.BeginInvoke(OnError, new Object[] {this, e});
 	  
 	    object o = this;
-	    while (!res.IsCompleted) Monitor.Wait(o, 10);
+	    lock (o) { while (!res.IsCompleted) Monitor.Wait(o, 10); }
 	    // EndInvoke rethrows any exception the handler raised on the UI thread, so it reaches the
 	    // catch below just like a direct call.
 	    invoker.EndInvoke(res);
@@ -877,7 +877,7 @@ namespace nsoftware.IBizQB {
 	    IAsyncResult res = invoker.BeginInvoke(OnStatus, new Object[] {this, e});
 	  
 	    object o = this;
-	    while (!res.IsCompleted) Monitor.Wait(o, 10);
+	    lock (o) { while (!res.IsCompleted) Monitor.Wait(o, 10); }
 	    invoker.EndInvoke(res);
 	  }
 	  else OnStatus(this, e);
@@ -900,7 +900,7 @@ namespace nsoftware.IBizQB {
 	    IAsyncResult res = invoker.BeginInvoke(OnWarning, new Object[] {this, e});
 	  
 	    object o = this;
-	    while (!res.IsCompleted) Monitor.Wait(o, 10);
+	    lock (o) { while (!res.IsCompleted) Monitor.Wait(o, 10); }
 	    invoker.EndInvoke(res);
 	  }
 	  else OnWarning(this, e);
