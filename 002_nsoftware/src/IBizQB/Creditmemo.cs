@@ -350,7 +350,7 @@ namespace nsoftware.IBizQB
             // call is made on this instance as the lock object.
             while (!ar.IsCompleted)
             {
-              Monitor.Wait(locker, 10);
+              lock (locker) Monitor.Wait(locker, 10);
             }
             // EndInvoke rethrows any exception from the handler on this thread, so the catch block
             // below treats marshalled and direct handlers the same way.
@@ -387,7 +387,7 @@ namespace nsoftware.IBizQB
             object locker = this;
             while (!ar.IsCompleted)
             {
-              Monitor.Wait(locker, 10);
+              lock (locker) Monitor.Wait(locker, 10);
             }
             invoker.EndInvoke(ar);
           }
@@ -423,7 +423,7 @@ namespace nsoftware.IBizQB
             object locker = this;
             while (!ar.IsCompleted)
             {
-              Monitor.Wait(locker, 10);
+              lock (locker) Monitor.Wait(locker, 10);
             }
             invoker.EndInvoke(ar);
           }
