@@ -294,8 +294,10 @@ namespace nsoftware.IBizQB
             // use a busy loop rather than calling a blocking WaitHandle
             // that will require allocating a group (see kb168599)
             object lck = this;
-            while (!ar.IsCompleted)
-              Monitor.Wait(lck, 10);
+            lock (lck) {
+              while (!ar.IsCompleted)
+                Monitor.Wait(lck, 10);
+            }
             // EndInvoke rethrows an exception raised inside the handler, so it reaches the catch
             // below the same way as a direct call does.
             invoker.EndInvoke(ar);
@@ -328,8 +330,10 @@ namespace nsoftware.IBizQB
             // use a busy loop rather than calling a blocking WaitHandle
             // that will require allocating a group (see kb168599)
             object lck = this;
-            while (!ar.IsCompleted)
-              Monitor.Wait(lck, 10);
+            lock (lck) {
+              while (!ar.IsCompleted)
+                Monitor.Wait(lck, 10);
+            }
             invoker.EndInvoke(ar);
           } else {
             OnStatus(this, e);
@@ -359,8 +363,10 @@ namespace nsoftware.IBizQB
             // use a busy loop rather than calling a blocking WaitHandle
             // that will require allocating a group (see kb168599)
             object lck = this;
-            while (!ar.IsCompleted)
-              Monitor.Wait(lck, 10);
+            lock (lck) {
+              while (!ar.IsCompleted)
+                Monitor.Wait(lck, 10);
+            }
             invoker.EndInvoke(ar);
           } else {
             OnWarning(this, e);
