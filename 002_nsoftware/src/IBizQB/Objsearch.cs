@@ -267,7 +267,7 @@ namespace nsoftware.IBizQB {
 						// exception into the catch below.
 						IAsyncResult ar = invoker.BeginInvoke(errorHandler, new object[] { this, e });
 						object Self = this;
-						while(!ar.IsCompleted) 	System.Threading.Monitor.Wait(Self, 10);
+						lock (Self) { while(!ar.IsCompleted) 	System.Threading.Monitor.Wait(Self, 10); }
 						invoker.EndInvoke(ar);
 					}
 					else {
@@ -315,7 +315,7 @@ namespace nsoftware.IBizQB {
 						// this call returns.
 						IAsyncResult ar = invoker.BeginInvoke(statusHandler, new object[] { this, e });
 						object Self = this;
-						while(!ar.IsCompleted) 	System.Threading.Monitor.Wait(Self, 10);
+						lock (Self) { while(!ar.IsCompleted) 	System.Threading.Monitor.Wait(Self, 10); }
 						invoker.EndInvoke(ar);
 					}
 					else {
@@ -363,7 +363,7 @@ namespace nsoftware.IBizQB {
 						// poll-and-wait pattern as OnError.
 						IAsyncResult ar = invoker.BeginInvoke(warningHandler, new object[] { this, e });
 						object Self = this;
-						while(!ar.IsCompleted) 	System.Threading.Monitor.Wait(Self, 10);
+						lock (Self) { while(!ar.IsCompleted) 	System.Threading.Monitor.Wait(Self, 10); }
 						invoker.EndInvoke(ar);
 					}
 					else {
