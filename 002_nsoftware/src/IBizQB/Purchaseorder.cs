@@ -360,8 +360,10 @@ namespace nsoftware.IBizQB {
             sync = this;
             // Polls completion in 10 ms slices rather than waiting on the async handle. The caller
             // stays blocked for the whole time the handler runs on the UI thread.
-            while (!(ar.IsCompleted)) {
-              System.Threading.Monitor.Wait(sync, 10);
+            lock (sync) {
+              while (!(ar.IsCompleted)) {
+                System.Threading.Monitor.Wait(sync, 10);
+              }
             }
             // EndInvoke completes the call and rethrows any exception the handler threw. That
             // exception lands in the catch below like one from a direct call.
@@ -392,8 +394,10 @@ namespace nsoftware.IBizQB {
           if ((invoker != null) && (invoker.InvokeRequired)) {
             ar = invoker.BeginInvoke(ahe, new object[] {this, e});
             sync = this;
-            while (!(ar.IsCompleted)) {
-              System.Threading.Monitor.Wait(sync, 10);
+            lock (sync) {
+              while (!(ar.IsCompleted)) {
+                System.Threading.Monitor.Wait(sync, 10);
+              }
             }
             invoker.EndInvoke(ar);
           } else {
@@ -423,8 +427,10 @@ namespace nsoftware.IBizQB {
           if ((invoker != null) && (invoker.InvokeRequired)) {
             ar = invoker.BeginInvoke(ahf, new object[] {this, e});
             sync = this;
-            while (!(ar.IsCompleted)) {
-              System.Threading.Monitor.Wait(sync, 10);
+            lock (sync) {
+              while (!(ar.IsCompleted)) {
+                System.Threading.Monitor.Wait(sync, 10);
+              }
             }
             invoker.EndInvoke(ar);
           } else {
