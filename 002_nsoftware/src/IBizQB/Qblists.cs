@@ -129,7 +129,7 @@ namespace nsoftware.IBizQB
                     if (invoker != null && invoker.InvokeRequired) {
                         IAsyncResult pending = invoker.BeginInvoke(ahg, new object[] { this, args });
                         while (!pending.IsCompleted) {
-                            System.Threading.Monitor.Wait(this, 10);
+                            pending.AsyncWaitHandle.WaitOne(10);
                         }
                         // EndInvoke rethrows any exception the handler threw on the control's
                         // thread, so both paths reach the same catch.
@@ -160,7 +160,7 @@ namespace nsoftware.IBizQB
                     if (invoker != null && invoker.InvokeRequired) {
                         IAsyncResult pending = invoker.BeginInvoke(ahh, new object[] { this, args });
                         while (!pending.IsCompleted) {
-                            System.Threading.Monitor.Wait(this, 10);
+                            pending.AsyncWaitHandle.WaitOne(10);
                         }
                         invoker.EndInvoke(pending);
                     } else {
@@ -188,7 +188,7 @@ namespace nsoftware.IBizQB
                     if (invoker != null && invoker.InvokeRequired) {
                         IAsyncResult pending = invoker.BeginInvoke(ahi, new object[] { this, args });
                         while (!pending.IsCompleted) {
-                            System.Threading.Monitor.Wait(this, 10);
+                            pending.AsyncWaitHandle.WaitOne(10);
                         }
                         invoker.EndInvoke(pending);
                     } else {
