@@ -395,7 +395,7 @@ namespace nsoftware.IBizQB
 						// handlers see the component's state as it was when the event fired.
 						while (!caller.IsCompleted)
 						{
-							System.Threading.Monitor.Wait(this, 10);
+							caller.AsyncWaitHandle.WaitOne(10);
 						}
 						// EndInvoke rethrows any exception thrown by the handler on the UI thread,
 						// so it reaches the catch below just as a direct call would.
@@ -434,7 +434,7 @@ namespace nsoftware.IBizQB
 						IAsyncResult caller = invoker.BeginInvoke(this.statusHandlers, new object[] {this, e});
 						while (!caller.IsCompleted)
 						{
-							System.Threading.Monitor.Wait(this, 10);
+							caller.AsyncWaitHandle.WaitOne(10);
 						}
 						invoker.EndInvoke(caller);
 					}
@@ -469,7 +469,7 @@ namespace nsoftware.IBizQB
 						IAsyncResult caller = invoker.BeginInvoke(this.warningHandlers, new object[] {this, e});
 						while (!caller.IsCompleted)
 						{
-							System.Threading.Monitor.Wait(this, 10);
+							caller.AsyncWaitHandle.WaitOne(10);
 						}
 						invoker.EndInvoke(caller);
 					}
@@ -510,7 +510,7 @@ namespace nsoftware.IBizQB
 						IAsyncResult caller = invoker.BeginInvoke(this.sslServerAuthenticationHandlers, new object[] {this, e});
 						while (!caller.IsCompleted)
 						{
-							System.Threading.Monitor.Wait(this, 10);
+							caller.AsyncWaitHandle.WaitOne(10);
 						}
 						invoker.EndInvoke(caller);
 					}
@@ -547,7 +547,7 @@ namespace nsoftware.IBizQB
 						IAsyncResult caller = invoker.BeginInvoke(this.sslStatusHandlers, new object[] {this, e});
 						while (!caller.IsCompleted)
 						{
-							System.Threading.Monitor.Wait(this, 10);
+							caller.AsyncWaitHandle.WaitOne(10);
 						}
 						invoker.EndInvoke(caller);
 					}
