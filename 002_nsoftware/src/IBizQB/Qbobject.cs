@@ -234,7 +234,7 @@ public class Qbobject : System.ComponentModel.Component, ibq41v {
                 IAsyncResult ar = invoker.BeginInvoke(errorHandlers, (new object[] {this, e})  );
                 Object obj = this;
                 while(!ar.IsCompleted) {
-                    System.Threading.Monitor.Wait(obj, 10);
+                    lock(obj) { System.Threading.Monitor.Wait(obj, 10); }
                 }
         // EndInvoke rethrows any exception a handler raised, so the catch below handles it the
         // same way as on the direct call path.
@@ -261,7 +261,7 @@ public class Qbobject : System.ComponentModel.Component, ibq41v {
                 IAsyncResult ar = invoker.BeginInvoke(statusHandlers, (new object[] {this, e})  );
                 Object obj = this;
                 while(!ar.IsCompleted) {
-                    System.Threading.Monitor.Wait(obj, 10);
+                    lock(obj) { System.Threading.Monitor.Wait(obj, 10); }
                 }
         invoker.EndInvoke(ar);
             } else {
@@ -287,7 +287,7 @@ public class Qbobject : System.ComponentModel.Component, ibq41v {
                 IAsyncResult ar = invoker.BeginInvoke(warningHandlers, (new object[] {this, e})  );
                 Object obj = this;
                 while(!ar.IsCompleted) {
-                    System.Threading.Monitor.Wait(obj, 10);
+                    lock(obj) { System.Threading.Monitor.Wait(obj, 10); }
                 }
         invoker.EndInvoke(ar);
             } else {
