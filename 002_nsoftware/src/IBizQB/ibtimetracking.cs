@@ -463,7 +463,7 @@ namespace nsoftware.IBizQB {
 				  // which rethrows any exception raised by the handler.
 				  IAsyncResult async = invoker.BeginInvoke(aia, new object[] { this, e });
           while (!async.IsCompleted)
-            Monitor.Wait(this, 10);
+            Thread.Sleep(10);
           invoker.EndInvoke(async);
 				}
 				else
@@ -489,7 +489,7 @@ namespace nsoftware.IBizQB {
 				if (invoker != null && invoker.InvokeRequired) {
 				  IAsyncResult async = invoker.BeginInvoke(aib, new object[] { this, e });
           while (!async.IsCompleted)
-            Monitor.Wait(this, 10);
+            Thread.Sleep(10);
           invoker.EndInvoke(async);
 				}
 				else
@@ -516,7 +516,7 @@ namespace nsoftware.IBizQB {
 				if (invoker != null && invoker.InvokeRequired) {
 				  IAsyncResult async = invoker.BeginInvoke(aic, new object[] { this, e });
           while (!async.IsCompleted)
-            Monitor.Wait(this, 10);
+            Thread.Sleep(10);
           invoker.EndInvoke(async);
 				}
 				else
