@@ -73,10 +73,9 @@ namespace nsoftware.core
 				case 3100:  
 					return 805;
 				
-				// This case maps into the 100 range, onto the same code a(int) reports as an
-				// invalid dollar amount, unlike its neighbours in the 800 range.
+				// This case maps into the 800 range, like its neighbours.
 				case 3101:  
-					return 106;
+					return 806;
 				
 				case 3120:  
 					return 807;
