@@ -77,7 +77,7 @@ namespace nsoftware.core
 				{
 					adx = int.Parse((ibq41n.a(value.a())));
 				}
-				catch (System.FormatException)
+				catch (System.Exception)
 				{
 					// The value is reset to 0 before the error so the field is not left half-set.
 					adx = 0;
@@ -86,6 +86,7 @@ namespace nsoftware.core
 			}
 			if ((adx < 0) || (adx > b)) 
 			{
+				adx = 0;
 				throw new ibq41ao(104, ibq41n.a(ibq41n.a(ibq41n.a(ibq41n.a("Illegal value "), value), ibq41n.a(" for enumerated field ")), ac()));
 			}
 		}
