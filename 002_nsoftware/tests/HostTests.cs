@@ -56,6 +56,11 @@ namespace nsoftware.Tests {
             level.ai();
             Assert.Equal(2, level.e());
             Assert.Equal("Widget 1250", ibq41n.a(level.g(0)) + " " + level.c(0));
+            // A line priced by an adjustment percentage is sent too.
+            level.b(0, ibq41n.a("10"));
+            level.b(0, 1);
+            level.aj();
+            Assert.Equal("10", ibq41n.a(level.h(0)));
 
             var invoice = new ibq41b2(null, new object());
             invoice.au(ibq41n.a(connection));

@@ -54,11 +54,11 @@ namespace nsoftware.core
 		
 		/// <summary>
 		/// Checks a line before building it: a line with neither a custom price nor a custom price
-		/// percent fails with code 201 naming the index, and nothing is built for it.
+		/// percent nor an adjustment percentage fails with code 201 naming the index, and nothing is built for it.
 		/// </summary>
 		internal override nsoftware.core.j2cs.ibq41n b5(int index, int format)
 		{
-			if (e(index, nsoftware.core.j2cs.ibq41n.a("CustomPrice")).c("") && e(index, nsoftware.core.j2cs.ibq41n.a("CustomPricePercent")).c(""))
+			if (e(index, nsoftware.core.j2cs.ibq41n.a("CustomPrice")).c("") && e(index, nsoftware.core.j2cs.ibq41n.a("CustomPricePercent")).c("") && e(index, nsoftware.core.j2cs.ibq41n.a("AdjustPercentage")).c(""))
 			{
 				throw new ibq41ao(201, nsoftware.core.j2cs.ibq41n.a("You must set either ItemCustomPrice or ItemCustomPricePercent for the item at index " + index + "."));
 			}
