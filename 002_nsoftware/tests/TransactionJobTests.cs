@@ -100,6 +100,14 @@ namespace nsoftware.Tests {
             Assert.StartsWith("<TimeTrackingRet>", S(engine.a6()));
             Assert.Equal("Pat", S(engine.bj(N("EmployeeName"))));
             Assert.Equal("Acme", S(engine.bj(N("CustomerName"))));
+
+            // A plain number is taken as minutes.
+            var minutes = new J2CS(null, new object());
+            minutes.au(N(Connection));
+            foreach (string setting in new[] { "TransactionDate=2024-01-02", "EmployeeName=Pat", "IsBillable=false", "Duration=90" })
+                minutes.bj(N(setting));
+            minutes.ai();
+            Assert.Equal("PT1H30M", S(minutes.bj(N("Duration"))));
         }
 
         [Fact]

@@ -16,7 +16,7 @@ namespace nsoftware.core
 		}
 
 		/// <summary>
-		/// A plain integer is taken as minutes and returns without setting aea. Otherwise an
+		/// A plain integer is taken as minutes and sets aea. Otherwise an
 		/// ISO-style span like "PT1H30M" gives 90, and "-PT2H" gives -120.
 		/// </summary>
 		internal override void cb(ibq41n value) 
@@ -38,6 +38,7 @@ namespace nsoftware.core
 			}
 			if (parsed) 
 			{
+				aea = true;
 				return;
 			}
 			try 
