@@ -91,6 +91,10 @@ namespace nsoftware.core
 			{
 				return -1;
 			}
+			catch (System.OverflowException)
+			{
+				return -1;
+			}
 		}
 
 		internal override bool a9() 
