@@ -1,4 +1,6 @@
 using System;
+using System.Globalization;
+using System.Threading;
 using nsoftware.core;
 using nsoftware.core.j2cs;
 using Xunit;
@@ -62,17 +64,24 @@ namespace nsoftware.Tests {
             level.aj();
             Assert.Equal("10", ibq41n.a(level.h(0)));
 
-            var invoice = new ibq41b2(null, new object());
-            invoice.au(ibq41n.a(connection));
-            invoice.bj(ibq41n.a("CustomerName=Acme"));
-            invoice.m(2);
-            invoice.t(0, ibq41n.a("Widget"));
-            invoice.e(0, 2500);
-            invoice.t(1, ibq41n.a("Widget"));
-            invoice.b(1, 4);
-            invoice.c(1, 2995);
-            invoice.ai();
-            Assert.Equal(2500 + 4 * 2995, invoice.l());
+            // Amounts are written and read with a dot where the culture writes a comma.
+            CultureInfo culture = Thread.CurrentThread.CurrentCulture;
+            Thread.CurrentThread.CurrentCulture = new CultureInfo("de-DE");
+            try {
+                var invoice = new ibq41b2(null, new object());
+                invoice.au(ibq41n.a(connection));
+                invoice.bj(ibq41n.a("CustomerName=Acme"));
+                invoice.m(2);
+                invoice.t(0, ibq41n.a("Widget"));
+                invoice.e(0, 2500);
+                invoice.t(1, ibq41n.a("Widget"));
+                invoice.b(1, 4);
+                invoice.c(1, 2995);
+                invoice.ai();
+                Assert.Equal(2500 + 4 * 2995, invoice.l());
+            } finally {
+                Thread.CurrentThread.CurrentCulture = culture;
+            }
         }
 
         [Fact]

@@ -17,7 +17,7 @@ namespace nsoftware.core
 		{
 			try 
 			{
-				string text = "" + aeb;
+				string text = aeb.ToString(System.Globalization.CultureInfo.InvariantCulture);
 				if (text.IndexOf(".") == -1) 
 				{
 					text += ".";
@@ -46,7 +46,7 @@ namespace nsoftware.core
 		/// </summary>
 		internal override ibq41n az() 
 		{
-			ibq41n text = ibq41n.a("" + aeb);
+			ibq41n text = ibq41n.a(aeb.ToString(System.Globalization.CultureInfo.InvariantCulture));
 			if (text.f(".") == -1) 
 			{
 				text = ibq41n.a(text, ibq41n.a(".00"));
