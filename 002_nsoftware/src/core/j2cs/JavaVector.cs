@@ -106,8 +106,8 @@ namespace nsoftware.core.j2cs {
                 if ((i > 0)) {
                     sb.Append(", ");
                 }
-                // A null item throws a NullReferenceException here.
-                sb.Append(items[i].ToString());
+                // A null item is written as "null".
+                sb.Append(((items[i] == null) ? "null" : items[i].ToString()));
             }
             sb.Append(']');
             return sb.ToString();
