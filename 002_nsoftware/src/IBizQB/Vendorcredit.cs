@@ -333,11 +333,8 @@ namespace nsoftware.IBizQB {
             // 10 ms instead of blocking for good on one call.
             IAsyncResult ar = invoker.BeginInvoke(vendorcredit_OnError, new object[] { this, vendorcredit_errorEventArgs });
             Object syncObject = this;
-            // Monitor.Wait requires the caller to already hold the lock on this object. Otherwise
-            // it throws SynchronizationLockException, which the catch below wraps like any handler
-            // exception.
             while (!ar.IsCompleted)
-              System.Threading.Monitor.Wait(syncObject, 10);
+              lock (syncObject) System.Threading.Monitor.Wait(syncObject, 10);
             // EndInvoke rethrows any exception from the handler on this thread, so it reaches the
             // same catch as a direct call.
             invoker.EndInvoke(ar);
@@ -377,7 +374,7 @@ namespace nsoftware.IBizQB {
             // Polls every 10 ms until the marshalled status handler has run, so status events are
             // delivered in order with the work that raised them.
             while (!ar.IsCompleted)
-              System.Threading.Monitor.Wait(syncObject, 10);
+              lock (syncObject) System.Threading.Monitor.Wait(syncObject, 10);
             invoker.EndInvoke(ar);
           } else {
             vendorcredit_OnStatus(this, vendorcredit_statusEventArgs); }
@@ -413,7 +410,7 @@ namespace nsoftware.IBizQB {
             Object syncObject = this;
             // The calling thread is held here until the UI thread has run the warning handler.
             while (!ar.IsCompleted)
-              System.Threading.Monitor.Wait(syncObject, 10);
+              lock (syncObject) System.Threading.Monitor.Wait(syncObject, 10);
             invoker.EndInvoke(ar);
           } else {
             vendorcredit_OnWarning(this, vendorcredit_warningEventArgs); }
