@@ -343,7 +343,7 @@ namespace nsoftware.IBizQB {
           if (invoker != null && invoker.InvokeRequired) {
             IAsyncResult r = invoker.BeginInvoke(onErrorEvent, new object[]{this, e});
             while (!r.IsCompleted) {
-              System.Threading.Monitor.Wait(this, 10);
+              lock (this) System.Threading.Monitor.Wait(this, 10);
             }
             // EndInvoke rethrows any exception the handler threw on the UI thread, so it reaches
             // the catch below.
@@ -391,7 +391,7 @@ namespace nsoftware.IBizQB {
           if (invoker != null && invoker.InvokeRequired) {
             IAsyncResult r = invoker.BeginInvoke(onStatusEvent, new object[]{this, e});
             while (!r.IsCompleted) {
-              System.Threading.Monitor.Wait(this, 10);
+              lock (this) System.Threading.Monitor.Wait(this, 10);
             }
             invoker.EndInvoke(r);
           } else {
@@ -436,7 +436,7 @@ namespace nsoftware.IBizQB {
           if (invoker != null && invoker.InvokeRequired) {
             IAsyncResult r = invoker.BeginInvoke(onWarningEvent, new object[]{this, e});
             while (!r.IsCompleted) {
-              System.Threading.Monitor.Wait(this, 10);
+              lock (this) System.Threading.Monitor.Wait(this, 10);
             }
             invoker.EndInvoke(r);
           } else {
