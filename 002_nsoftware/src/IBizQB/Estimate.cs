@@ -321,10 +321,7 @@ obj.s(j2cs.ibq41n.a(""));
 						// thread take it inside the handler.
 						IAsyncResult result = invoker.BeginInvoke(OnError, new object[] { this, estimateErrorEventArgs });
 						while (!result.IsCompleted) {
-							// Monitor.Wait requires the caller to hold the lock on this. Reached
-							// without it, Wait throws SynchronizationLockException, which the
-							// catch below wraps.
-							System.Threading.Monitor.Wait(this, 10);
+							lock (this) System.Threading.Monitor.Wait(this, 10);
 						}
 						// EndInvoke rethrows any exception the handler raised on the UI thread, so
 						// that exception goes through the same catch as an inline handler's.
@@ -353,7 +350,7 @@ obj.s(j2cs.ibq41n.a(""));
 					{
 						IAsyncResult result = invoker.BeginInvoke(OnStatus, new object[] { this, estimateStatusEventArgs });
 						while (!result.IsCompleted) {
-							System.Threading.Monitor.Wait(this, 10);
+							lock (this) System.Threading.Monitor.Wait(this, 10);
 						}
 						invoker.EndInvoke(result);
 					} else {
@@ -381,7 +378,7 @@ obj.s(j2cs.ibq41n.a(""));
 					{
 						IAsyncResult result = invoker.BeginInvoke(OnWarning, new object[] { this, estimateWarningEventArgs });
 						while (!result.IsCompleted) {
-							System.Threading.Monitor.Wait(this, 10);
+							lock (this) System.Threading.Monitor.Wait(this, 10);
 						}
 						invoker.EndInvoke(result);
 					} else {
