@@ -38,7 +38,7 @@ namespace nsoftware.core
 			float parsed;
 			try 
 			{
-				parsed = Single.Parse((ibq41n.a(value)));
+				parsed = Single.Parse((ibq41n.a(value)), System.Globalization.CultureInfo.InvariantCulture);
 			}
 			catch (System.FormatException)
 			{
@@ -49,7 +49,7 @@ namespace nsoftware.core
 
 		internal override ibq41n az() 
 		{
-			ibq41n result = ibq41n.a("" + aeb);
+			ibq41n result = ibq41n.a(aeb.ToString(System.Globalization.CultureInfo.InvariantCulture));
 			return result;
 		}
 
@@ -76,7 +76,7 @@ namespace nsoftware.core
 
 		internal override ibq41n ca() 
 		{
-			ibq41n result = ibq41n.a(ibq41n.a(ibq41n.a("" + ibq41n.a(ibq41n.a(ibq41n.a(ibq41n.a("<"), ac()), ibq41n.a(">"))) + aeb + "</"), ac()), ibq41n.a(">"));
+			ibq41n result = ibq41n.a(ibq41n.a(ibq41n.a("" + ibq41n.a(ibq41n.a(ibq41n.a(ibq41n.a("<"), ac()), ibq41n.a(">"))) + aeb.ToString(System.Globalization.CultureInfo.InvariantCulture) + "</"), ac()), ibq41n.a(">"));
 			return result;
 		}
 	}
