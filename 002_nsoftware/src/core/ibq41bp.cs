@@ -30,8 +30,8 @@ namespace nsoftware.core
 		}
 
 		/// <summary>
-		/// Empty input leaves the value as it was. Only format errors are mapped; overflow surfaces
-		/// as the runtime's own exception.
+		/// Empty input leaves the value as it was. Text that is not an int, too long ones included,
+		/// fails with code 105.
 		/// </summary>
 		internal override void cb(ibq41n value) 
 		{
@@ -44,7 +44,7 @@ namespace nsoftware.core
 			{
 				parsed = int.Parse((ibq41n.a(value.a())));
 			}
-			catch (System.FormatException)
+			catch (System.Exception)
 			{
 				throw new ibq41ao(105, ibq41n.a(ibq41n.a("Failure to parse integer "), value));
 			}
