@@ -1,4 +1,4 @@
-' Issue 7: the entry/edit screens MDI opens, driven from the program's menu against the SQL Server
+' The entry/edit screens MDI opens, driven from the program's menu against the SQL Server
 ' stand-in: each saves and reloads its record (and its grids), and its delete is refused while the
 ' record is in use.
 Imports System.IO

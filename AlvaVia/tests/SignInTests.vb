@@ -1,4 +1,4 @@
-' Issue 6: sign-in, switch user, directory sign-in, company setup and about, from the program's start.
+' Sign-in, switch user, directory sign-in, company setup and about, from the program's start.
 Public Class SignInTests
 
     Friend Shared Function NewUser(password As String, ParamArray permissions As String()) As String

@@ -1,4 +1,4 @@
-' Issue 5: the screens present at the start, driven from the program's menu against the SQL Server stand-in.
+' The screens present at the start, driven from the program's menu against the SQL Server stand-in.
 Public Class StartScreenTests
 
     ''' <summary>

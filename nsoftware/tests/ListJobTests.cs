@@ -6,7 +6,7 @@ using Xunit;
 
 namespace nsoftware.Tests {
     /// <summary>
-    /// Job A, list records: each component's engine, constructed directly (behind the licence check)
+    /// List records: each component's engine, constructed directly (behind the licence check)
     /// and set through the members its component's properties call, adds a record to the desktop
     /// program's request processor, gets it back by Id and by name, updates it and deletes it.
     /// </summary>

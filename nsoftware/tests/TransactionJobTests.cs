@@ -6,7 +6,7 @@ using Xunit;
 
 namespace nsoftware.Tests {
     /// <summary>
-    /// Job B, transactions with line items: each component's engine, constructed directly (behind the
+    /// Transactions with line items: each component's engine, constructed directly (behind the
     /// licence check), adds a transaction with one line to the desktop program's request processor and
     /// reads the returned transaction, its line included, back into its fields. Get, Update, Delete and
     /// Cancel of a transaction rest on the transaction Id tag and the closing tags the code hides, so
