@@ -19,7 +19,7 @@ namespace nsoftware.IBizQB {
   /// Single backing record shared by every indexer created in the constructor, so all line
   /// collections read and write the same state.
   /// </summary>
-  internal ibq41az obj;
+  internal CreditCardCredit obj;
   private License lob;
   
   /// <summary>
@@ -100,7 +100,7 @@ namespace nsoftware.IBizQB {
    // other components.
    if (container != null) container.Add(this);
    try {
-    obj = (ibq41az) (new ibq41az(this, this));
+    obj = (CreditCardCredit) (new CreditCardCredit(this, this));
     ExpenseAccountName = new ExpenseAccountNameIndexer(obj);
     ExpenseAccountId = new ExpenseAccountIdIndexer(obj);
     ExpenseAmount = new ExpenseAmountIndexer(obj);
@@ -435,14 +435,14 @@ namespace nsoftware.IBizQB {
   }
   
   public class ExpenseAccountNameIndexer {
-   private ibq41az obj;
+   private CreditCardCredit obj;
     
    /// <summary>
    /// Takes object and casts it, so passing anything other than the record object fails here with
    /// InvalidCastException.
    /// </summary>
    internal ExpenseAccountNameIndexer(object obj) {
-    this.obj = (ibq41az) obj;
+    this.obj = (CreditCardCredit) obj;
    }
    
    /// <summary>
@@ -478,10 +478,10 @@ namespace nsoftware.IBizQB {
   }
   
   public class ExpenseAccountIdIndexer {
-   private ibq41az obj;
+   private CreditCardCredit obj;
     
    internal ExpenseAccountIdIndexer(object obj) {
-    this.obj = (ibq41az) obj;
+    this.obj = (CreditCardCredit) obj;
    }
    
    public String this[int index] {
@@ -514,10 +514,10 @@ namespace nsoftware.IBizQB {
   }
   
   public class ExpenseAmountIndexer {
-   private ibq41az obj;
+   private CreditCardCredit obj;
     
    internal ExpenseAmountIndexer(object obj) {
-    this.obj = (ibq41az) obj;
+    this.obj = (CreditCardCredit) obj;
    }
    
    public int this[int index] {
@@ -550,10 +550,10 @@ namespace nsoftware.IBizQB {
   }
   
   public class ExpenseClassNameIndexer {
-   private ibq41az obj;
+   private CreditCardCredit obj;
     
    internal ExpenseClassNameIndexer(object obj) {
-    this.obj = (ibq41az) obj;
+    this.obj = (CreditCardCredit) obj;
    }
    
    public String this[int index] {
@@ -586,10 +586,10 @@ namespace nsoftware.IBizQB {
   }
   
   public class ExpenseClassIdIndexer {
-   private ibq41az obj;
+   private CreditCardCredit obj;
     
    internal ExpenseClassIdIndexer(object obj) {
-    this.obj = (ibq41az) obj;
+    this.obj = (CreditCardCredit) obj;
    }
    
    public String this[int index] {
@@ -645,10 +645,10 @@ namespace nsoftware.IBizQB {
   }
   
   public class ExpenseCustomerNameIndexer {
-   private ibq41az obj;
+   private CreditCardCredit obj;
     
    internal ExpenseCustomerNameIndexer(object obj) {
-    this.obj = (ibq41az) obj;
+    this.obj = (CreditCardCredit) obj;
    }
    
    public String this[int index] {
@@ -681,10 +681,10 @@ namespace nsoftware.IBizQB {
   }
   
   public class ExpenseCustomerIdIndexer {
-   private ibq41az obj;
+   private CreditCardCredit obj;
     
    internal ExpenseCustomerIdIndexer(object obj) {
-    this.obj = (ibq41az) obj;
+    this.obj = (CreditCardCredit) obj;
    }
    
    public String this[int index] {
@@ -717,10 +717,10 @@ namespace nsoftware.IBizQB {
   }
   
   public class ExpenseMemoIndexer {
-   private ibq41az obj;
+   private CreditCardCredit obj;
     
    internal ExpenseMemoIndexer(object obj) {
-    this.obj = (ibq41az) obj;
+    this.obj = (CreditCardCredit) obj;
    }
    
    public String this[int index] {
@@ -753,10 +753,10 @@ namespace nsoftware.IBizQB {
   }
   
   public class ExpenseBillableStatusIndexer {
-   private ibq41az obj;
+   private CreditCardCredit obj;
     
    internal ExpenseBillableStatusIndexer(object obj) {
-    this.obj = (ibq41az) obj;
+    this.obj = (CreditCardCredit) obj;
    }
    
    public String this[int index] {
@@ -791,10 +791,10 @@ namespace nsoftware.IBizQB {
   }
   
   public class ItemNameIndexer {
-   private ibq41az obj;
+   private CreditCardCredit obj;
     
    internal ItemNameIndexer(object obj) {
-    this.obj = (ibq41az) obj;
+    this.obj = (CreditCardCredit) obj;
    }
    
    public String this[int index] {
@@ -827,10 +827,10 @@ namespace nsoftware.IBizQB {
   }
   
   public class ItemIdIndexer {
-   private ibq41az obj;
+   private CreditCardCredit obj;
     
    internal ItemIdIndexer(object obj) {
-    this.obj = (ibq41az) obj;
+    this.obj = (CreditCardCredit) obj;
    }
    
    public String this[int index] {
@@ -863,10 +863,10 @@ namespace nsoftware.IBizQB {
   }
   
   public class ItemAmountIndexer {
-   private ibq41az obj;
+   private CreditCardCredit obj;
     
    internal ItemAmountIndexer(object obj) {
-    this.obj = (ibq41az) obj;
+    this.obj = (CreditCardCredit) obj;
    }
    
    public int this[int index] {
@@ -899,10 +899,10 @@ namespace nsoftware.IBizQB {
   }
   
   public class ItemClassNameIndexer {
-   private ibq41az obj;
+   private CreditCardCredit obj;
     
    internal ItemClassNameIndexer(object obj) {
-    this.obj = (ibq41az) obj;
+    this.obj = (CreditCardCredit) obj;
    }
    
    public String this[int index] {
@@ -935,10 +935,10 @@ namespace nsoftware.IBizQB {
   }
   
   public class ItemClassIdIndexer {
-   private ibq41az obj;
+   private CreditCardCredit obj;
     
    internal ItemClassIdIndexer(object obj) {
-    this.obj = (ibq41az) obj;
+    this.obj = (CreditCardCredit) obj;
    }
    
    public String this[int index] {
@@ -971,10 +971,10 @@ namespace nsoftware.IBizQB {
   }
   
   public class ItemCostIndexer {
-   private ibq41az obj;
+   private CreditCardCredit obj;
     
    internal ItemCostIndexer(object obj) {
-    this.obj = (ibq41az) obj;
+    this.obj = (CreditCardCredit) obj;
    }
    
    public int this[int index] {
@@ -1030,10 +1030,10 @@ namespace nsoftware.IBizQB {
   }
   
   public class ItemCustomerNameIndexer {
-   private ibq41az obj;
+   private CreditCardCredit obj;
     
    internal ItemCustomerNameIndexer(object obj) {
-    this.obj = (ibq41az) obj;
+    this.obj = (CreditCardCredit) obj;
    }
    
    public String this[int index] {
@@ -1066,10 +1066,10 @@ namespace nsoftware.IBizQB {
   }
   
   public class ItemCustomerIdIndexer {
-   private ibq41az obj;
+   private CreditCardCredit obj;
     
    internal ItemCustomerIdIndexer(object obj) {
-    this.obj = (ibq41az) obj;
+    this.obj = (CreditCardCredit) obj;
    }
    
    public String this[int index] {
@@ -1102,10 +1102,10 @@ namespace nsoftware.IBizQB {
   }
   
   public class ItemDescriptionIndexer {
-   private ibq41az obj;
+   private CreditCardCredit obj;
     
    internal ItemDescriptionIndexer(object obj) {
-    this.obj = (ibq41az) obj;
+    this.obj = (CreditCardCredit) obj;
    }
    
    public String this[int index] {
@@ -1138,10 +1138,10 @@ namespace nsoftware.IBizQB {
   }
   
   public class ItemGroupNameIndexer {
-   private ibq41az obj;
+   private CreditCardCredit obj;
     
    internal ItemGroupNameIndexer(object obj) {
-    this.obj = (ibq41az) obj;
+    this.obj = (CreditCardCredit) obj;
    }
    
    public String this[int index] {
@@ -1174,10 +1174,10 @@ namespace nsoftware.IBizQB {
   }
   
   public class ItemGroupIdIndexer {
-   private ibq41az obj;
+   private CreditCardCredit obj;
     
    internal ItemGroupIdIndexer(object obj) {
-    this.obj = (ibq41az) obj;
+    this.obj = (CreditCardCredit) obj;
    }
    
    public String this[int index] {
@@ -1210,10 +1210,10 @@ namespace nsoftware.IBizQB {
   }
   
   public class ItemQuantityIndexer {
-   private ibq41az obj;
+   private CreditCardCredit obj;
     
    internal ItemQuantityIndexer(object obj) {
-    this.obj = (ibq41az) obj;
+    this.obj = (CreditCardCredit) obj;
    }
    
    public int this[int index] {
@@ -1246,10 +1246,10 @@ namespace nsoftware.IBizQB {
   }
   
   public class ItemBillableStatusIndexer {
-   private ibq41az obj;
+   private CreditCardCredit obj;
     
    internal ItemBillableStatusIndexer(object obj) {
-    this.obj = (ibq41az) obj;
+    this.obj = (CreditCardCredit) obj;
    }
    
    public String this[int index] {

@@ -17,7 +17,7 @@ namespace nsoftware.IBizQB
 	public class Qbmsauthorize : System.ComponentModel.Component, ibq41r
 	{
 		private static readonly Object licenseManagerLock = new Object();
-		internal ibq41df obj;
+		internal QBMerchantSvcsEngine obj;
 		private System.ComponentModel.License lob;
 		/// <summary>
 		/// Reads HttpContext.Current. It is null outside an ASP.NET request.
@@ -119,7 +119,7 @@ namespace nsoftware.IBizQB
 			// fresh instance.
 			try
 			{
-				obj = new ibq41df(this, this);
+				obj = new QBMerchantSvcsEngine(this, this);
 				obj.x(ibq41n.a(""));
 				obj.l(ibq41n.a(""));
 				obj.aj(ibq41n.a("1.0"));

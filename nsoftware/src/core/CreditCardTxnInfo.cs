@@ -6,7 +6,7 @@ namespace nsoftware.core {
 /// form the input group and the other twelve the result group, and the index order in the field
 /// array fixes the XML element order.
 /// </summary>
-internal class CreditCardTxnInfo : ibq41a7 {
+internal class CreditCardTxnInfo : Aggregate {
   private ibq41a8 cardNumber
   = null;
 

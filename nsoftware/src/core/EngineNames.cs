@@ -730,7 +730,7 @@ namespace nsoftware.core
 		internal ibq41cr nw { get { return amountField; } set { amountField = value; } }
 		internal ibq41a8 nx { get { return refNumberField; } }
 		internal ibq41a8 nv { get { return memoField; } }
-		internal ibq41cg ny { get { return expensesField; } }
+		internal ExpenseLineList ny { get { return expensesField; } }
 	}
 
 	/// <summary>The line interfaces Vendorcredit casts its engine to.</summary>

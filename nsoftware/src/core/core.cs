@@ -13,7 +13,7 @@ namespace nsoftware.core
     internal ibq41a8 memoField;
     internal ibq41cr amountField;
     internal ibq41a8 refNumberField;
-    internal ibq41cg expensesField;
+    internal ExpenseLineList expensesField;
     public PurchaseTransaction(object owner) : base(owner) {}
 
     protected internal override void c6()
@@ -24,8 +24,8 @@ namespace nsoftware.core
        editSequenceField = new ibq41a8(this, nsoftware.core.j2cs.ibq41n.a(""), nsoftware.core.j2cs.ibq41n.a("EditSequence"), nsoftware.core.j2cs.ibq41n.a("EditSequence"), 2, 0, 2, 16 );
        txnNumberField = new ibq41bp(this, 0, nsoftware.core.j2cs.ibq41n.a("TransactionNumber"), nsoftware.core.j2cs.ibq41n.a("TxnNumber"), 2, 2, 0 );
        refNumberField = new ibq41a8(this, nsoftware.core.j2cs.ibq41n.a(""), nsoftware.core.j2cs.ibq41n.a("RefNumber"), nsoftware.core.j2cs.ibq41n.a("RefNumber"), 1, 1, 2, 20 );
-       base.a = new ibq41d6(this, nsoftware.core.j2cs.ibq41n.a("Items"), nsoftware.core.j2cs.ibq41n.a("Items Tag Undefined"),  1, 1, 2 );
-       expensesField = new ibq41cg(this, nsoftware.core.j2cs.ibq41n.a("Expenses"), nsoftware.core.j2cs.ibq41n.a("Expenses Tag Undefined"),  1, 1, 2 );
+       base.a = new ItemLineList(this, nsoftware.core.j2cs.ibq41n.a("Items"), nsoftware.core.j2cs.ibq41n.a("Items Tag Undefined"),  1, 1, 2 );
+       expensesField = new ExpenseLineList(this, nsoftware.core.j2cs.ibq41n.a("Expenses"), nsoftware.core.j2cs.ibq41n.a("Expenses Tag Undefined"),  1, 1, 2 );
        memoField = new ibq41a8(this, nsoftware.core.j2cs.ibq41n.a(""), nsoftware.core.j2cs.ibq41n.a("Memo"), nsoftware.core.j2cs.ibq41n.a("Memo"), 1, 1, 2, 4095 );
        ((ibq41ex)this).b = new ibq41cr(this, 0, nsoftware.core.j2cs.ibq41n.a("Tax1Total"), nsoftware.core.j2cs.ibq41n.a("Tax1Total"), 1, 1, 2 );
        nb = new ibq41cr(this, 0, nsoftware.core.j2cs.ibq41n.a("Tax2Total"), nsoftware.core.j2cs.ibq41n.a("Tax2Total"), 1, 1, 2 );
@@ -276,7 +276,7 @@ namespace nsoftware.core
        amountField = new ibq41cr(this, 0, nsoftware.core.j2cs.ibq41n.a("Amount"), nsoftware.core.j2cs.ibq41n.a("AmountDue"), 2, 2, 0 );
        linkToTxnIdField = new ibq41a8(this, nsoftware.core.j2cs.ibq41n.a(""), nsoftware.core.j2cs.ibq41n.a("LinkToTxnID"), nsoftware.core.j2cs.ibq41n.a("LinkToTxnID"), 1, 2, 2 );
        termsField = new ibq41ae(this, nsoftware.core.j2cs.ibq41n.a(""), nsoftware.core.j2cs.ibq41n.a("Terms"), nsoftware.core.j2cs.ibq41n.a("TermsRef"), 1, 1, 2 );
-       nn = new ibq41cu(this, nsoftware.core.j2cs.ibq41n.a("LinkedTxnList"), nsoftware.core.j2cs.ibq41n.a("LinkedTxn"),  2, 2, 0 );
+       nn = new LinkedTransactionList(this, nsoftware.core.j2cs.ibq41n.a("LinkedTxnList"), nsoftware.core.j2cs.ibq41n.a("LinkedTxn"),  2, 2, 0 );
        isPaidField = new ibq41dx(this, false, nsoftware.core.j2cs.ibq41n.a("IsPaid"), nsoftware.core.j2cs.ibq41n.a("IsPaid"), 2, 2, 0 );
        linkToTxnIdField.p(nsoftware.core.j2cs.ibq41n.a("4.0"));
        linkToTxnIdField.ad();
@@ -304,9 +304,9 @@ namespace nsoftware.core
     }
     public BillCore(object component, object owner) : base(owner)
     {
-      if (component is ibq41d1)
+      if (component is IBillEvents)
       {
-        kv = (ibq41d1) component;
+        kv = (IBillEvents) component;
       }
       c6();
     }

@@ -165,12 +165,12 @@ namespace nsoftware.core
 			ln.p();
 		}
 
-		ibq41d4 findField(ibq41n fieldName)
+		IntPair findField(ibq41n fieldName)
 		{
 			int elementIndex = an(fieldName);
 			if ((elementIndex >= 0))
 			{
-				return new ibq41d4(elementIndex, PlainField);
+				return new IntPair(elementIndex, PlainField);
 			}
 
 			int type = PlainField;
@@ -184,7 +184,7 @@ namespace nsoftware.core
 				type = IdField;
 				elementIndex = an(ibq41n.a(fieldName.a(0, ((fieldName.b()) - 2))));
 			}
-			return new ibq41d4(elementIndex, type);
+			return new IntPair(elementIndex, type);
 		}
 
 		/// <summary>
@@ -1106,7 +1106,7 @@ namespace nsoftware.core
 				}
 				actual_var.a();
 				
-				ibq41d4 fieldnameRet = findField((actual_var));
+				IntPair fieldnameRet = findField((actual_var));
 				
 				if ((setting.a()))
 				{

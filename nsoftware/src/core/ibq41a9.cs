@@ -23,7 +23,7 @@ namespace nsoftware.core {
 	    private ibq41a childThirdKeys = new ibq41a();
 	    private ibq41a childCombinedKeys = new ibq41a();
 	    internal Hashtable o = new Hashtable();
-	    internal ibq41b p = new ibq41b();
+	    internal JStringBuilder p = new JStringBuilder();
 	    internal int q = 0;
 	    internal int r = 0;
 	    internal int s = 0;

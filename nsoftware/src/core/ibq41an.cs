@@ -4,7 +4,7 @@ namespace nsoftware.core {
 	internal class ibq41an : ibq41aj {
 		internal ibq41a8 listId;
 		internal ibq41dx isActive;
-		internal ibq41do fullName;
+		internal NameParts fullName;
 		internal ibq41ar address;
 		internal ibq41a8 phone;
 		internal ibq41a8 mobile;
@@ -97,7 +97,7 @@ namespace nsoftware.core {
 			// The full name is built from the five name fields already made above, so it must be
 			// created after them and reads and writes through them rather than holding its own
 			// value.
-			fullName = new ibq41do(employeeName, salutation, firstName, middleInitial, lastName);
+			fullName = new NameParts(employeeName, salutation, firstName, middleInitial, lastName);
 			notes = new ibq41a8((object)this, nsoftware.core.j2cs.ibq41n.a(""), nsoftware.core.j2cs.ibq41n.a("Notes"
 				), nsoftware.core.j2cs.ibq41n.a("Notes"), 1, 1, 2);
 			payrollInfo = new ibq41dj(this, nsoftware.core.j2cs.ibq41n.a("PayrollInfo"), nsoftware.core.j2cs.ibq41n.a("EmployeePayrollInfo"

@@ -77,7 +77,7 @@ namespace nsoftware.core {
             ug = new ibq41dx(this, false, j2cs.ibq41n.a("IsFinanceCharge"), j2cs.ibq41n.a("IsFinanceCharge"), 2, 2, 2);
             uh = new ibq41cr(this, 0, j2cs.ibq41n.a("SuggestedDiscountAmount"), j2cs.ibq41n.a("SuggestedDiscountAmount"), 2, 2, 0);
             e = new ibq41b7(this, j2cs.ibq41n.a(""), j2cs.ibq41n.a("SuggestedDiscountDate"), j2cs.ibq41n.a("SuggestedDiscountDate"), 2, 2, 0);
-            nn = new ibq41cu(this, j2cs.ibq41n.a("LinkedTxnList"), j2cs.ibq41n.a("LinkedTxn"), 2, 2, 0);
+            nn = new LinkedTransactionList(this, j2cs.ibq41n.a("LinkedTxnList"), j2cs.ibq41n.a("LinkedTxn"), 2, 2, 0);
             f = new ibq41dx(this, false, j2cs.ibq41n.a("IsPaid"), j2cs.ibq41n.a("IsPaid"), 2, 2, 0);
             no = new ibq41ae(this, j2cs.ibq41n.a(""), j2cs.ibq41n.a("Template"), j2cs.ibq41n.a("TemplateRef"), 1, 1, 2);
             g = new ibq41a8(this, j2cs.ibq41n.a(""), j2cs.ibq41n.a("LinkToTxnID"), j2cs.ibq41n.a("LinkToTxnID"), 1, 2, 2);
@@ -93,7 +93,7 @@ namespace nsoftware.core {
 
             no.p(j2cs.ibq41n.a("3.0"));
 
-            ibq41b9 items = (ibq41b9)((ibq41e5)this).a;
+            SalesLineItems items = (SalesLineItems)((ibq41e5)this).a;
             items.c(j2cs.ibq41n.a("InvoiceLine"));
             items.d(j2cs.ibq41n.a("InvoiceLineGroup"));
             items.useLineCount = true;

@@ -989,7 +989,7 @@ using nsoftware.core.j2cs;
 			ibq41n elementName;
 			bool waitingForElement,capturing,lookingForId,capturingId;
 			public ibq41n xe;
-			ibq41d0 buffer;
+			JavaByteArrayOutputStream buffer;
 			public void a(bool value)
 			{
 			this.checkSignon = value;
@@ -1046,7 +1046,7 @@ using nsoftware.core.j2cs;
 				if (waitingForElement) {
 					if (a(name))
 					{
-						buffer = new ibq41d0();
+						buffer = new JavaByteArrayOutputStream();
 						waitingForElement = false;
 						capturing = true;
 						lookingForId = true;

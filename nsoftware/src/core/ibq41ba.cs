@@ -107,10 +107,10 @@ namespace nsoftware.core {
         }
 
         public ibq41ba(object connection, object owner) : base(owner) {
-            // The connection is kept only when it is an ibq41bi; any other object leaves kv as it
+            // The connection is kept only when it is an IAccountHost; any other object leaves kv as it
             // was.
-            if (connection is ibq41bi) {
-                kv = (ibq41bi)connection;
+            if (connection is IAccountHost) {
+                kv = (IAccountHost)connection;
             }
             // Fields must be built here, after kv is set, since nothing else calls c6 for this
             // class.

@@ -39,8 +39,8 @@ internal class ibq41bg : ibq41cb
 		this.poNumber = new ibq41a8(this, ibq41n.a(""), ibq41n.a("PONumber"), ibq41n.a("PONumber"), 1, 1, 2);
 		this.terms = new ibq41ae(this, ibq41n.a(""), ibq41n.a("Terms"), ibq41n.a("TermsRef"), 1, 1, 2);
 		this.totalAmount = new ibq41cr(this, 0, ibq41n.a("Amount"), ibq41n.a("TotalAmount"), 2, 2, 0);
-		this.nn = new ibq41cu(this, ibq41n.a("LinkedTxnList"), ibq41n.a("LinkedTxn"), 2, 2, 0);
-		((ibq41e5)this).a = new ibq41di(this, ibq41n.a("Items"), ibq41n.a("Items Tag Undefined"), 0, 0, 2);
+		this.nn = new LinkedTransactionList(this, ibq41n.a("LinkedTxnList"), ibq41n.a("LinkedTxn"), 2, 2, 0);
+		((ibq41e5)this).a = new SalesOrderLineItems(this, ibq41n.a("Items"), ibq41n.a("Items Tag Undefined"), 0, 0, 2);
 		this.no = new ibq41ae(this, ibq41n.a(""), ibq41n.a("Template"), ibq41n.a("TemplateRef"), 1, 1, 2);
 		((ibq41e5)this).a.c(ibq41n.a("SalesOrderLine"));
 		((ibq41e5)this).a.d(ibq41n.a("SalesOrderLineGroup"));

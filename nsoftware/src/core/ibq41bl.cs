@@ -1,6 +1,6 @@
 namespace nsoftware.core
 {
-	internal class ibq41bl : ibq41a7
+	internal class ibq41bl : Aggregate
 	{
 		internal ibq41cy ry;
 		internal ibq41at b;

@@ -80,9 +80,9 @@ internal partial class J2CS : ibq41ex
 	public J2CS(object owner, object context) : base(context)
 	{
 		this.c6();
-		if (owner is ibq41z)
+		if (owner is IComponentHost)
 		{
-			this.kv = (ibq41z)owner;
+			this.kv = (IComponentHost)owner;
 		}
 	}
 

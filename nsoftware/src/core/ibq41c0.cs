@@ -32,11 +32,11 @@ using System.Runtime.CompilerServices;
 				((ibq41a2) this).l = (short) 36;
 				pu = new ibq41cr(this, (short) 0, ibq41n.a("TotalAmount"), ibq41n.a("TotalAmount"), 2, 2, 0);
 				b = new ibq41cr(this, (short) 0, ibq41n.a("CreditRemaining"), ibq41n.a("CreditRemaining"), 2, 2, 0);
-				nn = new ibq41cu(this, ibq41n.a("LinkedTxnList"), ibq41n.a("LinkedTxn"), 2, 2, 0);
+				nn = new LinkedTransactionList(this, ibq41n.a("LinkedTxnList"), ibq41n.a("LinkedTxn"), 2, 2, 0);
 				no = new ibq41ae(this, ibq41n.a(""), ibq41n.a("Template"), ibq41n.a("TemplateRef"), 1, 1, 2);
 				no.p(ibq41n.a("3.0"));
-				((ibq41b9) (object) (((ibq41e5) this).a)).c(ibq41n.a("CreditMemoLine"));
-				((ibq41b9) (object) (((ibq41e5) this).a)).d(ibq41n.a("CreditMemoLineGroup"));
+				((SalesLineItems) (object) (((ibq41e5) this).a)).c(ibq41n.a("CreditMemoLine"));
+				((SalesLineItems) (object) (((ibq41e5) this).a)).d(ibq41n.a("CreditMemoLineGroup"));
 				((ibq41a2) this).k[0] = ((ibq41cb) this).a;
 				((ibq41a2) this).k[1] = ((ibq41cb) this).c;
 				((ibq41a2) this).k[2] = ((ibq41cb) this).d;
@@ -78,9 +78,9 @@ using System.Runtime.CompilerServices;
 
 		public ibq41c0(object component, object parent) : base(parent)
 		{
-			if (component is ibq41fe)
+			if (component is iCreditmemo)
 			{
-				kv = (ibq41fe) component;
+				kv = (iCreditmemo) component;
 			}
 			c6();
 		}

@@ -9,7 +9,7 @@ internal class ibq41c3 : ibq41cb
 	internal ibq41a8 checkNumber;
 	internal ibq41ae paymentMethod;
 	internal ibq41dx isPending;
-	internal ibq41e1 creditCardTxnInfo;
+	internal CreditCardTxnInfo creditCardTxnInfo;
 
 	internal override ibq41n c1()
 	{
@@ -40,16 +40,16 @@ internal class ibq41c3 : ibq41cb
 		this.checkNumber = new ibq41a8(this, ibq41n.a(""), ibq41n.a("CheckNumber"), ibq41n.a("CheckNumber"), 1, 1, 2, 25);
 		this.paymentMethod = new ibq41ae(this, ibq41n.a(""), ibq41n.a("PaymentMethod"), ibq41n.a("PaymentMethodRef"), 1, 1, 2);
 		this.isPending = new ibq41dx(this, false, ibq41n.a("IsPending"), ibq41n.a("IsPending"), 1, 1, 2);
-		((ibq41e5)this).a = new ibq41b9(this, ibq41n.a("Items"), ibq41n.a("Items Tag Undefined"), 0, 0, 2);
-		this.creditCardTxnInfo = new ibq41e1(this, ibq41n.a("CreditCardTxnInfo"), ibq41n.a("CreditCardTxnInfo"), 1, 2, 2);
+		((ibq41e5)this).a = new SalesLineItems(this, ibq41n.a("Items"), ibq41n.a("Items Tag Undefined"), 0, 0, 2);
+		this.creditCardTxnInfo = new CreditCardTxnInfo(this, ibq41n.a("CreditCardTxnInfo"), ibq41n.a("CreditCardTxnInfo"), 1, 2, 2);
 		this.no = new ibq41ae(this, ibq41n.a(""), ibq41n.a("Template"), ibq41n.a("TemplateRef"), 1, 1, 2);
 		this.creditCardTxnInfo.p(ibq41n.a("4.1"));
 		this.creditCardTxnInfo.ad();
 		this.creditCardTxnInfo.o(ibq41n.a("EXCLUDE"));
 		this.no.p(ibq41n.a("3.0"));
-		((ibq41b9)((ibq41e5)this).a).c(ibq41n.a("SalesReceiptLine"));
-		((ibq41b9)((ibq41e5)this).a).d(ibq41n.a("SalesReceiptLineGroup"));
-		((ibq41b9)((ibq41e5)this).a).useLineCount = true;
+		((SalesLineItems)((ibq41e5)this).a).c(ibq41n.a("SalesReceiptLine"));
+		((SalesLineItems)((ibq41e5)this).a).d(ibq41n.a("SalesReceiptLineGroup"));
+		((SalesLineItems)((ibq41e5)this).a).useLineCount = true;
 		((ibq41a2)this).k[0] = base.a;
 		((ibq41a2)this).k[1] = base.c;
 		((ibq41a2)this).k[2] = base.d;

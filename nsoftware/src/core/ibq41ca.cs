@@ -43,8 +43,8 @@ namespace nsoftware.core {
         internal ibq41ae rf;
         internal ibq41dx rg;
         internal ibq41at rh;
-        internal ibq41bz aq;
-        internal ibq41do ar;
+        internal CreditCardInfoAggregate aq;
+        internal NameParts ar;
         internal ibq41bp @as;
         internal override ibq41n c1() {
             ibq41n result = 
@@ -541,7 +541,7 @@ namespace nsoftware.core {
             rb.q(ibq41n.a(
             "3.0"));
             ar = 
-            new ibq41do(qn, qd, qe, qf, qg);
+            new NameParts(qn, qd, qe, qf, qg);
             qi = 
             new ibq41a8(this, ibq41n.a(
             ""), ibq41n.a(
@@ -551,7 +551,7 @@ namespace nsoftware.core {
             1, 
             2);
             aq = 
-            new ibq41bz(this, ibq41n.a(
+            new CreditCardInfoAggregate(this, ibq41n.a(
             "CreditCardInfo"), ibq41n.a(
             "CreditCardInfo"), 
             1, 

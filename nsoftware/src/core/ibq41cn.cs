@@ -273,7 +273,7 @@ namespace nsoftware.core {
             tu = new ibq41cr(this, 0, j2cs.ibq41n.a("Subtotal"), j2cs.ibq41n.a("Subtotal"), 2, 2, 0);
             tv = new ibq41ae(this, j2cs.ibq41n.a(""), j2cs.ibq41n.a("TaxItem"), j2cs.ibq41n.a("ItemSalesTaxRef"), 1, 1, 2);
             tw = new ibq41cr(this, 0, j2cs.ibq41n.a("SalesTaxTotal"), j2cs.ibq41n.a("SalesTaxTotal"), 2, 2, 0);
-            ibq41aq items = new ibq41aq(this, j2cs.ibq41n.a("Items"), j2cs.ibq41n.a("Items Tag Undefined"), 0, 1, 2);
+            EstimateLineItems items = new EstimateLineItems(this, j2cs.ibq41n.a("Items"), j2cs.ibq41n.a("Items Tag Undefined"), 0, 1, 2);
             base.a = items;
             tx = new ibq41a8(this, j2cs.ibq41n.a(""), j2cs.ibq41n.a("Memo"), j2cs.ibq41n.a("Memo"), 1, 1, 2, 4095);
             ty = new ibq41ae(this, j2cs.ibq41n.a(""), j2cs.ibq41n.a("CustomerMessage"), j2cs.ibq41n.a("CustomerMsgRef"), 1, 1, 2);
@@ -283,7 +283,7 @@ namespace nsoftware.core {
             ud = new ibq41ae(this, j2cs.ibq41n.a(""), j2cs.ibq41n.a("Class"), j2cs.ibq41n.a("ClassRef"), 1, 1, 2);
             u = new ibq41a8(this, j2cs.ibq41n.a(""), j2cs.ibq41n.a("PONumber"), j2cs.ibq41n.a("PONumber"), 1, 1, 2, 25);
             v = new ibq41ae(this, j2cs.ibq41n.a(""), j2cs.ibq41n.a("Terms"), j2cs.ibq41n.a("TermsRef"), 1, 1, 2);
-            nn = new ibq41cu(this, j2cs.ibq41n.a("LinkedTxnList"), j2cs.ibq41n.a("LinkedTxn"), 2, 2, 0);
+            nn = new LinkedTransactionList(this, j2cs.ibq41n.a("LinkedTxnList"), j2cs.ibq41n.a("LinkedTxn"), 2, 2, 0);
             x = new ibq41dx(this, true, j2cs.ibq41n.a("IsActive"), j2cs.ibq41n.a("IsActive"), 1, 1, 2);
 
             // Versioned elements

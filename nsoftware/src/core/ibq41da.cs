@@ -26,7 +26,7 @@ using System.Runtime.CompilerServices;
 				ps = new ibq41ae(this, ibq41n.a(""), ibq41n.a("ARAccount"), ibq41n.a("ARAccountRef"), 1, 1, 2);
 				b = new ibq41a8(this, ibq41n.a(""), ibq41n.a("PONumber"), ibq41n.a("PONumber"), 1, 1, 2, 25);
 				c = new ibq41ae(this, ibq41n.a(""), ibq41n.a("Terms"), ibq41n.a("TermsRef"), 1, 1, 2);
-				((ibq41e5) this).a = new ibq41b9(this, ibq41n.a("Items"), ibq41n.a("Items Tag Undefined"), (short) 0, 0, 2);
+				((ibq41e5) this).a = new SalesLineItems(this, ibq41n.a("Items"), ibq41n.a("Items Tag Undefined"), (short) 0, 0, 2);
 				pt = new ibq41dx(this, false, ibq41n.a("IsPending"), ibq41n.a("IsPending"), 1, 1, 2);
 			}
 		}

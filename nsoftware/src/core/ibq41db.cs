@@ -24,8 +24,8 @@ internal class ibq41db :ibq41ex
 	internal ibq41cr unusedCredits;
 	internal ibq41bo autoApply;
 
-	internal ibq41bw appliedToTransactions;
-	internal ibq41e1 creditCardTxnInfo;
+	internal AppliedToTransactionList appliedToTransactions;
+	internal CreditCardTxnInfo creditCardTxnInfo;
 
 	// Private helper strings
 	internal int applyTo = 0;
@@ -79,14 +79,14 @@ internal class ibq41db :ibq41ex
 		
 		unusedCredits = new ibq41cr((Object)(this), (int) (0), ibq41n.a("UnusedCredits"), ibq41n.a("UnusedCredits"), 2, 2, (int) (0));
 		
-		creditCardTxnInfo = new ibq41e1(this, ibq41n.a("CreditCardTxnInfo"), ibq41n.a("CreditCardTxnInfo"), 1, 2, 2);
+		creditCardTxnInfo = new CreditCardTxnInfo(this, ibq41n.a("CreditCardTxnInfo"), ibq41n.a("CreditCardTxnInfo"), 1, 2, 2);
 		creditCardTxnInfo.p(ibq41n.a("4.1"));
 		creditCardTxnInfo.ad();
 		creditCardTxnInfo.o(ibq41n.a("EXCLUDE"));
 		
 		autoApply = new ibq41bo(this);
 		
-		appliedToTransactions = new ibq41bw(this, ibq41n.a("AppliedToTransactions"), ibq41n.a("Undefined"), 2, 2, (int) (0));
+		appliedToTransactions = new AppliedToTransactionList(this, ibq41n.a("AppliedToTransactions"), ibq41n.a("Undefined"), 2, 2, (int) (0));
 		base.k[0] = id;
 		base.k[1] = timeCreated;
 		base.k[2] = timeModified;

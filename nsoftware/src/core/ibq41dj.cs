@@ -4,7 +4,7 @@ using nsoftware.core.j2cs;
 
 namespace nsoftware.core {
 	
-	class ibq41dj : ibq41a7 {
+	class ibq41dj : Aggregate {
 		internal ibq41at rz;
 		internal ibq41ae sa;
 		internal ibq41dw sb;

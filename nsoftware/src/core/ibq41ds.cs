@@ -225,7 +225,7 @@ catch(System.Exception) {
 ibq41n fallback=ibq41n.a("00000000");
 return fallback;
 }
-ibq41i.a((Array)(nameBytes),0,(Array)(buffer),1,nameBytes.Length);
+JavaSystem.a((Array)(nameBytes),0,(Array)(buffer),1,nameBytes.Length);
 buffer[0]=(byte)(((int)'A'));
 byte[] key={(byte)(((int)'K')),(byte)(((int)'E')),(byte)(((int)'Y')),(byte)(((int)'P')),(byte)(((int)'L')),(byte)(((int)'A')),(byte)(((int)'C')),(byte)(((int)'E')),(byte)(((int)'H')),(byte)(((int)'O')),(byte)(((int)'L')),(byte)(((int)'D')),(byte)(((int)'E')),(byte)(((int)'R')),(byte)(((int)'0')),(byte)(((int)'0'))};
 byte[] hash=b(buffer,new byte[] {},key);

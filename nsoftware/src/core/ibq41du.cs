@@ -53,12 +53,12 @@ internal abstract class ibq41du : ibq41w
     }
   }
 
-  protected internal ibq41c4 e(ibq41n tag) 
+  protected internal FieldDefinition e(ibq41n tag) 
   {
     int i;
     for (i = 0; i < mv.c(); i++) {
-      if (((ibq41c4) mv.b(i)).aei.c(ibq41n.a(tag))) {
-        return(ibq41c4) mv.b(i);
+      if (((FieldDefinition) mv.b(i)).aei.c(ibq41n.a(tag))) {
+        return(FieldDefinition) mv.b(i);
       }
     }
     return null;
@@ -96,16 +96,16 @@ internal abstract class ibq41du : ibq41w
 
   public void a(int fieldType, ibq41n name, ibq41n tag, int option1, int option2, int option3, int option4) 
   {
-    mv.d(new ibq41c4(fieldType, name, tag, option1, option2, option3, option4));
+    mv.d(new FieldDefinition(fieldType, name, tag, option1, option2, option3, option4));
   }
 
-  public ibq41c4 n() 
+  public FieldDefinition n() 
   {
     if (mv.c() == 0) {
       return null;
     }
     else {
-      return(ibq41c4) mv.a();
+      return(FieldDefinition) mv.a();
     }
   }
 
@@ -127,10 +127,10 @@ internal abstract class ibq41du : ibq41w
         parser.m(ibq41n.a(ibq41n.a(ibq41n.a(rootPath, ibq41n.a("/["))).ToString() + (i + 1) + "]"));
         ibq41n elementName = parser.o();
         if (parser.n() == 0) {
-          ((ibq41a) mu.b(lineIndex)).d(new ibq41b0(elementName, parser.m()));
+          ((ibq41a) mu.b(lineIndex)).d(new StringPair(elementName, parser.m()));
         }
         else {
-          ((ibq41a) mu.b(lineIndex)).d(new ibq41b0(elementName, parser.a()));
+          ((ibq41a) mu.b(lineIndex)).d(new StringPair(elementName, parser.a()));
         }
       }
     }
@@ -141,11 +141,11 @@ internal abstract class ibq41du : ibq41w
     // aei. This lets later lookups by aei find it.
     if (ab()) {
       for (int f = 0; f < mv.c(); f++) {
-        if (!((ibq41c4) mv.b(f)).i.c("")) {
+        if (!((FieldDefinition) mv.b(f)).i.c("")) {
           for (int j = 0; j < ((ibq41a) mu.b(lineIndex)).c(); j++) {
-            ibq41b0 pair = (ibq41b0) ((ibq41a) mu.b(lineIndex)).b(j);
-            if (((ibq41c4) mv.b(f)).i.c(ibq41n.a(pair.a))) {
-              pair.a = ((ibq41c4) mv.b(f)).aei;
+            StringPair pair = (StringPair) ((ibq41a) mu.b(lineIndex)).b(j);
+            if (((FieldDefinition) mv.b(f)).i.c(ibq41n.a(pair.a))) {
+              pair.a = ((FieldDefinition) mv.b(f)).aei;
               ((ibq41a) mu.b(lineIndex)).a(pair, j);
             }
           }
@@ -159,7 +159,7 @@ internal abstract class ibq41du : ibq41w
     ibq41a pairs = (ibq41a) mu.b(lineIndex);
     int i;
     for (i = 0; i < pairs.c(); i++) {
-      ibq41b0 pair = (ibq41b0) pairs.b(i);
+      StringPair pair = (StringPair) pairs.b(i);
       if (pair.a.c(ibq41n.a(tag))) {
         return pair.b;
       }
@@ -235,7 +235,7 @@ internal abstract class ibq41du : ibq41w
     try {
       ibq41n value = c(lineIndex, tag);
       for (int i = 0; i < mv.c(); i++) {
-        ibq41c4 definition = (ibq41c4) mv.b(i);
+        FieldDefinition definition = (FieldDefinition) mv.b(i);
         if (definition.aei.c(ibq41n.a(tag))) {
           return definition.d(value);
         }
@@ -256,14 +256,14 @@ internal abstract class ibq41du : ibq41w
     this.b(lineIndex);
     ibq41a pairs = (ibq41a) mu.b(lineIndex);
     for (int i = 0; i < pairs.c(); i++) {
-      ibq41b0 pair = (ibq41b0) pairs.b(i);
+      StringPair pair = (StringPair) pairs.b(i);
       if (pair.a.c(ibq41n.a(tag))) {
         pair.b = value;
         found = true;
       }
     }
     if (!found) {
-      ibq41b0 newPair = new ibq41b0(tag, value);
+      StringPair newPair = new StringPair(tag, value);
       ((ibq41a) mu.b(lineIndex)).d(newPair);
     }
   }
@@ -275,7 +275,7 @@ internal abstract class ibq41du : ibq41w
   {
     bool found = false;
     for (int i = 0; i < mv.c(); i++) {
-      ibq41c4 definition = (ibq41c4) mv.b(i);
+      FieldDefinition definition = (FieldDefinition) mv.b(i);
       if (definition.aeh.c(ibq41n.a(fieldName))) {
         this.b(lineIndex, definition.aei, value);
         found = true;
@@ -289,7 +289,7 @@ internal abstract class ibq41du : ibq41w
   internal ibq41n a(int lineIndex, ibq41n fieldName) {
     int i;
     for (i = 0; i < mv.c(); i++) {
-      ibq41c4 definition = (ibq41c4) mv.b(i);
+      FieldDefinition definition = (FieldDefinition) mv.b(i);
       if (definition.aeh.c(ibq41n.a(fieldName))) {
         return c(lineIndex, definition.aei);
       }
@@ -368,7 +368,7 @@ internal abstract class ibq41du : ibq41w
     ibq41n xml = (mode == 1) ? a6() : a4();
     int i;
     for (i = 0; i < mv.c(); i++) {
-      ibq41c4 definition = (ibq41c4) mv.b(i);
+      FieldDefinition definition = (FieldDefinition) mv.b(i);
       ibq41n value = c(lineIndex, definition.aei);
       if (a8(definition.aei)) {
         continue;

@@ -2,7 +2,7 @@ using System.Security.Cryptography.X509Certificates;
 namespace nsoftware.core {
 internal class ibq41e3 : ibq41aj {
 
-   internal ibq41do acq;
+   internal NameParts acq;
    internal ibq41a8 acr;
    internal ibq41a8 acs;
    internal ibq41a8 act;
@@ -77,7 +77,7 @@ internal class ibq41e3 : ibq41aj {
     adm = new ibq41a8((object)this, nsoftware.core.j2cs.ibq41n.a(""), nsoftware.core.j2cs.ibq41n.a("Notes"), nsoftware.core.j2cs.ibq41n.a("Notes"), 1, 1, 2);
     // The contact value read and written through f() and m() is built from SeparateContact,
     // Salutation, FirstName, MiddleInitial and LastName.
-    acq = new ibq41do(adi, acy, acz, ada, adb);
+    acq = new NameParts(adi, acy, acz, ada, adb);
 
     // Fields tagged "3.0" here carry that version string for when the field applies.
     acw.q(nsoftware.core.j2cs.ibq41n.a("3.0"));

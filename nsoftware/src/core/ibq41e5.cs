@@ -281,7 +281,7 @@ namespace nsoftware.core
 			base.ci(value);
 		}
 		
-		public ibq41cu nn = null;
+		public LinkedTransactionList nn = null;
 		public ibq41ae no;
 		public int an()
 		{

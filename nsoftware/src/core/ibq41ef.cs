@@ -10,8 +10,8 @@ namespace nsoftware.core {
     internal ibq41a8 editSequence;
     internal ibq41b7 transactionDate;
     internal ibq41a8 refNumber;
-    internal ibq41ac debitLines;
-    internal ibq41ac creditLines;
+    internal JournalLineList debitLines;
+    internal JournalLineList creditLines;
     internal ibq41dx isAdjustment;
 
     internal override j2cs.ibq41n c1() {
@@ -39,8 +39,8 @@ namespace nsoftware.core {
       this.timeCreated = new ibq41a8(this, j2cs.ibq41n.a(""), j2cs.ibq41n.a("TimeCreated"), j2cs.ibq41n.a("TimeCreated"), 2, 2, 0);
       this.timeModified = new ibq41a8(this, j2cs.ibq41n.a(""), j2cs.ibq41n.a("TimeModified"), j2cs.ibq41n.a("TimeModified"), 2, 2, 0);
       this.editSequence = new ibq41a8(this, j2cs.ibq41n.a(""), j2cs.ibq41n.a("EditSequence"), j2cs.ibq41n.a("EditSequence"), 2, 2, 2, 16);
-      this.debitLines = new ibq41ac(this, j2cs.ibq41n.a("JournalDebitLines"), j2cs.ibq41n.a("JournalDebitLines"), 0, 1, 2, j2cs.ibq41n.a("Debit"));
-      this.creditLines = new ibq41ac(this, j2cs.ibq41n.a("JournalCreditLines"), j2cs.ibq41n.a("JournalCreditLines"), 0, 1, 2, j2cs.ibq41n.a("Credit"));
+      this.debitLines = new JournalLineList(this, j2cs.ibq41n.a("JournalDebitLines"), j2cs.ibq41n.a("JournalDebitLines"), 0, 1, 2, j2cs.ibq41n.a("Debit"));
+      this.creditLines = new JournalLineList(this, j2cs.ibq41n.a("JournalCreditLines"), j2cs.ibq41n.a("JournalCreditLines"), 0, 1, 2, j2cs.ibq41n.a("Credit"));
       this.isAdjustment = new ibq41dx(this, false, j2cs.ibq41n.a("IsAdjustment"), j2cs.ibq41n.a("IsAdjustment"), 1, 2, 2);
       this.isAdjustment.p(j2cs.ibq41n.a("2.0"));
       base.k[0] = this.id;

@@ -57,7 +57,7 @@ namespace nsoftware.core {
       yj = new ibq41b7(this, j2cs.ibq41n.a(""), j2cs.ibq41n.a("TransactionDate"), j2cs.ibq41n.a("TxnDate"), 1, 1, 2);
       yk = new ibq41b7(this, j2cs.ibq41n.a(""), j2cs.ibq41n.a("ExpectedDate"), j2cs.ibq41n.a("ExpectedDate"), 1, 1, 2);
       yl = new ibq41b7(this, j2cs.ibq41n.a(""), j2cs.ibq41n.a("DueDate"), j2cs.ibq41n.a("DueDate"), 1, 1, 2);
-      base.a = new ibq41fj(this, j2cs.ibq41n.a("Items"), j2cs.ibq41n.a("Items Tag Undefined"), 0, 0, 2);
+      base.a = new PurchaseOrderLineItems(this, j2cs.ibq41n.a("Items"), j2cs.ibq41n.a("Items Tag Undefined"), 0, 0, 2);
       ym = new ibq41ar(this, j2cs.ibq41n.a(""), j2cs.ibq41n.a("ShippingAddress"), j2cs.ibq41n.a("ShipAddress"), 1, 1, 2);
       yn = new ibq41ar(this, j2cs.ibq41n.a(""), j2cs.ibq41n.a("VendorAddress"), j2cs.ibq41n.a("VendorAddress"), 1, 1, 2);
       yo = new ibq41ae(this, j2cs.ibq41n.a(""), j2cs.ibq41n.a("ShipMethod"), j2cs.ibq41n.a("ShipMethodRef"), 1, 1, 2);
@@ -74,7 +74,7 @@ namespace nsoftware.core {
       t = new ibq41a8(this, j2cs.ibq41n.a(""), j2cs.ibq41n.a("FOB"), j2cs.ibq41n.a("FOB"), 1, 1, 2, 13);
       u = new ibq41ae(this, j2cs.ibq41n.a(""), j2cs.ibq41n.a("Class"), j2cs.ibq41n.a("ClassRef"), 1, 1, 2);
 
-      nn = new ibq41cu(this, j2cs.ibq41n.a("LinkedTxnList"), j2cs.ibq41n.a("LinkedTxn"), 2, 2, 0);
+      nn = new LinkedTransactionList(this, j2cs.ibq41n.a("LinkedTxnList"), j2cs.ibq41n.a("LinkedTxn"), 2, 2, 0);
       totals.b = new ibq41cr(this, 0, j2cs.ibq41n.a("Tax1Total"), j2cs.ibq41n.a("Tax1Total"), 1, 1, 2);
       nb = new ibq41cr(this, 0, j2cs.ibq41n.a("Tax2Total"), j2cs.ibq41n.a("Tax2Total"), 1, 1, 2);
       totals.d = new ibq41a8(this, j2cs.ibq41n.a(""), j2cs.ibq41n.a("ExchangeRate"), j2cs.ibq41n.a("ExchangeRate"), 1, 1, 2);
@@ -115,8 +115,8 @@ namespace nsoftware.core {
     }
     
     public ibq41em(object component, object parent)  : base(parent) {
-      if (component is ibq41am) {
-        kv = (ibq41am)component;
+      if (component is IIBQComp) {
+        kv = (IIBQComp)component;
       }
       c6();
     }

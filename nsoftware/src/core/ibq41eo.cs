@@ -22,17 +22,17 @@ internal class ibq41eo : ibq41ee
 
 	internal override ibq41n b5(int index, int mode)
 	{
-		ibq41b builder = new ibq41b(); // Outputs will be appended to this buffer
+		JStringBuilder builder = new JStringBuilder(); // Outputs will be appended to this buffer
 		int itemField = -1, quantityField = -1, valueField = -1;
 		for (int field = 0; field < mv.c(); field++) 
 		{
-			if (((ibq41c4)mv.b(field)).aei.c("ItemRef")) 
+			if (((FieldDefinition)mv.b(field)).aei.c("ItemRef")) 
 				itemField = field;
 			
-			else if (((ibq41c4)mv.b(field)).aei.c("NewQuantity")) 
+			else if (((FieldDefinition)mv.b(field)).aei.c("NewQuantity")) 
 				quantityField = field;
 			
-			else if (((ibq41c4)mv.b(field)).aei.c("NewValue")) 
+			else if (((FieldDefinition)mv.b(field)).aei.c("NewValue")) 
 				valueField = field;
 		}
 		ibq41n item = c(index, ibq41n.a("ItemRef"));
@@ -40,21 +40,21 @@ internal class ibq41eo : ibq41ee
 		ibq41n quantity = c(index, ibq41n.a("NewQuantity"));
 		value = c(index, ibq41n.a("NewValue"));
 		ibq41n result;
-		if (!((ibq41c4)mv.b(itemField)).d(item)) result = ibq41n.a("");
-		else if(!((ibq41c4)mv.b(quantityField)).d(quantity) && !((ibq41c4)mv.b(valueField)).d(value)) result = ibq41n.a("");
+		if (!((FieldDefinition)mv.b(itemField)).d(item)) result = ibq41n.a("");
+		else if(!((FieldDefinition)mv.b(quantityField)).d(quantity) && !((FieldDefinition)mv.b(valueField)).d(value)) result = ibq41n.a("");
 		else {
 			builder.a(ibq41n.a(a4()));
-			builder.a(ibq41n.a(((ibq41c4)mv.b(itemField)).a(item)));
-			if (((ibq41c4)mv.b(valueField)).d(value)) {
+			builder.a(ibq41n.a(((FieldDefinition)mv.b(itemField)).a(item)));
+			if (((FieldDefinition)mv.b(valueField)).d(value)) {
 				builder.a("<ValueAdjustment>");
-				if (((ibq41c4)mv.b(quantityField)).d(quantity)) 
-					builder.a(ibq41n.a(((ibq41c4)mv.b(quantityField)).a(quantity)));
-				builder.a(ibq41n.a(((ibq41c4)mv.b(valueField)).a(value)));
+				if (((FieldDefinition)mv.b(quantityField)).d(quantity)) 
+					builder.a(ibq41n.a(((FieldDefinition)mv.b(quantityField)).a(quantity)));
+				builder.a(ibq41n.a(((FieldDefinition)mv.b(valueField)).a(value)));
 				builder.a("</ValueAdjustment>");
 			}
 			else {
 				builder.a("<QuantityAdjustment>");
-				builder.a(ibq41n.a(((ibq41c4)mv.b(quantityField)).a(quantity)));
+				builder.a(ibq41n.a(((FieldDefinition)mv.b(quantityField)).a(quantity)));
 				builder.a("</QuantityAdjustment>");
 			}
 			builder.a(ibq41n.a(a5()));

@@ -300,7 +300,7 @@ namespace nsoftware.core
 
 			try
 			{
-				ibq41u Strm = new ibq41u(ibq41n.a(sslCertBinary));
+				JavaFileInputStream Strm = new JavaFileInputStream(ibq41n.a(sslCertBinary));
 				lf = new byte[(int)Strm.b()];
 				Strm.a(lf, 0, lf.Length);
 				Strm.d();
@@ -507,7 +507,7 @@ namespace nsoftware.core
 			}
 			else
 			{
-				ibq41b strTemp = new ibq41b();
+				JStringBuilder strTemp = new JStringBuilder();
 				int state = 0; // Can be 0 (not in quote), 1 for ''s, 2 for "'s
 				for (int i = 0; i < srSetup.b(); i++)
 				{

@@ -1,6 +1,6 @@
 using System.Security.Cryptography.X509Certificates;
 namespace nsoftware.core {
-internal partial class VendorcreditCore : ibq41aa {
+internal partial class VendorcreditCore : VendorBillBase {
   internal override nsoftware.core.j2cs.ibq41n c1 () {
     nsoftware.core.j2cs.ibq41n result = nsoftware.core.j2cs.ibq41n.a("VendorCredit");
     return result;
@@ -31,7 +31,7 @@ internal partial class VendorcreditCore : ibq41aa {
     // Amount and LinkedTxnList use access code 0, like TimeCreated and TimeModified in the vendor
     // table.
     nw = new ibq41cr((object)this, 0, nsoftware.core.j2cs.ibq41n.a("Amount"), nsoftware.core.j2cs.ibq41n.a("CreditAmount"), 2, 2, 0);
-    nn = new ibq41cu(this, nsoftware.core.j2cs.ibq41n.a("LinkedTxnList"), nsoftware.core.j2cs.ibq41n.a("LinkedTxn"), 2, 2, 0);
+    nn = new LinkedTransactionList(this, nsoftware.core.j2cs.ibq41n.a("LinkedTxnList"), nsoftware.core.j2cs.ibq41n.a("LinkedTxn"), 2, 2, 0);
 
     ((ibq41a2)this).k[0] = np;
     ((ibq41a2)this).k[1] = nr;
@@ -53,8 +53,8 @@ internal partial class VendorcreditCore : ibq41aa {
   }
 
   public VendorcreditCore (object parent, object component) : base(component) {
-    if (parent is ibq41dm) {
-      kv = (ibq41dm)parent;
+    if (parent is IVendorcreditEvents) {
+      kv = (IVendorcreditEvents)parent;
     }
     // (Re)initialize all field attributes
     c6();

@@ -88,7 +88,7 @@ internal abstract class ibq41ex : ibq41a2
 	protected internal ibq41n aa(ibq41n xml)
 	{
 		ibq41n result;
-		result = a(xml, ibq41cg.a(aw()));
+		result = a(xml, ExpenseLineList.a(aw()));
 		return result;
 	}
 

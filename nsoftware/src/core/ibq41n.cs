@@ -22,9 +22,9 @@ namespace nsoftware.core
 
 		public DepositCore(object events, object owner) : base(owner)
 		{
-			if (events is ibq41eb)
+			if (events is IDepositEvents)
 			{
-				kv = (ibq41eb)events;
+				kv = (IDepositEvents)events;
 			}
 			c6();
 		}
