@@ -23,9 +23,9 @@ namespace nsoftware.Tests {
 
         [Fact]
         public void Parser_ReadsPathsAttributesTextAndInnerXml() {
-            ibq41o doc = new ibq41o();
+            XmlUtil doc = new XmlUtil();
             doc.p();
-            ((ibq41cf)doc).d(true);
+            ((XmlParser)doc).d(true);
             doc.k(N(ItemResponse));
 
             doc.m(N(""));

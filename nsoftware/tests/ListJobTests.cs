@@ -43,7 +43,7 @@ namespace nsoftware.Tests {
                 e => e.o(N("555-1313")), e => S(e.u()), "555-1313") },
             { "Employee", Of(() => new ibq41an(null, new object()), (e, v) => e.j(N(v)), e => S(e.c()), e => S(e.ad()),
                 e => e.g(N("555-1414")), e => S(e.ab()), "555-1414") },
-            { "Account", Of(() => { var e = new ibq41ba(null, new object()); e.AccountType = 1; return e; },
+            { "Account", Of(() => { var e = new AccountEngine(null, new object()); e.AccountType = 1; return e; },
                 (e, v) => e.AccountName = N(v), e => S(e.AccountName), e => S(e.RefId),
                 null, e => S(e.Description), "") },
             { "Pricelevel", Of(() => new ibq41dd(null, new object()), (e, v) => e.d(N(v)), e => S(e.b()), e => S(e.f()),

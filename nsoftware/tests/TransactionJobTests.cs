@@ -44,7 +44,7 @@ namespace nsoftware.Tests {
             { "Vendorcredit", ItemLines(() => new VendorcreditCore(null, new object())) },
             { "Purchaseorder", ItemLines(() => new ibq41em(null, new object())) },
             { "Invoice", ItemLines(() => new ibq41b2(null, new object())) },
-            { "Creditmemo", ItemLines(() => new ibq41c0(null, new object())) },
+            { "Creditmemo", ItemLines(() => new CreditmemoImpl(null, new object())) },
             { "Estimate", ItemLines(() => new ibq41cn(null, new object())) },
             { "Salesorder", ItemLines(() => new ibq41bg(null, new object())) },
             { "Salesreceipt", ItemLines(() => new ibq41c3(null, new object())) },

@@ -160,10 +160,10 @@ namespace nsoftware.core {
           Fields[index].cb(nsoftware.core.j2cs.ibq41n.a(""));
         }
       } else {
-        ibq41o parser = new ibq41o();
+        XmlUtil parser = new XmlUtil();
         parser.p();
         try {
-          ((ibq41cf) parser).d(true);
+          ((XmlParser) parser).d(true);
           // The input is wrapped in a single root element so several sibling field tags parse as
           // one document; field paths below start from that root.
           parser.k(nsoftware.core.j2cs.ibq41n.a(nsoftware.core.j2cs.ibq41n.a(nsoftware.core.j2cs.ibq41n.a(

@@ -176,11 +176,11 @@ internal class CreditCardTxnInfo : Aggregate {
       }
     }
     else {
-      ibq41o xml
-      = new ibq41o();
+      XmlUtil xml
+      = new XmlUtil();
       xml.p();
       try {
-        ((ibq41cf)xml).d(true);
+        ((XmlParser)xml).d(true);
         xml.k(A_0);
       } catch (System.Exception) {
         // Any parser exception is reported as error 901, which hides the underlying cause.

@@ -311,7 +311,7 @@ namespace nsoftware.core
 	}
 
 	/// <summary>The members Creditmemo calls on its engine, under the names Creditmemo.cs uses.</summary>
-	internal partial class ibq41c0
+	internal partial class CreditmemoImpl
 	{
 		internal ibq41n AXMExport() { return ae(); }
 		internal void AXMImport(ibq41n p0) { am(p0); }
@@ -679,7 +679,7 @@ namespace nsoftware.core
 	}
 
 	/// <summary>The members Account calls on its engine, under the names Account.cs uses.</summary>
-	internal partial class ibq41ba
+	internal partial class AccountEngine
 	{
 		internal ibq41n AXMExport() { return ae(); }
 		internal void AXMImport(ibq41n p0) { am(p0); }

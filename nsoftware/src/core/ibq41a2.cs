@@ -141,7 +141,7 @@ namespace nsoftware.core
 		/// <summary>
 		/// Object containing the XML response, once we've processed it.
 		/// </summary>
-		public ibq41o ln = new ibq41o();
+		public XmlUtil ln = new XmlUtil();
 		
 		/// <summary>
 		/// Is this part of a full request?
@@ -408,9 +408,9 @@ namespace nsoftware.core
 		  {
 			this.importAttrNames = new ibq41a();
 			this.importAttrValues = new ibq41a();
-			ibq41o doc = new ibq41o();
+			XmlUtil doc = new XmlUtil();
 			doc.p();
-			((ibq41cf)doc).d(true);
+			((XmlParser)doc).d(true);
 			doc.k((data));
 			doc.m(ibq41n.a("/AcctSync-Export"));
 			ibq41n AcctMIC = ibq41n.a("");
@@ -509,11 +509,11 @@ namespace nsoftware.core
 		public void aj(ibq41n dataExt)
 		{
 			ibq41n xml = ibq41n.a(ibq41n.a(ibq41n.a("<Dummy>"), (dataExt)), ibq41n.a("</Dummy>"));
-			ibq41o doc = new ibq41o();
+			XmlUtil doc = new XmlUtil();
 			try
 			{
 			doc.p();
-			((ibq41cf)doc).d(true);
+			((XmlParser)doc).d(true);
 			doc.k((xml));
 			doc.m(ibq41n.a("/Dummy/DataExtName"));
 			ibq41n DD = doc.m();
@@ -530,11 +530,11 @@ namespace nsoftware.core
 
 		protected internal void a(ibq41n response, bool markChanged)
 		{
-			ibq41o doc = new ibq41o();
+			XmlUtil doc = new XmlUtil();
 			try
 			{
 			doc.p();
-			((ibq41cf)doc).d(true);
+			((XmlParser)doc).d(true);
 			doc.k((response));
 			doc.m(ibq41n.a("/"));
 			ibq41n rootName = ibq41n.a("/");
@@ -620,7 +620,7 @@ namespace nsoftware.core
 			try
 			{
 			ln.p();
-			((ibq41cf)ln).d(true);
+			((XmlParser)ln).d(true);
 			ln.k((response));
 
 			if (!base.ad.c(ibq41n.a("")))
@@ -645,7 +645,7 @@ namespace nsoftware.core
 			{
 				ln.m(ibq41n.a("/QBXML/QBXMLMsgsRs/[1]"));
 				int statusCode = int.Parse(ibq41n.a((ln).b(1)));
-				excep = base.a((statusCode), (ibq41o.e((ln).b(3))), (operation));
+				excep = base.a((statusCode), (XmlUtil.e((ln).b(3))), (operation));
 
 				if (excep.q() == 0)
 				{

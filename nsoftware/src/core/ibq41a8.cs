@@ -71,10 +71,10 @@ internal class ibq41a8 : ibq41w {
   }
 
   /// <summary>
-  /// The value is passed through ibq41o.d before it is put between the tags.
+  /// The value is passed through XmlUtil.d before it is put between the tags.
   /// </summary>
   internal override nsoftware.core.j2cs.ibq41n ca () {
-    nsoftware.core.j2cs.ibq41n result = nsoftware.core.j2cs.ibq41n.a("<" + ac() + ">" + ibq41o.d(adt) + "</" + ac() + ">");
+    nsoftware.core.j2cs.ibq41n result = nsoftware.core.j2cs.ibq41n.a("<" + ac() + ">" + XmlUtil.d(adt) + "</" + ac() + ">");
     return result;
   }
 }

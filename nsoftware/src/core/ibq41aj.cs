@@ -67,9 +67,9 @@ namespace nsoftware.core {
         }
 
         public virtual void c(ibq41n fullName) {
-            // The name is passed through ibq41o.d before the empty check, so a name that becomes
+            // The name is passed through XmlUtil.d before the empty check, so a name that becomes
             // empty there is rejected too.
-            fullName = ibq41o.d(fullName.a());
+            fullName = XmlUtil.d(fullName.a());
             if (fullName.c("")) {
                 throw new ibq41ao(110, ibq41n.a("A full name must be specified to GetByName."));
             }
@@ -81,7 +81,7 @@ namespace nsoftware.core {
         }
 
         public ibq41n ah(ibq41n fullName) {
-            fullName = ibq41o.d(fullName.a());
+            fullName = XmlUtil.d(fullName.a());
             if (fullName.c("")) {
                 throw new ibq41ao(110, ibq41n.a("A full name must be specified to GetByName."));
             }

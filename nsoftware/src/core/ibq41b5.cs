@@ -776,10 +776,10 @@ using nsoftware.core.j2cs;
 			filter = filter + buildModifiedDateFilter();
 			filter = filter + buildTxnDateFilter();
 			if (!entityName.c("")) {
-				filter = filter + "<TimeTrackingEntityFilter><FullName>" + ibq41o.d(entityName) + "</FullName></TimeTrackingEntityFilter>";
+				filter = filter + "<TimeTrackingEntityFilter><FullName>" + XmlUtil.d(entityName) + "</FullName></TimeTrackingEntityFilter>";
 			}
 			if (!entityId.c("")) {
-				filter = filter + "<TimeTrackingEntityFilter><ListID>" + ibq41o.d(entityId) + "</ListID></TimeTrackingEntityFilter>";
+				filter = filter + "<TimeTrackingEntityFilter><ListID>" + XmlUtil.d(entityId) + "</ListID></TimeTrackingEntityFilter>";
 			}
 			return filter;
 		}
@@ -800,17 +800,17 @@ using nsoftware.core.j2cs;
 			if (!toModifiedDate.c(""))
 				filter = filter + "<ToModifiedDate>" + toModifiedDate + "</ToModifiedDate>";
 			if (!nameContains.c(""))
-				filter = filter + "<NameFilter><MatchCriterion>Contains</MatchCriterion><Name>" + ibq41o.d(nameContains) + "</Name></NameFilter>";
+				filter = filter + "<NameFilter><MatchCriterion>Contains</MatchCriterion><Name>" + XmlUtil.d(nameContains) + "</Name></NameFilter>";
 			else if (!nameStartsWith.c(""))
-				filter = filter + "<NameFilter><MatchCriterion>StartsWith</MatchCriterion><Name>" + ibq41o.d(nameStartsWith) + "</Name></NameFilter>";
+				filter = filter + "<NameFilter><MatchCriterion>StartsWith</MatchCriterion><Name>" + XmlUtil.d(nameStartsWith) + "</Name></NameFilter>";
 			else if (!nameEndsWith.c(""))
-				filter = filter + "<NameFilter><MatchCriterion>EndsWith</MatchCriterion><Name>" + ibq41o.d(nameEndsWith) + "</Name></NameFilter>";
+				filter = filter + "<NameFilter><MatchCriterion>EndsWith</MatchCriterion><Name>" + XmlUtil.d(nameEndsWith) + "</Name></NameFilter>";
 			else if (!fromName.c("") || !toName.c("")) {
 				filter = filter + "<NameRangeFilter>";
 				if (!fromName.c(""))
-					filter = filter + "<FromName>" + ibq41o.d(fromName) + "</FromName>";
+					filter = filter + "<FromName>" + XmlUtil.d(fromName) + "</FromName>";
 				if (!toName.c(""))
-					filter = filter + "<ToName>" + ibq41o.d(toName) + "</ToName>";
+					filter = filter + "<ToName>" + XmlUtil.d(toName) + "</ToName>";
 				filter = filter + "</NameRangeFilter>";
 			}
 			if (wa == 12 || wa == 1) {
@@ -831,7 +831,7 @@ using nsoftware.core.j2cs;
 				if (refNumberCaseSensitive && !ap("4.0"))
 					throw new ibq41ao(752, "QBXMLVersion must be 4.0 or greater to use case-sensitive reference numbers.");
 				filter = filter + (refNumberCaseSensitive ? "<RefNumberCaseSensitive>" : "<RefNumber>");
-				filter = filter + ibq41o.d(refNumber);
+				filter = filter + XmlUtil.d(refNumber);
 				filter = filter + (refNumberCaseSensitive ? "</RefNumberCaseSensitive>" : "</RefNumber>");
 				if (!bt())
 					filter = filter + ("<IncludeLineItems>" + ((m() == true) ? "true" : "false") + "</IncludeLineItems>");
@@ -845,26 +845,26 @@ using nsoftware.core.j2cs;
 				filter = filter + buildModifiedDateFilter();
 				filter = filter + buildTxnDateFilter();
 				if (!entityName.c(""))
-					filter = filter + "<EntityFilter><FullName>" + ibq41o.d(entityName) + "</FullName></EntityFilter>";
+					filter = filter + "<EntityFilter><FullName>" + XmlUtil.d(entityName) + "</FullName></EntityFilter>";
 				if (!entityId.c("")) {
 					if (!ap("2.0"))
 						throw new ibq41ao(752, "QBXMLVersion must be 2.0 or greater to search by EntityId.");
-					filter = filter + "<EntityFilter><ListID>" + ibq41o.d(entityId) + "</ListID></EntityFilter>";
+					filter = filter + "<EntityFilter><ListID>" + XmlUtil.d(entityId) + "</ListID></EntityFilter>";
 				}
 				if (!accountName.c(""))
-					filter = filter + "<AccountFilter><FullName>" + ibq41o.d(accountName) + "</FullName></AccountFilter>";
+					filter = filter + "<AccountFilter><FullName>" + XmlUtil.d(accountName) + "</FullName></AccountFilter>";
 				if (!refNumberContains.c(""))
-					filter = filter + "<RefNumberFilter><MatchCriterion>Contains</MatchCriterion><RefNumber>" + ibq41o.d(refNumberContains) + "</RefNumber></RefNumberFilter>";
+					filter = filter + "<RefNumberFilter><MatchCriterion>Contains</MatchCriterion><RefNumber>" + XmlUtil.d(refNumberContains) + "</RefNumber></RefNumberFilter>";
 				else if (!refNumberStartsWith.c(""))
-					filter = filter + "<RefNumberFilter><MatchCriterion>StartsWith</MatchCriterion><RefNumber>" + ibq41o.d(refNumberStartsWith) + "</RefNumber></RefNumberFilter>";
+					filter = filter + "<RefNumberFilter><MatchCriterion>StartsWith</MatchCriterion><RefNumber>" + XmlUtil.d(refNumberStartsWith) + "</RefNumber></RefNumberFilter>";
 				else if (!refNumberEndsWith.c(""))
-					filter = filter + "<RefNumberFilter><MatchCriterion>EndsWith</MatchCriterion><RefNumber>" + ibq41o.d(refNumberEndsWith) + "</RefNumber></RefNumberFilter>";
+					filter = filter + "<RefNumberFilter><MatchCriterion>EndsWith</MatchCriterion><RefNumber>" + XmlUtil.d(refNumberEndsWith) + "</RefNumber></RefNumberFilter>";
 				else if (!fromRefNumber.c("") || !toRefNumber.c("")) {
 					filter = filter + "<RefNumberRangeFilter>";
 					if (!fromRefNumber.c(""))
-						filter = filter + "<FromRefNumber>" + ibq41o.d(fromRefNumber) + "</FromRefNumber>";
+						filter = filter + "<FromRefNumber>" + XmlUtil.d(fromRefNumber) + "</FromRefNumber>";
 					if (!toRefNumber.c(""))
-						filter = filter + "<ToRefNumber>" + ibq41o.d(toRefNumber) + "</ToRefNumber>";
+						filter = filter + "<ToRefNumber>" + XmlUtil.d(toRefNumber) + "</ToRefNumber>";
 					filter = filter + "</RefNumberRangeFilter>";
 				}
 				if (wa == 4 || wa == 3) {
@@ -1003,7 +1003,7 @@ using nsoftware.core.j2cs;
 			byte lessThan = 60;
 			byte greaterThan = 62;
 			byte slash = 47;
-			ibq41cf parser;
+			XmlParser parser;
 			public bool a(ibq41n name)
 			{
 				bool result;
@@ -1155,7 +1155,7 @@ using nsoftware.core.j2cs;
 					status = Int32.Parse(ibq41n.a(code));
 					int messageStart = this.a(response.f("statusMessage=\"")) + 15;
 					int messageEnd = this.a(response.a("\"", messageStart));
-					xe = ibq41o.e(response.a(messageStart, messageEnd));
+					xe = XmlUtil.e(response.a(messageStart, messageEnd));
 				}
 
 				return status;
@@ -1190,7 +1190,7 @@ using nsoftware.core.j2cs;
 				
 				if (status == 0) {
 					error = null;
-					parser = new ibq41cf(this,this);
+					parser = new XmlParser(this,this);
 					parser.d(false);
 					parser.e(true);
 					parser.k(response);

@@ -281,11 +281,11 @@ namespace nsoftware.core
 				int close = response.f("</" + blockTag + ">");
 				if (open != -1 && close > open)
 				{
-					ibq41o doc = new ibq41o();
+					XmlUtil doc = new XmlUtil();
 					try
 					{
 						doc.p();
-						((ibq41cf)doc).d(true);
+						((XmlParser)doc).d(true);
 						doc.k(ibq41n.a(response.a(open, close + blockTag.Length + 3)));
 						doc.m(ibq41n.a("/" + blockTag));
 						int count = doc.n();

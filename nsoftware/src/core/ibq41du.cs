@@ -115,10 +115,10 @@ internal abstract class ibq41du : ibq41w
   /// </summary>
   internal void a(ibq41n lineXml, int lineIndex) {
     mu.a(new ibq41a(), lineIndex);
-    ibq41o parser = new ibq41o();
+    XmlUtil parser = new XmlUtil();
     try {
       parser.p();
-      ((ibq41cf) parser).d(true);
+      ((XmlParser) parser).d(true);
       parser.k(lineXml);
       parser.m(ibq41n.a("/"));
       ibq41n rootPath = ibq41n.a(ibq41n.a("/"), parser.o());

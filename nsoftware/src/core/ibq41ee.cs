@@ -220,14 +220,14 @@ internal abstract class ibq41ee : ibq41du
 	/// <param name="xml">ItemRet object from the server</param>
 	internal override void cb(ibq41n xml)
 	{
-		ibq41o parser = new ibq41o(); // parser for syntax checking
+		XmlUtil parser = new XmlUtil(); // parser for syntax checking
 		int count = 0;
 		ibq41n[] lines = new ibq41n[1000];
 		ibq41n[] groupRefs = new ibq41n[1000];
 		try 
 		{
 			parser.p();
-			((ibq41cf)parser).d(true);
+			((XmlParser)parser).d(true);
 			parser.k(ibq41n.a(ibq41n.a(ibq41n.a("<DummyTag>"), xml), ibq41n.a("</DummyTag>")));
 			parser.m(ibq41n.a("/DummyTag"));
 			int childCount = parser.n();

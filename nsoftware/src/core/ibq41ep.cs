@@ -684,12 +684,12 @@ namespace nsoftware.core
 
 			ibq41ea err = null;
 
-			ibq41o XML = new ibq41o();
+			XmlUtil XML = new XmlUtil();
 			try
 			{
 
 				XML.p();
-				((ibq41cf)XML).d(true);
+				((XmlParser)XML).d(true);
 				XML.k(sendTicket);
 				err = a(XML, 0, ibq41n.a("/QBXML/SignonMsgsRs/SignonDesktopRs"));
 				if (err == null)
@@ -742,7 +742,7 @@ namespace nsoftware.core
 			setConnectionStringField(ibq41n.a("QBOEFinalSessionTicket"), ad);
 		}
 
-		protected internal ibq41ao a(ibq41o XML, int il, ibq41n path)
+		protected internal ibq41ao a(XmlUtil XML, int il, ibq41n path)
 		{
 
 			try
@@ -750,7 +750,7 @@ namespace nsoftware.core
 				XML.m(path);
 				int code = int.Parse(ibq41n.a(XML.b(1)));
 
-				ibq41ao err = a(code, ibq41n.a(ibq41n.a("QuickBooks Online login failed: "), ibq41o.e(XML.b(3))), il);
+				ibq41ao err = a(code, ibq41n.a(ibq41n.a("QuickBooks Online login failed: "), XmlUtil.e(XML.b(3))), il);
 
 				if (err.q() == 0)
 					return null;
@@ -1084,7 +1084,7 @@ namespace nsoftware.core
 
 			try
 			{
-				ibq41cf doc = new ibq41cf(null, null);
+				XmlParser doc = new XmlParser(null, null);
 				doc.p();
 				doc.d(true);
 				doc.k(QBXML);

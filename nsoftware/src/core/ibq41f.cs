@@ -438,7 +438,7 @@ namespace nsoftware.core {
 				value = b(value, 0);
 			}
 
-			nsoftware.core.ibq41cf parser = new nsoftware.core.ibq41cf(null, this);
+			nsoftware.core.XmlParser parser = new nsoftware.core.XmlParser(null, this);
 
 			j2cs.ibq41n path = j2cs.ibq41n.a("");
 

@@ -3,7 +3,7 @@ using nsoftware.core.j2cs;
 namespace nsoftware.core
 {
 	/// <summary>
-	/// Receives the parser's events while a document is read (ibq41cf with a handler).
+	/// Receives the parser's events while a document is read (XmlParser with a handler).
 	/// </summary>
 	internal interface ibq41fd
 	{

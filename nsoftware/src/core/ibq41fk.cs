@@ -118,7 +118,7 @@ internal class ibq41fk :ibq41a2
     protected internal override void c7(nsoftware.core.j2cs.ibq41n xml,bool oneLevel) {
 		try {
 			ln.p();
-			((ibq41cf) ln).d(true);
+			((XmlParser) ln).d(true);
 			ln.k(xml);
 			ln.m(nsoftware.core.j2cs.ibq41n.a("/"));
 			ibq41n rootPath;
@@ -191,7 +191,7 @@ internal class ibq41fk :ibq41a2
     /// <returns> The resulting QBXML string </returns>
     public nsoftware.core.j2cs.ibq41n d(nsoftware.core.j2cs.ibq41n queryValue) {
 		ln.p();
-		((ibq41cf) ln).d(true);
+		((XmlParser) ln).d(true);
         lo = nsoftware.core.j2cs.ibq41n.a("");
 		lo = c(queryValue, 0);
 		ln.k(lo);
@@ -247,7 +247,7 @@ internal class ibq41fk :ibq41a2
 		// Step #1 setup the xmltree
 		try {
 			ln.p();
-			((ibq41cf) ln).d(true);
+			((XmlParser) ln).d(true);
 			ln.k(response);
 		}
 		catch (ibq41ea ac) {

@@ -12,7 +12,7 @@ namespace nsoftware.core
 	/// (from 1); the parts combine, as in "/a/[2]/b". With a handler (ibq41fd) it reports each
 	/// element, its text and its end while it reads.
 	/// </summary>
-	internal class ibq41cf
+	internal class XmlParser
 	{
 		private ibq41fd handler;
 		private Object owner;
@@ -24,7 +24,7 @@ namespace nsoftware.core
 		// attributes of the element being reported to the handler
 		private XmlAttribute[] eventAttributes;
 
-		public ibq41cf(ibq41fd handler, Object owner)
+		public XmlParser(ibq41fd handler, Object owner)
 		{
 			this.handler = handler;
 			this.owner = owner;

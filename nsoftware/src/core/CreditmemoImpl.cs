@@ -3,7 +3,7 @@ namespace nsoftware.core
 {
 using System.Runtime.CompilerServices;
 
-	internal partial class ibq41c0 : ibq41da
+	internal partial class CreditmemoImpl : ibq41da
 	{
 		internal override ibq41n c1()
 		{
@@ -76,7 +76,7 @@ using System.Runtime.CompilerServices;
 			}
 		}
 
-		public ibq41c0(object component, object parent) : base(parent)
+		public CreditmemoImpl(object component, object parent) : base(parent)
 		{
 			if (component is iCreditmemo)
 			{

@@ -1,7 +1,7 @@
 using System;
 using nsoftware.core.j2cs;
 namespace nsoftware.core {
-    partial class ibq41ba : ibq41aj {
+    partial class AccountEngine : ibq41aj {
         internal ibq41a8 lq;
 
         internal ibq41a8 lr;
@@ -106,7 +106,7 @@ namespace nsoftware.core {
             return result;
         }
 
-        public ibq41ba(object connection, object owner) : base(owner) {
+        public AccountEngine(object connection, object owner) : base(owner) {
             // The connection is kept only when it is an IAccountHost; any other object leaves kv as it
             // was.
             if (connection is IAccountHost) {

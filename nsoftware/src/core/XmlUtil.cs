@@ -1,8 +1,8 @@
 namespace nsoftware.core {
   using nsoftware.core.j2cs;
   
-  internal class ibq41o : ibq41cf {
-    public ibq41o()  : base(null, null) {
+  internal class XmlUtil : XmlParser {
+    public XmlUtil()  : base(null, null) {
     }
     
     public static j2cs.ibq41n e(j2cs.ibq41n text) {
