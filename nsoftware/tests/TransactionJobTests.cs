@@ -42,7 +42,7 @@ namespace nsoftware.Tests {
             { "Cccharge", ItemLines(() => new Rcccharge(null, new object())) },
             { "CCCredit", ItemLines(() => new CreditCardCredit(null, new object())) },
             { "Vendorcredit", ItemLines(() => new VendorcreditCore(null, new object())) },
-            { "Purchaseorder", ItemLines(() => new ibq41em(null, new object())) },
+            { "Purchaseorder", ItemLines(() => new PurchaseorderCore(null, new object())) },
             { "Invoice", ItemLines(() => new ibq41b2(null, new object())) },
             { "Creditmemo", ItemLines(() => new CreditmemoImpl(null, new object())) },
             { "Estimate", ItemLines(() => new ibq41cn(null, new object())) },

@@ -19,7 +19,7 @@ namespace nsoftware.IBizQB {
   [LicenseProvider(typeof(PurchaseorderExtraValues))]
   public class Purchaseorder : Component, IIBQComp {
     private static readonly object licenseManagerLock = new object();
-    internal IBQErrOrg obj;
+    internal PurchaseorderCore obj;
     #region "License"
     private System.ComponentModel.License lob;
     #endregion
@@ -115,7 +115,7 @@ namespace nsoftware.IBizQB {
       // Creates the core object and binds every indexer to that same instance. The indexers are
       // live views of its line and linked-transaction lists and hold no data of their own.
       try {
-        obj = new IBQErrOrg(this, this);
+        obj = new PurchaseorderCore(this, this);
         this.LinkedTxnAmount = new LinkedTxnAmountIndexer(obj);
         this.LinkedTxnDate = new LinkedTxnDateIndexer(obj);
         this.LinkedTxnId = new LinkedTxnIdIndexer(obj);
@@ -545,14 +545,14 @@ namespace nsoftware.IBizQB {
 
     /// <include file="IBQKeyList.xml" path="int/IBQKeyList243/*" />
     public class LinkedTxnAmountIndexer {
-      private IBQErrOrg obj;
+      private PurchaseorderCore obj;
 
       /// <summary>
-      /// The argument is cast to IBQErrOrg. Anything else throws InvalidCastException at
+      /// The argument is cast to PurchaseorderCore. Anything else throws InvalidCastException at
       /// construction.
       /// </summary>
       internal LinkedTxnAmountIndexer(object obj) {
-        this.obj = (IBQErrOrg) obj;
+        this.obj = (PurchaseorderCore) obj;
       }
 
       /// <include file="IBQKeyList.xml" path="int/IBQKeyList243/*" />
@@ -581,10 +581,10 @@ namespace nsoftware.IBizQB {
 
     /// <include file="IBQKeyList.xml" path="int/IBQKeyList244/*" />
     public class LinkedTxnDateIndexer {
-      private IBQErrOrg obj;
+      private PurchaseorderCore obj;
 
       internal LinkedTxnDateIndexer(object obj) {
-        this.obj = (IBQErrOrg) obj;
+        this.obj = (PurchaseorderCore) obj;
       }
 
       /// <include file="IBQKeyList.xml" path="int/IBQKeyList244/*" />
@@ -611,10 +611,10 @@ namespace nsoftware.IBizQB {
 
     /// <include file="IBQKeyList.xml" path="int/IBQKeyList245/*" />
     public class LinkedTxnIdIndexer {
-      private IBQErrOrg obj;
+      private PurchaseorderCore obj;
 
       internal LinkedTxnIdIndexer(object obj) {
-        this.obj = (IBQErrOrg) obj;
+        this.obj = (PurchaseorderCore) obj;
       }
 
       /// <include file="IBQKeyList.xml" path="int/IBQKeyList245/*" />
@@ -641,10 +641,10 @@ namespace nsoftware.IBizQB {
 
     /// <include file="IBQKeyList.xml" path="int/IBQKeyList246/*" />
     public class LinkedTxnLinkTypeIndexer {
-      private IBQErrOrg obj;
+      private PurchaseorderCore obj;
 
       internal LinkedTxnLinkTypeIndexer(object obj) {
-        this.obj = (IBQErrOrg) obj;
+        this.obj = (PurchaseorderCore) obj;
       }
 
       /// <include file="IBQKeyList.xml" path="int/IBQKeyList246/*" />
@@ -671,10 +671,10 @@ namespace nsoftware.IBizQB {
 
     /// <include file="IBQKeyList.xml" path="int/IBQKeyList247/*" />
     public class LinkedTxnRefNumberIndexer {
-      private IBQErrOrg obj;
+      private PurchaseorderCore obj;
 
       internal LinkedTxnRefNumberIndexer(object obj) {
-        this.obj = (IBQErrOrg) obj;
+        this.obj = (PurchaseorderCore) obj;
       }
 
       /// <include file="IBQKeyList.xml" path="int/IBQKeyList247/*" />
@@ -701,10 +701,10 @@ namespace nsoftware.IBizQB {
 
     /// <include file="IBQKeyList.xml" path="int/IBQKeyList248/*" />
     public class LinkedTxnTypeIndexer {
-      private IBQErrOrg obj;
+      private PurchaseorderCore obj;
 
       internal LinkedTxnTypeIndexer(object obj) {
-        this.obj = (IBQErrOrg) obj;
+        this.obj = (PurchaseorderCore) obj;
       }
 
       /// <include file="IBQKeyList.xml" path="int/IBQKeyList248/*" />
@@ -773,10 +773,10 @@ namespace nsoftware.IBizQB {
 
     /// <include file="IBQKeyList.xml" path="int/IBQKeyList251/*" />
     public class ItemNameIndexer {
-      private IBQErrOrg obj;
+      private PurchaseorderCore obj;
 
       internal ItemNameIndexer(object obj) {
-        this.obj = (IBQErrOrg) obj;
+        this.obj = (PurchaseorderCore) obj;
       }
 
       /// <include file="IBQKeyList.xml" path="int/IBQKeyList251/*" />
@@ -812,10 +812,10 @@ namespace nsoftware.IBizQB {
 
     /// <include file="IBQKeyList.xml" path="int/IBQKeyList252/*" />
     public class ItemIdIndexer {
-      private IBQErrOrg obj;
+      private PurchaseorderCore obj;
 
       internal ItemIdIndexer(object obj) {
-        this.obj = (IBQErrOrg) obj;
+        this.obj = (PurchaseorderCore) obj;
       }
 
       /// <include file="IBQKeyList.xml" path="int/IBQKeyList252/*" />
@@ -849,10 +849,10 @@ namespace nsoftware.IBizQB {
 
     /// <include file="IBQKeyList.xml" path="int/IBQKeyList253/*" />
     public class ItemAmountIndexer {
-      private IBQErrOrg obj;
+      private PurchaseorderCore obj;
 
       internal ItemAmountIndexer(object obj) {
-        this.obj = (IBQErrOrg) obj;
+        this.obj = (PurchaseorderCore) obj;
       }
 
       /// <include file="IBQKeyList.xml" path="int/IBQKeyList253/*" />
@@ -886,10 +886,10 @@ namespace nsoftware.IBizQB {
 
     /// <include file="IBQKeyList.xml" path="int/IBQKeyList254/*" />
     public class ItemClassNameIndexer {
-      private IBQErrOrg obj;
+      private PurchaseorderCore obj;
 
       internal ItemClassNameIndexer(object obj) {
-        this.obj = (IBQErrOrg) obj;
+        this.obj = (PurchaseorderCore) obj;
       }
 
       /// <include file="IBQKeyList.xml" path="int/IBQKeyList254/*" />
@@ -923,10 +923,10 @@ namespace nsoftware.IBizQB {
 
     /// <include file="IBQKeyList.xml" path="int/IBQKeyList255/*" />
     public class ItemClassIdIndexer {
-      private IBQErrOrg obj;
+      private PurchaseorderCore obj;
 
       internal ItemClassIdIndexer(object obj) {
-        this.obj = (IBQErrOrg) obj;
+        this.obj = (PurchaseorderCore) obj;
       }
 
       /// <include file="IBQKeyList.xml" path="int/IBQKeyList255/*" />
@@ -960,10 +960,10 @@ namespace nsoftware.IBizQB {
 
     /// <include file="IBQKeyList.xml" path="int/IBQKeyList256/*" />
     public class ItemCustomerNameIndexer {
-      private IBQErrOrg obj;
+      private PurchaseorderCore obj;
 
       internal ItemCustomerNameIndexer(object obj) {
-        this.obj = (IBQErrOrg) obj;
+        this.obj = (PurchaseorderCore) obj;
       }
 
       /// <include file="IBQKeyList.xml" path="int/IBQKeyList256/*" />
@@ -997,10 +997,10 @@ namespace nsoftware.IBizQB {
 
     /// <include file="IBQKeyList.xml" path="int/IBQKeyList257/*" />
     public class ItemCustomerIdIndexer {
-      private IBQErrOrg obj;
+      private PurchaseorderCore obj;
 
       internal ItemCustomerIdIndexer(object obj) {
-        this.obj = (IBQErrOrg) obj;
+        this.obj = (PurchaseorderCore) obj;
       }
 
       /// <include file="IBQKeyList.xml" path="int/IBQKeyList257/*" />
@@ -1034,10 +1034,10 @@ namespace nsoftware.IBizQB {
 
     /// <include file="IBQKeyList.xml" path="int/IBQKeyList259/*" />
     public class ItemDescriptionIndexer {
-      private IBQErrOrg obj;
+      private PurchaseorderCore obj;
 
       internal ItemDescriptionIndexer(object obj) {
-        this.obj = (IBQErrOrg) obj;
+        this.obj = (PurchaseorderCore) obj;
       }
 
       /// <include file="IBQKeyList.xml" path="int/IBQKeyList259/*" />
@@ -1071,10 +1071,10 @@ namespace nsoftware.IBizQB {
 
     /// <include file="IBQKeyList.xml" path="int/IBQKeyList260/*" />
     public class ItemGroupNameIndexer {
-      private IBQErrOrg obj;
+      private PurchaseorderCore obj;
 
       internal ItemGroupNameIndexer(object obj) {
-        this.obj = (IBQErrOrg) obj;
+        this.obj = (PurchaseorderCore) obj;
       }
 
       /// <include file="IBQKeyList.xml" path="int/IBQKeyList260/*" />
@@ -1108,10 +1108,10 @@ namespace nsoftware.IBizQB {
 
     /// <include file="IBQKeyList.xml" path="int/IBQKeyList261/*" />
     public class ItemGroupIdIndexer {
-      private IBQErrOrg obj;
+      private PurchaseorderCore obj;
 
       internal ItemGroupIdIndexer(object obj) {
-        this.obj = (IBQErrOrg) obj;
+        this.obj = (PurchaseorderCore) obj;
       }
 
       /// <include file="IBQKeyList.xml" path="int/IBQKeyList261/*" />
@@ -1169,10 +1169,10 @@ namespace nsoftware.IBizQB {
 
     /// <include file="IBQKeyList.xml" path="int/IBQKeyList263/*" />
     public class ItemQuantityIndexer {
-      private IBQErrOrg obj;
+      private PurchaseorderCore obj;
 
       internal ItemQuantityIndexer(object obj) {
-        this.obj = (IBQErrOrg) obj;
+        this.obj = (PurchaseorderCore) obj;
       }
 
       /// <include file="IBQKeyList.xml" path="int/IBQKeyList263/*" />
@@ -1206,10 +1206,10 @@ namespace nsoftware.IBizQB {
 
     /// <include file="IBQKeyList.xml" path="int/IBQKeyList264/*" />
     public class ItemRateIndexer {
-      private IBQErrOrg obj;
+      private PurchaseorderCore obj;
 
       internal ItemRateIndexer(object obj) {
-        this.obj = (IBQErrOrg) obj;
+        this.obj = (PurchaseorderCore) obj;
       }
 
       /// <include file="IBQKeyList.xml" path="int/IBQKeyList264/*" />
@@ -1243,10 +1243,10 @@ namespace nsoftware.IBizQB {
 
     /// <include file="IBQKeyList.xml" path="int/IBQKeyList265/*" />
     public class ItemRatePercentIndexer {
-      private IBQErrOrg obj;
+      private PurchaseorderCore obj;
 
       internal ItemRatePercentIndexer(object obj) {
-        this.obj = (IBQErrOrg) obj;
+        this.obj = (PurchaseorderCore) obj;
       }
 
       /// <include file="IBQKeyList.xml" path="int/IBQKeyList265/*" />
@@ -1280,10 +1280,10 @@ namespace nsoftware.IBizQB {
 
     /// <include file="IBQKeyList.xml" path="int/IBQKeyList266/*" />
     public class ItemServiceDateIndexer {
-      private IBQErrOrg obj;
+      private PurchaseorderCore obj;
 
       internal ItemServiceDateIndexer(object obj) {
-        this.obj = (IBQErrOrg) obj;
+        this.obj = (PurchaseorderCore) obj;
       }
 
       /// <include file="IBQKeyList.xml" path="int/IBQKeyList266/*" />

@@ -438,7 +438,7 @@ namespace nsoftware.core
 	}
 
 	/// <summary>The members Purchaseorder calls on its engine, under the names Purchaseorder.cs uses.</summary>
-	internal partial class ibq41em
+	internal partial class PurchaseorderCore
 	{
 		internal ibq41n Do_AXMExport() { return ae(); }
 		internal void Do_AXMImport(ibq41n p0) { am(p0); }

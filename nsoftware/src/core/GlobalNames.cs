@@ -8,7 +8,6 @@ global using PortSockets = nsoftware.core.j2cs.ibq41n;
 global using IBQException = nsoftware.core.ibq41ea;
 global using EngineException = nsoftware.core.ibq41ea;
 global using ComponentException = nsoftware.core.ibq41ao;
-global using IBQErrOrg = nsoftware.core.ibq41em;
 global using ListReferenceField = nsoftware.core.ibq41ae;
 global using j2cs = nsoftware.core.j2cs;
 global using QBElement = nsoftware.core.ibq41w;

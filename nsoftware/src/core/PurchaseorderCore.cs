@@ -1,7 +1,7 @@
 namespace nsoftware.core {
   using nsoftware.core.j2cs;
 
-  internal partial class ibq41em : ibq41e5 {
+  internal partial class PurchaseorderCore : ibq41e5 {
     internal ibq41a8 yb;
     internal ibq41bp yc;
     internal ibq41a8 yd;
@@ -114,7 +114,7 @@ namespace nsoftware.core {
       table.k[8] = no;
     }
     
-    public ibq41em(object component, object parent)  : base(parent) {
+    public PurchaseorderCore(object component, object parent)  : base(parent) {
       if (component is IIBQComp) {
         kv = (IIBQComp)component;
       }
