@@ -70,6 +70,8 @@ Public Class Reporting
         If ReturnObject = 0 And Preview = False Then
             ' Prints one collated copy. Start and end pages of 0 print every page.
             CR.PrintToPrinter(1, True, 0, 0)
+            CR.Close()
+            CR.Dispose()
             Return Nothing
         ElseIf ReturnObject = 1 Then
             Return DS
@@ -120,6 +122,8 @@ Public Class Reporting
 
         If ReturnObject = 0 And Preview = False Then
             CR.PrintToPrinter(1, True, 0, 0)
+            CR.Close()
+            CR.Dispose()
             Return Nothing
         ElseIf ReturnObject = 1 Then
             Return DS
@@ -166,6 +170,8 @@ Public Class Reporting
 
         If ReturnObject = 0 And Preview = False Then
             CR.PrintToPrinter(1, True, 0, 0)
+            CR.Close()
+            CR.Dispose()
             Return Nothing
         ElseIf ReturnObject = 1 Then
             Return DS
@@ -213,6 +219,8 @@ Public Class Reporting
 
         If ReturnObject = 0 And Preview = False Then
             CR.PrintToPrinter(1, True, 0, 0)
+            CR.Close()
+            CR.Dispose()
             Return Nothing
         ElseIf ReturnObject = 1 Then
             Return DS
@@ -260,6 +268,8 @@ Public Class Reporting
 
         If ReturnObject = 0 And Preview = False Then
             CR.PrintToPrinter(1, True, 0, 0)
+            CR.Close()
+            CR.Dispose()
             Return Nothing
         ElseIf ReturnObject = 1 Then
             Return DS
@@ -325,6 +335,8 @@ Public Class Reporting
 
         If ReturnObject = 0 And Preview = False Then
             CR.PrintToPrinter(1, True, 0, 0)
+            CR.Close()
+            CR.Dispose()
             Return Nothing
         ElseIf ReturnObject = 1 Then
             Return DS
@@ -341,6 +353,9 @@ Public Class Reporting
             Dim datArray(CInt(memStream.Length) - 1) As Byte
             ' Read as in StreamToByteArray, done inline. An empty export gives an empty array.
             memStream.Read(datArray, 0, CInt(memStream.Length))
+            memStream.Close()
+            CR.Close()
+            CR.Dispose()
             'return byte array in place of stream
             Return datArray
         End If
@@ -382,6 +397,8 @@ Public Class Reporting
 
         If ReturnObject = 0 And Preview = False Then
             CR.PrintToPrinter(1, True, 0, 0)
+            CR.Close()
+            CR.Dispose()
             Return Nothing
         ElseIf ReturnObject = 1 Then
             Return DS
@@ -427,6 +444,8 @@ Public Class Reporting
 
         If ReturnObject = 0 And Preview = False Then
             CR.PrintToPrinter(1, True, 0, 0)
+            CR.Close()
+            CR.Dispose()
             Return Nothing
         ElseIf ReturnObject = 1 Then
             Return DS
@@ -479,6 +498,8 @@ Public Class Reporting
 
         If ReturnObject = 0 And Preview = False Then
             CR.PrintToPrinter(1, True, 0, 0)
+            CR.Close()
+            CR.Dispose()
             Return Nothing
         ElseIf ReturnObject = 1 Then
             Return DS
@@ -522,6 +543,8 @@ Public Class Reporting
 
         If ReturnObject = 0 And Preview = False Then
             CR.PrintToPrinter(1, True, 0, 0)
+            CR.Close()
+            CR.Dispose()
             Return Nothing
         ElseIf ReturnObject = 1 Then
             Return DS
@@ -564,6 +587,8 @@ Public Class Reporting
 
         If ReturnObject = 0 And Preview = False Then
             CR.PrintToPrinter(1, True, 0, 0)
+            CR.Close()
+            CR.Dispose()
             Return Nothing
         ElseIf ReturnObject = 1 Then
             Return DS
@@ -607,6 +632,8 @@ Public Class Reporting
 
         If ReturnObject = 0 And Preview = False Then
             CR.PrintToPrinter(1, True, 0, 0)
+            CR.Close()
+            CR.Dispose()
             Return Nothing
         ElseIf ReturnObject = 1 Then
             Return DS
@@ -650,6 +677,8 @@ Public Class Reporting
 
         If ReturnObject = 0 And Preview = False Then
             CR.PrintToPrinter(1, True, 0, 0)
+            CR.Close()
+            CR.Dispose()
             Return Nothing
         ElseIf ReturnObject = 1 Then
             Return DS
@@ -697,6 +726,8 @@ Public Class Reporting
 
         If ReturnObject = 0 And Preview = False Then
             CR.PrintToPrinter(1, True, 0, 0)
+            CR.Close()
+            CR.Dispose()
             Return Nothing
         ElseIf ReturnObject = 1 Then
             Return DS

@@ -62,6 +62,13 @@ namespace CrystalDecisions.CrystalReports.Engine
                 File.WriteAllBytes(Path.Combine(folder, stem + "-" + copy + ".pdf"), pdf);
         }
 
+        /// <summary>Lets go of the bound data and the report's layout.</summary>
+        public void Close()
+        {
+            dataSource = null;
+            definition = null;
+        }
+
         internal RenderedReport Render()
         {
             var def = ReportDefinition;
