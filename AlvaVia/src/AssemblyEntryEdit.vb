@@ -544,7 +544,7 @@ Public Class AssemblyEntryEdit
             txtVendorLinkID.Text = selectedRow.Cells(0).Value
             LoadItemInCombo(cmbLocationVendor, selectedRow.Cells(1).Value, True)
             LoadItemInCombo(cmbVendor, selectedRow.Cells(3).Value, True)
-            txtVendorPrice.Text = Format(selectedRow.Cells(5).Value, "0.000")
+            txtVendorPrice.Text = Format(selectedRow.Cells(5).Value, "0.0000")
             ' Cell 6 holds the Preferred value as read from the database.
             chkVendorPreferred.Checked = selectedRow.Cells(6).Value
         Else

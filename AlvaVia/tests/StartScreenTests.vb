@@ -125,6 +125,20 @@ Public Class StartScreenTests
         Assert.Equal(2.0, CDbl(AppHarness.Scalar("SELECT Qty FROM AssemblyComponentLink WHERE AssemblyID=@p0", id)))
         Assert.Equal(5.5, CDbl(AppHarness.Scalar("SELECT Cost FROM AssemblyBuyVendorLink WHERE AssemblyID=@p0 AND Preferred=1", id)))
         Assert.Equal(9.0, CDbl(AppHarness.Scalar("SELECT BuyCost FROM AssemblyCost WHERE AssemblyID=@p0", id)))
+
+        ' A vendor price with four decimals, as the grid shows it, is saved back unchanged.
+        AppHarness.Execute("UPDATE AssemblyBuyVendorLink SET Cost=5.1234 WHERE AssemblyID=@p0", id)
+        AppHarness.UI(Sub()
+                          AppHarness.Mdi.optAssemblyEntryEdit.PerformClick()
+                          Dim f As AlvaVia.AssemblyEntryEdit = AppHarness.Mdi.MdiChildren.OfType(Of AlvaVia.AssemblyEntryEdit)().Last()
+                          pick(f.cmbItem, "Frame " & tag)
+                          f.TabControl1.SelectedTab = f.TabPage2
+                          Click(f.dgVendor, 0)
+                          f.btnSaveVendor.PerformClick()
+                          f.Dispose()
+                      End Sub)
+        Assert.Empty(AppHarness.TakeMessages())
+        Assert.Equal(5.1234, CDbl(AppHarness.Scalar("SELECT Cost FROM AssemblyBuyVendorLink WHERE AssemblyID=@p0", id)))
     End Sub
 
     <Fact>
