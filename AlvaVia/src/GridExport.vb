@@ -22,11 +22,12 @@ Module GridExport
         Dim sw As New StreamWriter(strFile)
 
         ' Export the column headers  
+        Dim firstHeader As Boolean = True
         For i = 0 To grid.Columns.Count - 1
             ' Hidden columns are skipped here and in the data rows, so headers and values stay
             ' aligned.
             If i >= 0 And grid.Columns.Item(i).Visible = True Then
-                sw.Write(",")
+                If firstHeader Then firstHeader = False Else sw.Write(",")
                 sw.Write(grid.Columns.Item(i).HeaderText)
             End If
         Next
@@ -35,9 +36,10 @@ Module GridExport
         ' Now export the data.  
         For i = 0 To grid.Rows.Count - 1
             Dim Row As DataGridViewRow = grid.Rows.Item(i)
+            Dim firstCell As Boolean = True
             For j As Integer = 0 To grid.Columns.Count - 1
                 If j >= 0 And grid.Columns.Item(j).Visible = True Then
-                    sw.Write(",")
+                    If firstCell Then firstCell = False Else sw.Write(",")
                     Dim str As String = ""
                     ' Null and DBNull cell values are written as empty fields.
                     If Not Row.Cells(j) Is DBNull.Value And Not Row.Cells(j).Value Is DBNull.Value Then
