@@ -71,7 +71,7 @@ ORDER BY ScheduleLine.Name,ScheduleDay.Name,MasterKit.Name
 
             SDR = SC.ExecuteReader
             While SDR.Read
-                tempSIQty = CLng(SDR("SIQty"))
+                tempSIQty = If(IsDBNull(SDR("SIQty")), 0L, CLng(SDR("SIQty")))
 
                 While tempSIQty > 0
 

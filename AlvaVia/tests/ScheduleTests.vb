@@ -183,6 +183,8 @@ Public Class ScheduleTests
         Dim kitB As Long = NewKit("B" & t, 0)
         Insert("ScheduleItem", "ScheduleID", sched, "ScheduleDayID", 0, "MasterKitID", kitA, "Quantity", 5)
         Insert("ScheduleItem", "ScheduleID", sched, "ScheduleDayID", 0, "MasterKitID", kitB, "Quantity", 3)
+        ' A schedule on the same day with no items gives no ticket.
+        NewSchedule("E" & t, loc, Now.Date)
 
         AppHarness.UI(Sub() AppHarness.Mdi.optScheduleNavigator.PerformClick())
         Dim nav As ScheduleNavigator = AppHarness.Child(Of ScheduleNavigator)()
