@@ -63,8 +63,8 @@ Module MiscReports
                     System.IO.Directory.CreateDirectory(dirName)
                 End If
 
-                ' The file name is fixed, so each run replaces the previous file.
-                Dim filename As String = String.Format("{0}LoadSheet-{1}.pdf", dirName, "test")
+                ' Each run gets its own file name, so a previous file still open elsewhere does not block the save.
+                Dim filename As String = String.Format("{0}LoadSheet-{1}.pdf", dirName, Guid.NewGuid().ToString("N"))
                 doc.Save(filename)
                 LoadSheets = filename
             Catch ex As Exception

@@ -209,7 +209,8 @@ Public Class ScheduleTests
 
         ' Each ticket's load sheet, then the kit document after each ticket of kit A.
         Dim pages As New List(Of String)
-        Using pdf = PdfReader.Open(Path.GetTempPath & "LS\" & "LoadSheet-test.pdf", PdfDocumentOpenMode.ReadOnly)
+        Dim sheet As FileInfo = New DirectoryInfo(Path.GetTempPath & "LS\").GetFiles("LoadSheet-*.pdf").OrderBy(Function(f) f.LastWriteTimeUtc).Last()
+        Using pdf = PdfReader.Open(sheet.FullName, PdfDocumentOpenMode.ReadOnly)
             For Each page As PdfPage In pdf.Pages
                 If page.Width.Point = 200 Then
                     pages.Add("doc")
