@@ -43,8 +43,7 @@ Namespace My
         <Global.System.Configuration.ApplicationScopedSettingAttribute(),  _
          Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.Configuration.SpecialSettingAttribute(Global.System.Configuration.SpecialSetting.ConnectionString),  _
-         Global.System.Configuration.DefaultSettingValueAttribute("Data Source=203.0.113.10,2433;Initial Catalog=AlvaVia;User ID=BrironiaV"& _ 
-            "erticalSQLUser;Password=<password>;")>  _
+         Global.System.Configuration.DefaultSettingValueAttribute("Data Source=203.0.113.10,2433;Initial Catalog=AlvaVia;")>  _
         Public ReadOnly Property CS() As String
             Get
                 Return CType(Me("CS"),String)
@@ -77,8 +76,7 @@ Namespace My
         
         <Global.System.Configuration.UserScopedSettingAttribute(),  _
          Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
-         Global.System.Configuration.DefaultSettingValueAttribute("Data Source=203.0.113.10,2433;Initial Catalog=AlvaVia;User ID=BrironiaV"& _ 
-            "erticalSQLUser;Password=<password>;")>  _
+         Global.System.Configuration.DefaultSettingValueAttribute("Data Source=203.0.113.10,2433;Initial Catalog=AlvaVia;")>  _
         Public Property DBCONNECTIONTestCT() As String
             Get
                 Return CType(Me("DBCONNECTIONTestCT"),String)
@@ -90,8 +88,7 @@ Namespace My
         
         <Global.System.Configuration.UserScopedSettingAttribute(),  _
          Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
-         Global.System.Configuration.DefaultSettingValueAttribute("Data Source=sqltest01.example,1433;Initial Catalog=AlvaVia;Us"& _ 
-            "er ID=AlvaViaSQLUser;Password=<password>;")>  _
+         Global.System.Configuration.DefaultSettingValueAttribute("Data Source=sqltest01.example,1433;Initial Catalog=AlvaVia;")>  _
         Public Property DBCONNECTIONTestBrironia() As String
             Get
                 Return CType(Me("DBCONNECTIONTestBrironia"),String)
@@ -127,8 +124,7 @@ Namespace My
         
         <Global.System.Configuration.UserScopedSettingAttribute(),  _
          Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
-         Global.System.Configuration.DefaultSettingValueAttribute("Data Source=sqlcluster01.example,1433;Initial Catalog=AlvaVia;User I"& _ 
-            "D=AlvaViaSQLUser;Password=<password>;")>  _
+         Global.System.Configuration.DefaultSettingValueAttribute("Data Source=sqlcluster01.example,1433;Initial Catalog=AlvaVia;")>  _
         Public Property DBCONNECTIONTestBrironiaCluster() As String
             Get
                 Return CType(Me("DBCONNECTIONTestBrironiaCluster"),String)
