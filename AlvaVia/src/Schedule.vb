@@ -64,7 +64,7 @@ Public Class Schedule
         ' The left joins keep the schedule even when its line row is missing; the line name then
         ' loads as an empty string.
         Dim sql As String = <![CDATA[
-            SELECT Schedule.*,Location.Name AS LocationName,ISNULL(ScheduleLine.Name,'') AS ScheduleLineName,ISNULL(DateBlock.Name,'') AS DateBlockName
+            SELECT Schedule.*,ISNULL(Location.Name,'') AS LocationName,ISNULL(ScheduleLine.Name,'') AS ScheduleLineName,ISNULL(DateBlock.Name,'') AS DateBlockName
             FROM Schedule LEFT JOIN Location ON Schedule.LocationID=Location.ID LEFT JOIN ScheduleLine ON Schedule.ScheduleLineID=ScheduleLine.ID LEFT JOIN DateBlock ON Schedule.DateBlockID=DateBlock.ID
             WHERE Schedule.ID=@ID
             ]]>.Value
