@@ -17,8 +17,7 @@ Namespace My
         <Global.System.Configuration.ApplicationScopedSettingAttribute(),  _
          Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.Configuration.SpecialSettingAttribute(Global.System.Configuration.SpecialSetting.ConnectionString),  _
-         Global.System.Configuration.DefaultSettingValueAttribute("Data Source=203.0.113.10,2433;Initial Catalog=AlvaVia;User ID=ReportingSqlUser;"& _ 
-            "Password=YOUR_PASSWORD;")>  _
+         Global.System.Configuration.DefaultSettingValueAttribute("Data Source=203.0.113.10,2433;Initial Catalog=AlvaVia;")>  _
         Public ReadOnly Property CS() As String
             Get
                 Return CType(Me("CS"),String)
@@ -27,8 +26,7 @@ Namespace My
         
         <Global.System.Configuration.UserScopedSettingAttribute(),  _
          Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
-         Global.System.Configuration.DefaultSettingValueAttribute("Data Source=203.0.113.10,2433;Initial Catalog=AlvaVia;User ID=ReportingSqlUser;"& _ 
-            "Password=YOUR_PASSWORD;")>  _
+         Global.System.Configuration.DefaultSettingValueAttribute("Data Source=203.0.113.10,2433;Initial Catalog=AlvaVia;")>  _
         Public Property CSTest() As String
             Get
                 Return CType(Me("CSTest"),String)
@@ -40,8 +38,7 @@ Namespace My
         
         <Global.System.Configuration.UserScopedSettingAttribute(),  _
          Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
-         Global.System.Configuration.DefaultSettingValueAttribute("Data Source=203.0.113.10,2433;Initial Catalog=AlvaVia;User ID=ReportingSqlUser;"& _ 
-            "Password=YOUR_PASSWORD;")>  _
+         Global.System.Configuration.DefaultSettingValueAttribute("Data Source=203.0.113.10,2433;Initial Catalog=AlvaVia;")>  _
         Public Property CSLive() As String
             Get
                 Return CType(Me("CSLive"),String)
