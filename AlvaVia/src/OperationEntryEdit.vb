@@ -257,7 +257,7 @@ Public Class OperationEntryEdit
             Dim selectedRow As DataGridViewRow = dgCost.Rows(e.RowIndex)
             txtCostID.Text = selectedRow.Cells(0).Value
             LoadItemInCombo(cmbLocation, selectedRow.Cells(1).Value, True)
-            txtStandardCost.Text = Format(selectedRow.Cells(3).Value, "0.000")
+            txtStandardCost.Text = Format(selectedRow.Cells(3).Value, "0.0000")
         Else
             ClearCost()
         End If

@@ -334,8 +334,8 @@ Public Class RawMaterialEntryEdit
             Dim selectedRow As DataGridViewRow = dgCost.Rows(e.RowIndex)
             txtCostID.Text = selectedRow.Cells(0).Value
             LoadItemInCombo(cmbLocation, selectedRow.Cells(1).Value, True)
-            txtStandardCost.Text = Format(selectedRow.Cells(3).Value, "0.000")
-            txtYeild.Text = Format(selectedRow.Cells(4).Value, "0.000")
+            txtStandardCost.Text = Format(selectedRow.Cells(3).Value, "0.0000")
+            txtYeild.Text = Format(selectedRow.Cells(4).Value, "0.0000")
         Else
             ClearCost()
         End If
@@ -513,7 +513,7 @@ Public Class RawMaterialEntryEdit
             txtVendorLinkID.Text = selectedRow.Cells(0).Value
             LoadItemInCombo(cmbLocationVendor, selectedRow.Cells(1).Value, True)
             LoadItemInCombo(cmbVendor, selectedRow.Cells(3).Value, True)
-            txtVendorPrice.Text = Format(selectedRow.Cells(5).Value, "0.000")
+            txtVendorPrice.Text = Format(selectedRow.Cells(5).Value, "0.0000")
             chkVendorPreferred.Checked = selectedRow.Cells(6).Value
         Else
             ClearVendor()
