@@ -92,7 +92,7 @@ namespace nsoftware.Tests {
 
         [Fact]
         public void Timetracking_AddsBillableTimeAndReadsItBack() {
-            var engine = new J2CS(null, new object());
+            var engine = new TimetrackingCore(null, new object());
             engine.au(N(Connection));
             foreach (string setting in new[] { "TransactionDate=2024-01-02", "EmployeeName=Pat", "CustomerName=Acme", "ServiceItemName=Labour", "Duration=PT1H30M" })
                 engine.bj(N(setting));
@@ -102,7 +102,7 @@ namespace nsoftware.Tests {
             Assert.Equal("Acme", S(engine.bj(N("CustomerName"))));
 
             // A plain number is taken as minutes.
-            var minutes = new J2CS(null, new object());
+            var minutes = new TimetrackingCore(null, new object());
             minutes.au(N(Connection));
             foreach (string setting in new[] { "TransactionDate=2024-01-02", "EmployeeName=Pat", "IsBillable=false", "Duration=90" })
                 minutes.bj(N(setting));
@@ -113,7 +113,7 @@ namespace nsoftware.Tests {
         [Fact]
         public void Transaction_RequiredFieldsAndVersionGate() {
             // Billable time needs its customer and service item; time that is not billable does not.
-            var time = new J2CS(null, new object());
+            var time = new TimetrackingCore(null, new object());
             foreach (string setting in new[] { "TransactionDate=2024-01-02", "EmployeeName=Pat", "Duration=PT1H" })
                 time.bj(N(setting));
             ibq41ao billable = Assert.Throws<ibq41ao>(() => time.ai());

@@ -623,7 +623,7 @@ namespace nsoftware.core
 	}
 
 	/// <summary>The members Timetracking calls on its engine, under the names Timetracking.cs uses.</summary>
-	internal partial class J2CS
+	internal partial class TimetrackingCore
 	{
 		internal ibq41n AXMExport() { return ae(); }
 		internal void AXMImport(ibq41n p0) { am(p0); }
@@ -718,7 +718,7 @@ namespace nsoftware.core
 		internal ibq41n QBXMLVersion { get { return bz(); } set { ak(value); } }
 	}
 
-	/// <summary>The fields of the vendor-transaction base under the names ibq41er.cs uses.</summary>
+	/// <summary>The fields of the vendor-transaction base under the names VendorcreditCore.cs uses.</summary>
 	internal partial class VendorcreditCore
 	{
 		internal ibq41a8 np { get { return idField; } }
@@ -746,7 +746,7 @@ namespace nsoftware.core
 	}
 
 	/// <summary>The connection interface Timetracking casts its engine to.</summary>
-	internal partial class J2CS : QBConnectionBase
+	internal partial class TimetrackingCore : QBConnectionBase
 	{
 		void QBConnectionBase.setQBConnectionMode(int mode) { an(mode); }
 	}

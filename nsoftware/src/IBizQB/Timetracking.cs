@@ -244,7 +244,7 @@ namespace nsoftware.IBizQB {
 	public delegate void OnWarningHandler(object sender, TimetrackingWarningEventArgs e);
 
 
-	internal nsoftware.core.J2CS obj;
+	internal nsoftware.core.TimetrackingCore obj;
 
 	private License lob = null;
 
@@ -281,7 +281,7 @@ namespace nsoftware.IBizQB {
 
 		
 		try{
-			obj = new J2CS(this, this);
+			obj = new TimetrackingCore(this, this);
 			obj.setCustomerName(PortSockets.getEncodedBytes(""));
 			obj.setCustomerId(PortSockets.getEncodedBytes(""));
 			obj.setDuration(PortSockets.getEncodedBytes(""));

@@ -2,7 +2,7 @@ using System.Windows.Forms;
 using nsoftware.core.j2cs;
 
 namespace nsoftware.core  {
-internal partial class J2CS : ibq41ex
+internal partial class TimetrackingCore : ibq41ex
 {
 	internal ibq41a8 id;
 	internal ibq41a8 timeCreated;
@@ -77,7 +77,7 @@ internal partial class J2CS : ibq41ex
 		base.k[13] = this.isBilled;
 	}
 
-	public J2CS(object owner, object context) : base(context)
+	public TimetrackingCore(object owner, object context) : base(context)
 	{
 		this.c6();
 		if (owner is IComponentHost)
