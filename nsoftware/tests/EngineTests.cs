@@ -44,9 +44,9 @@ namespace nsoftware.Tests {
                 "<Desc>Install</Desc><Price>15.00</Price><AccountRef><ListID>A1</ListID><FullName>Sales</FullName></AccountRef>",
                 S(doc.f(N("/QBXML/QBXMLMsgsRs/[1]/ItemServiceRet/SalesOrPurchase"))));
 
-            ibq41ao missing = Assert.Throws<ibq41ao>(() => doc.m(N("/QBXML/QBXMLMsgsRs/[2]")));
+            ComponentException missing = Assert.Throws<ComponentException>(() => doc.m(N("/QBXML/QBXMLMsgsRs/[2]")));
             Assert.Equal(208, missing.q());
-            ibq41ao top = Assert.Throws<ibq41ao>(() => doc.m(N("/Other/QBXMLMsgsRs")));
+            ComponentException top = Assert.Throws<ComponentException>(() => doc.m(N("/Other/QBXMLMsgsRs")));
             Assert.Equal(209, top.q());
         }
 
@@ -74,7 +74,7 @@ namespace nsoftware.Tests {
             Assert.Equal("Widget", S(item.h()));
             Assert.Equal("Widget", S(item.bj(N("ItemName"))));
 
-            ibq41ao unknown = Assert.Throws<ibq41ao>(() => item.bj(N("NoSuchSetting=1")));
+            ComponentException unknown = Assert.Throws<ComponentException>(() => item.bj(N("NoSuchSetting=1")));
             Assert.Equal(401, unknown.q());
         }
 

@@ -38,7 +38,7 @@ namespace nsoftware.Tests {
             try {
                 ibq41ca other = Customer("CompanyFile=\"C:\\Hosts\\Second.QBW\" ApplicationName=\"Host tests\"");
                 other.ae(ibq41n.a(Unique("Other")));
-                ibq41ao error = Assert.Throws<ibq41ao>(() => other.ai());
+                ComponentException error = Assert.Throws<ComponentException>(() => other.ai());
                 Assert.Equal(602, error.q());
                 Assert.Contains("different file", error.Message);
             } finally {
@@ -96,7 +96,7 @@ namespace nsoftware.Tests {
             // The same name again: the host answers status 3100, which the engine maps to 805.
             ibq41ca again = Customer(connection);
             again.ae(ibq41n.a(name));
-            ibq41ao error = Assert.Throws<ibq41ao>(() => again.ai());
+            ComponentException error = Assert.Throws<ComponentException>(() => again.ai());
             Assert.Equal(805, error.q());
         }
 

@@ -95,30 +95,30 @@ namespace nsoftware.Tests {
             }
 
             byName.a7();
-            ibq41ao gone = Assert.Throws<ibq41ao>(() => Engine(job).b(N(id)));
+            ComponentException gone = Assert.Throws<ComponentException>(() => Engine(job).b(N(id)));
             Assert.Equal(702, gone.q());
         }
 
         [Fact]
         public void ListRecord_RequiredFieldsAndIdsAreCheckedBeforeSending() {
             ibq41ca customer = (ibq41ca)Engine(jobs["Customer"]);
-            ibq41ao noName = Assert.Throws<ibq41ao>(() => customer.ai());
+            ComponentException noName = Assert.Throws<ComponentException>(() => customer.ai());
             Assert.Equal(201, noName.q());
             Assert.Contains("CustomerName", noName.Message);
-            Assert.Equal(110, Assert.Throws<ibq41ao>(() => customer.b(N(" "))).q());
-            Assert.Equal(110, Assert.Throws<ibq41ao>(() => customer.c(N(""))).q());
+            Assert.Equal(110, Assert.Throws<ComponentException>(() => customer.b(N(" "))).q());
+            Assert.Equal(110, Assert.Throws<ComponentException>(() => customer.c(N(""))).q());
         }
 
         [Fact]
         public void ListRecord_UpdateGates() {
             // Accounts are never updated; of the other lists only sales reps are, from version 3.0.
-            Assert.Equal(421, Assert.Throws<ibq41ao>(() => Engine(jobs["Account"]).aj()).q());
+            Assert.Equal(421, Assert.Throws<ComponentException>(() => Engine(jobs["Account"]).aj()).q());
             var jobType = new ibq41f(null, new object());
             jobType.b(3);
-            Assert.Equal(999, Assert.Throws<ibq41ao>(() => jobType.aj()).q());
+            Assert.Equal(999, Assert.Throws<ComponentException>(() => jobType.aj()).q());
             ibq41a2 salesRep = Engine(jobs["Qblists"]);
             salesRep.ak(N("2.0"));
-            Assert.Equal(752, Assert.Throws<ibq41ao>(() => salesRep.aj()).q());
+            Assert.Equal(752, Assert.Throws<ComponentException>(() => salesRep.aj()).q());
         }
 
         [Fact]
@@ -136,7 +136,7 @@ namespace nsoftware.Tests {
             job.Change(first);
             first.aj();
             job.Change(second);
-            Assert.Equal(811, Assert.Throws<ibq41ao>(() => second.aj()).q());
+            Assert.Equal(811, Assert.Throws<ComponentException>(() => second.aj()).q());
         }
 
         [Theory]
@@ -144,7 +144,7 @@ namespace nsoftware.Tests {
         [InlineData("3.0", 752)]
         public void Pricelevel_TakesQBXMLVersion4AndHigher(string version, int status) {
             Exception refused = Record.Exception(() => new ibq41dd(null, new object()).ak(N(version)));
-            Assert.Equal(status, refused == null ? 0 : ((ibq41ao)refused).q());
+            Assert.Equal(status, refused == null ? 0 : ((ComponentException)refused).q());
         }
     }
 }

@@ -77,7 +77,7 @@ namespace nsoftware.Tests {
             Assert.Equal("<CustomerAddRq><CustomerAdd><Name>ACME &lt;West&gt;</Name><Phone>555-1212</Phone></CustomerAdd></CustomerAddRq>", S(imported.a0()));
 
             // A document changed after export fails its check.
-            ibq41ao changed = Assert.Throws<ibq41ao>(() => Customer("").am(N(export.Replace("555-1212", "555-1213"))));
+            ComponentException changed = Assert.Throws<ComponentException>(() => Customer("").am(N(export.Replace("555-1212", "555-1213"))));
             Assert.Equal(999, changed.q());
         }
 
@@ -101,7 +101,7 @@ namespace nsoftware.Tests {
 
             // Custom fields need QBXML 3.0.
             reader.ak(N("2.1"));
-            ibq41ao old = Assert.Throws<ibq41ao>(() => reader.b(N("Region"), N("East")));
+            ComponentException old = Assert.Throws<ComponentException>(() => reader.b(N("Region"), N("East")));
             Assert.Equal(752, old.q());
         }
 
@@ -140,7 +140,7 @@ namespace nsoftware.Tests {
                 ibq41ca again = Customer(LocalFile);
                 again.ae(N(name));
                 requestId = again.bi();
-                Assert.Throws<ibq41ao>(() => again.ai());
+                Assert.Throws<ComponentException>(() => again.ai());
                 Assert.StartsWith("805: ", S(again.ar(requestId)));
                 Assert.Equal("Request not processed.", S(again.ar(N("never-sent"))));
             } finally {

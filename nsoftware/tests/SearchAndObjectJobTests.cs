@@ -50,7 +50,7 @@ namespace nsoftware.Tests {
                 Assert.Equal(1, search.t());
                 Assert.Equal(0, search.at());
                 Assert.Contains("<Name>Charlie</Name>", S(search.d(0)));
-                Assert.Equal(201, Assert.Throws<ibq41ao>(() => search.q()).q());
+                Assert.Equal(201, Assert.Throws<ComponentException>(() => search.q()).q());
             } finally {
                 search.b4();
             }
@@ -59,9 +59,9 @@ namespace nsoftware.Tests {
         [Fact]
         public void Search_VersionGatesAndRequiredQueryType() {
             var search = new ibq41b5(null, new object());
-            Assert.Equal(201, Assert.Throws<ibq41ao>(() => search.r()).q());
+            Assert.Equal(201, Assert.Throws<ComponentException>(() => search.r()).q());
             search.h(22);           // price levels need QBXML 4.0
-            Assert.Equal(752, Assert.Throws<ibq41ao>(() => search.r()).q());
+            Assert.Equal(752, Assert.Throws<ComponentException>(() => search.r()).q());
             search.ak(N("4.0"));
             Assert.Contains("<PriceLevelQueryRq>", S(search.r()));
         }
@@ -101,7 +101,7 @@ namespace nsoftware.Tests {
             byName.i(N("Parts &amp; Co"));   // values of the generic object are XML as given
             Assert.Equal(id, S(byName.g(N("ListID"))));
             byName.a7();
-            Assert.Throws<ibq41ao>(() => reader.b(N(id)));
+            Assert.Throws<ComponentException>(() => reader.b(N(id)));
         }
 
         [Fact]
@@ -138,7 +138,7 @@ namespace nsoftware.Tests {
             // A result's status reaches the caller mapped when it is read: 500 (not found) is 702.
             obj.f(N("<VendorQueryRq><ListID>no-such-id</ListID></VendorQueryRq>"));
             obj.g();
-            Assert.Equal(702, Assert.Throws<ibq41ao>(() => obj.a(0)).q());
+            Assert.Equal(702, Assert.Throws<ComponentException>(() => obj.a(0)).q());
         }
     }
 }

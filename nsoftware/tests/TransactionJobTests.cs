@@ -116,7 +116,7 @@ namespace nsoftware.Tests {
             var time = new TimetrackingCore(null, new object());
             foreach (string setting in new[] { "TransactionDate=2024-01-02", "EmployeeName=Pat", "Duration=PT1H" })
                 time.bj(N(setting));
-            ibq41ao billable = Assert.Throws<ibq41ao>(() => time.ai());
+            ComponentException billable = Assert.Throws<ComponentException>(() => time.ai());
             Assert.Equal(201, billable.q());
             Assert.Contains("required in this context", billable.Message);
             time.bj(N("IsBillable=false"));
@@ -126,11 +126,11 @@ namespace nsoftware.Tests {
 
             var bill = new BillCore(null, new object());
             bill.bj(N("VendorName=Acme"));
-            ibq41ao noDate = Assert.Throws<ibq41ao>(() => bill.ai());
+            ComponentException noDate = Assert.Throws<ComponentException>(() => bill.ai());
             Assert.Equal(201, noDate.q());
             Assert.Contains("TransactionDate", noDate.Message);
 
-            Assert.Equal(999, Assert.Throws<ibq41ao>(() => new DepositCore(null, new object()).ak(N("1.1"))).q());
+            Assert.Equal(999, Assert.Throws<ComponentException>(() => new DepositCore(null, new object()).ak(N("1.1"))).q());
         }
     }
 }

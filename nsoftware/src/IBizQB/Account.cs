@@ -202,10 +202,10 @@ set {
   }
 #region Events firing methods
   
-  // The engine fires its events through ibq41ap; they reach the handlers below.
-  void ibq41ap.b(int errorCode, ibq41n description) { ((IComponentEvents)this).fireError(errorCode, description); }
-  void ibq41ap.a(ibq41n message) { ((IComponentEvents)this).fireStatus(message); }
-  void ibq41ap.a(int code, ibq41n description) { ((IComponentEvents)this).fireWarning(code, description); }
+  // The engine fires its events through EventSink; they reach the handlers below.
+  void EventSink.b(int errorCode, ibq41n description) { ((IComponentEvents)this).fireError(errorCode, description); }
+  void EventSink.a(ibq41n message) { ((IComponentEvents)this).fireStatus(message); }
+  void EventSink.a(int code, ibq41n description) { ((IComponentEvents)this).fireWarning(code, description); }
 
   void IComponentEvents.fireError(int errorCode, J2CSInterop desc) {
     if (OnError != null) {

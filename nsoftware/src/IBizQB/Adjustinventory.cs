@@ -215,7 +215,7 @@ namespace nsoftware.IBizQB {
 			}
 		}
 
-		void ibq41ap.b(int errorCode, ibq41n description) {
+		void EventSink.b(int errorCode, ibq41n description) {
 			if(OnError != null) {
 				AdjustinventoryErrorEventArgs e = new AdjustinventoryErrorEventArgs();
 				e._ErrorCode = errorCode;
@@ -249,7 +249,7 @@ namespace nsoftware.IBizQB {
 				}
 			}
 		}
-		void ibq41ap.a(ibq41n message) {
+		void EventSink.a(ibq41n message) {
 			if(OnStatus != null) {
 				AdjustinventoryStatusEventArgs e = new AdjustinventoryStatusEventArgs();
 				e._Message = ibq41n.a(message);
@@ -276,7 +276,7 @@ namespace nsoftware.IBizQB {
 				}
 			}
 		}
-		void ibq41ap.a(int code, ibq41n description) {
+		void EventSink.a(int code, ibq41n description) {
 			if(OnWarning != null) {
 				AdjustinventoryWarningEventArgs e = new AdjustinventoryWarningEventArgs();
 				e._Code = code;

@@ -251,10 +251,10 @@ namespace nsoftware.IBizQB {
 			return false;
 		}
 
-		// The engine fires its events through ibq41ap; they reach the handlers below.
-		void nsda.ibq41ap.b(int errorCode, nscn description) { ((nsda.IEventSink)this).doError(errorCode, description); }
-		void nsda.ibq41ap.a(nscn message) { ((nsda.IEventSink)this).doStatus(message); }
-		void nsda.ibq41ap.a(int code, nscn description) { ((nsda.IEventSink)this).doWarning(code, description); }
+		// The engine fires its events through EventSink; they reach the handlers below.
+		void nsda.EventSink.b(int errorCode, nscn description) { ((nsda.IEventSink)this).doError(errorCode, description); }
+		void nsda.EventSink.a(nscn message) { ((nsda.IEventSink)this).doStatus(message); }
+		void nsda.EventSink.a(int code, nscn description) { ((nsda.IEventSink)this).doWarning(code, description); }
 
 		/// <summary>
 		/// Raised by the core. With no OnError subscriber the core's error is neither wrapped nor

@@ -274,7 +274,7 @@ namespace nsoftware.IBizQB {
   /// <summary>
   /// Raises OnError. Nothing is built when there are no subscribers.
   /// </summary>
-  void ibq41ap.b(int errorCode, ibq41n description) {
+  void EventSink.b(int errorCode, ibq41n description) {
     if (onErrorHandler != null) {
       CccreditErrorEventArgs e = new CccreditErrorEventArgs();
       e._ErrorCode = errorCode;
@@ -310,7 +310,7 @@ namespace nsoftware.IBizQB {
   /// <summary>
   /// Raises OnStatus, using the same marshalling and exception rules as OnError.
   /// </summary>
-  void ibq41ap.a(ibq41n message) {
+  void EventSink.a(ibq41n message) {
     if (onStatusHandler != null) {
       CccreditStatusEventArgs e = new CccreditStatusEventArgs();
       e._Message = (ibq41n.a(message));
@@ -338,7 +338,7 @@ namespace nsoftware.IBizQB {
   /// <summary>
   /// Raises OnWarning, using the same marshalling and exception rules as OnError.
   /// </summary>
-  void ibq41ap.a(int code, ibq41n description) {
+  void EventSink.a(int code, ibq41n description) {
     if (onWarningHandler != null) {
       CccreditWarningEventArgs e = new CccreditWarningEventArgs();
       e._Code = code;

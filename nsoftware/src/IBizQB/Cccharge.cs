@@ -831,10 +831,10 @@ namespace nsoftware.IBizQB {
       set { invoker = value; }
     }
 
-    // The engine fires its events through ibq41ap; they reach the handlers below.
-    void core.ibq41ap.b(int errorCode, core.j2cs.ibq41n description) { ((core.RInterface)this).Error(errorCode, description); }
-    void core.ibq41ap.a(core.j2cs.ibq41n message) { ((core.RInterface)this).Status(message); }
-    void core.ibq41ap.a(int code, core.j2cs.ibq41n description) { ((core.RInterface)this).Warning(code, description); }
+    // The engine fires its events through EventSink; they reach the handlers below.
+    void core.EventSink.b(int errorCode, core.j2cs.ibq41n description) { ((core.RInterface)this).Error(errorCode, description); }
+    void core.EventSink.a(core.j2cs.ibq41n message) { ((core.RInterface)this).Status(message); }
+    void core.EventSink.a(int code, core.j2cs.ibq41n description) { ((core.RInterface)this).Warning(code, description); }
 
     /// <summary>
     /// Raised by the core object. Nothing happens when no handler is attached.

@@ -323,10 +323,10 @@ namespace nsoftware.IBizQB
       }
     }
 
-    // The engine fires its events through ibq41ap; they reach the handlers below.
-    void ibq41ap.b(int errorCode, ibq41n description) { ((iCreditmemoEvents)this).fireError(errorCode, (description == null ? null : description.d())); }
-    void ibq41ap.a(ibq41n message) { ((iCreditmemoEvents)this).fireStatus((message == null ? null : message.d())); }
-    void ibq41ap.a(int code, ibq41n description) { ((iCreditmemoEvents)this).fireWarning(code, (description == null ? null : description.d())); }
+    // The engine fires its events through EventSink; they reach the handlers below.
+    void EventSink.b(int errorCode, ibq41n description) { ((iCreditmemoEvents)this).fireError(errorCode, (description == null ? null : description.d())); }
+    void EventSink.a(ibq41n message) { ((iCreditmemoEvents)this).fireStatus((message == null ? null : message.d())); }
+    void EventSink.a(int code, ibq41n description) { ((iCreditmemoEvents)this).fireWarning(code, (description == null ? null : description.d())); }
 
     void nsoftware.core.iCreditmemoEvents.fireError(int errorCode, byte[] description)
     {

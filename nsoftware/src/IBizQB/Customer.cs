@@ -169,7 +169,7 @@ namespace nsoftware.IBizQB {
 			// property setter calls, so the two must stay paired when either changes.
 			try {
 				// The component is passed twice, once as each of the two roles obj expects.
-				// Through the ibq41ap implementations below, this gives obj its route back for
+				// Through the EventSink implementations below, this gives obj its route back for
 				// error, status and warning events.
 				this.obj = new ibq41ca(this, this);
 				this.obj.f(ibq41n.a(""));		// AccountNumber
@@ -324,7 +324,7 @@ namespace nsoftware.IBizQB {
 		/// Raises OnError. The description is converted to a string before dispatch. With no
 		/// subscribers, nothing is built or raised.
 		/// </summary>
-		void ibq41ap.b(int errorCode, ibq41n description) {
+		void EventSink.b(int errorCode, ibq41n description) {
 			// The handler field is read without a lock. A handler removed on another thread can
 			// still be called once more.
 			if (errorHandler != null) {
@@ -363,7 +363,7 @@ namespace nsoftware.IBizQB {
 		/// Raises OnStatus. This follows the same dispatch, wait and exception rules as the error
 		/// event above.
 		/// </summary>
-		void ibq41ap.a(ibq41n message) {
+		void EventSink.a(ibq41n message) {
 			if (statusHandler != null) {
         CustomerStatusEventArgs e = new CustomerStatusEventArgs();
         e._Message = ibq41n.a(message);						
@@ -391,7 +391,7 @@ namespace nsoftware.IBizQB {
 		/// Warning and status share the member name a, and are told apart only by their parameter
 		/// lists.
 		/// </summary>
-		void ibq41ap.a(int code, ibq41n description) {
+		void EventSink.a(int code, ibq41n description) {
 			if (warningHandler != null) {
         CustomerWarningEventArgs e = new CustomerWarningEventArgs();
         e._Code = code;

@@ -269,10 +269,10 @@ namespace nsoftware.IBizQB
     
 
     
-    // The engine fires its events through ibq41ap; they reach the handlers below.
-    void ibq41ap.b(int errorCode, ibq41n description) { ((ICoreEvents)this).FireError(errorCode, description); }
-    void ibq41ap.a(ibq41n message) { ((ICoreEvents)this).FireStatus(message); }
-    void ibq41ap.a(int code, ibq41n description) { ((ICoreEvents)this).FireWarning(code, description); }
+    // The engine fires its events through EventSink; they reach the handlers below.
+    void EventSink.b(int errorCode, ibq41n description) { ((ICoreEvents)this).FireError(errorCode, description); }
+    void EventSink.a(ibq41n message) { ((ICoreEvents)this).FireStatus(message); }
+    void EventSink.a(int code, ibq41n description) { ((ICoreEvents)this).FireWarning(code, description); }
 
     /// <summary>
     /// Events are raised only when a handler is attached. With no handler, errors reported by the

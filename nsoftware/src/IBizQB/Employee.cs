@@ -331,7 +331,7 @@ namespace nsoftware.IBizQB {
     /// <summary>
     /// Callback from obj that raises OnError. It does nothing when no handler is attached.
     /// </summary>
-    void ibq41ap.b(int errorCode, ibq41n description) {
+    void EventSink.b(int errorCode, ibq41n description) {
       if (onErrorEvent != null) {
         EmployeeErrorEventArgs e = new EmployeeErrorEventArgs();
         e._ErrorCode = errorCode;
@@ -383,7 +383,7 @@ namespace nsoftware.IBizQB {
     /// Callback from obj that raises OnStatus. The marshalling and exception rules are the same as
     /// for OnError.
     /// </summary>
-    void ibq41ap.a(ibq41n message) {
+    void EventSink.a(ibq41n message) {
       if (onStatusEvent != null) {
         EmployeeStatusEventArgs e = new EmployeeStatusEventArgs();
         e._Message = ibq41n.a(message);
@@ -427,7 +427,7 @@ namespace nsoftware.IBizQB {
     /// Callback from obj that raises OnWarning. The marshalling and exception rules are the same as
     /// for OnError.
     /// </summary>
-    void ibq41ap.a(int code, ibq41n description) {
+    void EventSink.a(int code, ibq41n description) {
       if (onWarningEvent != null) {
         EmployeeWarningEventArgs e = new EmployeeWarningEventArgs();
         e._Code = code;

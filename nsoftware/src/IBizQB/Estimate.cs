@@ -52,7 +52,7 @@ namespace nsoftware.IBizQB
 			try {
 				// The component is passed twice, presumably for two different callback roles. The
 				// event dispatch below shows it receives error, status and warning callbacks
-				// through ibq41ap.
+				// through EventSink.
 				obj = new ibq41cn(this, this);
 		// Each indexer caches obj. Creating them after obj exists means none captures a null
 		// reference.
@@ -304,7 +304,7 @@ obj.s(j2cs.ibq41n.a(""));
 		//////// Category: "Estimate"
 
 		////////////////////////////////////////////////////////////////////////////////////
-		void ibq41ap.b(int errorCode, ibq41n description) {
+		void EventSink.b(int errorCode, ibq41n description) {
 			if (OnError != null)
 			{
 				
@@ -339,7 +339,7 @@ obj.s(j2cs.ibq41n.a(""));
 		}
 		
 		////////////////////////////////////////////////////////////////////////////////////
-		void ibq41ap.a(ibq41n message) {
+		void EventSink.a(ibq41n message) {
 			if (OnStatus != null)
 			{
 				
@@ -366,7 +366,7 @@ obj.s(j2cs.ibq41n.a(""));
 		}
 		
 		////////////////////////////////////////////////////////////////////////////////////
-		void ibq41ap.a(int code, ibq41n description) {
+		void EventSink.a(int code, ibq41n description) {
 			if (OnWarning != null)
 			{
 				

@@ -312,7 +312,7 @@ namespace nsoftware.IBizQB {
 		/// <summary>
 		/// Raises OnError. With no subscribers it does nothing and builds no event args.
 		/// </summary>
-		void ibq41ap.b(int errorCode, ibq41n description) {
+		void EventSink.b(int errorCode, ibq41n description) {
 			if (errorHandler != null) {
 				InvoiceErrorEventArgs e = new InvoiceErrorEventArgs();
 				e._ErrorCode = errorCode;
@@ -349,7 +349,7 @@ namespace nsoftware.IBizQB {
 		/// <summary>
 		/// Raises OnStatus, marshalling through InvokeThrough when that control needs it.
 		/// </summary>
-		void ibq41ap.a(ibq41n message) {
+		void EventSink.a(ibq41n message) {
 			if (statusHandler != null) {
 				InvoiceStatusEventArgs e = new InvoiceStatusEventArgs();
 				e._Message = ibq41n.a(message);
@@ -381,7 +381,7 @@ namespace nsoftware.IBizQB {
 		/// Raises OnWarning. The code is passed through unchanged, and the description is converted
 		/// to a managed string.
 		/// </summary>
-		void ibq41ap.a(int code, ibq41n description) {
+		void EventSink.a(int code, ibq41n description) {
 			if (warningHandler != null) {
 				InvoiceWarningEventArgs e = new InvoiceWarningEventArgs();
 				e._Code = code;

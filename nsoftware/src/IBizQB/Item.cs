@@ -287,7 +287,7 @@ namespace nsoftware.IBizQB {
     /// <summary>
     /// Raises OnError. With no subscribers nothing is built or raised.
     /// </summary>
-    void nsoftware.core.ibq41ap.b(int errorCode, nsoftware.core.j2cs.ibq41n description) {
+    void nsoftware.core.EventSink.b(int errorCode, nsoftware.core.j2cs.ibq41n description) {
       if (errorHandlers != null) {
         ItemErrorEventArgs e = new ItemErrorEventArgs();
         e.@_ErrorCode = errorCode;
@@ -322,7 +322,7 @@ namespace nsoftware.IBizQB {
     /// <summary>
     /// Raises OnStatus, following the same marshalling and exception rules as the error event.
     /// </summary>
-    void nsoftware.core.ibq41ap.a(nsoftware.core.j2cs.ibq41n message) {
+    void nsoftware.core.EventSink.a(nsoftware.core.j2cs.ibq41n message) {
       if (statusHandlers != null) {
         ItemStatusEventArgs e = new ItemStatusEventArgs();
         e.@_Message = nsoftware.core.j2cs.ibq41n.a(message);
@@ -348,7 +348,7 @@ namespace nsoftware.IBizQB {
     /// <summary>
     /// Raises OnWarning, following the same marshalling and exception rules as the error event.
     /// </summary>
-    void nsoftware.core.ibq41ap.a(int code, nsoftware.core.j2cs.ibq41n description) {
+    void nsoftware.core.EventSink.a(int code, nsoftware.core.j2cs.ibq41n description) {
       if (warningHandlers != null) {
         ItemWarningEventArgs e = new ItemWarningEventArgs();
         e.@_Code = code;

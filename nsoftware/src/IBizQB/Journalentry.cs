@@ -264,7 +264,7 @@ namespace nsoftware.IBizQB {
     /// Raises OnError. The description is converted before the args object is handed to the
     /// handler.
     /// </summary>
-    void ibq41ap.b(int errorCode, j2cs.ibq41n description) {
+    void EventSink.b(int errorCode, j2cs.ibq41n description) {
       if (agu != null) {
         JournalentryErrorEventArgs e = new JournalentryErrorEventArgs();
         e._ErrorCode = errorCode;
@@ -303,7 +303,7 @@ namespace nsoftware.IBizQB {
     /// Raises OnStatus with the same thread marshalling and exception rules as the error event
     /// above.
     /// </summary>
-    void ibq41ap.a(j2cs.ibq41n message) {
+    void EventSink.a(j2cs.ibq41n message) {
       if (agv != null) {
         JournalentryStatusEventArgs e = new JournalentryStatusEventArgs();
         e._Message = j2cs.ibq41n.a(message);
@@ -334,7 +334,7 @@ namespace nsoftware.IBizQB {
     /// Raises OnWarning with the same thread marshalling and exception rules as the error event
     /// above.
     /// </summary>
-    void ibq41ap.a(int code, j2cs.ibq41n description) {
+    void EventSink.a(int code, j2cs.ibq41n description) {
       if (agw != null) {
         JournalentryWarningEventArgs e = new JournalentryWarningEventArgs();
         e._Code = code;

@@ -249,7 +249,7 @@ namespace nsoftware.IBizQB {
 		/// This raises OnError. When no handler is attached, nothing is created and nothing is
 		/// raised.
 		/// </summary>
-		void ibq41ap.b(int errorCode, ibq41n description) {
+		void EventSink.b(int errorCode, ibq41n description) {
 			if (errorHandler != null) {
 				ObjsearchErrorEventArgs e = new ObjsearchErrorEventArgs();
 				e._ErrorCode = errorCode;
@@ -302,7 +302,7 @@ namespace nsoftware.IBizQB {
 		/// <summary>
 		/// This raises OnStatus with the message carried by the core object.
 		/// </summary>
-		void ibq41ap.a(ibq41n message) {
+		void EventSink.a(ibq41n message) {
 			if (statusHandler != null) {
 				ObjsearchStatusEventArgs e = new ObjsearchStatusEventArgs();
 				e._Message = ibq41n.a(message);
@@ -350,7 +350,7 @@ namespace nsoftware.IBizQB {
 		/// This raises OnWarning. Its signature differs from the status callback only by the
 		/// leading int code.
 		/// </summary>
-		void ibq41ap.a(int code, ibq41n description) {
+		void EventSink.a(int code, ibq41n description) {
 			if (warningHandler != null) {
 				ObjsearchWarningEventArgs e = new ObjsearchWarningEventArgs();
 				e._Code = code;

@@ -286,7 +286,7 @@ namespace nsoftware.IBizQB {
       /// Raises OnError. With no subscribers it does nothing, so an error with no handler is not
       /// reported through this path.
       /// </summary>
-      void ibq41ap.b(int errorCode, j2cs.ibq41n description) {
+      void EventSink.b(int errorCode, j2cs.ibq41n description) {
           if (onError != null) {
             PricelevelErrorEventArgs e = new PricelevelErrorEventArgs();
             e._ErrorCode = errorCode;
@@ -328,7 +328,7 @@ namespace nsoftware.IBizQB {
       /// Raises OnStatus. It uses the same marshalling, polling and exception rules as the error
       /// event above.
       /// </summary>
-      void ibq41ap.a(j2cs.ibq41n message) {
+      void EventSink.a(j2cs.ibq41n message) {
           if (onStatus != null) {
             PricelevelStatusEventArgs e = new PricelevelStatusEventArgs();
             e._Message = j2cs.ibq41n.a(message);
@@ -360,7 +360,7 @@ namespace nsoftware.IBizQB {
       /// Raises OnWarning. It uses the same marshalling, polling and exception rules as the error
       /// event above.
       /// </summary>
-      void ibq41ap.a(int code, j2cs.ibq41n description) {
+      void EventSink.a(int code, j2cs.ibq41n description) {
           if (onWarning != null) {
             PricelevelWarningEventArgs e = new PricelevelWarningEventArgs();
             e._Code = code;

@@ -331,10 +331,10 @@ namespace nsoftware.IBizQB {
       set { invoker = value; }
     }
 
-    // The engine fires its events through ibq41ap; they reach the handlers below.
-    void ibq41ap.b(int errorCode, ibq41n description) { ((IIBQEventSink)this).FireError(errorCode, description); }
-    void ibq41ap.a(ibq41n message) { ((IIBQEventSink)this).FireStatus(message); }
-    void ibq41ap.a(int code, ibq41n description) { ((IIBQEventSink)this).FireWarning(code, description); }
+    // The engine fires its events through EventSink; they reach the handlers below.
+    void EventSink.b(int errorCode, ibq41n description) { ((IIBQEventSink)this).FireError(errorCode, description); }
+    void EventSink.a(ibq41n message) { ((IIBQEventSink)this).FireStatus(message); }
+    void EventSink.a(int code, ibq41n description) { ((IIBQEventSink)this).FireWarning(code, description); }
 
     /// <summary>
     /// Raises OnError on the thread that owns InvokeThrough when one is set and a cross-thread call

@@ -120,7 +120,7 @@ namespace nsoftware.IBizQB
         /// marshalled to the control's thread. This thread then waits in 10 ms steps until the
         /// handler finishes, so event order and blocking match a direct call.
         /// </summary>
-        void ibq41ap.b(int errorCode, ibq41n description) {
+        void EventSink.b(int errorCode, ibq41n description) {
             if (ahg != null) {
                 QblistsErrorEventArgs args = new QblistsErrorEventArgs();
                 args._ErrorCode = errorCode;
@@ -152,7 +152,7 @@ namespace nsoftware.IBizQB
         /// <summary>
         /// Raises OnStatus with the same marshal-and-wait scheme as OnError.
         /// </summary>
-        void ibq41ap.a(ibq41n message) {
+        void EventSink.a(ibq41n message) {
             if (ahh != null) {
                 QblistsStatusEventArgs args = new QblistsStatusEventArgs();
                 args._Message = ibq41n.a(message);
@@ -179,7 +179,7 @@ namespace nsoftware.IBizQB
         /// <summary>
         /// Raises OnWarning with the same marshal-and-wait scheme as OnError.
         /// </summary>
-        void ibq41ap.a(int code, ibq41n description) {
+        void EventSink.a(int code, ibq41n description) {
             if (ahi != null) {
                 QblistsWarningEventArgs args = new QblistsWarningEventArgs();
                 args._Code = code;

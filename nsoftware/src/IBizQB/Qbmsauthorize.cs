@@ -14,7 +14,7 @@ namespace nsoftware.IBizQB
 
 	[LicenseProvider(typeof(QbmsauthorizeExtraValues))]
 	[DefaultEvent("OnSSLStatus")]
-	public class Qbmsauthorize : System.ComponentModel.Component, ibq41r
+	public class Qbmsauthorize : System.ComponentModel.Component, ComponentOwner
 	{
 		private static readonly Object licenseManagerLock = new Object();
 		internal QBMerchantSvcsEngine obj;
@@ -371,12 +371,12 @@ namespace nsoftware.IBizQB
 		}
 
 		#endregion
-		#region ibq41ap Implementation
+		#region EventSink Implementation
 		/// <summary>
 		/// Raises OnError. With no handlers attached nothing happens and the error is not surfaced
 		/// through this path.
 		/// </summary>
-		void ibq41ap.b(int errorCode, ibq41n description)
+		void EventSink.b(int errorCode, ibq41n description)
 		{
 			if (this.errorHandlers != null)
 			{
@@ -421,7 +421,7 @@ namespace nsoftware.IBizQB
 		/// <summary>
 		/// Raises OnStatus with the same thread marshalling and exception rules as OnError.
 		/// </summary>
-		void ibq41ap.a(ibq41n message)
+		void EventSink.a(ibq41n message)
 		{
 			if (this.statusHandlers != null)
 			{
@@ -455,7 +455,7 @@ namespace nsoftware.IBizQB
 		/// <summary>
 		/// Raises OnWarning with the same thread marshalling and exception rules as OnError.
 		/// </summary>
-		void ibq41ap.a(int code, ibq41n description)
+		void EventSink.a(int code, ibq41n description)
 		{
 			if (this.warningHandlers != null)
 			{

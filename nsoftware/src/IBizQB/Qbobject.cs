@@ -222,7 +222,7 @@ public class Qbobject : System.ComponentModel.Component, ibq41v {
   [System.ComponentModel.Browsable(true)]
   public System.Windows.Forms.Control InvokeThrough { get { return invoker; } set { invoker = value; } }
 
-  void ibq41ap.b(int errorCode, ibq41n description) {
+  void EventSink.b(int errorCode, ibq41n description) {
     if(errorHandlers != null) {
       QbobjectErrorEventArgs e = new QbobjectErrorEventArgs();
       e._ErrorCode = errorCode;
@@ -252,7 +252,7 @@ public class Qbobject : System.ComponentModel.Component, ibq41v {
     }
   }
 
-  void ibq41ap.a(ibq41n message) {
+  void EventSink.a(ibq41n message) {
     if(statusHandlers != null) {
       QbobjectStatusEventArgs e = new QbobjectStatusEventArgs();
       e._Message = ibq41n.a(message);
@@ -277,7 +277,7 @@ public class Qbobject : System.ComponentModel.Component, ibq41v {
     }
   }
 
-  void ibq41ap.a(int code, ibq41n description) {
+  void EventSink.a(int code, ibq41n description) {
     if(warningHandlers != null) {
       QbobjectWarningEventArgs e = new QbobjectWarningEventArgs();
       e._Code = code;

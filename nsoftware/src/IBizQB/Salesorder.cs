@@ -275,7 +275,7 @@ namespace nsoftware.IBizQB {
 		/// The error event is raised from inside the component. Handler exceptions are wrapped and
 		/// rethrown unless obj.c9() is true, in which case they are dropped.
 		/// </summary>
-		void ibq41ap.b(int errorCode, ibq41n description) {
+		void EventSink.b(int errorCode, ibq41n description) {
 			if (OnError != null) {
 				SalesorderErrorEventArgs e = new SalesorderErrorEventArgs();
 				e._ErrorCode = errorCode;
@@ -315,7 +315,7 @@ namespace nsoftware.IBizQB {
 		/// <summary>
 		/// The status event follows the same dispatch and exception rules as the error event.
 		/// </summary>
-		void ibq41ap.a(ibq41n message) {
+		void EventSink.a(ibq41n message) {
 			if (OnStatus != null) {
 				SalesorderStatusEventArgs e = new SalesorderStatusEventArgs();
 				e._Message = ibq41n.a(message);
@@ -346,7 +346,7 @@ namespace nsoftware.IBizQB {
 		/// <summary>
 		/// The warning event follows the same dispatch and exception rules as the error event.
 		/// </summary>
-		void ibq41ap.a(int code, ibq41n description) {
+		void EventSink.a(int code, ibq41n description) {
 			if (OnWarning != null) {
 				SalesorderWarningEventArgs e = new SalesorderWarningEventArgs();
 				e._Code = code;

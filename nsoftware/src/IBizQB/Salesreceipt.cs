@@ -193,7 +193,7 @@ namespace nsoftware.IBizQB{
 			}
 			try {
 				// The component passes itself twice to ibq41c3. One of those arguments is
-				// presumably how the inner object reaches the event callbacks (the ibq41ap methods
+				// presumably how the inner object reaches the event callbacks (the EventSink methods
 				// below). Every indexer and property forwards to this single instance, so it must
 				// be created before any of them.
 				obj = new nsoftware.core.ibq41c3(this, this);
@@ -988,7 +988,7 @@ namespace nsoftware.IBizQB{
 		/// Called by the inner object to raise OnError. Nothing is built when no handler is
 		/// subscribed. The description is converted to a .NET string before the handlers run.
 		/// </summary>
-		void nsoftware.core.ibq41ap.b(int errorCode, nsoftware.core.j2cs.ibq41n description) {
+		void nsoftware.core.EventSink.b(int errorCode, nsoftware.core.j2cs.ibq41n description) {
 			if (onErrorHandler != null) {
 				SalesreceiptErrorEventArgs e = new SalesreceiptErrorEventArgs();
 				e._ErrorCode = errorCode;
@@ -1047,7 +1047,7 @@ namespace nsoftware.IBizQB{
 		/// <summary>
 		/// Raises OnStatus, with the same dispatch and exception rules as the OnError callback.
 		/// </summary>
-		void nsoftware.core.ibq41ap.a(nsoftware.core.j2cs.ibq41n message) {
+		void nsoftware.core.EventSink.a(nsoftware.core.j2cs.ibq41n message) {
 			if (onStatusHandler != null) {
 				SalesreceiptStatusEventArgs e = new SalesreceiptStatusEventArgs();
 				e._Message = nsoftware.core.j2cs.ibq41n.a(message);
@@ -1096,7 +1096,7 @@ namespace nsoftware.IBizQB{
 		/// Raises OnWarning (the DefaultEvent), with the same dispatch and exception rules as the
 		/// other two callbacks.
 		/// </summary>
-		void nsoftware.core.ibq41ap.a(int code, nsoftware.core.j2cs.ibq41n description) {
+		void nsoftware.core.EventSink.a(int code, nsoftware.core.j2cs.ibq41n description) {
 			if (onWarningHandler != null) {
 				SalesreceiptWarningEventArgs e = new SalesreceiptWarningEventArgs();
 				e._Code = code;

@@ -95,8 +95,8 @@ public class Vendor : System.ComponentModel.Component, ibq41cx {
     }
   }
 
-  // ibq41ap implementation
-  void ibq41ap.b(int errorCode, ibq41n description){
+  // EventSink implementation
+  void EventSink.b(int errorCode, ibq41n description){
     // With no subscriber the event args are never built and nothing is marshalled. An error with
     // no handler just passes by silently here.
     if (errorHandler != null) {
@@ -134,7 +134,7 @@ public class Vendor : System.ComponentModel.Component, ibq41cx {
     }
   }
   
-  void ibq41ap.a(ibq41n message){
+  void EventSink.a(ibq41n message){
     if (statusHandler != null) {
       VendorStatusEventArgs e = new VendorStatusEventArgs();
       e._Message = ibq41n.a(message);
@@ -161,7 +161,7 @@ public class Vendor : System.ComponentModel.Component, ibq41cx {
     }
   }
   
-  void ibq41ap.a(int code, ibq41n description){
+  void EventSink.a(int code, ibq41n description){
     if (warningHandler != null) {
       VendorWarningEventArgs e = new VendorWarningEventArgs();
       e._Code = code;

@@ -311,10 +311,10 @@ namespace nsoftware.IBizQB {
       }
     }
     
-    // The engine fires its events through ibq41ap; they reach the handlers below.
-    void ibq41ap.b(int errorCode, ibq41n description) { ((IEventSink)this).fireError(errorCode, description); }
-    void ibq41ap.a(ibq41n message) { ((IEventSink)this).fireStatus(message); }
-    void ibq41ap.a(int code, ibq41n description) { ((IEventSink)this).fireWarning(code, description); }
+    // The engine fires its events through EventSink; they reach the handlers below.
+    void EventSink.b(int errorCode, ibq41n description) { ((IEventSink)this).fireError(errorCode, description); }
+    void EventSink.a(ibq41n message) { ((IEventSink)this).fireStatus(message); }
+    void EventSink.a(int code, ibq41n description) { ((IEventSink)this).fireWarning(code, description); }
 
     /// <summary>
     /// Raised by the native wrapper. When InvokeThrough is set and the caller is on another thread,

@@ -14,7 +14,7 @@ namespace nsoftware.core {
         internal ibq41a8 lv;
 
         internal ibq41dx lw;
-        internal ibq41ae lx;
+        internal ListReferenceField lx;
         internal ibq41bp ly;
         internal ibq41at lz;
         internal ibq41a8 ma;
@@ -31,7 +31,7 @@ namespace nsoftware.core {
         internal ibq41b7 t;
         protected internal override void c6() {
             // Twenty fields; the array size, l and the k slots 0 to 19 below must all agree.
-            base.k = new ibq41w[20];
+            base.k = new QBElement[20];
             base.l = 20;
             // The arguments are the owner, a default value, the public name, the element name in
             // the XML, the availability on add, the default availability and an index; the public
@@ -43,7 +43,7 @@ namespace nsoftware.core {
             lu = new ibq41a8((object)this, ibq41n.a(""), ibq41n.a("AccountName"), ibq41n.a("Name"), 0, 2, 2, 31);
             lv = new ibq41a8((object)this, ibq41n.a(""), ibq41n.a("FullName"), ibq41n.a("FullName"), 2, 2, 0, 159);
             lw = new ibq41dx(this, true, ibq41n.a("IsActive"), ibq41n.a("IsActive"), 1, 2, 2);
-            lx = new ibq41ae(this, ibq41n.a(""), ibq41n.a("Parent"), ibq41n.a("ParentRef"), 1, 2, 2);
+            lx = new ListReferenceField(this, ibq41n.a(""), ibq41n.a("Parent"), ibq41n.a("ParentRef"), 1, 2, 2);
             ly = new ibq41bp(this, 0, ibq41n.a("Sublevel"), ibq41n.a("Sublevel"), 2, 2, 0);
             lz = new ibq41at(this, 0, ibq41n.a("AccountType"), ibq41n.a("AccountType"), 0, 2, 2, 17);
             ma = new ibq41a8((object)this, ibq41n.a(""), ibq41n.a("SpecialAccountType"), ibq41n.a("SpecialAccountType"), 2, 2, 2);
@@ -200,7 +200,7 @@ namespace nsoftware.core {
         /// always throws error 421.
         /// </summary>
         protected internal override void dd() {
-            throw new ibq41ao(421, ibq41n.a("Update is not supported for this component."));
+            throw new ComponentException(421, ibq41n.a("Update is not supported for this component."));
         }
 
         protected internal override void ci(ibq41n response) {

@@ -259,7 +259,7 @@ namespace nsoftware.core
           v++;
         }
       }
-      catch (XmlParseException ex)
+      catch (ComponentException ex)
       {
         // Parse failures surface as ComponentException 901 carrying the raw input. Fields set
         // before the failure stay set, because Load has already cleared the rest.

@@ -1,14 +1,14 @@
 using System;
 
 namespace nsoftware.core {
-  internal class Aggregate : ibq41w {
+  internal class Aggregate : QBElement {
 
-    public ibq41w[] Fields;
+    public QBElement[] Fields;
 
     public int FieldCount =  0;
 
     // The subclasses name the field table a and its count pv.
-    internal ibq41w[] a { get { return Fields; } set { Fields = value; } }
+    internal QBElement[] a { get { return Fields; } set { Fields = value; } }
     internal int pv { get { return FieldCount; } set { FieldCount = value; } }
     // and read and write a field by name as m and b.
     internal nsoftware.core.j2cs.ibq41n m(nsoftware.core.j2cs.ibq41n fieldName) { return GetField(fieldName); }
@@ -68,7 +68,7 @@ namespace nsoftware.core {
           return;
         }
       }
-      throw new ibq41ao(211, nsoftware.core.j2cs.ibq41n.a("Unsupported field: "), fieldName);
+      throw new ComponentException(211, nsoftware.core.j2cs.ibq41n.a("Unsupported field: "), fieldName);
     }
 
 /// <summary>
@@ -91,7 +91,7 @@ namespace nsoftware.core {
           if ((state == 0) && !Fields[index].a9()) {
             // State 0 means the field is unset; a field that is unset and does not report itself
             // as required aborts the whole serialization, so no partial text is returned.
-            throw new ibq41ao(201, nsoftware.core.j2cs.ibq41n.a(nsoftware.core.j2cs.ibq41n.a(
+            throw new ComponentException(201, nsoftware.core.j2cs.ibq41n.a(nsoftware.core.j2cs.ibq41n.a(
               nsoftware.core.j2cs.ibq41n.a("Required field "), Fields[index].ah()), nsoftware.core.j2cs.ibq41n.a(" not specified.")));
           }
           // State 2 fields are skipped, and z(me) can also suppress output; each emitted field is
@@ -170,7 +170,7 @@ namespace nsoftware.core {
             "<DummyTag>"), value), nsoftware.core.j2cs.ibq41n.a("</DummyTag>")));
         }
         catch (ibq41ea) {
-          throw new ibq41ao(901, nsoftware.core.j2cs.ibq41n.a("Unable to parse input string."));
+          throw new ComponentException(901, nsoftware.core.j2cs.ibq41n.a("Unable to parse input string."));
         }
         nsoftware.core.j2cs.ibq41n path = nsoftware.core.j2cs.ibq41n.a("");
         for (index = 0; index < FieldCount; index++) {

@@ -42,7 +42,7 @@ namespace nsoftware.core {
         ;
       // Order here fixes the order of tags written by ca() and the order fields are matched by
       // name and read back.
-      Fields = new ibq41w[6];
+      Fields = new QBElement[6];
       // FieldCount must match the filled slots; the base loops index Fields up to FieldCount
       // without null checks except in ca().
       FieldCount = 6;

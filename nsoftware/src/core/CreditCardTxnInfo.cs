@@ -92,7 +92,7 @@ internal class CreditCardTxnInfo : Aggregate {
     authorizationStamp=new ibq41a8(A_0, nsoftware.core.j2cs.ibq41n.a(""), nsoftware.core.j2cs.ibq41n.a("TxnAuthorizationStamp"), nsoftware.core.j2cs.ibq41n.a("TxnAuthorizationStamp"), 0, 2, 2, 0);
     // The size 19 must match pv and the loop bound in ParseXml. A new field needs all three
     // changed and must be added to the correct group.
-    base.a=new ibq41w[19];
+    base.a=new QBElement[19];
     base.a[0]=cardNumber;
     base.a[1]=expirationMonth;
     base.a[2]=expirationYear;
@@ -144,7 +144,7 @@ internal class CreditCardTxnInfo : Aggregate {
       // happen in the same pass, so a throw stops the build partway through and the partial text
       // is discarded.
       if (!base.a[i].a9() && base.a[i].aa(me)==0) {
-        throw new ibq41ao(201, nsoftware.core.j2cs.ibq41n.a(nsoftware.core.j2cs.ibq41n.a(nsoftware.core.j2cs.ibq41n.a("Required property '"), base.a[i].ah()), nsoftware.core.j2cs.ibq41n.a("' missing.")));
+        throw new ComponentException(201, nsoftware.core.j2cs.ibq41n.a(nsoftware.core.j2cs.ibq41n.a(nsoftware.core.j2cs.ibq41n.a("Required property '"), base.a[i].ah()), nsoftware.core.j2cs.ibq41n.a("' missing.")));
       }
       if (base.a[i].a9()) {
         builder.a(nsoftware.core.j2cs.ibq41n.a(base.a[i].ca()));
@@ -184,7 +184,7 @@ internal class CreditCardTxnInfo : Aggregate {
         xml.k(A_0);
       } catch (System.Exception) {
         // Any parser exception is reported as error 901, which hides the underlying cause.
-        throw new ibq41ao(901, nsoftware.core.j2cs.ibq41n.a("Unable to parse CreditCardTxnInfo. (Invalid XML)"));
+        throw new ComponentException(901, nsoftware.core.j2cs.ibq41n.a("Unable to parse CreditCardTxnInfo. (Invalid XML)"));
       }
       nsoftware.core.j2cs.ibq41n path
       = nsoftware.core.j2cs.ibq41n.a("");

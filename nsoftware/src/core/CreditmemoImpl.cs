@@ -26,14 +26,14 @@ using System.Runtime.CompilerServices;
 		protected internal override void c6()
 		{
 			base.c6();
-			((ibq41a2) this).k = new ibq41w[36];
+			((ibq41a2) this).k = new QBElement[36];
 			checked
 			{
 				((ibq41a2) this).l = (short) 36;
 				pu = new ibq41cr(this, (short) 0, ibq41n.a("TotalAmount"), ibq41n.a("TotalAmount"), 2, 2, 0);
 				b = new ibq41cr(this, (short) 0, ibq41n.a("CreditRemaining"), ibq41n.a("CreditRemaining"), 2, 2, 0);
 				nn = new LinkedTransactionList(this, ibq41n.a("LinkedTxnList"), ibq41n.a("LinkedTxn"), 2, 2, 0);
-				no = new ibq41ae(this, ibq41n.a(""), ibq41n.a("Template"), ibq41n.a("TemplateRef"), 1, 1, 2);
+				no = new ListReferenceField(this, ibq41n.a(""), ibq41n.a("Template"), ibq41n.a("TemplateRef"), 1, 1, 2);
 				no.p(ibq41n.a("3.0"));
 				((SalesLineItems) (object) (((ibq41e5) this).a)).c(ibq41n.a("CreditMemoLine"));
 				((SalesLineItems) (object) (((ibq41e5) this).a)).d(ibq41n.a("CreditMemoLineGroup"));

@@ -10,7 +10,7 @@ namespace nsoftware.core
 		private ibq41b7 transactionDateField;
 		private ibq41a8 memoField;
 		private ibq41bx depositLines;
-		private ibq41ae depositToAccountField;
+		private ListReferenceField depositToAccountField;
 		private ibq41dc cashBack;
 		private ibq41cr depositTotalField;
 		private int lastFieldIndex;
@@ -31,7 +31,7 @@ namespace nsoftware.core
 
 		protected internal override void c6()
 		{
-			base.k = new ibq41w[11];
+			base.k = new QBElement[11];
 
 			idField = new ibq41a8(this, nsoftware.core.j2cs.ibq41n.a(nsoftware.core.ibitzouta.ibq41b[100]), nsoftware.core.j2cs.ibq41n.a("Id"), nsoftware.core.j2cs.ibq41n.a(nsoftware.core.ibitzouta.ibq41b[102]), 2, 2, 0);
 			timeCreatedField = new ibq41a8(this, nsoftware.core.j2cs.ibq41n.a(nsoftware.core.ibitzouta.ibq41b[100]), nsoftware.core.j2cs.ibq41n.a("TimeCreated"), nsoftware.core.j2cs.ibq41n.a("TimeCreated"), 2, 2, 0);
@@ -41,7 +41,7 @@ namespace nsoftware.core
 			transactionDateField = new ibq41b7(this, nsoftware.core.j2cs.ibq41n.a(nsoftware.core.ibitzouta.ibq41b[100]), nsoftware.core.j2cs.ibq41n.a("TransactionDate"), nsoftware.core.j2cs.ibq41n.a("TxnDate"), 1, 2, 2);
 			memoField = new ibq41a8(this, nsoftware.core.j2cs.ibq41n.a(nsoftware.core.ibitzouta.ibq41b[100]), nsoftware.core.j2cs.ibq41n.a("Memo"), nsoftware.core.j2cs.ibq41n.a("Memo"), 1, 2, 2, 4095);
 			depositTotalField = new ibq41cr(this, 0, nsoftware.core.j2cs.ibq41n.a("DepositTotal"), nsoftware.core.j2cs.ibq41n.a("DepositTotal"), 2, 2, 0);
-			depositToAccountField = new ibq41ae(this, nsoftware.core.j2cs.ibq41n.a(nsoftware.core.ibitzouta.ibq41b[100]), nsoftware.core.j2cs.ibq41n.a("DepositToAccount"), nsoftware.core.j2cs.ibq41n.a("DepositToAccountRef"), 0, 2, 2);
+			depositToAccountField = new ListReferenceField(this, nsoftware.core.j2cs.ibq41n.a(nsoftware.core.ibitzouta.ibq41b[100]), nsoftware.core.j2cs.ibq41n.a("DepositToAccount"), nsoftware.core.j2cs.ibq41n.a("DepositToAccountRef"), 0, 2, 2);
 			cashBack = new ibq41dc(this, nsoftware.core.j2cs.ibq41n.a("CashBackInfo"), nsoftware.core.j2cs.ibq41n.a("CashBackInfo"), 1, 2, 2);
 			depositLines = new ibq41bx(this, nsoftware.core.j2cs.ibq41n.a("DepositLine"), nsoftware.core.j2cs.ibq41n.a("DepositLine"), 1, 2, 2);
 
@@ -73,7 +73,7 @@ namespace nsoftware.core
 		{
 			if (version.f("1.") != -1)
 			{
-				throw new ibq41ao(999, nsoftware.core.j2cs.ibq41n.a("The Deposit component requires that QBXMLVersion be 2.0 or higher."));
+				throw new ComponentException(999, nsoftware.core.j2cs.ibq41n.a("The Deposit component requires that QBXMLVersion be 2.0 or higher."));
 			}
 			base.ak(version);
 		}

@@ -560,7 +560,7 @@ namespace nsoftware.core {
                 System.DateTime now = System.DateTime.Now;
                 return nsoftware.core.j2cs.JString.Of(now.ToString("s"));
             } catch (System.Exception) {
-                throw new InternalException(999, nsoftware.core.j2cs.JString.Of("Unable to create date string."));
+                throw new ComponentException(999, nsoftware.core.j2cs.JString.Of("Unable to create date string."));
             }
         }
         private nsoftware.core.j2cs.JString GetXmlHeader() {

@@ -9,12 +9,12 @@ internal partial class TimetrackingCore : ibq41ex
 	internal ibq41a8 timeModified;
 	internal ibq41a8 editSequence;
 	internal ibq41b7 transactionDate;
-	internal ibq41ae employee;
-	internal ibq41ae customer;
-	internal ibq41ae serviceItem;
+	internal ListReferenceField employee;
+	internal ListReferenceField customer;
+	internal ListReferenceField serviceItem;
 	internal ibq41cy duration;
-	internal ibq41ae classRef;
-	internal ibq41ae payrollWageItem;
+	internal ListReferenceField classRef;
+	internal ListReferenceField payrollWageItem;
 	internal ibq41a8 notes;
 	internal ibq41dx isBillable;
 	internal ibq41dx isBilled;
@@ -45,19 +45,19 @@ internal partial class TimetrackingCore : ibq41ex
 
 	protected internal override void c6()
 	{
-		base.k = new ibq41w[14];
+		base.k = new QBElement[14];
 		base.l = 14;
 		this.id = new ibq41a8(this, ibq41n.a(""), ibq41n.a("Id"), ibq41n.a(""), 2, 2, 0);
 		this.timeCreated = new ibq41a8(this, ibq41n.a(""), ibq41n.a("TimeCreated"), ibq41n.a("TimeCreated"), 2, 2, 0);
 		this.timeModified = new ibq41a8(this, ibq41n.a(""), ibq41n.a("TimeModified"), ibq41n.a("TimeModified"), 2, 2, 0);
 		this.editSequence = new ibq41a8(this, ibq41n.a(""), ibq41n.a("EditSequence"), ibq41n.a("EditSequence"), 2, 2, 0, 16);
 		this.transactionDate = new ibq41b7(this, ibq41n.a(""), ibq41n.a("TransactionDate"), ibq41n.a("TxnDate"), 0, 2, 2);
-		this.employee = new ibq41ae(this, ibq41n.a(""), ibq41n.a("Employee"), ibq41n.a("EntityRef"), 0, 2, 2);
-		this.customer = new ibq41ae(this, ibq41n.a(""), ibq41n.a("Customer"), ibq41n.a("CustomerRef"), 3, 2, 2);
-		this.serviceItem = new ibq41ae(this, ibq41n.a(""), ibq41n.a("ServiceItem"), ibq41n.a("ItemServiceRef"), 3, 2, 2);
+		this.employee = new ListReferenceField(this, ibq41n.a(""), ibq41n.a("Employee"), ibq41n.a("EntityRef"), 0, 2, 2);
+		this.customer = new ListReferenceField(this, ibq41n.a(""), ibq41n.a("Customer"), ibq41n.a("CustomerRef"), 3, 2, 2);
+		this.serviceItem = new ListReferenceField(this, ibq41n.a(""), ibq41n.a("ServiceItem"), ibq41n.a("ItemServiceRef"), 3, 2, 2);
 		this.duration = new ibq41cy(this, 0, ibq41n.a("Duration"), ibq41n.a("Duration"), 0, 2, 2);
-		this.classRef = new ibq41ae(this, ibq41n.a(""), ibq41n.a("Class"), ibq41n.a("ClassRef"), 1, 2, 2);
-		this.payrollWageItem = new ibq41ae(this, ibq41n.a(""), ibq41n.a("PayrollWageItem"), ibq41n.a("PayrollItemWageRef"), 1, 2, 2);
+		this.classRef = new ListReferenceField(this, ibq41n.a(""), ibq41n.a("Class"), ibq41n.a("ClassRef"), 1, 2, 2);
+		this.payrollWageItem = new ListReferenceField(this, ibq41n.a(""), ibq41n.a("PayrollWageItem"), ibq41n.a("PayrollItemWageRef"), 1, 2, 2);
 		this.notes = new ibq41a8(this, ibq41n.a(""), ibq41n.a("Notes"), ibq41n.a("Notes"), 1, 2, 2, 4095);
 		this.isBillable = new ibq41dx(this, true, ibq41n.a("IsBillable"), ibq41n.a("IsBillable"), 1, 2, 2);
 		this.isBilled = new ibq41dx(this, false, ibq41n.a("IsBilled"), ibq41n.a("IsBilled"), 2, 2, 0);
@@ -242,7 +242,7 @@ internal partial class TimetrackingCore : ibq41ex
 				result = this.isBillable.a() ? 0 : 1;
 				break;
 			default:
-				throw new ibq41ao(904, ibq41n.a("Internal error: Unknown usage for field " + fieldIndex));
+				throw new ComponentException(904, ibq41n.a("Internal error: Unknown usage for field " + fieldIndex));
 		}
 		return result;
 	}

@@ -25,7 +25,7 @@ internal partial class VendorcreditCore : VendorBillBase {
   /// </summary>
   protected internal override void c6 () {
     base.c6();
-    ((ibq41a2)this).k = new ibq41w[17];
+    ((ibq41a2)this).k = new QBElement[17];
     ((ibq41a2)this).l = 17;
 
     // Amount and LinkedTxnList use access code 0, like TimeCreated and TimeModified in the vendor
@@ -66,7 +66,7 @@ internal partial class VendorcreditCore : VendorBillBase {
   /// </summary>
   protected internal override nsoftware.core.j2cs.ibq41n c9 (int action) {
     if (((am() == 0) && (l() == 0))) {
-      throw new ibq41ao(999, nsoftware.core.j2cs.ibq41n.a("You must include Items or Expenses in a Vendor Credit."));
+      throw new ComponentException(999, nsoftware.core.j2cs.ibq41n.a("You must include Items or Expenses in a Vendor Credit."));
     }
     nsoftware.core.j2cs.ibq41n result = base.c9(action);
     return result;

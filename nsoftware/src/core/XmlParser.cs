@@ -67,14 +67,14 @@ namespace nsoftware.core
 					using (XmlReader reader = XmlReader.Create(new StringReader(xml), readerSettings()))
 						doc.Load(reader);
 					if (doc.DocumentElement == null)
-						throw new ibq41ao(206, ibq41n.a("Document contains unbalanced elements."));
+						throw new ComponentException(206, ibq41n.a("Document contains unbalanced elements."));
 					dom = doc;
 					current = doc.DocumentElement;
 				}
 			}
 			catch (XmlException ex)
 			{
-				throw new ibq41ao(204, ibq41n.a("Invalid XML markup: " + ex.Message));
+				throw new ComponentException(204, ibq41n.a("Invalid XML markup: " + ex.Message));
 			}
 		}
 
@@ -176,20 +176,20 @@ namespace nsoftware.core
 		public void m(ibq41n path)
 		{
 			if (dom == null)
-				throw new ibq41ao(210, ibq41n.a("DOM tree unavailable (set BuildDOM to true and reparse)."));
+				throw new ComponentException(210, ibq41n.a("DOM tree unavailable (set BuildDOM to true and reparse)."));
 			string text = (ibq41n.a(path) ?? "").Trim();
 			XmlElement node = dom.DocumentElement;
 			if (text.Length > 0 && text != "/")
 			{
 				if (!text.StartsWith("/"))
-					throw new ibq41ao(207, ibq41n.a("Invalid XPath: " + text));
+					throw new ComponentException(207, ibq41n.a("Invalid XPath: " + text));
 				string[] parts = text.Substring(1).Split('/');
 				if (!matches(node, parts[0], 1))
-					throw new ibq41ao(209, ibq41n.a("Top element does not match start of path: " + text));
+					throw new ComponentException(209, ibq41n.a("Top element does not match start of path: " + text));
 				for (int i = 1; i < parts.Length; i++)
 				{
 					if (parts[i].Length == 0)
-						throw new ibq41ao(207, ibq41n.a("Invalid XPath: " + text));
+						throw new ComponentException(207, ibq41n.a("Invalid XPath: " + text));
 					node = child(node, parts[i], text);
 				}
 			}
@@ -209,7 +209,7 @@ namespace nsoftware.core
 		{
 			int n;
 			if (!part.EndsWith("]") || !int.TryParse(part.Substring(1, part.Length - 2), out n) || n < 1)
-				throw new ibq41ao(207, ibq41n.a("Invalid XPath: " + path));
+				throw new ComponentException(207, ibq41n.a("Invalid XPath: " + path));
 			return n;
 		}
 
@@ -233,13 +233,13 @@ namespace nsoftware.core
 						return (XmlElement)c;
 				}
 			}
-			throw new ibq41ao(208, ibq41n.a("No such child: " + path));
+			throw new ComponentException(208, ibq41n.a("No such child: " + path));
 		}
 
 		private XmlElement at()
 		{
 			if (current == null)
-				throw new ibq41ao(210, ibq41n.a("DOM tree unavailable (set BuildDOM to true and reparse)."));
+				throw new ComponentException(210, ibq41n.a("DOM tree unavailable (set BuildDOM to true and reparse)."));
 			return current;
 		}
 
@@ -300,7 +300,7 @@ namespace nsoftware.core
 		{
 			XmlAttribute[] attrs = attributes();
 			if (index < 1 || index > attrs.Length)
-				throw new ibq41ao(208, ibq41n.a("No such attribute: " + index));
+				throw new ComponentException(208, ibq41n.a("No such attribute: " + index));
 			return attrs[index - 1];
 		}
 
@@ -329,7 +329,7 @@ namespace nsoftware.core
 				if (attr.Name == name)
 					return ibq41n.a(escape(attr.Value, true));
 			}
-			throw new ibq41ao(208, ibq41n.a("No such attribute: " + name));
+			throw new ComponentException(208, ibq41n.a("No such attribute: " + name));
 		}
 
 		// The names the Address and merchant-service code call these by.

@@ -181,7 +181,7 @@ namespace nsoftware.core
         {
           result = expensesField.a(index, fieldName);
         }
-        catch (ibq41ao)
+        catch (ComponentException)
         {
           result = expensesField.c(index, fieldName);
         }
@@ -196,15 +196,15 @@ namespace nsoftware.core
 
   internal abstract class VendorBillBase : PurchaseTransaction
   {
-    internal ibq41ae vendorField;
-    internal ibq41ae apAccountField;
+    internal ListReferenceField vendorField;
+    internal ListReferenceField apAccountField;
     public VendorBillBase(object owner) : base(owner) {}
 
     protected internal override void c6()
     {
       base.c6();
-      vendorField = new ibq41ae(this, nsoftware.core.j2cs.ibq41n.a(""), nsoftware.core.j2cs.ibq41n.a("Vendor"), nsoftware.core.j2cs.ibq41n.a("VendorRef"), 0, 1, 2 );
-      apAccountField = new ibq41ae(this, nsoftware.core.j2cs.ibq41n.a(""), nsoftware.core.j2cs.ibq41n.a("APAccount"), nsoftware.core.j2cs.ibq41n.a("APAccountRef"), 1, 1, 2 );
+      vendorField = new ListReferenceField(this, nsoftware.core.j2cs.ibq41n.a(""), nsoftware.core.j2cs.ibq41n.a("Vendor"), nsoftware.core.j2cs.ibq41n.a("VendorRef"), 0, 1, 2 );
+      apAccountField = new ListReferenceField(this, nsoftware.core.j2cs.ibq41n.a(""), nsoftware.core.j2cs.ibq41n.a("APAccount"), nsoftware.core.j2cs.ibq41n.a("APAccountRef"), 1, 1, 2 );
       txnDateField = new ibq41b7(this, nsoftware.core.j2cs.ibq41n.a(""), nsoftware.core.j2cs.ibq41n.a("TransactionDate"), nsoftware.core.j2cs.ibq41n.a("TxnDate"), 0, 1, 2 );
       apAccountField.p(nsoftware.core.j2cs.ibq41n.a("2.0"));
     }
@@ -249,7 +249,7 @@ namespace nsoftware.core
   internal partial class BillCore : VendorBillBase
   {
     internal ibq41b7 dueDateField;
-    internal ibq41ae termsField;
+    internal ListReferenceField termsField;
     internal ibq41a8 linkToTxnIdField;
     internal ibq41dx isPaidField;
     internal override nsoftware.core.j2cs.ibq41n c1()
@@ -270,12 +270,12 @@ namespace nsoftware.core
     protected internal override void c6()
     {
       base.c6();
-      ((ibq41a2)this).k = new ibq41w[21];
+      ((ibq41a2)this).k = new QBElement[21];
       ((ibq41a2)this).l = 21;
        dueDateField = new ibq41b7(this, nsoftware.core.j2cs.ibq41n.a(""), nsoftware.core.j2cs.ibq41n.a("DueDate"), nsoftware.core.j2cs.ibq41n.a("DueDate"), 1, 1, 2 );
        amountField = new ibq41cr(this, 0, nsoftware.core.j2cs.ibq41n.a("Amount"), nsoftware.core.j2cs.ibq41n.a("AmountDue"), 2, 2, 0 );
        linkToTxnIdField = new ibq41a8(this, nsoftware.core.j2cs.ibq41n.a(""), nsoftware.core.j2cs.ibq41n.a("LinkToTxnID"), nsoftware.core.j2cs.ibq41n.a("LinkToTxnID"), 1, 2, 2 );
-       termsField = new ibq41ae(this, nsoftware.core.j2cs.ibq41n.a(""), nsoftware.core.j2cs.ibq41n.a("Terms"), nsoftware.core.j2cs.ibq41n.a("TermsRef"), 1, 1, 2 );
+       termsField = new ListReferenceField(this, nsoftware.core.j2cs.ibq41n.a(""), nsoftware.core.j2cs.ibq41n.a("Terms"), nsoftware.core.j2cs.ibq41n.a("TermsRef"), 1, 1, 2 );
        nn = new LinkedTransactionList(this, nsoftware.core.j2cs.ibq41n.a("LinkedTxnList"), nsoftware.core.j2cs.ibq41n.a("LinkedTxn"),  2, 2, 0 );
        isPaidField = new ibq41dx(this, false, nsoftware.core.j2cs.ibq41n.a("IsPaid"), nsoftware.core.j2cs.ibq41n.a("IsPaid"), 2, 2, 0 );
        linkToTxnIdField.p(nsoftware.core.j2cs.ibq41n.a("4.0"));
@@ -314,7 +314,7 @@ namespace nsoftware.core
     {
       if (!ap(nsoftware.core.j2cs.ibq41n.a("3.0")))
       {
-        throw new ibq41ao(752, nsoftware.core.j2cs.ibq41n.a("QBXMLVersion must be 2.1 or higher to modify invoices."));
+        throw new ComponentException(752, nsoftware.core.j2cs.ibq41n.a("QBXMLVersion must be 2.1 or higher to modify invoices."));
       }
     }
     public nsoftware.core.j2cs.ibq41n a()
@@ -353,8 +353,8 @@ namespace nsoftware.core
 
   internal abstract class CreditCardTransaction : PurchaseTransaction
   {
-    internal ibq41ae payeeField;
-    internal ibq41ae accountField;
+    internal ListReferenceField payeeField;
+    internal ListReferenceField accountField;
     internal override int b6()
     {
        int result = 11;
@@ -367,11 +367,11 @@ namespace nsoftware.core
     }
     protected internal override void c6()
     {
-      ((ibq41a2)this).k = new ibq41w[16];
+      ((ibq41a2)this).k = new QBElement[16];
       ((ibq41a2)this).l = 16;
       base.c6();
-       payeeField = new ibq41ae(this, nsoftware.core.j2cs.ibq41n.a(""), nsoftware.core.j2cs.ibq41n.a("Payee"), nsoftware.core.j2cs.ibq41n.a("PayeeEntityRef"), 0, 2, 2 );
-       accountField = new ibq41ae(this, nsoftware.core.j2cs.ibq41n.a(""), nsoftware.core.j2cs.ibq41n.a("Account"), nsoftware.core.j2cs.ibq41n.a("AccountRef"), 0, 2, 2 );
+       payeeField = new ListReferenceField(this, nsoftware.core.j2cs.ibq41n.a(""), nsoftware.core.j2cs.ibq41n.a("Payee"), nsoftware.core.j2cs.ibq41n.a("PayeeEntityRef"), 0, 2, 2 );
+       accountField = new ListReferenceField(this, nsoftware.core.j2cs.ibq41n.a(""), nsoftware.core.j2cs.ibq41n.a("Account"), nsoftware.core.j2cs.ibq41n.a("AccountRef"), 0, 2, 2 );
        txnDateField = new ibq41b7(this, nsoftware.core.j2cs.ibq41n.a(""), nsoftware.core.j2cs.ibq41n.a("TransactionDate"), nsoftware.core.j2cs.ibq41n.a("TxnDate"), 0, 2, 2 );
        amountField = new ibq41cr(this, 0, nsoftware.core.j2cs.ibq41n.a("Amount"), nsoftware.core.j2cs.ibq41n.a("Amount"), 2, 2, 0 );
        ((ibq41a2)this).k[0] = idField;
@@ -455,8 +455,8 @@ namespace nsoftware.core
 
   internal class Check : PurchaseTransaction
   {
-    internal ibq41ae payeeField;
-    internal ibq41ae accountField;
+    internal ListReferenceField payeeField;
+    internal ListReferenceField accountField;
     internal ibq41ar addressField;
     internal ibq41dx isToBePrintedField;
     internal override nsoftware.core.j2cs.ibq41n c1()
@@ -477,10 +477,10 @@ namespace nsoftware.core
     protected internal override void c6()
     {
       base.c6();
-      ((ibq41a2)this).k = new ibq41w[18];
+      ((ibq41a2)this).k = new QBElement[18];
       ((ibq41a2)this).l = 18;
-       payeeField = new ibq41ae(this, nsoftware.core.j2cs.ibq41n.a(""), nsoftware.core.j2cs.ibq41n.a("Payee"), nsoftware.core.j2cs.ibq41n.a("PayeeEntityRef"), 1, 2, 2 );
-       accountField = new ibq41ae(this, nsoftware.core.j2cs.ibq41n.a(""), nsoftware.core.j2cs.ibq41n.a("Account"), nsoftware.core.j2cs.ibq41n.a("AccountRef"), 0, 2, 2 );
+       payeeField = new ListReferenceField(this, nsoftware.core.j2cs.ibq41n.a(""), nsoftware.core.j2cs.ibq41n.a("Payee"), nsoftware.core.j2cs.ibq41n.a("PayeeEntityRef"), 1, 2, 2 );
+       accountField = new ListReferenceField(this, nsoftware.core.j2cs.ibq41n.a(""), nsoftware.core.j2cs.ibq41n.a("Account"), nsoftware.core.j2cs.ibq41n.a("AccountRef"), 0, 2, 2 );
        amountField = new ibq41cr(this, 0, nsoftware.core.j2cs.ibq41n.a("Amount"), nsoftware.core.j2cs.ibq41n.a("Amount"), 2, 2, 0 );
        addressField = new ibq41ar(this, nsoftware.core.j2cs.ibq41n.a(""), nsoftware.core.j2cs.ibq41n.a("Address"), nsoftware.core.j2cs.ibq41n.a("Address"), 1, 2, 2 );
        addressField.ad();

@@ -6,7 +6,7 @@ namespace nsoftware.core
 	/// <summary>
 	/// Decimal field held as a float; changed means it differs from the construction default.
 	/// </summary>
-	internal class ibq41a1 : ibq41w
+	internal class ibq41a1 : QBElement
 	{
 		protected internal float aeb;
 
@@ -42,7 +42,7 @@ namespace nsoftware.core
 			}
 			catch (System.FormatException)
 			{
-				throw new ibq41ao(108, ibq41n.a(ibq41n.a("Internal Error: Failure to parse float "), value));
+				throw new ComponentException(108, ibq41n.a(ibq41n.a("Internal Error: Failure to parse float "), value));
 			}
 			aeb = parsed;
 		}

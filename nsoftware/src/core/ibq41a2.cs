@@ -57,7 +57,7 @@ namespace nsoftware.core
 		/// <summary>
 		/// Fields of the object.
 		/// </summary>
-		protected internal ibq41w[] k;
+		protected internal QBElement[] k;
 
 		/// <summary>
 		/// Number of fields.
@@ -226,7 +226,7 @@ namespace nsoftware.core
 	  /// <summary>
 	  /// For special fields, this function encapsulates the check and update.
 	  /// </summary>
-	  protected internal int a(ibq41w field, ibq41n[] names, ibq41n[] values, int count, bool markChanged)
+	  protected internal int a(QBElement field, ibq41n[] names, ibq41n[] values, int count, bool markChanged)
 	  {
 	    int index = a(names, field.ac(), count);
 
@@ -277,12 +277,12 @@ namespace nsoftware.core
                     {
                         if ((reqd))
 						{
-							throw new ibq41ao(201, ibq41n.a(ibq41n.a(ibq41n.a("Field "), k[i].ah()), ibq41n.a(" is required in this context.")));
+							throw new ComponentException(201, ibq41n.a(ibq41n.a(ibq41n.a("Field "), k[i].ah()), ibq41n.a(" is required in this context.")));
 						}
                     }
 					if ((attrs == 0 && !k[i].a9()))
 					{
-						throw new ibq41ao(201, ibq41n.a(ibq41n.a(ibq41n.a("Required field "), k[i].ah()), ibq41n.a(" not specified.")));
+						throw new ComponentException(201, ibq41n.a(ibq41n.a(ibq41n.a("Required field "), k[i].ah()), ibq41n.a(" not specified.")));
 					}
 					if ((attrs != 2))
 					{
@@ -371,7 +371,7 @@ namespace nsoftware.core
 			HttpContext context = HttpContext.Current;
 			if (null == context)
 			{
-				throw new ibq41ao(862, ibq41n.a("There is no HTTP context."));
+				throw new ComponentException(862, ibq41n.a("There is no HTTP context."));
 			}
 		  try
 		  {
@@ -386,7 +386,7 @@ namespace nsoftware.core
 			HttpContext.Current.Response.Flush();
 			HttpContext.Current.Response.Close();
 	      } catch (System.Exception e) {
-	        throw new ibq41ao(861, ibq41n.a(e.Message));
+	        throw new ComponentException(861, ibq41n.a(e.Message));
 		  }
 		}
 
@@ -454,7 +454,7 @@ namespace nsoftware.core
 					objCount += 1;
 					if (objCount > 1)
 					{
-						throw new ibq41ao(500, ibq41n.a("Can't import multiple objects at once."));
+						throw new ComponentException(500, ibq41n.a("Can't import multiple objects at once."));
 					}
 
 					//The first character after the start element gets errantly dropped here if we grab the string using a doc.m() call
@@ -470,17 +470,17 @@ namespace nsoftware.core
 				}
 				else
 				{
-					throw new ibq41ao(500, ibq41n.a(ibq41n.a(ibq41n.a(ibq41n.a("Import: Unrecognized element "), nm), ibq41n.a("."))));
+					throw new ComponentException(500, ibq41n.a(ibq41n.a(ibq41n.a(ibq41n.a("Import: Unrecognized element "), nm), ibq41n.a("."))));
 				}
 			}
 		  }
 		  catch (ibq41ea e)
 		  {
 		  	importing = false;
-            if (e is ibq41ao)
+            if (e is ComponentException)
                 throw e;
 
-			throw new ibq41ao(500, ibq41n.a("Invalid data for import."));
+			throw new ComponentException(500, ibq41n.a("Invalid data for import."));
 		  }
 		}
 
@@ -524,7 +524,7 @@ namespace nsoftware.core
 			}
 			catch (ibq41ea e)
 			{
-				throw new ibq41ao(901, ibq41n.a(ibq41n.a("Error in XML Parser:"), (e).c0()));
+				throw new ComponentException(901, ibq41n.a(ibq41n.a("Error in XML Parser:"), (e).c0()));
 			}
 		}
 
@@ -599,7 +599,7 @@ namespace nsoftware.core
 			}
 			catch (ibq41ea ex)
 			{
-				throw new ibq41ao(901, ibq41n.a(ibq41n.a("Error in XML Parser:"), (ex).c0()), response);
+				throw new ComponentException(901, ibq41n.a(ibq41n.a("Error in XML Parser:"), (ex).c0()), response);
 			}
 		}
 
@@ -615,7 +615,7 @@ namespace nsoftware.core
 
 		protected internal ibq41n b(ibq41n response, int operation)
 		{
-			ibq41ao excep = null;
+			ComponentException excep = null;
 
 			try
 			{
@@ -637,7 +637,7 @@ namespace nsoftware.core
 				{
 					if ((ln.c(i).c(ibq41n.a("messageSetStatusCode"))))
 					{
-						excep = new ibq41ao(511, ibq41n.a("The QBRequestId has been used previously for another request. Please use a different Id."));
+						excep = new ComponentException(511, ibq41n.a("The QBRequestId has been used previously for another request. Please use a different Id."));
 					}
 				}
 			}
@@ -655,11 +655,11 @@ namespace nsoftware.core
 			}
 			catch (System.FormatException)
 			{
-				throw new ibq41ao(901, ibq41n.a("Failure to parse error code"), response);
+				throw new ComponentException(901, ibq41n.a("Failure to parse error code"), response);
 			}
 			catch (ibq41ea)
 			{
-				throw new ibq41ao(901, ibq41n.a("Internal error in XML Parser (ParseForReturnedObject)"), response);
+				throw new ComponentException(901, ibq41n.a("Internal error in XML Parser (ParseForReturnedObject)"), response);
 			}
 
 			if (excep.q() != 0)
@@ -696,12 +696,12 @@ namespace nsoftware.core
 		
         protected internal virtual int cf(int field, int operation)
 		{
-			throw new ibq41ao(903, ibq41n.a("Internal Error: Special usage for field " + field + " under operation " + operation + " should not exist"));
+			throw new ComponentException(903, ibq41n.a("Internal Error: Special usage for field " + field + " under operation " + operation + " should not exist"));
 		}
 		
         protected internal virtual void dd()
 		{
-			throw new ibq41ao(421, ibq41n.a("Update is not supported for this component."));
+			throw new ComponentException(421, ibq41n.a("Update is not supported for this component."));
 		}
 		public ibq41n a6()
 		{
@@ -747,7 +747,7 @@ namespace nsoftware.core
 			id = id.a();
 			if ((id.c(ibq41n.a(""))))
 			{
-				throw new ibq41ao(110, ibq41n.a("An Id must be specified to Get."));
+				throw new ComponentException(110, ibq41n.a("An Id must be specified to Get."));
 			}
 			ibq41n message = ibq41n.a(ibq41n.a(ibq41n.a(ibq41n.a(bg(), c2()), id), c3()), bw());
 			a(message, 3);
@@ -755,11 +755,11 @@ namespace nsoftware.core
 
 	    internal virtual ibq41n ch(ibq41n component, ibq41n field, int index)
 		{
-			throw new ibq41ao(401, ibq41n.a(ibq41n.a(ibq41n.a(ibq41n.a(ibq41n.a(ibq41n.a(ibq41n.a("The field does not exist: "), component), ibq41n.a(".")), field), ibq41n.a("["))) + index + "]"));
+			throw new ComponentException(401, ibq41n.a(ibq41n.a(ibq41n.a(ibq41n.a(ibq41n.a(ibq41n.a(ibq41n.a("The field does not exist: "), component), ibq41n.a(".")), field), ibq41n.a("["))) + index + "]"));
 		}
 		internal virtual void cg(ibq41n component, ibq41n field, ibq41n value, int index)
 		{
-			throw new ibq41ao(401, ibq41n.a(ibq41n.a(ibq41n.a(ibq41n.a(ibq41n.a(ibq41n.a(ibq41n.a("The field does not exist: "), component), ibq41n.a(".")), field), ibq41n.a("["))) + index + "]"));
+			throw new ComponentException(401, ibq41n.a(ibq41n.a(ibq41n.a(ibq41n.a(ibq41n.a(ibq41n.a(ibq41n.a("The field does not exist: "), component), ibq41n.a(".")), field), ibq41n.a("["))) + index + "]"));
 		}
 
 		void setLinkedField(ibq41ei setting)
@@ -775,7 +775,7 @@ namespace nsoftware.core
 			lkID = setting.e();
 			if ((lastPeriodIndex == -1))
 			{
-				throw new ibq41ao(112, ibq41n.a("Incorrect special field syntax."));
+				throw new ComponentException(112, ibq41n.a("Incorrect special field syntax."));
 			}
 			fromCompName = ibq41n.a(name.a(0, lastPeriodIndex));
 			fromFieldName = ibq41n.a(name.a((lastPeriodIndex + 1)));
@@ -792,7 +792,7 @@ namespace nsoftware.core
 			}
 			catch (System.Exception)
 			{
-				throw new ibq41ao(112, ibq41n.a("Incorrect special field syntax."));
+				throw new ComponentException(112, ibq41n.a("Incorrect special field syntax."));
 			}
 			cg((fromCompName), (fromFieldName), (val), (lkID));
 		}
@@ -809,7 +809,7 @@ namespace nsoftware.core
 			lkID = setting.e();
 			if ((lastPeriodIndex == -1))
 			{
-				throw new ibq41ao(112, ibq41n.a("Incorrect special field syntax."));
+				throw new ComponentException(112, ibq41n.a("Incorrect special field syntax."));
 			}
 			fromCompName = ibq41n.a(val.a(0, lastPeriodIndex));
 			fromFieldName = ibq41n.a(val.a((lastPeriodIndex + 1)));
@@ -832,8 +832,8 @@ namespace nsoftware.core
 			{
 				return dataFound;
 			}
-			ibq41ae tmp = new ibq41ae(null, ibq41n.a(""), ibq41n.a(""), ibq41n.a(""), 0, 0, 2);
-			((ibq41w)tmp).cb((dataFound));
+			ListReferenceField tmp = new ListReferenceField(null, ibq41n.a(""), ibq41n.a(""), ibq41n.a(""), 0, 0, 2);
+			((QBElement)tmp).cb((dataFound));
 			if ((returnOption.c(ibq41n.a("Name"))))
 			{
 				return tmp.a();
@@ -847,14 +847,14 @@ namespace nsoftware.core
 			{
 				if (e is ibq41ea)
 					throw (ibq41ea)e;
-				throw new ibq41ao(112, ibq41n.a("Incorrect special field syntax."));
+				throw new ComponentException(112, ibq41n.a("Incorrect special field syntax."));
 			}
 		}
 
 		public void b(ibq41n name, ibq41n value)
 		{
 			if (!ap(ibq41n.a("3.0")))
-				throw new ibq41ao(752, ibq41n.a("Setting custom fields requires that QBXMLVersion be at least 3.0."));
+				throw new ComponentException(752, ibq41n.a("Setting custom fields requires that QBXMLVersion be at least 3.0."));
 
 			ibq41n lkName;
 
@@ -886,7 +886,7 @@ namespace nsoftware.core
 			ibq41n ownerID = this.dc(idSetting);
 			if ((ownerID == null) || (ownerID.c(ibq41n.a(""))))
 			{
-				throw new ibq41ao(-1, ibq41n.a("You must retreive this object from QuickBooks before setting custom fields."));
+				throw new ComponentException(-1, ibq41n.a("You must retreive this object from QuickBooks before setting custom fields."));
 			}
 			cf_request.f((ownerID));
 			cf_request.au(((b2())));
@@ -1061,7 +1061,7 @@ namespace nsoftware.core
 				}
 				if ((ct >= this.importAttrNames.c()))
 				{
-					throw new ibq41ao(401, ibq41n.a(setting.f(), ibq41n.a(" may not be accessed by a Config query")));
+					throw new ComponentException(401, ibq41n.a(setting.f(), ibq41n.a(" may not be accessed by a Config query")));
 				}
 				return ((ibq41n)(this.importAttrValues.b(ct)));
 			}
@@ -1114,7 +1114,7 @@ namespace nsoftware.core
 					{
 						if ((k[fieldnameRet.a].ag() == 1))
 						{
-							throw new ibq41ao(403, ibq41n.a(ibq41n.a("Read access attempted of write only field "), actual_var));
+							throw new ComponentException(403, ibq41n.a(ibq41n.a("Read access attempted of write only field "), actual_var));
 						}
 						else if ((fieldnameRet.b == PlainField))
 						{
@@ -1122,14 +1122,14 @@ namespace nsoftware.core
 						}
 						else
 						{
-							ibq41ae tempi;
+							ListReferenceField tempi;
 							try
 							{
-							    tempi = (ibq41ae) k[fieldnameRet.a];
+							    tempi = (ListReferenceField) k[fieldnameRet.a];
 							}
 							catch (System.Exception)
 							{
-								throw new ibq41ao(999, ibq41n.a("Error parsing config name."));
+								throw new ComponentException(999, ibq41n.a("Error parsing config name."));
 							}
 							if ((fieldnameRet.b == IdField))
 							{
@@ -1165,7 +1165,7 @@ namespace nsoftware.core
 							if ((reqOnly))
 							{
 								actual_var = ibq41n.a(ibq41n.a("Write access attempted of read only field "), actual_var);
-								throw new ibq41ao(402, actual_var);
+								throw new ComponentException(402, actual_var);
 							}
 						}
 						k[fieldnameRet.a].d(true);
@@ -1175,14 +1175,14 @@ namespace nsoftware.core
 						}
 						else
 						{
-							ibq41ae tempi;
+							ListReferenceField tempi;
 							try
 							{
-							    tempi = (ibq41ae) k[fieldnameRet.a];
+							    tempi = (ListReferenceField) k[fieldnameRet.a];
 							}
 							catch (System.Exception)
 							{
-								throw new ibq41ao(999, ibq41n.a("Error parsing special field name."));
+								throw new ComponentException(999, ibq41n.a("Error parsing special field name."));
 							}
 							if ((fieldnameRet.b == IdField))
 							{
@@ -1241,7 +1241,7 @@ namespace nsoftware.core
 			id = id.a();
 			if ((id.c(ibq41n.a(""))))
 			{
-				throw new ibq41ao(110, ibq41n.a("An Id must be specified to Get."));
+				throw new ComponentException(110, ibq41n.a("An Id must be specified to Get."));
 			}
 			ibq41n ret;
 			if ((m))

@@ -1,6 +1,6 @@
 using System;
 namespace nsoftware.core {
-internal class ibq41a8 : ibq41w {
+internal class ibq41a8 : QBElement {
    protected internal nsoftware.core.j2cs.ibq41n adt;
    protected internal nsoftware.core.j2cs.ibq41n adu;
    protected internal int c;
@@ -39,7 +39,7 @@ internal class ibq41a8 : ibq41w {
     }
     else {
       adt = nsoftware.core.j2cs.ibq41n.a(value.a(0, c));
-      throw new ibq41ao(101, nsoftware.core.j2cs.ibq41n.a("String " + value + " too long. Maximum length: " + c));
+      throw new ComponentException(101, nsoftware.core.j2cs.ibq41n.a("String " + value + " too long. Maximum length: " + c));
     }
   }
 

@@ -71,7 +71,7 @@ namespace nsoftware.core {
             // empty there is rejected too.
             fullName = XmlUtil.d(fullName.a());
             if (fullName.c("")) {
-                throw new ibq41ao(110, ibq41n.a("A full name must be specified to GetByName."));
+                throw new ComponentException(110, ibq41n.a("A full name must be specified to GetByName."));
             }
             ibq41n name = p(fullName);
             // The request is the bg prefix, the query, then the bw suffix, and is sent with
@@ -83,7 +83,7 @@ namespace nsoftware.core {
         public ibq41n ah(ibq41n fullName) {
             fullName = XmlUtil.d(fullName.a());
             if (fullName.c("")) {
-                throw new ibq41ao(110, ibq41n.a("A full name must be specified to GetByName."));
+                throw new ComponentException(110, ibq41n.a("A full name must be specified to GetByName."));
             }
             ibq41n name = p(fullName);
             ibq41n request;

@@ -21,17 +21,17 @@ namespace nsoftware.core
 		
 		protected internal override void c6()
 		{
-			base.k = new ibq41w[12];
+			base.k = new QBElement[12];
 			this.transactionId = new ibq41a8(this, nsoftware.core.j2cs.ibq41n.a(""), nsoftware.core.j2cs.ibq41n.a("Id"), nsoftware.core.j2cs.ibq41n.a(""), 2, 2, 0);
 			this.timeCreated = new ibq41a8(this, nsoftware.core.j2cs.ibq41n.a(""), nsoftware.core.j2cs.ibq41n.a("TimeCreated"), nsoftware.core.j2cs.ibq41n.a("TimeCreated"), 2, 2, 0);
 			this.timeModified = new ibq41a8(this, nsoftware.core.j2cs.ibq41n.a(""), nsoftware.core.j2cs.ibq41n.a("TimeModified"), nsoftware.core.j2cs.ibq41n.a("TimeModified"), 2, 2, 0);
 			this.editSequence = new ibq41a8(this, nsoftware.core.j2cs.ibq41n.a(""), nsoftware.core.j2cs.ibq41n.a("EditSequence"), nsoftware.core.j2cs.ibq41n.a("EditSequence"), 2, 2, 2, 16);
 			this.transactionNumber = new ibq41bp(this, 0, nsoftware.core.j2cs.ibq41n.a("TransactionNumber"), nsoftware.core.j2cs.ibq41n.a("TxnNumber"), 2, 2, 0);
-			this.account = new ibq41ae(this, nsoftware.core.j2cs.ibq41n.a(""), nsoftware.core.j2cs.ibq41n.a("Account"), nsoftware.core.j2cs.ibq41n.a("AccountRef"), 0, 2, 2);
+			this.account = new ListReferenceField(this, nsoftware.core.j2cs.ibq41n.a(""), nsoftware.core.j2cs.ibq41n.a("Account"), nsoftware.core.j2cs.ibq41n.a("AccountRef"), 0, 2, 2);
 			this.transactionDate = new ibq41b7(this, nsoftware.core.j2cs.ibq41n.a(""), nsoftware.core.j2cs.ibq41n.a("TransactionDate"), nsoftware.core.j2cs.ibq41n.a("TxnDate"), 1, 2, 2);
 			this.refNumber = new ibq41a8(this, nsoftware.core.j2cs.ibq41n.a(""), nsoftware.core.j2cs.ibq41n.a("RefNumber"), nsoftware.core.j2cs.ibq41n.a("RefNumber"), 1, 2, 2, 20);
-			this.customer = new ibq41ae(this, nsoftware.core.j2cs.ibq41n.a(""), nsoftware.core.j2cs.ibq41n.a("Customer"), nsoftware.core.j2cs.ibq41n.a("CustomerRef"), 1, 2, 2);
-			this.itemClass = new ibq41ae(this, nsoftware.core.j2cs.ibq41n.a(""), nsoftware.core.j2cs.ibq41n.a("Class"), nsoftware.core.j2cs.ibq41n.a("ClassRef"), 1, 2, 2);
+			this.customer = new ListReferenceField(this, nsoftware.core.j2cs.ibq41n.a(""), nsoftware.core.j2cs.ibq41n.a("Customer"), nsoftware.core.j2cs.ibq41n.a("CustomerRef"), 1, 2, 2);
+			this.itemClass = new ListReferenceField(this, nsoftware.core.j2cs.ibq41n.a(""), nsoftware.core.j2cs.ibq41n.a("Class"), nsoftware.core.j2cs.ibq41n.a("ClassRef"), 1, 2, 2);
 			this.memo = new ibq41a8(this, nsoftware.core.j2cs.ibq41n.a(""), nsoftware.core.j2cs.ibq41n.a("Memo"), nsoftware.core.j2cs.ibq41n.a("Memo"), 1, 2, 2, 4095);
 			this.items = new ibq41eo(this, nsoftware.core.j2cs.ibq41n.a("InventoryAdjustment"), nsoftware.core.j2cs.ibq41n.a("InventoryAdjustment"), 0, 2, 2);
 			base.l = 0;
@@ -86,7 +86,7 @@ namespace nsoftware.core
 		{
 		    if (version.f("1.") != -1)
 			{
-				throw new ibq41ao(999, nsoftware.core.j2cs.ibq41n.a("The AdjustInventory component requires that QBXMLVersion be 2.0 or higher."));
+				throw new ComponentException(999, nsoftware.core.j2cs.ibq41n.a("The AdjustInventory component requires that QBXMLVersion be 2.0 or higher."));
 			}
 			base.ak(version);
 		}
@@ -312,11 +312,11 @@ namespace nsoftware.core
 		private ibq41a8 timeModified;
 		private ibq41a8 editSequence;
 		private ibq41bp transactionNumber;
-		private ibq41ae account;
+		private ListReferenceField account;
 		private ibq41b7 transactionDate;
 		private ibq41a8 refNumber;
-		private ibq41ae customer;
-		private ibq41ae itemClass;
+		private ListReferenceField customer;
+		private ListReferenceField itemClass;
 		private ibq41a8 memo;
 		private ibq41eo items;
 		private int itemsFieldIndex;

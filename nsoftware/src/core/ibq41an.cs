@@ -40,7 +40,7 @@ namespace nsoftware.core {
 			// The table holds exactly 28 fields and its slots are filled in the order below, which
 			// is also the order the fields are walked; adding a field means raising both the array
 			// size and the count kept in l.
-			base.k = new ibq41w[28];
+			base.k = new QBElement[28];
 			base.l = 28;
 			listId = new ibq41a8((object)this, nsoftware.core.j2cs.ibq41n.a(""), nsoftware.core.j2cs.ibq41n.a("Id"
 				), nsoftware.core.j2cs.ibq41n.a("ListID"), 2, 0, 2);
@@ -539,7 +539,7 @@ namespace nsoftware.core {
 		/// </summary>
 		protected internal override void ce(int action) {
 			if (action == 0 && !employeeName.a9() && !salutation.a9() && !firstName.a9() && !middleInitial.a9() && !lastName.a9()) {
-				throw new ibq41ao(201, nsoftware.core.j2cs.ibq41n.a("You must specify an employee name."));
+				throw new ComponentException(201, nsoftware.core.j2cs.ibq41n.a("You must specify an employee name."));
 			}
 		}
 

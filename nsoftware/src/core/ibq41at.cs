@@ -45,7 +45,7 @@ namespace nsoftware.core
 		{
 			if ((value < 0) || (value > b)) 
 			{
-				throw new ibq41ao(104, ibq41n.a(ibq41n.a("Illegal value " + value + " for enumerated field "), ac()));
+				throw new ComponentException(104, ibq41n.a(ibq41n.a("Illegal value " + value + " for enumerated field "), ac()));
 			}
 			d(true);
 			a(value);
@@ -81,13 +81,13 @@ namespace nsoftware.core
 				{
 					// The value is reset to 0 before the error so the field is not left half-set.
 					adx = 0;
-					throw new ibq41ao(104, ibq41n.a(ibq41n.a(ibq41n.a(ibq41n.a("Unrecognized value "), value), ibq41n.a(" in enumerated field ")), ac()));
+					throw new ComponentException(104, ibq41n.a(ibq41n.a(ibq41n.a(ibq41n.a("Unrecognized value "), value), ibq41n.a(" in enumerated field ")), ac()));
 				}
 			}
 			if ((adx < 0) || (adx > b)) 
 			{
 				adx = 0;
-				throw new ibq41ao(104, ibq41n.a(ibq41n.a(ibq41n.a(ibq41n.a("Illegal value "), value), ibq41n.a(" for enumerated field ")), ac()));
+				throw new ComponentException(104, ibq41n.a(ibq41n.a(ibq41n.a(ibq41n.a("Illegal value "), value), ibq41n.a(" for enumerated field ")), ac()));
 			}
 		}
 

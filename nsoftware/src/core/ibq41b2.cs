@@ -71,7 +71,7 @@ namespace nsoftware.core {
             ibq41a2 table = this;
             ibq41cb record = this;
             ibq41ex totals = this;
-            table.k = new ibq41w[43]; table.l = 43;
+            table.k = new QBElement[43]; table.l = 43;
             ue = new ibq41cr(this, 0, j2cs.ibq41n.a("AppliedAmount"), j2cs.ibq41n.a("AppliedAmount"), 2, 2, 0);
             uf = new ibq41cr(this, 0, j2cs.ibq41n.a("BalanceRemaining"), j2cs.ibq41n.a("BalanceRemaining"), 2, 2, 0);
             ug = new ibq41dx(this, false, j2cs.ibq41n.a("IsFinanceCharge"), j2cs.ibq41n.a("IsFinanceCharge"), 2, 2, 2);
@@ -79,7 +79,7 @@ namespace nsoftware.core {
             e = new ibq41b7(this, j2cs.ibq41n.a(""), j2cs.ibq41n.a("SuggestedDiscountDate"), j2cs.ibq41n.a("SuggestedDiscountDate"), 2, 2, 0);
             nn = new LinkedTransactionList(this, j2cs.ibq41n.a("LinkedTxnList"), j2cs.ibq41n.a("LinkedTxn"), 2, 2, 0);
             f = new ibq41dx(this, false, j2cs.ibq41n.a("IsPaid"), j2cs.ibq41n.a("IsPaid"), 2, 2, 0);
-            no = new ibq41ae(this, j2cs.ibq41n.a(""), j2cs.ibq41n.a("Template"), j2cs.ibq41n.a("TemplateRef"), 1, 1, 2);
+            no = new ListReferenceField(this, j2cs.ibq41n.a(""), j2cs.ibq41n.a("Template"), j2cs.ibq41n.a("TemplateRef"), 1, 1, 2);
             g = new ibq41a8(this, j2cs.ibq41n.a(""), j2cs.ibq41n.a("LinkToTxnID"), j2cs.ibq41n.a("LinkToTxnID"), 1, 2, 2);
             h = new ibq41a8(this, j2cs.ibq41n.a(""), j2cs.ibq41n.a("Other"), j2cs.ibq41n.a("Other"), 1, 1, 2);
             i = new ibq41dx(this, false, j2cs.ibq41n.a("IsToBeEmailed"), j2cs.ibq41n.a("IsToBeEmailed"), 1, 1, 2);
@@ -150,7 +150,7 @@ namespace nsoftware.core {
         protected internal override void dd()
         {
             if (!ap(j2cs.ibq41n.a("2.1"))) {
-                throw new ibq41ao(752, j2cs.ibq41n.a("QBXMLVersion must be 2.1 or higher to modify invoices."));
+                throw new ComponentException(752, j2cs.ibq41n.a("QBXMLVersion must be 2.1 or higher to modify invoices."));
             }
         }
 

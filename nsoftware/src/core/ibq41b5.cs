@@ -195,7 +195,7 @@ using nsoftware.core.j2cs;
 		public void g(int value)
 		{
 			if (value < 0 || value > 3) {
-				throw new ibq41ao(104, "Illegal value for ActiveStatus");
+				throw new ComponentException(104, "Illegal value for ActiveStatus");
 			}
 			this.activeStatus=value;
 		}
@@ -403,7 +403,7 @@ using nsoftware.core.j2cs;
 		public void k(int value)
 		{
 			if (value < 0 || value > 3) {
-				throw new ibq41ao(104, "Illegal value for PaidStatus");
+				throw new ComponentException(104, "Illegal value for PaidStatus");
 			}
 			this.paidStatus=value;
 		}
@@ -431,7 +431,7 @@ using nsoftware.core.j2cs;
 		public void f(int value)
 		{
 			if (value < 0 || value >= 12) {
-				throw new ibq41ao(104, "Illegal value for ItemType.");
+				throw new ComponentException(104, "Illegal value for ItemType.");
 			}
 			this.itemType=value;
 		}
@@ -439,10 +439,10 @@ using nsoftware.core.j2cs;
 		public ibq41n c(int index)
 		{
 			if (this.xa==null) {
-				throw new ibq41ao(302, "Array index out of bounds.");
+				throw new ComponentException(302, "Array index out of bounds.");
 			}
 			if (index < 0 || index >= this.wz.c()) {
-				throw new ibq41ao(302, "Array index out of bounds.");
+				throw new ComponentException(302, "Array index out of bounds.");
 			}
 			ibq41n result;
 			result = (ibq41n)this.wz.b(index);
@@ -452,10 +452,10 @@ using nsoftware.core.j2cs;
 		public ibq41n d(int index)
 		{
 			if (this.xa==null) {
-				throw new ibq41ao(302, "Array index out of bounds.");
+				throw new ComponentException(302, "Array index out of bounds.");
 			}
 			if (index < 0 || index >= this.xa.c()) {
-				throw new ibq41ao(302, "Array index out of bounds.");
+				throw new ComponentException(302, "Array index out of bounds.");
 			}
 			ibq41n result;
 			result = (ibq41n)this.xa.b(index);
@@ -486,23 +486,23 @@ using nsoftware.core.j2cs;
 		{
 			switch (this.wa) {
 				case 0:
-					throw new ibq41ao(201, "QueryType must be specified prior to search.");
+					throw new ComponentException(201, "QueryType must be specified prior to search.");
 				case 22:
 					if (!ap("4.0"))
-						throw new ibq41ao(752, "QBXMLVersion must be 4.0 or greater for a Price Level search.");
+						throw new ComponentException(752, "QBXMLVersion must be 4.0 or greater for a Price Level search.");
 					break;
 				case 14:
 					if (!ap("2.1"))
-						throw new ibq41ao(752, "QBXMLVersion must be 2.1 or greater for a Sales Order search.");
+						throw new ComponentException(752, "QBXMLVersion must be 2.1 or greater for a Sales Order search.");
 					break;
 				case 20:
 				case 21:
 					if (!ap("2.0"))
-						throw new ibq41ao(752,"QBXMLVersion must be 2.0 or greater for this QueryType.");
+						throw new ComponentException(752,"QBXMLVersion must be 2.0 or greater for this QueryType.");
 					break;
 				case 16:
 					if (!ap("1.1"))
-						throw new ibq41ao(752, "QBXMLVersion must be 1.1 or greater for this QueryType.");
+						throw new ComponentException(752, "QBXMLVersion must be 1.1 or greater for this QueryType.");
 					break;
 				case 15:
 				case 17:
@@ -815,7 +815,7 @@ using nsoftware.core.j2cs;
 			}
 			if (wa == 12 || wa == 1) {
 				if (totalBalanceMinimum != 0 && totalBalanceMaximum != 0)
-					throw new ibq41ao(501, "Only one of TotalBalanceMinimum and TotalBalanceMaximum may be specified");
+					throw new ComponentException(501, "Only one of TotalBalanceMinimum and TotalBalanceMaximum may be specified");
 				if (totalBalanceMinimum != 0)
 					filter = filter + "<TotalBalanceFilter><Operator>GreaterThanEqual</Operator><Amount>" + formatAmount(totalBalanceMinimum) + "</Amount></TotalBalanceFilter>";
 				if (totalBalanceMaximum != 0)
@@ -829,7 +829,7 @@ using nsoftware.core.j2cs;
 			ibq41n filter = "";
 			if (!refNumber.c("")) {
 				if (refNumberCaseSensitive && !ap("4.0"))
-					throw new ibq41ao(752, "QBXMLVersion must be 4.0 or greater to use case-sensitive reference numbers.");
+					throw new ComponentException(752, "QBXMLVersion must be 4.0 or greater to use case-sensitive reference numbers.");
 				filter = filter + (refNumberCaseSensitive ? "<RefNumberCaseSensitive>" : "<RefNumber>");
 				filter = filter + XmlUtil.d(refNumber);
 				filter = filter + (refNumberCaseSensitive ? "</RefNumberCaseSensitive>" : "</RefNumber>");
@@ -848,7 +848,7 @@ using nsoftware.core.j2cs;
 					filter = filter + "<EntityFilter><FullName>" + XmlUtil.d(entityName) + "</FullName></EntityFilter>";
 				if (!entityId.c("")) {
 					if (!ap("2.0"))
-						throw new ibq41ao(752, "QBXMLVersion must be 2.0 or greater to search by EntityId.");
+						throw new ComponentException(752, "QBXMLVersion must be 2.0 or greater to search by EntityId.");
 					filter = filter + "<EntityFilter><ListID>" + XmlUtil.d(entityId) + "</ListID></EntityFilter>";
 				}
 				if (!accountName.c(""))
@@ -955,19 +955,19 @@ using nsoftware.core.j2cs;
 		public void q()
 		{
 			if (le.k().c("") && base.m.c("")) { 
-				throw new ibq41ao(999, "You must open a persistant connection before calling this method.");
+				throw new ComponentException(999, "You must open a persistant connection before calling this method.");
 			}
 
 			if (at() <= 0)
-				throw new ibq41ao(201, "No results left to retrieve.");
+				throw new ComponentException(201, "No results left to retrieve.");
 			if (!ap("5.0"))
-				throw new ibq41ao(752, "QBXMLVersion must be at least 5.0 to use this feature.");
+				throw new ComponentException(752, "QBXMLVersion must be at least 5.0 to use this feature.");
 			if (!iterateResults)
-				throw new ibq41ao(201, "You must set the IterateResults configuration setting to True to use this feature.");
+				throw new ComponentException(201, "You must set the IterateResults configuration setting to True to use this feature.");
 			if (this.wa == 0)
-				throw new ibq41ao(201, "QueryType must be specified prior to search.");
+				throw new ComponentException(201, "QueryType must be specified prior to search.");
 			if (this.wa == 2 || this.wa == 10 || this.wa == 19 || (this.wa >= 22 && this.wa <= 31))
-				throw new ibq41ao(201, "This QueryType does not support Iterator Queries.");
+				throw new ComponentException(201, "This QueryType does not support Iterator Queries.");
 			ibq41n request = bg();
 			request = request + "<" + getRequestName();
 			request = request + " iterator=\"Continue\" iteratorID=\"";
@@ -1094,7 +1094,7 @@ using nsoftware.core.j2cs;
 					{
 						if (capturingId)
 						{
-							error = new ibq41ao(901, "Internal Error: Failed to find ID.");
+							error = new ComponentException(901, "Internal Error: Failed to find ID.");
 						}
 						c.d(buffer.c());
 						waitingForElement = true;
@@ -1185,7 +1185,7 @@ using nsoftware.core.j2cs;
 				} 
 				catch(Exception)
 				{
-					throw new ibq41ao(901,"XML Parser Error in Search.","");
+					throw new ComponentException(901,"XML Parser Error in Search.","");
 				}
 				
 				if (status == 0) {

@@ -34,7 +34,7 @@ using System.Runtime.CompilerServices;
 		protected internal override void c6()
 		{
 			((ibq41a2) this).l = (checked((short) 16));
-			((ibq41a2) this).k = new ibq41w[(checked((int) (unchecked((uint) ((ibq41a2) this).l))))];
+			((ibq41a2) this).k = new QBElement[(checked((int) (unchecked((uint) ((ibq41a2) this).l))))];
 			checked
 			{
 				int index = default(int);

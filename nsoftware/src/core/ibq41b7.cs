@@ -78,7 +78,7 @@ namespace nsoftware.core
 		{
 			if (value == null) 
 			{
-				throw new ibq41ao(103, ibq41n.a("Bad date format. Dates may be YYYY-MM-DD."));
+				throw new ComponentException(103, ibq41n.a("Bad date format. Dates may be YYYY-MM-DD."));
 			}
 			// Input equal to the current stored value skips normalisation and validation.
 			if (!value.c(ibq41n.a(adu))) 
@@ -126,7 +126,7 @@ namespace nsoftware.core
 				}
 				if (!valid) 
 				{
-					throw new ibq41ao(103, ibq41n.a(ibq41n.a(ibq41n.a("Bad date format "), value), ibq41n.a(". Dates may be YYYY-MM-DD.")));
+					throw new ComponentException(103, ibq41n.a(ibq41n.a(ibq41n.a("Bad date format "), value), ibq41n.a(". Dates may be YYYY-MM-DD.")));
 				}
 			}
 			adt = value;

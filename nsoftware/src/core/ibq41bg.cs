@@ -7,7 +7,7 @@ internal class ibq41bg : ibq41cb
 	internal ibq41dx isManuallyClosed;
 	internal ibq41dx isFullyInvoiced;
 	internal ibq41a8 poNumber;
-	internal ibq41ae terms;
+	internal ListReferenceField terms;
 	internal ibq41cr totalAmount;
 
 	internal override ibq41n c1()
@@ -31,17 +31,17 @@ internal class ibq41bg : ibq41cb
 	protected internal override void c6()
 	{
 		base.c6();
-		((ibq41a2)this).k = new ibq41w[35];
+		((ibq41a2)this).k = new QBElement[35];
 		((ibq41a2)this).l = 35;
-		base.f = new ibq41ae(this, ibq41n.a(""), ibq41n.a("Customer"), ibq41n.a("CustomerRef"), 0, 1, 2);
+		base.f = new ListReferenceField(this, ibq41n.a(""), ibq41n.a("Customer"), ibq41n.a("CustomerRef"), 0, 1, 2);
 		this.isManuallyClosed = new ibq41dx(this, false, ibq41n.a("IsManuallyClosed"), ibq41n.a("IsManuallyClosed"), 1, 1, 2);
 		this.isFullyInvoiced = new ibq41dx(this, false, ibq41n.a("IsFullyInvoiced"), ibq41n.a("IsFullyInvoiced"), 2, 2, 0);
 		this.poNumber = new ibq41a8(this, ibq41n.a(""), ibq41n.a("PONumber"), ibq41n.a("PONumber"), 1, 1, 2);
-		this.terms = new ibq41ae(this, ibq41n.a(""), ibq41n.a("Terms"), ibq41n.a("TermsRef"), 1, 1, 2);
+		this.terms = new ListReferenceField(this, ibq41n.a(""), ibq41n.a("Terms"), ibq41n.a("TermsRef"), 1, 1, 2);
 		this.totalAmount = new ibq41cr(this, 0, ibq41n.a("Amount"), ibq41n.a("TotalAmount"), 2, 2, 0);
 		this.nn = new LinkedTransactionList(this, ibq41n.a("LinkedTxnList"), ibq41n.a("LinkedTxn"), 2, 2, 0);
 		((ibq41e5)this).a = new SalesOrderLineItems(this, ibq41n.a("Items"), ibq41n.a("Items Tag Undefined"), 0, 0, 2);
-		this.no = new ibq41ae(this, ibq41n.a(""), ibq41n.a("Template"), ibq41n.a("TemplateRef"), 1, 1, 2);
+		this.no = new ListReferenceField(this, ibq41n.a(""), ibq41n.a("Template"), ibq41n.a("TemplateRef"), 1, 1, 2);
 		((ibq41e5)this).a.c(ibq41n.a("SalesOrderLine"));
 		((ibq41e5)this).a.d(ibq41n.a("SalesOrderLineGroup"));
 		this.no.p(ibq41n.a("3.0"));
@@ -102,7 +102,7 @@ internal class ibq41bg : ibq41cb
 	{
 		if (!this.ap(ibq41n.a("3.0")))
 		{
-			throw new ibq41ao(752, ibq41n.a("QBXMLVersion must be 3.0 or higher to modify Sales Orders."));
+			throw new ComponentException(752, ibq41n.a("QBXMLVersion must be 3.0 or higher to modify Sales Orders."));
 		}
 	}
 
@@ -112,7 +112,7 @@ internal class ibq41bg : ibq41cb
 		long twoZeroIndex = version.f("2.0");
 		if (oneIndex != -1 && twoZeroIndex != -1)
 		{
-			throw new ibq41ao(999, ibq41n.a("The SalesOrder component requires that QBXMLVersion be 2.1 or higher."));
+			throw new ComponentException(999, ibq41n.a("The SalesOrder component requires that QBXMLVersion be 2.1 or higher."));
 		}
 		base.ak(version);
 	}

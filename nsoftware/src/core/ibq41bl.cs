@@ -28,7 +28,7 @@ namespace nsoftware.core
 			f.p(nsoftware.core.j2cs.ibq41n.a("5.0"));
 			g.p(nsoftware.core.j2cs.ibq41n.a("5.0"));
 
-			base.a = new ibq41w[7];
+			base.a = new QBElement[7];
 			pv = 7;
 
 			base.a[0] = ry;
@@ -72,13 +72,13 @@ namespace nsoftware.core
 					}
 					else
 					{
-						throw new ibq41ao(999, nsoftware.core.j2cs.ibq41n.a("Internal error: IntField not where it was expected."));
+						throw new ComponentException(999, nsoftware.core.j2cs.ibq41n.a("Internal error: IntField not where it was expected."));
 					}
 					return;
 				}
 			}
 
-			throw new ibq41ao(211, nsoftware.core.j2cs.ibq41n.a("Unsupported field: "), fieldName);
+			throw new ComponentException(211, nsoftware.core.j2cs.ibq41n.a("Unsupported field: "), fieldName);
 		}
 		internal int a()
 		{

@@ -4,7 +4,7 @@ namespace  nsoftware.core {
 // This class handles the IsAutoApply element of a ReceivePayment. It will be an elem outside
 // outside of the aggregate (also, IsAutoApply isn't really an element of the request at all, it's
 // only the value of the ApplyTo element)
-internal class ibq41bo :ibq41w 
+internal class ibq41bo :QBElement 
 {
 	private ibq41db receivePayment;
 	public ibq41bo(ibq41db owner) {
@@ -50,12 +50,12 @@ internal class ibq41bo :ibq41w
 				break;
 			case 2 :
 				if (receivePayment.appliedToTransactionDetails.c("")) {
-					throw new ibq41ao(141, nsoftware.core.j2cs.ibq41n.a("You must set AppliedToTransactionDetails to do a custom ReceivePayment."));
+					throw new ComponentException(141, nsoftware.core.j2cs.ibq41n.a("You must set AppliedToTransactionDetails to do a custom ReceivePayment."));
 				}
 				result= receivePayment.appliedToTransactionDetails;
 				break;
 			default :
-				throw new ibq41ao(999, nsoftware.core.j2cs.ibq41n.a("Bad value for ApplyTo."));
+				throw new ComponentException(999, nsoftware.core.j2cs.ibq41n.a("Bad value for ApplyTo."));
 		}
 		return result;
 	}

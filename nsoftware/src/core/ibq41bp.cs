@@ -6,7 +6,7 @@ namespace nsoftware.core
 	/// <summary>
 	/// Integer field held as an int; changed means the value differs from the construction default.
 	/// </summary>
-	internal class ibq41bp : ibq41w
+	internal class ibq41bp : QBElement
 	{
 		protected internal int adx;
 
@@ -46,7 +46,7 @@ namespace nsoftware.core
 			}
 			catch (System.Exception)
 			{
-				throw new ibq41ao(105, ibq41n.a(ibq41n.a("Failure to parse integer "), value));
+				throw new ComponentException(105, ibq41n.a(ibq41n.a("Failure to parse integer "), value));
 			}
 			adx = parsed;
 		}

@@ -15,7 +15,7 @@ internal class ibq41bt : ibq41a8 {
   /// </summary>
   internal override void ab (nsoftware.core.j2cs.ibq41n value) {
     if (value == null) {
-      throw new ibq41ao(102);
+      throw new ComponentException(102);
     }
     if (ab()) {
       adt = value.a();
@@ -25,7 +25,7 @@ internal class ibq41bt : ibq41a8 {
         nsoftware.core.j2cs.ibq41n trimmed = value.a();
         // Under 10 characters fails at once, before either pattern is tried.
         if (trimmed.b() < 10) {
-          throw new ibq41ao(102);
+          throw new ComponentException(102);
         }
         if (trimmed.b() != 10) {
           valid = false;
@@ -53,7 +53,7 @@ internal class ibq41bt : ibq41a8 {
           }
         }
         if (!valid) {
-          throw new ibq41ao(102);
+          throw new ComponentException(102);
         }
       }
       // The untrimmed value is stored even though only the trimmed form was checked.

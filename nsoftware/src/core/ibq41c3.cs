@@ -5,9 +5,9 @@ namespace nsoftware.core  {
 internal class ibq41c3 : ibq41cb
 {
 	internal ibq41cr totalAmount;
-	internal ibq41ae depositToAccount;
+	internal ListReferenceField depositToAccount;
 	internal ibq41a8 checkNumber;
-	internal ibq41ae paymentMethod;
+	internal ListReferenceField paymentMethod;
 	internal ibq41dx isPending;
 	internal CreditCardTxnInfo creditCardTxnInfo;
 
@@ -32,17 +32,17 @@ internal class ibq41c3 : ibq41cb
 	protected internal override void c6()
 	{
 		base.c6();
-		((ibq41a2)this).k = new ibq41w[35];
+		((ibq41a2)this).k = new QBElement[35];
 		((ibq41a2)this).l = 35;
-		base.f = new ibq41ae(this, ibq41n.a(""), ibq41n.a("Customer"), ibq41n.a("CustomerRef"), 1, 1, 2);
+		base.f = new ListReferenceField(this, ibq41n.a(""), ibq41n.a("Customer"), ibq41n.a("CustomerRef"), 1, 1, 2);
 		this.totalAmount = new ibq41cr(this, 0, ibq41n.a("TotalAmount"), ibq41n.a("TotalAmount"), 2, 2, 0);
-		this.depositToAccount = new ibq41ae(this, ibq41n.a(""), ibq41n.a("DepositToAccount"), ibq41n.a("DepositToAccountRef"), 1, 1, 2);
+		this.depositToAccount = new ListReferenceField(this, ibq41n.a(""), ibq41n.a("DepositToAccount"), ibq41n.a("DepositToAccountRef"), 1, 1, 2);
 		this.checkNumber = new ibq41a8(this, ibq41n.a(""), ibq41n.a("CheckNumber"), ibq41n.a("CheckNumber"), 1, 1, 2, 25);
-		this.paymentMethod = new ibq41ae(this, ibq41n.a(""), ibq41n.a("PaymentMethod"), ibq41n.a("PaymentMethodRef"), 1, 1, 2);
+		this.paymentMethod = new ListReferenceField(this, ibq41n.a(""), ibq41n.a("PaymentMethod"), ibq41n.a("PaymentMethodRef"), 1, 1, 2);
 		this.isPending = new ibq41dx(this, false, ibq41n.a("IsPending"), ibq41n.a("IsPending"), 1, 1, 2);
 		((ibq41e5)this).a = new SalesLineItems(this, ibq41n.a("Items"), ibq41n.a("Items Tag Undefined"), 0, 0, 2);
 		this.creditCardTxnInfo = new CreditCardTxnInfo(this, ibq41n.a("CreditCardTxnInfo"), ibq41n.a("CreditCardTxnInfo"), 1, 2, 2);
-		this.no = new ibq41ae(this, ibq41n.a(""), ibq41n.a("Template"), ibq41n.a("TemplateRef"), 1, 1, 2);
+		this.no = new ListReferenceField(this, ibq41n.a(""), ibq41n.a("Template"), ibq41n.a("TemplateRef"), 1, 1, 2);
 		this.creditCardTxnInfo.p(ibq41n.a("4.1"));
 		this.creditCardTxnInfo.ad();
 		this.creditCardTxnInfo.o(ibq41n.a("EXCLUDE"));
@@ -221,7 +221,7 @@ internal class ibq41c3 : ibq41cb
 	{
 		if (!this.ap(ibq41n.a("5.0")))
 		{
-			throw new ibq41ao(752, ibq41n.a("QBXMLVersion must be 5.0 or higher to modify Sales Receipts."));
+			throw new ComponentException(752, ibq41n.a("QBXMLVersion must be 5.0 or higher to modify Sales Receipts."));
 		}
 	}
 }

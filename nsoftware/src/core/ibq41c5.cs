@@ -82,7 +82,7 @@ namespace nsoftware.core {
             "<OwnerID>0</OwnerID>"));
             if (ri.c(
             "")) {
-                throw new ibq41ao(999, ibq41n.a(
+                throw new ComponentException(999, ibq41n.a(
                 "Field name cannot be empty."));
             }
             request = ibq41n.a(request, ibq41n.a(ibq41n.a(ibq41n.a(

@@ -60,7 +60,7 @@ namespace nsoftware.core
 		{
 			if (e(index, nsoftware.core.j2cs.ibq41n.a("CustomPrice")).c("") && e(index, nsoftware.core.j2cs.ibq41n.a("CustomPricePercent")).c("") && e(index, nsoftware.core.j2cs.ibq41n.a("AdjustPercentage")).c(""))
 			{
-				throw new ibq41ao(201, nsoftware.core.j2cs.ibq41n.a("You must set either ItemCustomPrice or ItemCustomPricePercent for the item at index " + index + "."));
+				throw new ComponentException(201, nsoftware.core.j2cs.ibq41n.a("You must set either ItemCustomPrice or ItemCustomPricePercent for the item at index " + index + "."));
 			}
 			nsoftware.core.j2cs.ibq41n includes = base.b5(index, format);
 			return includes;

@@ -32,15 +32,15 @@ namespace nsoftware.core {
         internal ibq41b7 qy;
         internal ibq41ar qz;
         internal ibq41ar ra;
-        internal ibq41ae rb;
-        internal ibq41ae rc;
-        internal ibq41ae ah;
-        internal ibq41ae ai;
-        internal ibq41ae aj;
-        internal ibq41ae rd;
-        internal ibq41ae al;
-        internal ibq41ae re;
-        internal ibq41ae rf;
+        internal ListReferenceField rb;
+        internal ListReferenceField rc;
+        internal ListReferenceField ah;
+        internal ListReferenceField ai;
+        internal ListReferenceField aj;
+        internal ListReferenceField rd;
+        internal ListReferenceField al;
+        internal ListReferenceField re;
+        internal ListReferenceField rf;
         internal ibq41dx rg;
         internal ibq41at rh;
         internal CreditCardInfoAggregate aq;
@@ -53,7 +53,7 @@ namespace nsoftware.core {
             return result;
         }
         protected internal override void c6() {
-            base.k = new ibq41w[
+            base.k = new QBElement[
             44];
             base.l = 
             44;
@@ -110,7 +110,7 @@ namespace nsoftware.core {
             base.k[
             4] = qa;
             aj = 
-            new ibq41ae(this, ibq41n.a(
+            new ListReferenceField(this, ibq41n.a(
             ""), ibq41n.a(
             "Parent"), ibq41n.a(
             "ParentRef"), 
@@ -296,7 +296,7 @@ namespace nsoftware.core {
             base.k[
             21] = qo;
             rd = 
-            new ibq41ae(this, ibq41n.a(
+            new ListReferenceField(this, ibq41n.a(
             ""), ibq41n.a(
             "CustomerType"), ibq41n.a(
             "CustomerTypeRef"), 
@@ -308,7 +308,7 @@ namespace nsoftware.core {
             rd.q(ibq41n.a(
             "3.0"));
             al = 
-            new ibq41ae(this, ibq41n.a(
+            new ListReferenceField(this, ibq41n.a(
             ""), ibq41n.a(
             "Terms"), ibq41n.a(
             "TermsRef"), 
@@ -320,7 +320,7 @@ namespace nsoftware.core {
             al.q(ibq41n.a(
             "3.0"));
             re = 
-            new ibq41ae(this, ibq41n.a(
+            new ListReferenceField(this, ibq41n.a(
             ""), ibq41n.a(
             "SalesRep"), ibq41n.a(
             "SalesRepRef"), 
@@ -372,7 +372,7 @@ namespace nsoftware.core {
             base.k[
             28] = qt;
             ah = 
-            new ibq41ae(this, ibq41n.a(
+            new ListReferenceField(this, ibq41n.a(
             ""), ibq41n.a(
             "TaxCode"), ibq41n.a(
             "SalesTaxCodeRef"), 
@@ -386,7 +386,7 @@ namespace nsoftware.core {
             ah.q(ibq41n.a(
             "3.0"));
             ai = 
-            new ibq41ae(this, ibq41n.a(
+            new ListReferenceField(this, ibq41n.a(
             ""), ibq41n.a(
             "TaxItem"), ibq41n.a(
             "ItemSalesTaxRef"), 
@@ -434,7 +434,7 @@ namespace nsoftware.core {
             base.k[
             33] = qu;
             rc = 
-            new ibq41ae(this, ibq41n.a(
+            new ListReferenceField(this, ibq41n.a(
             ""), ibq41n.a(
             "PriceLevel"), ibq41n.a(
             "PriceLevelRef"), 
@@ -529,7 +529,7 @@ namespace nsoftware.core {
             qh.q(ibq41n.a(
             "3.0"));
             rb = 
-            new ibq41ae(this, ibq41n.a(
+            new ListReferenceField(this, ibq41n.a(
             ""), ibq41n.a(
             "JobType"), ibq41n.a(
             "JobTypeRef"), 
@@ -558,7 +558,7 @@ namespace nsoftware.core {
             1, 
             2);
             rf = 
-            new ibq41ae(this, ibq41n.a(
+            new ListReferenceField(this, ibq41n.a(
             ""), ibq41n.a(
             "PreferredPaymentMethodRef"), ibq41n.a(
             "PreferredPaymentMethodRef"), 

@@ -20,18 +20,18 @@ using System.Runtime.CompilerServices;
 				pd = new ibq41b7(this, ibq41n.a(""), ibq41n.a("DueDate"), ibq41n.a("DueDate"), 1, 1, 2);
 				pe = new ibq41ar(this, ibq41n.a(""), ibq41n.a("ShippingAddress"), ibq41n.a("ShipAddress"), 1, 1, 2);
 				pf = new ibq41ar(this, ibq41n.a(""), ibq41n.a("BillingAddress"), ibq41n.a("BillAddress"), 1, 1, 2);
-				pg = new ibq41ae(this, ibq41n.a(""), ibq41n.a("ShipMethod"), ibq41n.a("ShipMethodRef"), 1, 1, 2);
+				pg = new ListReferenceField(this, ibq41n.a(""), ibq41n.a("ShipMethod"), ibq41n.a("ShipMethodRef"), 1, 1, 2);
 				ph = new ibq41cr(this, (short) 0, ibq41n.a("Subtotal"), ibq41n.a("Subtotal"), 2, 2, 0);
 				pj = new ibq41cr(this, (short) 0, ibq41n.a("SalesTaxTotal"), ibq41n.a("SalesTaxTotal"), 2, 2, 0);
-				pi = new ibq41ae(this, ibq41n.a(""), ibq41n.a("TaxItem"), ibq41n.a("ItemSalesTaxRef"), 1, 1, 2);
+				pi = new ListReferenceField(this, ibq41n.a(""), ibq41n.a("TaxItem"), ibq41n.a("ItemSalesTaxRef"), 1, 1, 2);
 				pk = new ibq41a8(this, ibq41n.a(""), ibq41n.a("Memo"), ibq41n.a("Memo"), 1, 1, 2, 4095);
-				pl = new ibq41ae(this, ibq41n.a(""), ibq41n.a("CustomerMessage"), ibq41n.a("CustomerMsgRef"), 1, 1, 2);
+				pl = new ListReferenceField(this, ibq41n.a(""), ibq41n.a("CustomerMessage"), ibq41n.a("CustomerMsgRef"), 1, 1, 2);
 				pm = new ibq41dx(this, false, ibq41n.a("IsToBePrinted"), ibq41n.a("IsToBePrinted"), 1, 1, 2);
-				pn = new ibq41ae(this, ibq41n.a(""), ibq41n.a("SalesRep"), ibq41n.a("SalesRepRef"), 1, 1, 2);
-				po = new ibq41ae(this, ibq41n.a(""), ibq41n.a("CustomerSalesTax"), ibq41n.a("CustomerSalesTaxCodeRef"), 1, 1, 2);
+				pn = new ListReferenceField(this, ibq41n.a(""), ibq41n.a("SalesRep"), ibq41n.a("SalesRepRef"), 1, 1, 2);
+				po = new ListReferenceField(this, ibq41n.a(""), ibq41n.a("CustomerSalesTax"), ibq41n.a("CustomerSalesTaxCodeRef"), 1, 1, 2);
 				pp = new ibq41a1(this, (short) 0, ibq41n.a("SalesTaxPercentage"), ibq41n.a("SalesTaxPercentage"), 2, 2, 2);
 				pq = new ibq41a8(this, ibq41n.a(""), ibq41n.a("FOB"), ibq41n.a("FOB"), 1, 1, 2, 13);
-				pr = new ibq41ae(this, ibq41n.a(""), ibq41n.a("Class"), ibq41n.a("ClassRef"), 1, 1, 2);
+				pr = new ListReferenceField(this, ibq41n.a(""), ibq41n.a("Class"), ibq41n.a("ClassRef"), 1, 1, 2);
 				((ibq41ex) this).b = new ibq41cr(this, (short) 0, ibq41n.a("Tax1Total"), ibq41n.a("Tax1Total"), 1, 1, 2);
 				nb = new ibq41cr(this, (short) 0, ibq41n.a("Tax2Total"), ibq41n.a("Tax2Total"), 1, 1, 2);
 				((ibq41ex) this).d = new ibq41a8(this, ibq41n.a(""), ibq41n.a("ExchangeRate"), ibq41n.a("ExchangeRate"), 1, 1, 2);
@@ -275,7 +275,7 @@ using System.Runtime.CompilerServices;
 
 		internal ibq41a8 e;
 
-		internal ibq41ae f;
+		internal ListReferenceField f;
 
 		internal ibq41a8 g;
 
@@ -289,28 +289,28 @@ using System.Runtime.CompilerServices;
 
 		internal ibq41ar pf;
 
-		internal ibq41ae pg;
+		internal ListReferenceField pg;
 
 		internal ibq41cr ph;
 
-		internal ibq41ae pi;
+		internal ListReferenceField pi;
 
 		internal ibq41cr pj;
 
 		internal ibq41a8 pk;
 
-		internal ibq41ae pl;
+		internal ListReferenceField pl;
 
 		internal ibq41dx pm;
 
-		internal ibq41ae pn;
+		internal ListReferenceField pn;
 
-		internal ibq41ae po;
+		internal ListReferenceField po;
 
 		internal ibq41a1 pp;
 
 		internal ibq41a8 pq;
 
-		internal ibq41ae pr;
+		internal ListReferenceField pr;
 	}
 }

@@ -39,7 +39,7 @@ namespace nsoftware.core {
             int sum = a(text);
             j2cs.ibq41n computed = j2cs.ibq41n.a("" + (sum));
             if (!computed.c(j2cs.ibq41n.a(expected))) {
-                throw new ibq41ao(999, j2cs.ibq41n.a("Checksum mismatch."));
+                throw new ComponentException(999, j2cs.ibq41n.a("Checksum mismatch."));
             }
         }
 

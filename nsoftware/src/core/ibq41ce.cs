@@ -25,18 +25,18 @@ namespace nsoftware.core
 		internal ibq41a8 timeModifiedField;
 		internal ibq41a8 editSequenceField;
 		internal ibq41a8 nameField;
-		internal ibq41ae parentField;
-		internal ibq41ae salesTaxCodeField;
+		internal ListReferenceField parentField;
+		internal ListReferenceField salesTaxCodeField;
 		internal ibq41a8 descriptionField;
 		internal ibq41cr priceField;
 		internal ibq41a1 pricePercentField;
-		internal ibq41ae accountField;
+		internal ListReferenceField accountField;
 		internal ibq41a8 purchaseDescriptionField;
 		internal ibq41cr purchaseCostField;
-		internal ibq41ae cogsAccountField;
-		internal ibq41ae expenseAccountField;
-		internal ibq41ae preferredVendorField;
-		internal ibq41ae assetAccountField;
+		internal ListReferenceField cogsAccountField;
+		internal ListReferenceField expenseAccountField;
+		internal ListReferenceField preferredVendorField;
+		internal ListReferenceField assetAccountField;
 		internal ibq41a1 reorderPointField;
 		internal ibq41a1 quantityOnHandField;
 		internal ibq41cr totalValueField;
@@ -46,7 +46,7 @@ namespace nsoftware.core
 
 		// Fields written inside the SalesOrPurchase / SalesAndPurchase block, and its tag ("" when
 		// the type has none).
-		private ibq41w[] blockFields = new ibq41w[0];
+		private QBElement[] blockFields = new QBElement[0];
 		private string blockTag = "";
 
 		public ibq41ce(object parent, object component) : base(component)
@@ -68,18 +68,18 @@ namespace nsoftware.core
 			timeModifiedField = new ibq41a8(this, ibq41n.a(""), ibq41n.a("TimeModified"), ibq41n.a("TimeModified"), 2, 2, 0);
 			editSequenceField = new ibq41a8(this, ibq41n.a(""), ibq41n.a("EditSequence"), ibq41n.a("EditSequence"), 2, 0, 2, 16);
 			nameField = new ibq41a8(this, ibq41n.a(""), ibq41n.a("ItemName"), ibq41n.a("Name"), 0, 1, 2, 31);
-			parentField = new ibq41ae(this, ibq41n.a(""), ibq41n.a("Parent"), ibq41n.a("ParentRef"), 1, 1, 2);
-			salesTaxCodeField = new ibq41ae(this, ibq41n.a(""), ibq41n.a("SalesTaxCode"), ibq41n.a("SalesTaxCodeRef"), 1, 1, 2);
+			parentField = new ListReferenceField(this, ibq41n.a(""), ibq41n.a("Parent"), ibq41n.a("ParentRef"), 1, 1, 2);
+			salesTaxCodeField = new ListReferenceField(this, ibq41n.a(""), ibq41n.a("SalesTaxCode"), ibq41n.a("SalesTaxCodeRef"), 1, 1, 2);
 			descriptionField = new ibq41a8(this, ibq41n.a(""), ibq41n.a("Description"), ibq41n.a("Desc"), 1, 1, 2, 4095);
 			priceField = new ibq41cr(this, 0, ibq41n.a("Price"), ibq41n.a("Price"), 1, 1, 2);
 			pricePercentField = new ibq41a1(this, 0, ibq41n.a("PricePercent"), ibq41n.a("PricePercent"), 1, 1, 2);
-			accountField = new ibq41ae(this, ibq41n.a(""), ibq41n.a("Account"), ibq41n.a("AccountRef"), 1, 1, 2);
+			accountField = new ListReferenceField(this, ibq41n.a(""), ibq41n.a("Account"), ibq41n.a("AccountRef"), 1, 1, 2);
 			purchaseDescriptionField = new ibq41a8(this, ibq41n.a(""), ibq41n.a("PurchaseDescription"), ibq41n.a("PurchaseDesc"), 1, 1, 2, 4095);
 			purchaseCostField = new ibq41cr(this, 0, ibq41n.a("PurchaseCost"), ibq41n.a("PurchaseCost"), 1, 1, 2);
-			cogsAccountField = new ibq41ae(this, ibq41n.a(""), ibq41n.a("PurchaseCOGSAccount"), ibq41n.a("COGSAccountRef"), 1, 1, 2);
-			expenseAccountField = new ibq41ae(this, ibq41n.a(""), ibq41n.a("PurchaseExpenseAccount"), ibq41n.a("ExpenseAccountRef"), 1, 1, 2);
-			preferredVendorField = new ibq41ae(this, ibq41n.a(""), ibq41n.a("PurchasePreferredVendor"), ibq41n.a("PrefVendorRef"), 1, 1, 2);
-			assetAccountField = new ibq41ae(this, ibq41n.a(""), ibq41n.a("PurchaseAssetAccount"), ibq41n.a("AssetAccountRef"), 1, 1, 2);
+			cogsAccountField = new ListReferenceField(this, ibq41n.a(""), ibq41n.a("PurchaseCOGSAccount"), ibq41n.a("COGSAccountRef"), 1, 1, 2);
+			expenseAccountField = new ListReferenceField(this, ibq41n.a(""), ibq41n.a("PurchaseExpenseAccount"), ibq41n.a("ExpenseAccountRef"), 1, 1, 2);
+			preferredVendorField = new ListReferenceField(this, ibq41n.a(""), ibq41n.a("PurchasePreferredVendor"), ibq41n.a("PrefVendorRef"), 1, 1, 2);
+			assetAccountField = new ListReferenceField(this, ibq41n.a(""), ibq41n.a("PurchaseAssetAccount"), ibq41n.a("AssetAccountRef"), 1, 1, 2);
 			reorderPointField = new ibq41a1(this, 0, ibq41n.a("InventoryReorderPoint"), ibq41n.a("ReorderPoint"), 1, 1, 2);
 			// The quantity and value on hand are given when the item is created only.
 			quantityOnHandField = new ibq41a1(this, 0, ibq41n.a("InventoryQuantityOnHand"), ibq41n.a("QuantityOnHand"), 1, 2, 2);
@@ -103,23 +103,23 @@ namespace nsoftware.core
 		/// </summary>
 		private void arrange(bool withPurchase)
 		{
-			ibq41w[] head = { idField, timeCreatedField, timeModifiedField, editSequenceField, nameField };
-			ibq41w[] body;
-			blockFields = new ibq41w[0];
+			QBElement[] head = { idField, timeCreatedField, timeModifiedField, editSequenceField, nameField };
+			QBElement[] body;
+			blockFields = new QBElement[0];
 			blockTag = "";
 			switch (itemType)
 			{
 				case 1:
 				case 3:
 				case 8:
-					body = new ibq41w[] { parentField, salesTaxCodeField };
+					body = new QBElement[] { parentField, salesTaxCodeField };
 					if (withPurchase)
 					{
 						blockTag = "SalesAndPurchase";
 						tag(descriptionField, "SalesDesc");
 						tag(priceField, "SalesPrice");
 						tag(accountField, "IncomeAccountRef");
-						blockFields = new ibq41w[] { descriptionField, priceField, accountField, purchaseDescriptionField, purchaseCostField, expenseAccountField, preferredVendorField };
+						blockFields = new QBElement[] { descriptionField, priceField, accountField, purchaseDescriptionField, purchaseCostField, expenseAccountField, preferredVendorField };
 					}
 					else
 					{
@@ -128,7 +128,7 @@ namespace nsoftware.core
 						tag(priceField, "Price");
 						tag(pricePercentField, "PricePercent");
 						tag(accountField, "AccountRef");
-						blockFields = new ibq41w[] { descriptionField, priceField, pricePercentField, accountField };
+						blockFields = new QBElement[] { descriptionField, priceField, pricePercentField, accountField };
 					}
 					break;
 				case 2:
@@ -138,38 +138,38 @@ namespace nsoftware.core
 					tag(accountField, "IncomeAccountRef");
 					tag(reorderPointField, itemType == 9 ? "BuildPoint" : "ReorderPoint");
 					if (itemType == 9)
-						body = new ibq41w[] { parentField, salesTaxCodeField, descriptionField, priceField, accountField, purchaseDescriptionField, purchaseCostField, cogsAccountField, preferredVendorField, assetAccountField, reorderPointField, assemblyLines, quantityOnHandField, totalValueField };
+						body = new QBElement[] { parentField, salesTaxCodeField, descriptionField, priceField, accountField, purchaseDescriptionField, purchaseCostField, cogsAccountField, preferredVendorField, assetAccountField, reorderPointField, assemblyLines, quantityOnHandField, totalValueField };
 					else
-						body = new ibq41w[] { parentField, salesTaxCodeField, descriptionField, priceField, accountField, purchaseDescriptionField, purchaseCostField, cogsAccountField, preferredVendorField, assetAccountField, reorderPointField, quantityOnHandField, totalValueField };
+						body = new QBElement[] { parentField, salesTaxCodeField, descriptionField, priceField, accountField, purchaseDescriptionField, purchaseCostField, cogsAccountField, preferredVendorField, assetAccountField, reorderPointField, quantityOnHandField, totalValueField };
 					break;
 				case 4:
 					tag(descriptionField, "ItemDesc");
 					tag(accountField, "DepositToAccountRef");
-					body = new ibq41w[] { descriptionField, accountField };
+					body = new QBElement[] { descriptionField, accountField };
 					break;
 				case 5:
 					tag(descriptionField, "ItemDesc");
 					tag(priceField, "DiscountRate");
 					tag(pricePercentField, "DiscountRatePercent");
 					tag(accountField, "AccountRef");
-					body = new ibq41w[] { parentField, descriptionField, salesTaxCodeField, priceField, pricePercentField, accountField };
+					body = new QBElement[] { parentField, descriptionField, salesTaxCodeField, priceField, pricePercentField, accountField };
 					break;
 				case 6:
 					tag(descriptionField, "ItemDesc");
 					tag(priceField, "TaxRate");
-					body = new ibq41w[] { descriptionField, priceField };
+					body = new QBElement[] { descriptionField, priceField };
 					break;
 				case 7:
 					tag(descriptionField, "ItemDesc");
-					body = new ibq41w[] { descriptionField };
+					body = new QBElement[] { descriptionField };
 					break;
 				case 10:
 					tag(descriptionField, "ItemDesc");
-					body = new ibq41w[] { descriptionField, groupLines };
+					body = new QBElement[] { descriptionField, groupLines };
 					break;
 				case 11:
 					tag(descriptionField, "ItemDesc");
-					body = new ibq41w[] { descriptionField, salesTaxItems };
+					body = new QBElement[] { descriptionField, salesTaxItems };
 					break;
 				default:
 					// Type not known yet: every field, under the names a response of any type uses
@@ -178,16 +178,16 @@ namespace nsoftware.core
 					tag(priceField, "SalesPrice");
 					tag(accountField, "IncomeAccountRef");
 					tag(reorderPointField, "ReorderPoint");
-					body = new ibq41w[] { parentField, salesTaxCodeField, descriptionField, priceField, pricePercentField, accountField, purchaseDescriptionField, purchaseCostField, cogsAccountField, expenseAccountField, preferredVendorField, assetAccountField, reorderPointField, quantityOnHandField, totalValueField };
+					body = new QBElement[] { parentField, salesTaxCodeField, descriptionField, priceField, pricePercentField, accountField, purchaseDescriptionField, purchaseCostField, cogsAccountField, expenseAccountField, preferredVendorField, assetAccountField, reorderPointField, quantityOnHandField, totalValueField };
 					break;
 			}
-			base.k = new ibq41w[head.Length + body.Length];
+			base.k = new QBElement[head.Length + body.Length];
 			Array.Copy(head, base.k, head.Length);
 			Array.Copy(body, 0, base.k, head.Length, body.Length);
 			base.l = base.k.Length;
 		}
 
-		private static void tag(ibq41w field, string name)
+		private static void tag(QBElement field, string name)
 		{
 			field.r(ibq41n.a(name));
 		}
@@ -303,7 +303,7 @@ namespace nsoftware.core
 					}
 					catch (ibq41ea ex)
 					{
-						throw new ibq41ao(901, ibq41n.a(ibq41n.a("Error in XML Parser:"), ex.c0()), response);
+						throw new ComponentException(901, ibq41n.a(ibq41n.a("Error in XML Parser:"), ex.c0()), response);
 					}
 				}
 			}
@@ -331,7 +331,7 @@ namespace nsoftware.core
 		public void e(int value)
 		{
 			if (value < 0 || value >= typeNames.Length)
-				throw new ibq41ao(104, ibq41n.a("Invalid value for ItemType: " + value + "."));
+				throw new ComponentException(104, ibq41n.a("Invalid value for ItemType: " + value + "."));
 			itemType = value;
 			arrange(purchaseSet());
 		}

@@ -30,13 +30,13 @@ namespace nsoftware.core {
         protected internal override void dd()
         {
             if (!ap(j2cs.ibq41n.a("3.0"))) {
-                throw new ibq41ao(752, j2cs.ibq41n.a("QBXMLVersion must be 3.0 or higher to modify Estimates."));
+                throw new ComponentException(752, j2cs.ibq41n.a("QBXMLVersion must be 3.0 or higher to modify Estimates."));
             }
         }
 
         //!descr:Reference to the customer.
         //!descr:Reference to the customer record that will receive this transaction. This can also be a job reference.
-        internal ibq41ae tp;
+        internal ListReferenceField tp;
         public j2cs.ibq41n q()
         {
             return tp.b();
@@ -110,7 +110,7 @@ namespace nsoftware.core {
 
         //!descr:Sales tax.
         //!descr:Reference to the sales tax item that is charged to the customer.
-        internal ibq41ae tv;
+        internal ListReferenceField tv;
         public j2cs.ibq41n s()
         {
             return tv.a();
@@ -150,7 +150,7 @@ namespace nsoftware.core {
 
         //!descr:Sales message.
         //!descr:Corresponds to the sales message to be printed in the Estimate.
-        internal ibq41ae ty;
+        internal ListReferenceField ty;
         public j2cs.ibq41n r()
         {
             return ty.a();
@@ -170,7 +170,7 @@ namespace nsoftware.core {
 
         //!descr:Sales rep.
         //!descr:Reference to assigned sales rep.
-        internal ibq41ae tz;
+        internal ListReferenceField tz;
         public j2cs.ibq41n f()
         {
             return tz.a();
@@ -189,7 +189,7 @@ namespace nsoftware.core {
         }
 
         //!descr:Customer sales tax code.
-        internal ibq41ae ua;
+        internal ListReferenceField ua;
 
         //!descr:Sales tax percentage.
         internal ibq41a1 ub;
@@ -199,7 +199,7 @@ namespace nsoftware.core {
         internal ibq41a8 uc;
 
         //!descr:Class.
-        internal ibq41ae ud;
+        internal ListReferenceField ud;
 
         //!descr:Purchase order number.
         //!descr:Max Length: 25
@@ -214,7 +214,7 @@ namespace nsoftware.core {
         }
 
         //!descr:Reference to terms.
-        internal ibq41ae v;
+        internal ListReferenceField v;
         public j2cs.ibq41n g()
         {
             return v.b();
@@ -258,31 +258,31 @@ namespace nsoftware.core {
         {
             ibq41a2 table = this;
             ibq41ex totals = this;
-            table.k = new ibq41w[30]; table.l = 30;
+            table.k = new QBElement[30]; table.l = 30;
             tk = new ibq41a8(this, j2cs.ibq41n.a(""), j2cs.ibq41n.a("Id"), j2cs.ibq41n.a(""), 2, 0, 2);
             tm = new ibq41a8(this, j2cs.ibq41n.a(""), j2cs.ibq41n.a("TimeCreated"), j2cs.ibq41n.a("TimeCreated"), 2, 2, 0);
             tn = new ibq41a8(this, j2cs.ibq41n.a(""), j2cs.ibq41n.a("TimeModified"), j2cs.ibq41n.a("TimeModified"), 2, 2, 0);
             to = new ibq41a8(this, j2cs.ibq41n.a(""), j2cs.ibq41n.a("EditSequence"), j2cs.ibq41n.a("EditSequence"), 2, 0, 2, 16);
             tl = new ibq41bp(this, 0, j2cs.ibq41n.a("TransactionNumber"), j2cs.ibq41n.a("TxnNumber"), 2, 2, 0);
-            tp = new ibq41ae(this, j2cs.ibq41n.a(""), j2cs.ibq41n.a("Customer"), j2cs.ibq41n.a("CustomerRef"), 0, 1, 2);
+            tp = new ListReferenceField(this, j2cs.ibq41n.a(""), j2cs.ibq41n.a("Customer"), j2cs.ibq41n.a("CustomerRef"), 0, 1, 2);
             tq = new ibq41a8(this, j2cs.ibq41n.a(""), j2cs.ibq41n.a("RefNumber"), j2cs.ibq41n.a("RefNumber"), 1, 1, 2, 20);
             tr = new ibq41b7(this, j2cs.ibq41n.a(""), j2cs.ibq41n.a("TransactionDate"), j2cs.ibq41n.a("TxnDate"), 1, 1, 2);
             ts = new ibq41b7(this, j2cs.ibq41n.a(""), j2cs.ibq41n.a("DueDate"), j2cs.ibq41n.a("DueDate"), 1, 1, 2);
             tt = new ibq41ar(this, j2cs.ibq41n.a(""), j2cs.ibq41n.a("BillingAddress"), j2cs.ibq41n.a("BillAddress"), 1, 1, 2);
             w = new ibq41cr(this, 0, j2cs.ibq41n.a("Amount"), j2cs.ibq41n.a("TotalAmount"), 2, 2, 0);
             tu = new ibq41cr(this, 0, j2cs.ibq41n.a("Subtotal"), j2cs.ibq41n.a("Subtotal"), 2, 2, 0);
-            tv = new ibq41ae(this, j2cs.ibq41n.a(""), j2cs.ibq41n.a("TaxItem"), j2cs.ibq41n.a("ItemSalesTaxRef"), 1, 1, 2);
+            tv = new ListReferenceField(this, j2cs.ibq41n.a(""), j2cs.ibq41n.a("TaxItem"), j2cs.ibq41n.a("ItemSalesTaxRef"), 1, 1, 2);
             tw = new ibq41cr(this, 0, j2cs.ibq41n.a("SalesTaxTotal"), j2cs.ibq41n.a("SalesTaxTotal"), 2, 2, 0);
             EstimateLineItems items = new EstimateLineItems(this, j2cs.ibq41n.a("Items"), j2cs.ibq41n.a("Items Tag Undefined"), 0, 1, 2);
             base.a = items;
             tx = new ibq41a8(this, j2cs.ibq41n.a(""), j2cs.ibq41n.a("Memo"), j2cs.ibq41n.a("Memo"), 1, 1, 2, 4095);
-            ty = new ibq41ae(this, j2cs.ibq41n.a(""), j2cs.ibq41n.a("CustomerMessage"), j2cs.ibq41n.a("CustomerMsgRef"), 1, 1, 2);
-            tz = new ibq41ae(this, j2cs.ibq41n.a(""), j2cs.ibq41n.a("SalesRep"), j2cs.ibq41n.a("SalesRepRef"), 1, 1, 2);
-            ua = new ibq41ae(this, j2cs.ibq41n.a(""), j2cs.ibq41n.a("CustomerSalesTax"), j2cs.ibq41n.a("CustomerSalesTaxCodeRef"), 1, 1, 2);
+            ty = new ListReferenceField(this, j2cs.ibq41n.a(""), j2cs.ibq41n.a("CustomerMessage"), j2cs.ibq41n.a("CustomerMsgRef"), 1, 1, 2);
+            tz = new ListReferenceField(this, j2cs.ibq41n.a(""), j2cs.ibq41n.a("SalesRep"), j2cs.ibq41n.a("SalesRepRef"), 1, 1, 2);
+            ua = new ListReferenceField(this, j2cs.ibq41n.a(""), j2cs.ibq41n.a("CustomerSalesTax"), j2cs.ibq41n.a("CustomerSalesTaxCodeRef"), 1, 1, 2);
             uc = new ibq41a8(this, j2cs.ibq41n.a(""), j2cs.ibq41n.a("FOB"), j2cs.ibq41n.a("FOB"), 1, 1, 2, 13);
-            ud = new ibq41ae(this, j2cs.ibq41n.a(""), j2cs.ibq41n.a("Class"), j2cs.ibq41n.a("ClassRef"), 1, 1, 2);
+            ud = new ListReferenceField(this, j2cs.ibq41n.a(""), j2cs.ibq41n.a("Class"), j2cs.ibq41n.a("ClassRef"), 1, 1, 2);
             u = new ibq41a8(this, j2cs.ibq41n.a(""), j2cs.ibq41n.a("PONumber"), j2cs.ibq41n.a("PONumber"), 1, 1, 2, 25);
-            v = new ibq41ae(this, j2cs.ibq41n.a(""), j2cs.ibq41n.a("Terms"), j2cs.ibq41n.a("TermsRef"), 1, 1, 2);
+            v = new ListReferenceField(this, j2cs.ibq41n.a(""), j2cs.ibq41n.a("Terms"), j2cs.ibq41n.a("TermsRef"), 1, 1, 2);
             nn = new LinkedTransactionList(this, j2cs.ibq41n.a("LinkedTxnList"), j2cs.ibq41n.a("LinkedTxn"), 2, 2, 0);
             x = new ibq41dx(this, true, j2cs.ibq41n.a("IsActive"), j2cs.ibq41n.a("IsActive"), 1, 1, 2);
 
@@ -290,7 +290,7 @@ namespace nsoftware.core {
             totals.b = new ibq41cr(this, 0, j2cs.ibq41n.a("Tax1Total"), j2cs.ibq41n.a("Tax1Total"), 1, 1, 2);
             nb = new ibq41cr(this, 0, j2cs.ibq41n.a("Tax2Total"), j2cs.ibq41n.a("Tax2Total"), 1, 1, 2);
             totals.d = new ibq41a8(this, j2cs.ibq41n.a(""), j2cs.ibq41n.a("ExchangeRate"), j2cs.ibq41n.a("ExchangeRate"), 1, 1, 2);
-            no = new ibq41ae(this, j2cs.ibq41n.a(""), j2cs.ibq41n.a("Template"), j2cs.ibq41n.a("TemplateRef"), 1, 1, 2);
+            no = new ListReferenceField(this, j2cs.ibq41n.a(""), j2cs.ibq41n.a("Template"), j2cs.ibq41n.a("TemplateRef"), 1, 1, 2);
 
             totals.b.p(j2cs.ibq41n.a("CA2.0"));
             nb.p(j2cs.ibq41n.a("CA2.0"));

@@ -37,7 +37,7 @@ namespace nsoftware.core
 				cents = ibq41n.a(cents.a(0, 2));
 				if (!a(whole) || !a(cents)) 
 				{
-					throw new ibq41ao(106, ibq41n.a(ibq41n.a(ibq41n.a("Failure to parse "), value), ibq41n.a(" as dollar amount.")));
+					throw new ComponentException(106, ibq41n.a(ibq41n.a(ibq41n.a("Failure to parse "), value), ibq41n.a(" as dollar amount.")));
 				}
 				whole = ibq41n.a(whole, cents);
 			}
@@ -45,7 +45,7 @@ namespace nsoftware.core
 			{
 				if (!a(whole)) 
 				{
-					throw new ibq41ao(106, ibq41n.a(ibq41n.a(ibq41n.a("Failure to parse "), value), ibq41n.a(" as dollar amount.")));
+					throw new ComponentException(106, ibq41n.a(ibq41n.a(ibq41n.a("Failure to parse "), value), ibq41n.a(" as dollar amount.")));
 				}
 				whole = ibq41n.a(whole, ibq41n.a("00"));
 			}

@@ -73,7 +73,7 @@ namespace nsoftware.core
 			catch (System.Exception)
 			{
 				adx = 0;
-				throw new ibq41ao(110, ibq41n.a(ibq41n.a(ibq41n.a("Invalid time interval representation "), value), ibq41n.a(".")));
+				throw new ComponentException(110, ibq41n.a(ibq41n.a(ibq41n.a("Invalid time interval representation "), value), ibq41n.a(".")));
 			}
 			aea = true;
 		}
@@ -153,7 +153,7 @@ namespace nsoftware.core
 			int colon = value.a(':');
 			if (colon == -1) 
 			{
-				throw new ibq41ao(110, ibq41n.a("This property must be in the format hours:minutes. The colon is required."));
+				throw new ComponentException(110, ibq41n.a("This property must be in the format hours:minutes. The colon is required."));
 			}
 			hours = int.Parse((value.a(0, colon)));
 			if ((colon + 1) < value.b()) 

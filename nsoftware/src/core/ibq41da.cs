@@ -5,11 +5,11 @@ using System.Runtime.CompilerServices;
 
 	internal abstract class ibq41da : ibq41cb
 	{
-		internal ibq41ae ps;
+		internal ListReferenceField ps;
 
 		internal ibq41a8 b;
 
-		internal ibq41ae c;
+		internal ListReferenceField c;
 
 		internal ibq41dx pt;
 
@@ -22,10 +22,10 @@ using System.Runtime.CompilerServices;
 			base.c6();
 			checked
 			{
-				base.f = new ibq41ae(this, ibq41n.a(""), ibq41n.a("Customer"), ibq41n.a("CustomerRef"), 0, 1, 2);
-				ps = new ibq41ae(this, ibq41n.a(""), ibq41n.a("ARAccount"), ibq41n.a("ARAccountRef"), 1, 1, 2);
+				base.f = new ListReferenceField(this, ibq41n.a(""), ibq41n.a("Customer"), ibq41n.a("CustomerRef"), 0, 1, 2);
+				ps = new ListReferenceField(this, ibq41n.a(""), ibq41n.a("ARAccount"), ibq41n.a("ARAccountRef"), 1, 1, 2);
 				b = new ibq41a8(this, ibq41n.a(""), ibq41n.a("PONumber"), ibq41n.a("PONumber"), 1, 1, 2, 25);
-				c = new ibq41ae(this, ibq41n.a(""), ibq41n.a("Terms"), ibq41n.a("TermsRef"), 1, 1, 2);
+				c = new ListReferenceField(this, ibq41n.a(""), ibq41n.a("Terms"), ibq41n.a("TermsRef"), 1, 1, 2);
 				((ibq41e5) this).a = new SalesLineItems(this, ibq41n.a("Items"), ibq41n.a("Items Tag Undefined"), (short) 0, 0, 2);
 				pt = new ibq41dx(this, false, ibq41n.a("IsPending"), ibq41n.a("IsPending"), 1, 1, 2);
 			}

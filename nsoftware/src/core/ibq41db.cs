@@ -12,14 +12,14 @@ internal class ibq41db :ibq41ex
 	internal ibq41a8 timeCreated;
 	internal ibq41a8 timeModified;
 	internal ibq41a8 editSequence;
-	internal ibq41ae customer;
-	internal ibq41ae arAccount;
+	internal ListReferenceField customer;
+	internal ListReferenceField arAccount;
 	internal ibq41b7 transactionDate;
 	internal ibq41a8 refNumber;
 	internal ibq41cr amount;
-	internal ibq41ae paymentMethod;
+	internal ListReferenceField paymentMethod;
 	internal ibq41a8 memo;
-	internal ibq41ae depositToAccount;
+	internal ListReferenceField depositToAccount;
 	internal ibq41cr unusedPayment;
 	internal ibq41cr unusedCredits;
 	internal ibq41bo autoApply;
@@ -46,7 +46,7 @@ internal class ibq41db :ibq41ex
 		return result;
 	}
 	protected internal override void c6() {
-		base.k = new ibq41w[18];
+		base.k = new QBElement[18];
 		base.l = 18;
 		
 		id = new ibq41a8((Object) (this), ibq41n.a(""), ibq41n.a("Id"), ibq41n.a(""), 2, 2, (int) (0));
@@ -63,15 +63,15 @@ internal class ibq41db :ibq41ex
 		
 		editSequence = new ibq41a8((Object) (this), ibq41n.a(""), ibq41n.a("EditSequence"), ibq41n.a("EditSequence"), 2, 2, (int) (0), 16);
 		
-		customer = new ibq41ae(this, ibq41n.a(""), ibq41n.a("Customer"), ibq41n.a("CustomerRef"), 0, 2, 2);
+		customer = new ListReferenceField(this, ibq41n.a(""), ibq41n.a("Customer"), ibq41n.a("CustomerRef"), 0, 2, 2);
 		
-		arAccount = new ibq41ae(this, ibq41n.a(""), ibq41n.a("ARAccount"), ibq41n.a("ARAccountRef"), 1, 2, 2);
+		arAccount = new ListReferenceField(this, ibq41n.a(""), ibq41n.a("ARAccount"), ibq41n.a("ARAccountRef"), 1, 2, 2);
 		
-		paymentMethod = new ibq41ae(this, ibq41n.a(""), ibq41n.a("PaymentMethod"), ibq41n.a("PaymentMethodRef"), 1, 2, 2);
+		paymentMethod = new ListReferenceField(this, ibq41n.a(""), ibq41n.a("PaymentMethod"), ibq41n.a("PaymentMethodRef"), 1, 2, 2);
 		
 		memo = new ibq41a8((Object) (this), ibq41n.a(""), ibq41n.a("Memo"), ibq41n.a("Memo"), 1, 2, (int) (2), 4095);
 		
-		depositToAccount = new ibq41ae(this, ibq41n.a(""), ibq41n.a("DepositToAccount"), ibq41n.a("DepositToAccountRef"), 1, 2, 2);
+		depositToAccount = new ListReferenceField(this, ibq41n.a(""), ibq41n.a("DepositToAccount"), ibq41n.a("DepositToAccountRef"), 1, 2, 2);
 		
 		amount = new ibq41cr((Object)(this), (int) (0), ibq41n.a("Amount"), ibq41n.a("TotalAmount"), 1, 2, (int) (2));
 		
@@ -121,7 +121,7 @@ internal class ibq41db :ibq41ex
 	}
 	public void  a(int value) {
 		if (value != 0 && value != 1 && value != 2) {
-			throw new ibq41ao(104, nsoftware.core.j2cs.ibq41n.a("Bad value for enumerated field ApplyTo."));
+			throw new ComponentException(104, nsoftware.core.j2cs.ibq41n.a("Bad value for enumerated field ApplyTo."));
 		}
 		applyTo= value;
 	}
@@ -297,7 +297,7 @@ internal class ibq41db :ibq41ex
 		nsoftware.core.j2cs.ibq41n endTag = nsoftware.core.j2cs.ibq41n.a("</AppliedToTxnRet>");
 		int end = xml.d(nsoftware.core.j2cs.ibq41n.a(endTag)) + endTag.b();
 		if (end == endTag.b()) {
-			throw new ibq41ao(901, nsoftware.core.j2cs.ibq41n.a("Malformed XML : AppliedToTxnRet"), xml);
+			throw new ComponentException(901, nsoftware.core.j2cs.ibq41n.a("Malformed XML : AppliedToTxnRet"), xml);
 		}
 		base.k[17].cb(nsoftware.core.j2cs.ibq41n.a(xml.a(start, end)));
 	}

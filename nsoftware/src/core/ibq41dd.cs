@@ -36,7 +36,7 @@ namespace nsoftware.core
 		{
 			// Array size must match the nine fields added below; adding a field without growing it
 			// overflows the array.
-			k = new ibq41w[9];
+			k = new QBElement[9];
 			idField = new ibq41a8(this, nsoftware.core.j2cs.ibq41n.a(""), nsoftware.core.j2cs.ibq41n.a("Id"), nsoftware.core.j2cs.ibq41n.a("ListID"), 2, 0, 2);
 			timeCreatedField = new ibq41a8(this, nsoftware.core.j2cs.ibq41n.a(""), nsoftware.core.j2cs.ibq41n.a("TimeCreated"), nsoftware.core.j2cs.ibq41n.a("TimeCreated"), 2, 2, 0);
 			timeModifiedField = new ibq41a8(this, nsoftware.core.j2cs.ibq41n.a(""), nsoftware.core.j2cs.ibq41n.a("TimeModified"), nsoftware.core.j2cs.ibq41n.a("TimeModified"), 2, 2, 0);
@@ -78,7 +78,7 @@ namespace nsoftware.core
 			double number;
 			if (!double.TryParse(nsoftware.core.j2cs.ibq41n.a(version).TrimStart("CAOZUK".ToCharArray()), System.Globalization.NumberStyles.Float, System.Globalization.CultureInfo.InvariantCulture, out number) || number < 4.0)
 			{
-				throw new ibq41ao(752, nsoftware.core.j2cs.ibq41n.a("The PriceLevel component requires that QBXMLVersion be 4.0 or higher."));
+				throw new ComponentException(752, nsoftware.core.j2cs.ibq41n.a("The PriceLevel component requires that QBXMLVersion be 4.0 or higher."));
 			}
 			base.ak(version);
 		}
@@ -303,7 +303,7 @@ namespace nsoftware.core
 		{
 			if (relativeTo < 0 || relativeTo >= 4)
 			{
-				throw new ibq41ao(104, nsoftware.core.j2cs.ibq41n.a("Illegal value for ItemAdjustrelativeTo"));
+				throw new ComponentException(104, nsoftware.core.j2cs.ibq41n.a("Illegal value for ItemAdjustrelativeTo"));
 			}
 			perItemField.a(index, nsoftware.core.j2cs.ibq41n.a("AdjustRelativeTo"), b(relativeTo));
 			perItemField.a(index, nsoftware.core.j2cs.ibq41n.a("CustomPricePercent"), nsoftware.core.j2cs.ibq41n.a(""));

@@ -6,7 +6,7 @@ namespace nsoftware.core {
 	
 	class ibq41dj : Aggregate {
 		internal ibq41at rz;
-		internal ibq41ae sa;
+		internal ListReferenceField sa;
 		internal ibq41dw sb;
 		internal ibq41at sd;
 		internal ibq41dx se;
@@ -14,7 +14,7 @@ namespace nsoftware.core {
 		internal ibq41bl sg;
 		internal ibq41dj(Object owner, ibq41n name, ibq41n tag, int option1, int option2, int option3) : base(owner, name, tag, option1, option2, option3) {			
 			rz = new ibq41at(owner, 0, ibq41n.a("PayPeriod"), ibq41n.a("PayPeriod"), 1, 1, 2, 7);
-			sa = new ibq41ae(owner, ibq41n.a(""), ibq41n.a("PayrollClass"), ibq41n.a("ClassRef"), 1, 1, 2);
+			sa = new ListReferenceField(owner, ibq41n.a(""), ibq41n.a("PayrollClass"), ibq41n.a("ClassRef"), 1, 1, 2);
 			sb = new ibq41dw(owner, ibq41n.a("Earnings"), ibq41n.a("Earnings"), 1, 1, 2);
 			sd = new ibq41at(owner, 0, ibq41n.a("UseTimeDataToCreatePaychecks"), ibq41n.a("UseTimeDataToCreatePaychecks"), 1, 1, 2, 2);
 			sf = new ibq41bl(owner, ibq41n.a("SickHours"), ibq41n.a("SickHours"), 1, 1, 2);
@@ -22,11 +22,11 @@ namespace nsoftware.core {
 			se = new ibq41dx(owner, false, ibq41n.a("IsUsingTimeDataToCreatePaychecks"), ibq41n.a("IsUsingTimeDataToCreatePaychecks"), 1, 1, 2);
 			// Seven slots, one per child field below. Adding a field means growing this array and
 			// adding another assignment, or the extra one overflows it.
-			base.a = new ibq41w[7];
+			base.a = new QBElement[7];
 			// pv counts filled slots. The assignments below add the children in this order:
 			// PayPeriod, PayrollClass, Earnings, UseTimeData, IsUsing, SickHours, VacationHours.
 			pv = 0;
-			ibq41w item;
+			QBElement item;
 			item = rz;
 			int slot;
 			base.a[slot = pv++] = item;

@@ -7,7 +7,7 @@ namespace nsoftware.core
 	/// Integer field held as text so input can be kept verbatim; changed-ness compares that text
 	/// with the default's text.
 	/// </summary>
-	internal class ibq41dl : ibq41w
+	internal class ibq41dl : QBElement
 	{
 		protected internal ibq41n adv = ibq41n.a("");
 
@@ -62,7 +62,7 @@ namespace nsoftware.core
 			value = value.a();
 			if (!a(value)) 
 			{
-				throw new ibq41ao(105, ibq41n.a(ibq41n.a("Failure to parse integer "), value));
+				throw new ComponentException(105, ibq41n.a(ibq41n.a("Failure to parse integer "), value));
 			}
 			adv = value;
 		}

@@ -5,7 +5,7 @@ namespace nsoftware.core {
 /// Holds the repeated lines of a transaction: mu has one list of name/value pairs per line, and mv
 /// has the field definitions shared by every line.
 /// </summary>
-internal abstract class ibq41du : ibq41w 
+internal abstract class ibq41du : QBElement 
 {
   protected internal ibq41a mu;
   protected internal ibq41a mv;
@@ -46,10 +46,10 @@ internal abstract class ibq41du : ibq41w
       }
     }
     if (count < 0) {
-      throw new ibq41ao(301, ibq41n.a("Negative line count " + count + " is not allowed"));
+      throw new ComponentException(301, ibq41n.a("Negative line count " + count + " is not allowed"));
     }
     if (count >= 1000) {
-      throw new ibq41ao(302, ibq41n.a("No more than 1000 line items allowed in a single object."));
+      throw new ComponentException(302, ibq41n.a("No more than 1000 line items allowed in a single object."));
     }
   }
 
@@ -70,7 +70,7 @@ internal abstract class ibq41du : ibq41w
   internal void b(int lineIndex) 
   {
     if (lineIndex < 0 || lineIndex >= m()) {
-      throw new ibq41ao(302, ibq41n.a("Array index " + lineIndex + " out of bounds (0 - " + (m() - 1) + ")"));
+      throw new ComponentException(302, ibq41n.a("Array index " + lineIndex + " out of bounds (0 - " + (m() - 1) + ")"));
     }
   }
 
@@ -135,7 +135,7 @@ internal abstract class ibq41du : ibq41w
       }
     }
     catch (ibq41ea) {
-      throw new ibq41ao(901, ibq41n.a("XML Parser Error (ParseLineRet)."));
+      throw new ComponentException(901, ibq41n.a("XML Parser Error (ParseLineRet)."));
     }
     // When ab() holds, a pair whose name matches a definition's i is renamed to that definition's
     // aei. This lets later lookups by aei find it.
@@ -212,7 +212,7 @@ internal abstract class ibq41du : ibq41w
   internal ibq41n f(int lineIndex, ibq41n tag) 
   {
     ibq41n raw = c(lineIndex, tag);
-    ibq41ae field = new ibq41ae(null, ibq41n.a(""), ibq41n.a(""), ibq41n.a(""), 0, 0, 0);
+    ListReferenceField field = new ListReferenceField(null, ibq41n.a(""), ibq41n.a(""), ibq41n.a(""), 0, 0, 0);
     field.cb(raw);
     ibq41n result = field.a();
     return result;
@@ -221,7 +221,7 @@ internal abstract class ibq41du : ibq41w
   internal ibq41n b(int lineIndex, ibq41n tag) 
   {
     ibq41n raw = c(lineIndex, tag);
-    ibq41ae field = new ibq41ae(null, ibq41n.a(""), ibq41n.a(""), ibq41n.a(""), 0, 0, 0);
+    ListReferenceField field = new ListReferenceField(null, ibq41n.a(""), ibq41n.a(""), ibq41n.a(""), 0, 0, 0);
     field.cb(raw);
     ibq41n result = field.b();
     return result;
@@ -282,7 +282,7 @@ internal abstract class ibq41du : ibq41w
       }
     }
     if (!found) {
-      throw new ibq41ao(401, ibq41n.a(ibq41n.a(ibq41n.a("Could not set field "), fieldName), ibq41n.a(".")));
+      throw new ComponentException(401, ibq41n.a(ibq41n.a(ibq41n.a("Could not set field "), fieldName), ibq41n.a(".")));
     }
   }
 
@@ -294,7 +294,7 @@ internal abstract class ibq41du : ibq41w
         return c(lineIndex, definition.aei);
       }
     }
-    throw new ibq41ao(401, ibq41n.a(ibq41n.a(ibq41n.a("Could not get field "), fieldName), ibq41n.a(".")));
+    throw new ComponentException(401, ibq41n.a(ibq41n.a(ibq41n.a("Could not get field "), fieldName), ibq41n.a(".")));
   }
 
   internal void a(int lineIndex, ibq41n tag, ibq41n value) 
@@ -327,7 +327,7 @@ internal abstract class ibq41du : ibq41w
       this.b(lineIndex, tag, ibq41n.a(""));
     }
     else {
-      ibq41ae field = new ibq41ae(null, ibq41n.a(""), tag, ibq41n.a(""), 0, 0, 0);
+      ListReferenceField field = new ListReferenceField(null, ibq41n.a(""), tag, ibq41n.a(""), 0, 0, 0);
       field.b(value);
       this.b(lineIndex, tag, field.az());
     }
@@ -339,7 +339,7 @@ internal abstract class ibq41du : ibq41w
       this.b(lineIndex, tag, ibq41n.a(""));
     }
     else {
-      ibq41ae field = new ibq41ae(null, ibq41n.a(""), tag, ibq41n.a(""), 0, 0, 0);
+      ListReferenceField field = new ListReferenceField(null, ibq41n.a(""), tag, ibq41n.a(""), 0, 0, 0);
       field.a(value);
       this.b(lineIndex, tag, field.az());
     }

@@ -6,7 +6,7 @@ namespace nsoftware.core
 	/// <summary>
 	/// Yes/no field; changed-ness means a value was given at all, even if it equals the default.
 	/// </summary>
-	internal class ibq41dx : ibq41w
+	internal class ibq41dx : QBElement
 	{
 		private bool currentValue;
 
@@ -68,7 +68,7 @@ namespace nsoftware.core
 			}
 			else 
 			{
-				throw new ibq41ao(107, ibq41n.a(ibq41n.a(ibq41n.a("Failure to parse "), value), ibq41n.a(" as boolean (must be 'true' or 'false')")));
+				throw new ComponentException(107, ibq41n.a(ibq41n.a(ibq41n.a("Failure to parse "), value), ibq41n.a(" as boolean (must be 'true' or 'false')")));
 			}
 			isSet = true;
 		}

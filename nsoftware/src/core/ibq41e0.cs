@@ -50,7 +50,7 @@ namespace nsoftware.core
 		/// </summary>
 		protected internal virtual ibq41n dc(ibq41ei setting)
 		{
-			throw new ibq41ao(401, ibq41n.a(ibq41n.a(ibq41n.a("Unknown configuration setting: "), setting.f()), ibq41n.a(".")));
+			throw new ComponentException(401, ibq41n.a(ibq41n.a(ibq41n.a("Unknown configuration setting: "), setting.f()), ibq41n.a(".")));
 		}
 
 		/// <summary>

@@ -24,8 +24,8 @@ internal class ibq41e3 : ibq41aj {
    internal ibq41a8 adk;
    internal ibq41a8 adl;
    internal ibq41a8 adm;
-   internal ibq41ae w;
-   internal ibq41ae x;
+   internal ListReferenceField w;
+   internal ListReferenceField x;
    internal ibq41cr y;
    internal ibq41bt z;
    internal ibq41dx aa;
@@ -41,7 +41,7 @@ internal class ibq41e3 : ibq41aj {
   protected internal override void c6 () {
     // Field table has 29 slots; every index 0 to 28 is filled below, and cf switches on indexes 11
     // and 24, so a reorder must keep Address at 11 and TaxIdentity at 24.
-    base.k = new ibq41w[29];
+    base.k = new QBElement[29];
     base.l = 29;
 
     // Arguments after the tag name are type, usage and access codes, plus an optional maximum
@@ -66,8 +66,8 @@ internal class ibq41e3 : ibq41aj {
     adj = new ibq41a8((object)this, nsoftware.core.j2cs.ibq41n.a(""), nsoftware.core.j2cs.ibq41n.a("AltContactName"), nsoftware.core.j2cs.ibq41n.a("AltContact"), 1, 1, 2, 41);
     adk = new ibq41a8((object)this, nsoftware.core.j2cs.ibq41n.a(""), nsoftware.core.j2cs.ibq41n.a("NameOnCheck"), nsoftware.core.j2cs.ibq41n.a("NameOnCheck"), 1, 1, 2, 41);
     adl = new ibq41a8((object)this, nsoftware.core.j2cs.ibq41n.a(""), nsoftware.core.j2cs.ibq41n.a("AccountNumber"), nsoftware.core.j2cs.ibq41n.a("AccountNumber"), 1, 1, 2, 99);
-    w = new ibq41ae(this, nsoftware.core.j2cs.ibq41n.a(""), nsoftware.core.j2cs.ibq41n.a("VendorType"), nsoftware.core.j2cs.ibq41n.a("VendorTypeRef"), 1, 1, 2);
-    x = new ibq41ae(this, nsoftware.core.j2cs.ibq41n.a(""), nsoftware.core.j2cs.ibq41n.a("Terms"), nsoftware.core.j2cs.ibq41n.a("TermsRef"), 1, 1, 2);
+    w = new ListReferenceField(this, nsoftware.core.j2cs.ibq41n.a(""), nsoftware.core.j2cs.ibq41n.a("VendorType"), nsoftware.core.j2cs.ibq41n.a("VendorTypeRef"), 1, 1, 2);
+    x = new ListReferenceField(this, nsoftware.core.j2cs.ibq41n.a(""), nsoftware.core.j2cs.ibq41n.a("Terms"), nsoftware.core.j2cs.ibq41n.a("TermsRef"), 1, 1, 2);
     y = new ibq41cr((object)this, 0, nsoftware.core.j2cs.ibq41n.a("CreditLimit"), nsoftware.core.j2cs.ibq41n.a("CreditLimit"), 1, 1, 2);
     z = new ibq41bt(this, nsoftware.core.j2cs.ibq41n.a(""), nsoftware.core.j2cs.ibq41n.a("TaxIdentity"), nsoftware.core.j2cs.ibq41n.a("VendorTaxIdent"), 3, 1, 2);
     aa = new ibq41dx(this, false, nsoftware.core.j2cs.ibq41n.a("EligibleFor1099"), nsoftware.core.j2cs.ibq41n.a("IsVendorEligibleFor1099"), 1, 1, 2);
@@ -292,7 +292,7 @@ internal class ibq41e3 : ibq41aj {
   /// </summary>
   protected internal override void ce (int action) {
     if ((aa.a() && !(adc.k()))) {
-      throw new ibq41ao(109);
+      throw new ComponentException(109);
     }
   }
 
@@ -312,7 +312,7 @@ internal class ibq41e3 : ibq41aj {
         result = aa.a() && a9() ? 0 : 1;
         break;
       default:
-        throw new ibq41ao(904, nsoftware.core.j2cs.ibq41n.a("Internal error: Unknown usage for field " + fieldIndex));
+        throw new ComponentException(904, nsoftware.core.j2cs.ibq41n.a("Internal error: Unknown usage for field " + fieldIndex));
     }
     return result;
   }

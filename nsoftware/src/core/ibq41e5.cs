@@ -171,7 +171,7 @@ namespace nsoftware.core
 		{
 			if (!ap(nsoftware.core.j2cs.ibq41n.a("4.0")))
 			{
-				throw new ibq41ao(752, nsoftware.core.j2cs.ibq41n.a("QBXMLVersion must be 4.0 or higher to use Price Levels."));
+				throw new ComponentException(752, nsoftware.core.j2cs.ibq41n.a("QBXMLVersion must be 4.0 or higher to use Price Levels."));
 			}
 			this.a.b(index, nsoftware.core.j2cs.ibq41n.a("Rate"), nsoftware.core.j2cs.ibq41n.a(""));
 			this.a.b(index, nsoftware.core.j2cs.ibq41n.a("RatePercent"), nsoftware.core.j2cs.ibq41n.a(""));
@@ -181,7 +181,7 @@ namespace nsoftware.core
 		{
 			if (!ap(nsoftware.core.j2cs.ibq41n.a("4.0")))
 			{
-				throw new ibq41ao(752, nsoftware.core.j2cs.ibq41n.a("QBXMLVersion must be 4.0 or higher to use Price Levels."));
+				throw new ComponentException(752, nsoftware.core.j2cs.ibq41n.a("QBXMLVersion must be 4.0 or higher to use Price Levels."));
 			}
 			this.a.b(index, nsoftware.core.j2cs.ibq41n.a("Rate"), nsoftware.core.j2cs.ibq41n.a(""));
 			this.a.b(index, nsoftware.core.j2cs.ibq41n.a("RatePercent"), nsoftware.core.j2cs.ibq41n.a(""));
@@ -260,7 +260,7 @@ namespace nsoftware.core
 				{
 					result = this.a.a(index, subFieldName);
 				}
-				catch (ibq41ao)
+				catch (ComponentException)
 				{
 					result = this.a.c(index, subFieldName);
 				}
@@ -282,7 +282,7 @@ namespace nsoftware.core
 		}
 		
 		public LinkedTransactionList nn = null;
-		public ibq41ae no;
+		public ListReferenceField no;
 		public int an()
 		{
 			int result = this.nn.m();

@@ -5,7 +5,7 @@ namespace nsoftware.core
 {
 	/// <summary>
 	/// The core exception: an error code (dy, m_code) and its message (b, m_message). The engines throw it and its
-	/// subclasses (ibq41ao, ibq41j, CertificateException); the components catch it under the names
+	/// subclasses (ComponentException, ibq41j, CertificateException); the components catch it under the names
 	/// their files use, so those names are its bases and a catch under any of them takes it.
 	/// </summary>
 	internal class CoreError : Exception

@@ -176,7 +176,7 @@ internal abstract class ibq41ee : ibq41du
 	internal override ibq41n b5(int index, int mode)
 	{
 		if (i(index, ibq41n.a("ItemRef")) && i(index, ibq41n.a("ItemGroupRef")) && mode == 1) 
-			throw new ibq41ao(421, ibq41n.a("Update is not supported for transactions with line item groups."));
+			throw new ComponentException(421, ibq41n.a("Update is not supported for transactions with line item groups."));
 		ibq41n result;
 		if (i(index, ibq41n.a("ItemGroupRef"))) {
 			result = a(index, mode);
@@ -262,7 +262,7 @@ internal abstract class ibq41ee : ibq41du
 		} 
 		catch (ibq41ea ex) 
 		{
-			throw new ibq41ao(901, ibq41n.a(ibq41n.a("Error: Malformed XML in Item.setValueFromString: "), ex.c0()), xml);
+			throw new ComponentException(901, ibq41n.a(ibq41n.a("Error: Malformed XML in Item.setValueFromString: "), ex.c0()), xml);
 		}
 		base.a(count);
 		for (int line = 0; line < count; line++) // after base.a everything is initialized
@@ -291,7 +291,7 @@ internal abstract class ibq41ee : ibq41du
 			groupPos = xml.d(ibq41n.a(c())) + c().b();
 
 			if (itemPos == (i().b() - 1) && groupPos == (c().b() - 1)) 
-				throw new ibq41ao(901, ibq41n.a("Malformed XML in GetAllItemRets!"), xml);
+				throw new ComponentException(901, ibq41n.a("Malformed XML in GetAllItemRets!"), xml);
 
 			// end of the last closing tag
 			int end;
@@ -311,7 +311,7 @@ internal abstract class ibq41ee : ibq41du
 			if (my.b() > 0) return my;
 			else return base.ca();
 		}
-		catch (ibq41ao ex)
+		catch (ComponentException ex)
 		{
 			if (ae().a1()) throw ex;
 			else return ibq41n.a("");

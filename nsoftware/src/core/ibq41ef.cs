@@ -30,7 +30,7 @@ namespace nsoftware.core {
     }
 
     protected internal override void c6() {
-      base.k = new ibq41w[10];
+      base.k = new QBElement[10];
       base.l = 10;
       this.id = new ibq41a8(this, j2cs.ibq41n.a(""), j2cs.ibq41n.a("Id"), j2cs.ibq41n.a(""), 2, 2, 0);
       this.transactionNumber = new ibq41bp(this, 0, j2cs.ibq41n.a("TransactionNumber"), j2cs.ibq41n.a("TxnNumber"), 2, 2, 0);
@@ -279,7 +279,7 @@ namespace nsoftware.core {
           result = ap(j2cs.ibq41n.a("2.0")) ? 1 : 0;
           break;
         default:
-          throw new ibq41ao(904, j2cs.ibq41n.a("Internal error: Unknown usage for field " + fieldIndex));
+          throw new ComponentException(904, j2cs.ibq41n.a("Internal error: Unknown usage for field " + fieldIndex));
       }
       return result;
     }
@@ -302,7 +302,7 @@ namespace nsoftware.core {
         try {
           result = creditLines.a(index, propertyName);
         }
-        catch (ibq41ao) {
+        catch (ComponentException) {
           result = creditLines.c(index, propertyName);
         }
       }
@@ -310,7 +310,7 @@ namespace nsoftware.core {
         try {
           result = debitLines.a(index, propertyName);
         }
-        catch (ibq41ao) {
+        catch (ComponentException) {
           result = debitLines.c(index, propertyName);
         }
       }

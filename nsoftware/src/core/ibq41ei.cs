@@ -69,7 +69,7 @@ namespace nsoftware.core
 			}
 			catch (Exception)
 			{
-				throw new ibq41ao(105, ibq41n.a(ibq41n.a(ibq41n.a("Invalid integer for "), name), ibq41n.a(".")));
+				throw new ComponentException(105, ibq41n.a(ibq41n.a(ibq41n.a("Invalid integer for "), name), ibq41n.a(".")));
 			}
 		}
 
@@ -96,7 +96,7 @@ namespace nsoftware.core
 			int i;
 			if (int.TryParse(v, out i))
 				return i != 0;
-			throw new ibq41ao(107, ibq41n.a(ibq41n.a(ibq41n.a("Invalid boolean value for "), name), ibq41n.a(".")));
+			throw new ComponentException(107, ibq41n.a(ibq41n.a(ibq41n.a("Invalid boolean value for "), name), ibq41n.a(".")));
 		}
 
 		/// <summary>The value exactly as given.</summary>

@@ -13,7 +13,7 @@ namespace nsoftware.core {
     /// <summary>
     /// The HTTP engine (also named HttpEngine) on System.Net: a URL, post data, a timeout, the response
     /// body, GET and POST, firewall and proxy, the client certificate and the server certificate, which
-    /// the owner (an ibq41ew) may accept through cd. An HTTP error status throws ibq41ao with the status
+    /// the owner (an ibq41ew) may accept through cd. An HTTP error status throws ComponentException with the status
     /// code and line; the body stays readable.
     /// </summary>
     internal class ibq41ek : ibq41e0 {
@@ -148,7 +148,7 @@ namespace nsoftware.core {
             try {
                 request = (HttpWebRequest)WebRequest.Create(url);
             } catch (Exception e) {
-                throw new ibq41ao(303, ibq41n.a("Invalid URL: " + url + " (" + e.Message + ")."));
+                throw new ComponentException(303, ibq41n.a("Invalid URL: " + url + " (" + e.Message + ")."));
             }
             request.Method = verb;
             request.Timeout = request.ReadWriteTimeout = base.c > 0 ? base.c * 1000 : System.Threading.Timeout.Infinite;
@@ -182,14 +182,14 @@ namespace nsoftware.core {
             } catch (WebException e) {
                 HttpWebResponse response = e.Response as HttpWebResponse;
                 if (response == null) {
-                    if (e.Status == WebExceptionStatus.Timeout) throw new ibq41ao(301, ibq41n.a("Timeout."));
-                    if (e.Status == WebExceptionStatus.RequestCanceled) throw new ibq41ao(302, ibq41n.a("Interrupted."));
-                    throw new ibq41ao(303, ibq41n.a(e.Message));
+                    if (e.Status == WebExceptionStatus.Timeout) throw new ComponentException(301, ibq41n.a("Timeout."));
+                    if (e.Status == WebExceptionStatus.RequestCanceled) throw new ComponentException(302, ibq41n.a("Interrupted."));
+                    throw new ComponentException(303, ibq41n.a(e.Message));
                 }
                 using (response) {
                     responseBody = Read(response);
                     int status = (int)response.StatusCode;
-                    throw new ibq41ao(status, ibq41n.a(status + " " + response.StatusDescription));
+                    throw new ComponentException(status, ibq41n.a(status + " " + response.StatusDescription));
                 }
             } finally {
                 current = null;

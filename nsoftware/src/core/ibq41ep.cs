@@ -6,7 +6,7 @@ namespace nsoftware.core
 {
 	internal class ibq41ep : ibq41e0
 	{
-		public ibq41ap kv;
+		public EventSink kv;
 		private ibq41n applicationName;
 		private ibq41n applicationId;
 		private ibq41n companyFile;
@@ -308,7 +308,7 @@ namespace nsoftware.core
 			catch (IOException e)
 			{
 				lf = null;
-				throw new ibq41ao(181, ibq41n.a("Could not open certificate file."));
+				throw new ComponentException(181, ibq41n.a("Could not open certificate file."));
 			}
 		}
 
@@ -401,7 +401,7 @@ namespace nsoftware.core
 				companyFile = ibq41n.a("");
 				m = ibq41n.a("");
 				p = 0;
-				throw new ibq41ao(110, ibq41n.a("Invalid value for QBConnectionString."));
+				throw new ComponentException(110, ibq41n.a("Invalid value for QBConnectionString."));
 			}
 
 		}
@@ -492,7 +492,7 @@ namespace nsoftware.core
 			if (!srSetup.c(ibq41n.a(connectionString)))
 			{
 				if (srSetup.f("QBConnectionTicket") != -1)
-					throw new ibq41ao(871, ibq41n.a("You may not set QBConnectionTicket. This value is readonly."));
+					throw new ComponentException(871, ibq41n.a("You may not set QBConnectionTicket. This value is readonly."));
 				else if (connectionString.f("QBConnectionTicket") != -1)
 				{
 					b4();
@@ -529,7 +529,7 @@ namespace nsoftware.core
 							}
 							else
 							{
-								throw new ibq41ao(110, ibq41n.a("Invalid value for QBConnectionString (single quotes are not allowed inside single-quoted values - use double quotes instead)."));
+								throw new ComponentException(110, ibq41n.a("Invalid value for QBConnectionString (single quotes are not allowed inside single-quoted values - use double quotes instead)."));
 							}
 							break;
 						default:
@@ -552,7 +552,7 @@ namespace nsoftware.core
 							}
 							else
 							{
-								throw new ibq41ao(110, ibq41n.a("Invalid value for QBConnectionString (double quotes are not allowed inside double-quoted values - use single quotes instead)."));
+								throw new ComponentException(110, ibq41n.a("Invalid value for QBConnectionString (double quotes are not allowed inside double-quoted values - use single quotes instead)."));
 							}
 							break;
 						default:
@@ -621,7 +621,7 @@ namespace nsoftware.core
 			}
 			catch (Exception e)
 			{
-				throw new ibq41ao(999, ibq41n.a("Unable to create date string."));
+				throw new ComponentException(999, ibq41n.a("Unable to create date string."));
 			}
 		}
 
@@ -629,9 +629,9 @@ namespace nsoftware.core
 		{
 
 			if (ad.c(""))
-				throw new ibq41ao(201, ibq41n.a("You have not connected to QuickBooks Online."));
+				throw new ComponentException(201, ibq41n.a("You have not connected to QuickBooks Online."));
 			if (applicationId.c(""))
-				throw new ibq41ao(201, ibq41n.a("Application ID not specified."));
+				throw new ComponentException(201, ibq41n.a("Application ID not specified."));
 
 			ibq41n ticketLogin = ibq41n.a("");
 
@@ -653,11 +653,11 @@ namespace nsoftware.core
 
 			if (applicationId.c(""))
 			{
-				throw new ibq41ao(201, ibq41n.a("Application ID not specified."));
+				throw new ComponentException(201, ibq41n.a("Application ID not specified."));
 			}
 			if (qboeLogin.c(""))
 			{
-				throw new ibq41ao(201, ibq41n.a("QBOE login not specified."));
+				throw new ComponentException(201, ibq41n.a("QBOE login not specified."));
 			}
 
 			ibq41n desktopLogin = ibq41n.a("");
@@ -701,7 +701,7 @@ namespace nsoftware.core
 			}
 			catch (Exception e)
 			{
-				throw new ibq41ao(901, ibq41n.a("Internal error in XML Parser (ParseForReturnedObject)"));
+				throw new ComponentException(901, ibq41n.a("Internal error in XML Parser (ParseForReturnedObject)"));
 			}
 
 			if (err != null)
@@ -712,11 +712,11 @@ namespace nsoftware.core
 		{
 			// Make sure the session ticket, connection ticket and application ID are set
 			if (ac.c(""))
-				throw new ibq41ao(651, ibq41n.a("You do not have a preliminary QBOE session ticket."));
+				throw new ComponentException(651, ibq41n.a("You do not have a preliminary QBOE session ticket."));
 			if (qboeConnectionTicket.c(""))
-				throw new ibq41ao(651, ibq41n.a("You do not have a QBOE connection ticket."));
+				throw new ComponentException(651, ibq41n.a("You do not have a QBOE connection ticket."));
 			if (applicationId.c(""))
-				throw new ibq41ao(651, ibq41n.a("You have not specified your ApplicationID."));
+				throw new ComponentException(651, ibq41n.a("You have not specified your ApplicationID."));
 
 			ibq41ab finalSessionTicketRequest = new ibq41ab(new ibq41ck(), new object());
 			ibq41n postURL = aa;
@@ -732,17 +732,17 @@ namespace nsoftware.core
 
 			ibq41n ticketDataString = ibq41c8.b(ticketData);
 			if (ticketDataString.b() < 4)
-				throw new ibq41ao(651, ibq41n.a("Unable to connect to QuickBooks Online. (Could not obtain final session ticket.)"));
+				throw new ComponentException(651, ibq41n.a("Unable to connect to QuickBooks Online. (Could not obtain final session ticket.)"));
 
 			ibq41n code = ibq41n.a(ticketDataString.a(0, 3));
 			if (!code.c("000"))
-				throw new ibq41ao(651, ibq41n.a("Unable to connect to QuickBooks Online. (Could not obtain final session ticket.)"));
+				throw new ComponentException(651, ibq41n.a("Unable to connect to QuickBooks Online. (Could not obtain final session ticket.)"));
 
 			ad = ibq41n.a(ticketDataString.a(3).Trim());
 			setConnectionStringField(ibq41n.a("QBOEFinalSessionTicket"), ad);
 		}
 
-		protected internal ibq41ao a(XmlUtil XML, int il, ibq41n path)
+		protected internal ComponentException a(XmlUtil XML, int il, ibq41n path)
 		{
 
 			try
@@ -750,7 +750,7 @@ namespace nsoftware.core
 				XML.m(path);
 				int code = int.Parse(ibq41n.a(XML.b(1)));
 
-				ibq41ao err = a(code, ibq41n.a(ibq41n.a("QuickBooks Online login failed: "), XmlUtil.e(XML.b(3))), il);
+				ComponentException err = a(code, ibq41n.a(ibq41n.a("QuickBooks Online login failed: "), XmlUtil.e(XML.b(3))), il);
 
 				if (err.q() == 0)
 					return null;
@@ -759,7 +759,7 @@ namespace nsoftware.core
 			}
 			catch (Exception e)
 			{
-				throw new ibq41ao(901, ibq41n.a("Internal error in XML Parser (ParseForReturnedObject)"));
+				throw new ComponentException(901, ibq41n.a("Internal error in XML Parser (ParseForReturnedObject)"));
 			}
 		}
 
@@ -790,50 +790,50 @@ namespace nsoftware.core
 
 		}
 
-		protected internal ibq41ao a(int errorCode, ibq41n errorString, int i)
+		protected internal ComponentException a(int errorCode, ibq41n errorString, int i)
 		{
 
-			ibq41ao e;
+			ComponentException e;
 
 			if (errorCode == 2020)
 			{
-				int err = ibq41ao.b(errorCode);
-				e = new ibq41ao(err, ibq41n.a("Session authentication required for this connection: you must specify QBOESessionTicket before connecting."));
+				int err = ComponentException.b(errorCode);
+				e = new ComponentException(err, ibq41n.a("Session authentication required for this connection: you must specify QBOESessionTicket before connecting."));
 			}
 			else if (errorCode >= 1000)
 			{
-				int err = ibq41ao.b(errorCode);
-				e = new ibq41ao(err, errorString);
+				int err = ComponentException.b(errorCode);
+				e = new ComponentException(err, errorString);
 			}
 			else switch (errorCode)
 			{
 				// HIGH LEVEL STATUS CODES SENT TO ERROR EVENT
 			case 500:
-				e = new ibq41ao(702, errorString);
+				e = new ComponentException(702, errorString);
 				break; // INPUT ERROR
 			case 510:
-				e = new ibq41ao(510, errorString);
+				e = new ComponentException(510, errorString);
 				break; // OUTPUT ERROR
 			case 520:
 				x(520, errorString);
-				e = new ibq41ao(0);
+				e = new ComponentException(0);
 				break; // INFORM
 			case 530:
 				if (this.bt() && this.ignoreQboeWarnings)
 				{
 					x(530, errorString);
-					e = new ibq41ao(0);
+					e = new ComponentException(0);
 				}
 				else
 				{
-					e = new ibq41ao(211, errorString);
+					e = new ComponentException(211, errorString);
 				}
 				break; // WARNING
 			default:
 				if (errorCode >= 500)
-					e = new ibq41ao(999, ibq41n.a(ibq41n.a("Unrecognized QuickBooks warning: " + errorCode + ": "), errorString));
+					e = new ComponentException(999, ibq41n.a(ibq41n.a("Unrecognized QuickBooks warning: " + errorCode + ": "), errorString));
 				else
-					e = new ibq41ao(0);
+					e = new ComponentException(0);
 				break;
 
 			}
@@ -842,7 +842,7 @@ namespace nsoftware.core
 
 		}
 
-		private ibq41ao mapConnectionError(int errorCode, ibq41n errorString)
+		private ComponentException mapConnectionError(int errorCode, ibq41n errorString)
 		{
 			int errorValue = 0;
 			ibq41n errorText = ibq41n.a("");
@@ -1066,11 +1066,11 @@ namespace nsoftware.core
 				errorText = ibq41n.a(errorText, ibq41n.a(")."));
 				break;
 			}
-			ibq41ao QBError;
+			ComponentException QBError;
 			if (errorText.c(""))
-				QBError = new ibq41ao(errorValue);
+				QBError = new ComponentException(errorValue);
 			else
-				QBError = new ibq41ao(errorValue, errorText);
+				QBError = new ComponentException(errorValue, errorText);
 			return QBError;
 		}
 
@@ -1116,16 +1116,16 @@ namespace nsoftware.core
 				}
 				catch (Exception e)
 				{
-					throw new ibq41ao(901, ibq41n.a("Failed to parse status in CheckRequestStatus."));
+					throw new ComponentException(901, ibq41n.a("Failed to parse status in CheckRequestStatus."));
 				}
 				if (code >= 1000)
-					return ibq41n.a(ibq41n.a(ibq41ao.b(code) + ": "), statusMessageXPath);
+					return ibq41n.a(ibq41n.a(ComponentException.b(code) + ": "), statusMessageXPath);
 				else
 					return ibq41n.a("");
 			}
 			catch (ibq41ea ex)
 			{
-				throw new ibq41ao(901, ibq41n.a(ibq41n.a("Error in CheckRequestStatus: "), ex.c0()));
+				throw new ComponentException(901, ibq41n.a(ibq41n.a("Error in CheckRequestStatus: "), ex.c0()));
 			}
 		}
 
@@ -1243,7 +1243,7 @@ namespace nsoftware.core
 				}
 				catch (Exception e)
 				{
-					throw new ibq41ao(777, ibq41n.a("parsing error"));
+					throw new ComponentException(777, ibq41n.a("parsing error"));
 				}
 				ibq41ea err = mapConnectionError(num, response);
 				throw err;
@@ -1280,7 +1280,7 @@ namespace nsoftware.core
 		{
 
 			if (this.busy == true)
-				throw new ibq41ao(732, ibq41n.a("Busy interacting with QuickBooks."));
+				throw new ComponentException(732, ibq41n.a("Busy interacting with QuickBooks."));
 
 			ibq41n retVal = ibq41n.a("");
 			try

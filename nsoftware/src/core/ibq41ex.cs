@@ -64,7 +64,7 @@ internal abstract class ibq41ex : ibq41a2
     	if (!c1().c("Invoice") && !c1().c("SalesReceipt") && !c1().c("CreditMemo") && !c1().c("Bill") &&
     		!c1().c("VendorCredit") && !c1().c("Check") && !c1().c("CreditCardCharge") && !c1().c("CreditCardCredit") &&
     		!c1().c("JournalEntry") && !c1().c("Deposit") && !c1().c("InventoryAdjustment"))
-    		 throw new ibq41ao(999, ibq41n.a(ibq41n.a("Internal error: Cancel not supported for "), c1()));
+    		 throw new ComponentException(999, ibq41n.a(ibq41n.a("Internal error: Cancel not supported for "), c1()));
 		ibq41n request = c8(6, @as(), ap());
 		base.a(request, 6);
      }
@@ -78,7 +78,7 @@ internal abstract class ibq41ex : ibq41a2
 		else {
 			ibq41n closeTag = ibq41n.a(ibq41n.a(ibq41n.a("</"), tag), ibq41n.a(">"));
 			int end = xml.d(ibq41n.a(closeTag)) + closeTag.b();
-			if (end == closeTag.b() - 1) throw new ibq41ao(901, ibq41n.a(ibq41n.a("Malformed XML : "), tag), xml);
+			if (end == closeTag.b() - 1) throw new ComponentException(901, ibq41n.a(ibq41n.a("Malformed XML : "), tag), xml);
 			result = ibq41n.a(xml.a(start, end));
 		}
 		return result;

@@ -20,7 +20,7 @@ namespace nsoftware.core {
 		
 		private nsoftware.core.ibq41bp sublevel;
 		
-		private nsoftware.core.ibq41ae parent;
+		private nsoftware.core.ListReferenceField parent;
 
 		private int listType = 0;
 		
@@ -28,13 +28,13 @@ namespace nsoftware.core {
 		
 		private nsoftware.core.ibq41a8 description;
 		
-		private nsoftware.core.ibq41ae salesRepEntity;
+		private nsoftware.core.ListReferenceField salesRepEntity;
 		
 		private nsoftware.core.ibq41a8 initial;
 		
 		private nsoftware.core.ibq41a8 wageType;
 		
-		private nsoftware.core.ibq41ae expenseAccount;
+		private nsoftware.core.ListReferenceField expenseAccount;
 		
 		/// <summary>
 		/// The container is kept only if it has the expected type; otherwise kv stays as it was.
@@ -52,7 +52,7 @@ namespace nsoftware.core {
 		/// Adding a field means growing the array as well.
 		/// </summary>
 		protected internal override void c6() {
-			base.k = new nsoftware.core.ibq41w[15];
+			base.k = new nsoftware.core.QBElement[15];
 			
 			listId = new nsoftware.core.ibq41a8(this, j2cs.ibq41n.a(""), j2cs.ibq41n.a("Id"), j2cs.ibq41n.a("ListID"), 2, 0, 2);
 			
@@ -68,7 +68,7 @@ namespace nsoftware.core {
 			
 			isActive = new nsoftware.core.ibq41dx(this, true, j2cs.ibq41n.a("IsActive"), j2cs.ibq41n.a("IsActive"), 1, 1, 2);
 
-			parent = new nsoftware.core.ibq41ae(this, j2cs.ibq41n.a(""), j2cs.ibq41n.a("Parent"), j2cs.ibq41n.a("ParentRef"), 2, 2, 2);
+			parent = new nsoftware.core.ListReferenceField(this, j2cs.ibq41n.a(""), j2cs.ibq41n.a("Parent"), j2cs.ibq41n.a("ParentRef"), 2, 2, 2);
 
 			sublevel = new nsoftware.core.ibq41bp(this, 0, j2cs.ibq41n.a("Sublevel"), j2cs.ibq41n.a("Sublevel"), 2, 2, 0);
 			
@@ -76,13 +76,13 @@ namespace nsoftware.core {
 			
 			description = new nsoftware.core.ibq41a8(this, j2cs.ibq41n.a(""), j2cs.ibq41n.a("Description"), j2cs.ibq41n.a("Desc"), 2, 2, 2);
 			
-			salesRepEntity = new nsoftware.core.ibq41ae(this, j2cs.ibq41n.a(""), j2cs.ibq41n.a("SalesRepEntity"), j2cs.ibq41n.a("SalesRepEntityRef"), 2, 1, 2);
+			salesRepEntity = new nsoftware.core.ListReferenceField(this, j2cs.ibq41n.a(""), j2cs.ibq41n.a("SalesRepEntity"), j2cs.ibq41n.a("SalesRepEntityRef"), 2, 1, 2);
 			
 			initial = new nsoftware.core.ibq41a8(this, j2cs.ibq41n.a(""), j2cs.ibq41n.a("Initial"), j2cs.ibq41n.a("Initial"), 2, 1, 2);
 			
 			wageType = new nsoftware.core.ibq41a8(this, j2cs.ibq41n.a(""), j2cs.ibq41n.a("WageType"), j2cs.ibq41n.a("WageType"), 2, 2, 2);
 			
-			expenseAccount = new nsoftware.core.ibq41ae(this, j2cs.ibq41n.a(""), j2cs.ibq41n.a("ExpenseAccount"), j2cs.ibq41n.a("ExpenseAccountRef"), 2, 2, 2);
+			expenseAccount = new nsoftware.core.ListReferenceField(this, j2cs.ibq41n.a(""), j2cs.ibq41n.a("ExpenseAccount"), j2cs.ibq41n.a("ExpenseAccountRef"), 2, 2, 2);
 			
 			base.l = 0;
 			
@@ -309,7 +309,7 @@ namespace nsoftware.core {
 		public void b(int value) {
 			if (value < 0 || value >= 10)
 			{
-				throw new nsoftware.core.ibq41ao(104, j2cs.ibq41n.a("Illegal value for ListType."));
+				throw new nsoftware.core.ComponentException(104, j2cs.ibq41n.a("Illegal value for ListType."));
 			}
 			
 			listType = value;
@@ -379,10 +379,10 @@ namespace nsoftware.core {
 			h();
 
 			if (i() == 0) {
-				throw new nsoftware.core.ibq41ao(999, j2cs.ibq41n.a("You must set the ListType before attempting this transaction."));
+				throw new nsoftware.core.ComponentException(999, j2cs.ibq41n.a("You must set the ListType before attempting this transaction."));
 			}
 			if (i() == 5 && !ap(j2cs.ibq41n.a("2.0"))) {
-				throw new nsoftware.core.ibq41ao(752, j2cs.ibq41n.a("QBXMLVersion must be 2.0 or greater to add a PayrollItemWage."));
+				throw new nsoftware.core.ComponentException(752, j2cs.ibq41n.a("QBXMLVersion must be 2.0 or greater to add a PayrollItemWage."));
 			}
 			j2cs.ibq41n result = base.c9(value);
 			return result;
@@ -393,20 +393,20 @@ namespace nsoftware.core {
 		/// </summary>
 		public override void b(j2cs.ibq41n value) {
 			if (i() == 0) {
-				throw new nsoftware.core.ibq41ao(999, j2cs.ibq41n.a("You must set the ListType before attempting this transaction."));
+				throw new nsoftware.core.ComponentException(999, j2cs.ibq41n.a("You must set the ListType before attempting this transaction."));
 			}
 			if (i() == 5 && !ap(j2cs.ibq41n.a("2.0"))) {
-				throw new nsoftware.core.ibq41ao(752, j2cs.ibq41n.a("QBXMLVersion must be 2.0 or greater for PayrollItemWage."));
+				throw new nsoftware.core.ComponentException(752, j2cs.ibq41n.a("QBXMLVersion must be 2.0 or greater for PayrollItemWage."));
 			}
 			base.b(value);
 		}
 
 		public override void c(j2cs.ibq41n value) {
 			if (i() == 0) {
-				throw new nsoftware.core.ibq41ao(999, j2cs.ibq41n.a("You must set the ListType before attempting this transaction."));
+				throw new nsoftware.core.ComponentException(999, j2cs.ibq41n.a("You must set the ListType before attempting this transaction."));
 			}
 			if (i() == 5 && !ap(j2cs.ibq41n.a("2.0"))) {
-				throw new nsoftware.core.ibq41ao(752, j2cs.ibq41n.a("QBXMLVersion must be 2.0 or greater for PayrollItemWage."));
+				throw new nsoftware.core.ComponentException(752, j2cs.ibq41n.a("QBXMLVersion must be 2.0 or greater for PayrollItemWage."));
 			}
 			base.c(value);
 		}
@@ -419,10 +419,10 @@ namespace nsoftware.core {
 			h();
 
 			if (i() != 8) {
-				throw new nsoftware.core.ibq41ao(999, j2cs.ibq41n.a("Updates only supported for the SalesRep ListType."));
+				throw new nsoftware.core.ComponentException(999, j2cs.ibq41n.a("Updates only supported for the SalesRep ListType."));
 			}
 			if (!ap(j2cs.ibq41n.a("3.0"))) {
-				throw new nsoftware.core.ibq41ao(752, j2cs.ibq41n.a("QBXMLVersion must be 3.0 or higher to modify SalesReps."));
+				throw new nsoftware.core.ComponentException(752, j2cs.ibq41n.a("QBXMLVersion must be 3.0 or higher to modify SalesReps."));
 			}
 		}
 

@@ -144,7 +144,7 @@ internal class ibq41fk :ibq41a2
 			}
 		}
 		catch (ibq41ea parserError) {
-			throw new ibq41ao(901, nsoftware.core.j2cs.ibq41n.a(nsoftware.core.j2cs.ibq41n.a("Error in XML Parser:"), parserError.c0()), xml);
+			throw new ComponentException(901, nsoftware.core.j2cs.ibq41n.a(nsoftware.core.j2cs.ibq41n.a("Error in XML Parser:"), parserError.c0()), xml);
 		}
 	}
 	protected internal override ibq41n c8(int mode,nsoftware.core.j2cs.ibq41n prefix,nsoftware.core.j2cs.ibq41n suffix) {
@@ -175,11 +175,11 @@ internal class ibq41fk :ibq41a2
 
     public void i(nsoftware.core.j2cs.ibq41n fullName) {
 		if (!objectType.c("List")) {
-			throw new ibq41ao(451, nsoftware.core.j2cs.ibq41n.a("This method is only supported if objectType = List."));
+			throw new ComponentException(451, nsoftware.core.j2cs.ibq41n.a("This method is only supported if objectType = List."));
 		}
 		fullName= fullName.a();
 		if (fullName.c("")) {
-			throw new ibq41ao(110, nsoftware.core.j2cs.ibq41n.a("A full name must be specified to GetByName."));
+			throw new ComponentException(110, nsoftware.core.j2cs.ibq41n.a("A full name must be specified to GetByName."));
 		}
 		nsoftware.core.j2cs.ibq41n request = nsoftware.core.j2cs.ibq41n.a(nsoftware.core.j2cs.ibq41n.a(nsoftware.core.j2cs.ibq41n.a(nsoftware.core.j2cs.ibq41n.a(bg(), f()), fullName), e()), bw());
 		base.a(request, 3);
@@ -251,7 +251,7 @@ internal class ibq41fk :ibq41a2
 			ln.k(response);
 		}
 		catch (ibq41ea ac) {
-			throw new ibq41ao(901, nsoftware.core.j2cs.ibq41n.a("Internal error in XML Parser (ParseForReturnedObject)"));
+			throw new ComponentException(901, nsoftware.core.j2cs.ibq41n.a("Internal error in XML Parser (ParseForReturnedObject)"));
 		}
 		
 		
@@ -267,12 +267,12 @@ internal class ibq41fk :ibq41a2
 			ln.m(nsoftware.core.j2cs.ibq41n.a(""));
 		}
 		catch (ibq41ea ac) {
-			throw new ibq41ao(901, nsoftware.core.j2cs.ibq41n.a("Internal error in XML Parser (ParseForReturnedObject)"));
+			throw new ComponentException(901, nsoftware.core.j2cs.ibq41n.a("Internal error in XML Parser (ParseForReturnedObject)"));
 		}
 		int attributeCount = ln.j();
 		for (int index = 1; index <= attributeCount; index++) {
 			if (ln.c(index).c("messageSetStatusCode")) {
-				throw new ibq41ao(511, nsoftware.core.j2cs.ibq41n.a("The QBRequestId has been used previously for another request. Please use a different Id."));
+				throw new ComponentException(511, nsoftware.core.j2cs.ibq41n.a("The QBRequestId has been used previously for another request. Please use a different Id."));
 			}
 		}
 	}
@@ -291,18 +291,18 @@ internal class ibq41fk :ibq41a2
 			ln.m(path); //throw error if they can't located the message they want
 		}
 		catch (ibq41ea ac) {
-			throw new ibq41ao(902, nsoftware.core.j2cs.ibq41n.a("No aggregate exists at that index."));
+			throw new ComponentException(902, nsoftware.core.j2cs.ibq41n.a("No aggregate exists at that index."));
 		}
 		
 		//c. throw an error if no status code defined in message
 		if ( ln.b(1).c("")) {
-			throw new ibq41ao (901, nsoftware.core.j2cs.ibq41n.a("Failure to parse error code"));
+			throw new ComponentException (901, nsoftware.core.j2cs.ibq41n.a("Failure to parse error code"));
 		}
 		
 		//b. Make sure all the characters are numbers and parse the statusCode into a number
 		for (int position = 0; position < ln.b(1).b(); position++) {
 			if ((ln.b(1).b(position) < 48) || (ln.b(1).b(position) > 57)) { //48 is the ascii number for 0 and 57 is then umber for 9
-				throw new ibq41ao(901, nsoftware.core.j2cs.ibq41n.a("Failure to parse error code"));
+				throw new ComponentException(901, nsoftware.core.j2cs.ibq41n.a("Failure to parse error code"));
 			}
 		}
 		
@@ -318,7 +318,7 @@ internal class ibq41fk :ibq41a2
 			return aggregate;
 		}
 		catch (ibq41ea ac) {
-			throw new ibq41ao(901, nsoftware.core.j2cs.ibq41n.a("Internal error in XML Parser (GetResultAggregate)."));
+			throw new ComponentException(901, nsoftware.core.j2cs.ibq41n.a("Internal error in XML Parser (GetResultAggregate)."));
 		}
 	}
 	

@@ -1,6 +1,6 @@
 using nsoftware.core.j2cs;
 
-namespace nsoftware.core {internal class ibq41ae : ibq41w { private nsoftware.core.j2cs.ibq41n listId;private nsoftware.core.j2cs.ibq41n fullName;nsoftware.core.j2cs.ibq41n emptyValue;internal ibq41ae(object owner,nsoftware.core.j2cs.ibq41n initialValue,nsoftware.core.j2cs.ibq41n name,nsoftware.core.j2cs.ibq41n xmlTag,int addUsage,int modUsage,int retUsage):base(owner,name,xmlTag,addUsage,modUsage,retUsage){listId=initialValue;fullName=initialValue;emptyValue=initialValue;}internal void SetListId(nsoftware.core.j2cs.ibq41n value){if(value==null)
+namespace nsoftware.core {internal class ListReferenceField : QBElement { private nsoftware.core.j2cs.ibq41n listId;private nsoftware.core.j2cs.ibq41n fullName;nsoftware.core.j2cs.ibq41n emptyValue;internal ListReferenceField(object owner,nsoftware.core.j2cs.ibq41n initialValue,nsoftware.core.j2cs.ibq41n name,nsoftware.core.j2cs.ibq41n xmlTag,int addUsage,int modUsage,int retUsage):base(owner,name,xmlTag,addUsage,modUsage,retUsage){listId=initialValue;fullName=initialValue;emptyValue=initialValue;}internal void SetListId(nsoftware.core.j2cs.ibq41n value){if(value==null)
 {value=nsoftware.core.j2cs.ibq41n.a("");}this
 .listId=value;this.fullName=this.emptyValue;this.d(true);}internal void SetFullName(nsoftware.core.j2cs.ibq41n value){if(value==null)
 {value=nsoftware.core.j2cs.ibq41n.a("");}this

@@ -5,18 +5,18 @@ namespace nsoftware.core
 	/// Exception that carries a numeric error code alongside its message; q() returns the code and
 	/// c0() the message held by the base exception.
 	/// </summary>
-	internal class ibq41ao : ibq41ea
+	internal class ComponentException : ibq41ea
 	{
 		/// <summary>
 		/// Extra detail text; stays empty unless the three-argument constructor supplies it.
 		/// </summary>
 		internal nsoftware.core.j2cs.ibq41n xs = nsoftware.core.j2cs.ibq41n.a("");
-		public ibq41ao(int errorCode, nsoftware.core.j2cs.ibq41n message) : base(message)
+		public ComponentException(int errorCode, nsoftware.core.j2cs.ibq41n message) : base(message)
 		{
 			dy = errorCode;
 		}
 		
-		public ibq41ao(int errorCode, nsoftware.core.j2cs.ibq41n message, nsoftware.core.j2cs.ibq41n details) : base(message)
+		public ComponentException(int errorCode, nsoftware.core.j2cs.ibq41n message, nsoftware.core.j2cs.ibq41n details) : base(message)
 		{
 			dy = errorCode;
 			this.xs = details;
@@ -29,7 +29,7 @@ namespace nsoftware.core
 		/// With only a code, the message comes from the table in a(int), so a code absent from that
 		/// table yields "Unknown.".
 		/// </summary>
-		public ibq41ao(int errorCode) : base(a(errorCode))
+		public ComponentException(int errorCode) : base(a(errorCode))
 		{
 			dy = errorCode;
 		}

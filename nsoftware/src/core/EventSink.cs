@@ -6,49 +6,49 @@ namespace nsoftware.core
 	/// The event sink an engine fires into (ibq41ep.x, y, aq): b = Error, a(text) = Status,
 	/// a(code, text) = Warning. Each component implements it through its own interface below.
 	/// </summary>
-	internal interface ibq41ap
+	internal interface EventSink
 	{
 		void b(int errorCode, ibq41n description);
 		void a(ibq41n message);
 		void a(int code, ibq41n description);
 	}
 
-	internal interface ibq41ez : ibq41ap { }
-	internal interface ibq41cx : ibq41ap { }
-	internal interface ibq41de : ibq41ap { }
-	internal interface ibq41bq : ibq41ap { }
-	internal interface ibq41c : ibq41ap { }
-	internal interface ibq41cv : ibq41ap { }
-	internal interface ibq41ay : ibq41ap { }
-	internal interface ibq41e : ibq41ap { }
-	internal interface ibq41cl : ibq41ap { }
-	internal interface ibq41b8 : ibq41ap { }
-	internal interface ibq41ad : ibq41ap { }
-	internal interface ibq41co : ibq41ap { }
-	internal interface ibq41e6 : ibq41ap { }
-	internal interface ibq41x : ibq41ap { }
-	internal interface ibq41v : ibq41ap { }
+	internal interface ibq41ez : EventSink { }
+	internal interface ibq41cx : EventSink { }
+	internal interface ibq41de : EventSink { }
+	internal interface ibq41bq : EventSink { }
+	internal interface ibq41c : EventSink { }
+	internal interface ibq41cv : EventSink { }
+	internal interface ibq41ay : EventSink { }
+	internal interface ibq41e : EventSink { }
+	internal interface ibq41cl : EventSink { }
+	internal interface ibq41b8 : EventSink { }
+	internal interface ibq41ad : EventSink { }
+	internal interface ibq41co : EventSink { }
+	internal interface ibq41e6 : EventSink { }
+	internal interface ibq41x : EventSink { }
+	internal interface ibq41v : EventSink { }
 	internal interface ibq41ah { }  // Address has no events
-	internal interface ibq41r : ibq41ap, ibq41ew { }  // Qbmsauthorize also takes the SSL events
-	internal interface ibq41ey : ibq41ap { }
-	internal interface ibq41dp : ibq41ap { }
-	internal interface ibq41be : ibq41ap { }
+	internal interface ComponentOwner : EventSink, ibq41ew { }  // Qbmsauthorize also takes the SSL events
+	internal interface ibq41ey : EventSink { }
+	internal interface ibq41dp : EventSink { }
+	internal interface ibq41be : EventSink { }
 
 	// The eight components whose files name their events descriptively: each one's interface
-	// carries its event methods, and its ibq41ap members hand on to them.
+	// carries its event methods, and its EventSink members hand on to them.
 	internal interface IComponentEvents { void fireError(int errorCode, ibq41n description); void fireStatus(ibq41n message); void fireWarning(int code, ibq41n description); }
-	internal interface IAccountHost : ibq41ap, IComponentEvents { }
+	internal interface IAccountHost : EventSink, IComponentEvents { }
 	internal interface IEventSink { void doError(int errorCode, ibq41n description); void doStatus(ibq41n message); void doWarning(int code, ibq41n description); }
-	internal interface IBillEvents : ibq41ap, IEventSink { }
-	internal interface RInterface : ibq41ap { void Error(int errorCode, JString description); void Status(JString message); void Warning(int code, JString description); }
+	internal interface IBillEvents : EventSink, IEventSink { }
+	internal interface RInterface : EventSink { void Error(int errorCode, JString description); void Status(JString message); void Warning(int code, JString description); }
 	internal interface iCreditmemoEvents { void fireError(int errorCode, byte[] description); void fireStatus(byte[] message); void fireWarning(int code, byte[] description); }
-	internal interface iCreditmemo : ibq41ap, iCreditmemoEvents { }
+	internal interface iCreditmemo : EventSink, iCreditmemoEvents { }
 	internal interface ICoreEvents { void FireError(int errorCode, ibq41n description); void FireStatus(ibq41n message); void FireWarning(int code, ibq41n description); }
-	internal interface IDepositEvents : ibq41ap, ICoreEvents { }
+	internal interface IDepositEvents : EventSink, ICoreEvents { }
 	internal interface IIBQEventSink { void FireError(int errorCode, ibq41n description); void FireStatus(ibq41n message); void FireWarning(int code, ibq41n description); }
-	internal interface IIBQComp : ibq41ap, IIBQEventSink { }
-	internal interface IComponentHost : ibq41ap { void FireError(int errorCode, ibq41n description); void FireStatus(ibq41n message); void FireWarning(int code, ibq41n description); }
-	internal interface IVendorcreditEvents : ibq41ap { void fireError(int errorCode, ibq41n description); void fireStatus(ibq41n message); void fireWarning(int code, ibq41n description); }
+	internal interface IIBQComp : EventSink, IIBQEventSink { }
+	internal interface IComponentHost : EventSink { void FireError(int errorCode, ibq41n description); void FireStatus(ibq41n message); void FireWarning(int code, ibq41n description); }
+	internal interface IVendorcreditEvents : EventSink { void fireError(int errorCode, ibq41n description); void fireStatus(ibq41n message); void fireWarning(int code, ibq41n description); }
 
 	// Interfaces some components cast their engine to.
 	internal interface IQBConnection { void SetQBConnectionMode(int mode); }
@@ -61,7 +61,7 @@ namespace nsoftware.core
 	/// <summary>The sink's Status and Warning under the names the merchant-service engine calls.</summary>
 	internal static class EventSinkNames
 	{
-		internal static void FireStatus(this ibq41ap sink, ibq41n message) { sink.a(message); }
-		internal static void FireWarning(this ibq41ap sink, int code, ibq41n message) { sink.a(code, message); }
+		internal static void FireStatus(this EventSink sink, ibq41n message) { sink.a(message); }
+		internal static void FireWarning(this EventSink sink, int code, ibq41n message) { sink.a(code, message); }
 	}
 }
