@@ -19,20 +19,20 @@ namespace nsoftware.Tests {
         /// <summary>How a component reaches its engine: the engine it creates, its name property, and
         /// one other property its Update sends (null where the component has no Update).</summary>
         class Job {
-            public Func<ibq41a2> Create;
-            public Action<ibq41a2, string> SetName;
-            public Func<ibq41a2, string> Name;
-            public Func<ibq41a2, string> Id;
-            public Action<ibq41a2> Change;
-            public Func<ibq41a2, string> Changed;
+            public Func<QBProtocol> Create;
+            public Action<QBProtocol, string> SetName;
+            public Func<QBProtocol, string> Name;
+            public Func<QBProtocol, string> Id;
+            public Action<QBProtocol> Change;
+            public Func<QBProtocol, string> Changed;
             public string Expected;
         }
 
         static Job Of<T>(Func<T> create, Action<T, string> setName, Func<T, string> name, Func<T, string> id,
-                         Action<T> change, Func<T, string> changed, string expected) where T : ibq41a2 {
+                         Action<T> change, Func<T, string> changed, string expected) where T : QBProtocol {
             return new Job {
                 Create = () => create(), SetName = (e, v) => setName((T)e, v), Name = e => name((T)e), Id = e => id((T)e),
-                Change = change == null ? (Action<ibq41a2>)null : e => change((T)e), Changed = e => changed((T)e), Expected = expected
+                Change = change == null ? (Action<QBProtocol>)null : e => change((T)e), Changed = e => changed((T)e), Expected = expected
             };
         }
 
@@ -55,8 +55,8 @@ namespace nsoftware.Tests {
                 e => S(e.aa()), e => e.j(N("Install")), e => S(e.v()), "Install") },
         };
 
-        static ibq41a2 Engine(Job job) {
-            ibq41a2 engine = job.Create();
+        static QBProtocol Engine(Job job) {
+            QBProtocol engine = job.Create();
             ((ibq41ep)engine).au(N(Connection));
             return engine;
         }
@@ -72,24 +72,24 @@ namespace nsoftware.Tests {
         public void ListRecord_AddGetGetByNameUpdateDelete(string component) {
             Job job = jobs[component];
             string name = component + " " + Guid.NewGuid().ToString("N").Substring(0, 8);
-            ibq41a2 added = Engine(job);
+            QBProtocol added = Engine(job);
             job.SetName(added, name);
             added.ai();
             string id = job.Id(added);
             Assert.False(string.IsNullOrEmpty(id));
 
-            ibq41a2 got = Engine(job);
+            QBProtocol got = Engine(job);
             got.b(N(id));
             Assert.Equal(name, job.Name(got));
 
-            ibq41a2 byName = Engine(job);
+            QBProtocol byName = Engine(job);
             ((ibq41aj)byName).c(N(name));
             Assert.Equal(id, job.Id(byName));
 
             if (job.Change != null) {
                 job.Change(byName);
                 byName.aj();
-                ibq41a2 again = Engine(job);
+                QBProtocol again = Engine(job);
                 again.b(N(id));
                 Assert.Equal(job.Expected, job.Changed(again));
             }
@@ -116,7 +116,7 @@ namespace nsoftware.Tests {
             var jobType = new ibq41f(null, new object());
             jobType.b(3);
             Assert.Equal(999, Assert.Throws<ComponentException>(() => jobType.aj()).q());
-            ibq41a2 salesRep = Engine(jobs["Qblists"]);
+            QBProtocol salesRep = Engine(jobs["Qblists"]);
             salesRep.ak(N("2.0"));
             Assert.Equal(752, Assert.Throws<ComponentException>(() => salesRep.aj()).q());
         }
@@ -127,10 +127,10 @@ namespace nsoftware.Tests {
             // of date; the host's status 3200 reaches the caller as 811.
             Job job = jobs["Customer"];
             string name = "Customer " + Guid.NewGuid().ToString("N").Substring(0, 8);
-            ibq41a2 added = Engine(job);
+            QBProtocol added = Engine(job);
             job.SetName(added, name);
             added.ai();
-            ibq41a2 first = Engine(job), second = Engine(job);
+            QBProtocol first = Engine(job), second = Engine(job);
             first.b(N(job.Id(added)));
             second.b(N(job.Id(added)));
             job.Change(first);

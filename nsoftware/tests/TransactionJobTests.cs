@@ -22,13 +22,13 @@ namespace nsoftware.Tests {
         /// line properties set them, and the lines read back: their count, and the first line's item or
         /// account name and its amount or quantity.</summary>
         class Job {
-            public Func<ibq41a2> Create;
-            public Action<ibq41a2> AddLines;
-            public Func<ibq41a2, string> Lines;
+            public Func<QBProtocol> Create;
+            public Action<QBProtocol> AddLines;
+            public Func<QBProtocol, string> Lines;
             public string Expected;
         }
 
-        static Job Of<T>(Func<T> create, Action<T> addLines, Func<T, int> count, Func<T, ibq41n> name, Func<T, int> value, string expected) where T : ibq41a2 {
+        static Job Of<T>(Func<T> create, Action<T> addLines, Func<T, int> count, Func<T, ibq41n> name, Func<T, int> value, string expected) where T : QBProtocol {
             return new Job { Create = () => create(), AddLines = e => addLines((T)e), Lines = e => count((T)e) + " " + S(name((T)e)) + " " + value((T)e), Expected = expected };
         }
 
@@ -76,7 +76,7 @@ namespace nsoftware.Tests {
         [InlineData("Adjustinventory", "AccountName=Adjustments")]
         public void Transaction_AddsWithItsLineAndReadsItBack(string component, string header) {
             Job job = jobs[component];
-            ibq41a2 engine = job.Create();
+            QBProtocol engine = job.Create();
             ((ibq41ep)engine).au(N(Connection));
             string[] settings = header.Split('|');
             foreach (string setting in settings) engine.bj(N(setting));

@@ -151,7 +151,7 @@ namespace nsoftware.IBizQB
 				obj.q(ibq41n.a(""));
 				obj.bp(ibq41c8.b(ibq41n.a("MY")));
 				obj.bg(ibq41n.a(""));
-				((ibq41ek)obj).k(0);
+				((HttpEngine)obj).k(0);
 				obj.bt(ibq41n.a(""));
 				obj.al(ibq41n.a(""));
 				obj.n(ibq41n.a(""));
@@ -1290,7 +1290,7 @@ namespace nsoftware.IBizQB
 			{
 				try
 				{
-					((ibq41ek)obj).f(value);
+					((HttpEngine)obj).f(value);
 				}
 				catch (ibq41ea ex)
 				{
@@ -1313,7 +1313,7 @@ namespace nsoftware.IBizQB
 			{
 				try
 				{
-					((ibq41ek)obj).f(ibq41p.a(value));
+					((HttpEngine)obj).f(ibq41p.a(value));
 				}
 				catch (ibq41ea ex)
 				{
@@ -1356,7 +1356,7 @@ namespace nsoftware.IBizQB
 			{
 				try
 				{
-					((ibq41ek)obj).d(value);
+					((HttpEngine)obj).d(value);
 				}
 				catch (ibq41ea ex)
 				{
@@ -1379,7 +1379,7 @@ namespace nsoftware.IBizQB
 			{
 				try
 				{
-					((ibq41ek)obj).d(ibq41p.a(value));
+					((HttpEngine)obj).d(ibq41p.a(value));
 				}
 				catch (ibq41ea ex)
 				{
@@ -1395,7 +1395,7 @@ namespace nsoftware.IBizQB
 		{
 			try
 			{
-				((ibq41ek)obj).a(value, offset, length);
+				((HttpEngine)obj).a(value, offset, length);
 			}
 			catch (ibq41ea ex)
 			{
@@ -1507,7 +1507,7 @@ namespace nsoftware.IBizQB
 			{
 				try
 				{
-					((ibq41ek)obj).k((int)value);
+					((HttpEngine)obj).k((int)value);
 				}
 				catch (ibq41ea ex)
 				{

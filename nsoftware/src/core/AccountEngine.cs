@@ -2,33 +2,33 @@ using System;
 using nsoftware.core.j2cs;
 namespace nsoftware.core {
     partial class AccountEngine : ibq41aj {
-        internal ibq41a8 lq;
+        internal TextField lq;
 
-        internal ibq41a8 lr;
+        internal TextField lr;
 
-        internal ibq41a8 ls;
+        internal TextField ls;
 
-        internal ibq41a8 lt;
+        internal TextField lt;
 
-        internal ibq41a8 lu;
-        internal ibq41a8 lv;
+        internal TextField lu;
+        internal TextField lv;
 
-        internal ibq41dx lw;
+        internal BoolField lw;
         internal ListReferenceField lx;
-        internal ibq41bp ly;
-        internal ibq41at lz;
-        internal ibq41a8 ma;
-        internal ibq41a8 mb;
-        internal ibq41a8 m;
-        internal ibq41a8 n;
-        internal ibq41cr o;
-        internal ibq41cr p;
+        internal IntField ly;
+        internal EnumField lz;
+        internal TextField ma;
+        internal TextField mb;
+        internal TextField m;
+        internal TextField n;
+        internal MoneyField o;
+        internal MoneyField p;
 
-        internal ibq41a8 q;
-        internal ibq41a8 r;
+        internal TextField q;
+        internal TextField r;
 
-        internal ibq41cr s;
-        internal ibq41b7 t;
+        internal MoneyField s;
+        internal DateField t;
         protected internal override void c6() {
             // Twenty fields; the array size, l and the k slots 0 to 19 below must all agree.
             base.k = new QBElement[20];
@@ -36,28 +36,28 @@ namespace nsoftware.core {
             // The arguments are the owner, a default value, the public name, the element name in
             // the XML, the availability on add, the default availability and an index; the public
             // and element names can differ, as with AccountName and Name.
-            lq = new ibq41a8((object)this, ibq41n.a(""), ibq41n.a("Id"), ibq41n.a("ListID"), 2, 2, 0);
-            lr = new ibq41a8((object)this, ibq41n.a(""), ibq41n.a("TimeCreated"), ibq41n.a("TimeCreated"), 2, 2, 0);
-            ls = new ibq41a8((object)this, ibq41n.a(""), ibq41n.a("TimeModified"), ibq41n.a("TimeModified"), 2, 2, 0);
-            lt = new ibq41a8((object)this, ibq41n.a(""), ibq41n.a("EditSequence"), ibq41n.a("EditSequence"), 2, 2, 0, 16);
-            lu = new ibq41a8((object)this, ibq41n.a(""), ibq41n.a("AccountName"), ibq41n.a("Name"), 0, 2, 2, 31);
-            lv = new ibq41a8((object)this, ibq41n.a(""), ibq41n.a("FullName"), ibq41n.a("FullName"), 2, 2, 0, 159);
-            lw = new ibq41dx(this, true, ibq41n.a("IsActive"), ibq41n.a("IsActive"), 1, 2, 2);
+            lq = new TextField((object)this, ibq41n.a(""), ibq41n.a("Id"), ibq41n.a("ListID"), 2, 2, 0);
+            lr = new TextField((object)this, ibq41n.a(""), ibq41n.a("TimeCreated"), ibq41n.a("TimeCreated"), 2, 2, 0);
+            ls = new TextField((object)this, ibq41n.a(""), ibq41n.a("TimeModified"), ibq41n.a("TimeModified"), 2, 2, 0);
+            lt = new TextField((object)this, ibq41n.a(""), ibq41n.a("EditSequence"), ibq41n.a("EditSequence"), 2, 2, 0, 16);
+            lu = new TextField((object)this, ibq41n.a(""), ibq41n.a("AccountName"), ibq41n.a("Name"), 0, 2, 2, 31);
+            lv = new TextField((object)this, ibq41n.a(""), ibq41n.a("FullName"), ibq41n.a("FullName"), 2, 2, 0, 159);
+            lw = new BoolField(this, true, ibq41n.a("IsActive"), ibq41n.a("IsActive"), 1, 2, 2);
             lx = new ListReferenceField(this, ibq41n.a(""), ibq41n.a("Parent"), ibq41n.a("ParentRef"), 1, 2, 2);
-            ly = new ibq41bp(this, 0, ibq41n.a("Sublevel"), ibq41n.a("Sublevel"), 2, 2, 0);
-            lz = new ibq41at(this, 0, ibq41n.a("AccountType"), ibq41n.a("AccountType"), 0, 2, 2, 17);
-            ma = new ibq41a8((object)this, ibq41n.a(""), ibq41n.a("SpecialAccountType"), ibq41n.a("SpecialAccountType"), 2, 2, 2);
-            mb = new ibq41a8((object)this, ibq41n.a(""), ibq41n.a("AccountNumber"), ibq41n.a("AccountNumber"), 1, 2, 2, 7);
-            m = new ibq41a8((object)this, ibq41n.a(""), ibq41n.a("BankNumber"), ibq41n.a("BankNumber"), 1, 2, 2, 25);
-            n = new ibq41a8((object)this, ibq41n.a(""), ibq41n.a("Description"), ibq41n.a("Desc"), 1, 2, 2, 29);
+            ly = new IntField(this, 0, ibq41n.a("Sublevel"), ibq41n.a("Sublevel"), 2, 2, 0);
+            lz = new EnumField(this, 0, ibq41n.a("AccountType"), ibq41n.a("AccountType"), 0, 2, 2, 17);
+            ma = new TextField((object)this, ibq41n.a(""), ibq41n.a("SpecialAccountType"), ibq41n.a("SpecialAccountType"), 2, 2, 2);
+            mb = new TextField((object)this, ibq41n.a(""), ibq41n.a("AccountNumber"), ibq41n.a("AccountNumber"), 1, 2, 2, 7);
+            m = new TextField((object)this, ibq41n.a(""), ibq41n.a("BankNumber"), ibq41n.a("BankNumber"), 1, 2, 2, 25);
+            n = new TextField((object)this, ibq41n.a(""), ibq41n.a("Description"), ibq41n.a("Desc"), 1, 2, 2, 29);
             // NonInclusiveBalance maps to the Balance element while the public Balance maps to
             // TotalBalance, so the two names are crossed on purpose.
-            o = new ibq41cr((object)this, 0, ibq41n.a("NonInclusiveBalance"), ibq41n.a("Balance"), 2, 2, 0);
-            p = new ibq41cr((object)this, 0, ibq41n.a("Balance"), ibq41n.a("TotalBalance"), 2, 2, 0);
-            q = new ibq41a8((object)this, ibq41n.a(""), ibq41n.a("TaxLineInfo"), ibq41n.a("TaxLineInfoRet"), 2, 2, 0);
-            r = new ibq41a8((object)this, ibq41n.a(""), ibq41n.a("CashFlowClassification"), ibq41n.a("CashFlowClassification"), 2, 2, 0);
-            s = new ibq41cr((object)this, 0, ibq41n.a("OpeningBalance"), ibq41n.a("OpenBalance"), 1, 2, 2);
-            t = new ibq41b7((object)this, ibq41n.a(""), ibq41n.a("OpeningBalanceDate"), ibq41n.a("OpenBalanceDate"), 1, 2, 2);
+            o = new MoneyField((object)this, 0, ibq41n.a("NonInclusiveBalance"), ibq41n.a("Balance"), 2, 2, 0);
+            p = new MoneyField((object)this, 0, ibq41n.a("Balance"), ibq41n.a("TotalBalance"), 2, 2, 0);
+            q = new TextField((object)this, ibq41n.a(""), ibq41n.a("TaxLineInfo"), ibq41n.a("TaxLineInfoRet"), 2, 2, 0);
+            r = new TextField((object)this, ibq41n.a(""), ibq41n.a("CashFlowClassification"), ibq41n.a("CashFlowClassification"), 2, 2, 0);
+            s = new MoneyField((object)this, 0, ibq41n.a("OpeningBalance"), ibq41n.a("OpenBalance"), 1, 2, 2);
+            t = new DateField((object)this, ibq41n.a(""), ibq41n.a("OpeningBalanceDate"), ibq41n.a("OpenBalanceDate"), 1, 2, 2);
             // Account type codes run from 1 to 17; 17 stands for a type not in this list and is
             // reset to 0 in ci.
             lz.a(ibq41n.a("AccountsPayable"), 1);

@@ -3,41 +3,41 @@ using System;
 namespace nsoftware.core {
   internal class CreditCardInfoAggregate : Aggregate {
 
-    public ibq41a8 CreditCardNumber;
+    public TextField CreditCardNumber;
 
-    public ibq41bp ExpirationMonth;
+    public IntField ExpirationMonth;
 
-    public ibq41bp ExpirationYear;
+    public IntField ExpirationYear;
 
-    public ibq41a8 NameOnCard;
+    public TextField NameOnCard;
 
-    public ibq41a8 CreditCardAddress;
+    public TextField CreditCardAddress;
 
-    public ibq41a8 CreditCardPostalCode;
+    public TextField CreditCardPostalCode;
 
     // The engines read the six fields as a to f, in this order.
-    internal new ibq41a8 a { get { return CreditCardNumber; } }
-    internal ibq41bp b { get { return ExpirationMonth; } }
-    internal ibq41bp c { get { return ExpirationYear; } }
-    internal ibq41a8 d { get { return NameOnCard; } }
-    internal ibq41a8 e { get { return CreditCardAddress; } }
-    internal ibq41a8 f { get { return CreditCardPostalCode; } }
+    internal new TextField a { get { return CreditCardNumber; } }
+    internal IntField b { get { return ExpirationMonth; } }
+    internal IntField c { get { return ExpirationYear; } }
+    internal TextField d { get { return NameOnCard; } }
+    internal TextField e { get { return CreditCardAddress; } }
+    internal TextField f { get { return CreditCardPostalCode; } }
 
     internal CreditCardInfoAggregate(Object parent, nsoftware.core.j2cs.ibq41n A_1, nsoftware.core.j2cs.ibq41n A_2,
          int A_3, int A_4, int A_5) : base(parent, A_1, A_2, A_3, A_4, A_5) {
       // Every field is built with the same trailing arguments 1, 1, 2 and uses its own name for
       // both name arguments.
-      CreditCardNumber = new ibq41a8(parent, nsoftware.core.j2cs.ibq41n.a(""), nsoftware.core.j2cs.ibq41n.a(
+      CreditCardNumber = new TextField(parent, nsoftware.core.j2cs.ibq41n.a(""), nsoftware.core.j2cs.ibq41n.a(
         "CreditCardNumber"), nsoftware.core.j2cs.ibq41n.a("CreditCardNumber"), 1, 1, 2);
-      ExpirationMonth = new ibq41bp(parent, 0, nsoftware.core.j2cs.ibq41n.a("ExpirationMonth"), nsoftware.core.j2cs.ibq41n.
+      ExpirationMonth = new IntField(parent, 0, nsoftware.core.j2cs.ibq41n.a("ExpirationMonth"), nsoftware.core.j2cs.ibq41n.
         a("ExpirationMonth"), 1, 1, 2);
-      ExpirationYear = new ibq41bp(parent, 0, nsoftware.core.j2cs.ibq41n.a("ExpirationYear"), nsoftware.core.j2cs.ibq41n.
+      ExpirationYear = new IntField(parent, 0, nsoftware.core.j2cs.ibq41n.a("ExpirationYear"), nsoftware.core.j2cs.ibq41n.
         a("ExpirationYear"), 1, 1, 2);
-      NameOnCard = new ibq41a8(parent, nsoftware.core.j2cs.ibq41n.a(""), nsoftware.core.j2cs.ibq41n.a("NameOnCard"),
+      NameOnCard = new TextField(parent, nsoftware.core.j2cs.ibq41n.a(""), nsoftware.core.j2cs.ibq41n.a("NameOnCard"),
         nsoftware.core.j2cs.ibq41n.a("NameOnCard"), 1, 1, 2);
-      CreditCardAddress = new ibq41a8(parent, nsoftware.core.j2cs.ibq41n.a(""), nsoftware.core.j2cs.ibq41n.a("CreditCardAddress"),
+      CreditCardAddress = new TextField(parent, nsoftware.core.j2cs.ibq41n.a(""), nsoftware.core.j2cs.ibq41n.a("CreditCardAddress"),
         nsoftware.core.j2cs.ibq41n.a("CreditCardAddress"), 1, 1, 2);
-      CreditCardPostalCode = new ibq41a8(parent, nsoftware.core.j2cs.ibq41n.a(""), nsoftware.core.j2cs.ibq41n.a(
+      CreditCardPostalCode = new TextField(parent, nsoftware.core.j2cs.ibq41n.a(""), nsoftware.core.j2cs.ibq41n.a(
         "CreditCardPostalCode"), nsoftware.core.j2cs.ibq41n.a("CreditCardPostalCode"), 1, 1, 2)
         ;
       // Order here fixes the order of tags written by ca() and the order fields are matched by

@@ -7,25 +7,25 @@ namespace nsoftware.core {
 /// array fixes the XML element order.
 /// </summary>
 internal class CreditCardTxnInfo : Aggregate {
-  private ibq41a8 cardNumber
+  private TextField cardNumber
   = null;
 
-  private ibq41a8 expirationMonth
+  private TextField expirationMonth
   = null;
 
-  private ibq41a8 expirationYear
+  private TextField expirationYear
   = null;
 
-  private ibq41a8 nameOnCard
+  private TextField nameOnCard
   = null;
 
-  private ibq41a8 cardAddress
+  private TextField cardAddress
   = null;
 
-  private ibq41a8 cardPostalCode
+  private TextField cardPostalCode
   = null;
 
-  private ibq41a8 commercialCardCode
+  private TextField commercialCardCode
   = null;
 
   /// <summary>
@@ -34,62 +34,62 @@ internal class CreditCardTxnInfo : Aggregate {
   /// </summary>
   private int inputFieldCount = 0;
 
-  private ibq41a8 resultCode
+  private TextField resultCode
   = null;
 
-  private ibq41a8 resultMessage
+  private TextField resultMessage
   = null;
 
-  private ibq41a8 cardTransId
+  private TextField cardTransId
   = null;
 
-  private ibq41a8 merchantAccountNumber
+  private TextField merchantAccountNumber
   = null;
 
-  private ibq41a8 authorizationCode
+  private TextField authorizationCode
   = null;
 
-  private ibq41a8 avsStreet
+  private TextField avsStreet
   = null;
 
-  private ibq41a8 avsZip
+  private TextField avsZip
   = null;
 
-  private ibq41a8 reconBatchId
+  private TextField reconBatchId
   = null;
 
-  private ibq41a8 paymentGroupingCode
+  private TextField paymentGroupingCode
   = null;
 
-  private ibq41a8 paymentStatus
+  private TextField paymentStatus
   = null;
 
-  private ibq41a8 authorizationTime
+  private TextField authorizationTime
   = null;
 
-  private ibq41a8 authorizationStamp
+  private TextField authorizationStamp
   = null;
 
   internal CreditCardTxnInfo(object A_0, nsoftware.core.j2cs.ibq41n A_1, nsoftware.core.j2cs.ibq41n A_2, int A_3, int A_4, int A_5) : base(A_0, A_1, A_2, A_3, A_4, A_5) {
-    cardNumber=new ibq41a8(A_0, nsoftware.core.j2cs.ibq41n.a(""), nsoftware.core.j2cs.ibq41n.a("CreditCardNumber"), nsoftware.core.j2cs.ibq41n.a("CreditCardNumber"), 0, 2, 2, 0);
-    expirationMonth=new ibq41a8(A_0, nsoftware.core.j2cs.ibq41n.a(""), nsoftware.core.j2cs.ibq41n.a("ExpirationMonth"), nsoftware.core.j2cs.ibq41n.a("ExpirationMonth"), 0, 2, 2, 0);
-    expirationYear=new ibq41a8(A_0, nsoftware.core.j2cs.ibq41n.a(""), nsoftware.core.j2cs.ibq41n.a("ExpirationYear"), nsoftware.core.j2cs.ibq41n.a("ExpirationYear"), 0, 2, 2, 0);
-    nameOnCard=new ibq41a8(A_0, nsoftware.core.j2cs.ibq41n.a(""), nsoftware.core.j2cs.ibq41n.a("NameOnCard"), nsoftware.core.j2cs.ibq41n.a("NameOnCard"), 0, 2, 2, 0);
-    cardAddress=new ibq41a8(A_0, nsoftware.core.j2cs.ibq41n.a(""), nsoftware.core.j2cs.ibq41n.a("CreditCardAddress"), nsoftware.core.j2cs.ibq41n.a("CreditCardAddress"), 1, 2, 2, 0);
-    cardPostalCode=new ibq41a8(A_0, nsoftware.core.j2cs.ibq41n.a(""), nsoftware.core.j2cs.ibq41n.a("CreditCardPostalCode"), nsoftware.core.j2cs.ibq41n.a("CreditCardPostalCode"), 0, 2, 2, 0);
-    commercialCardCode=new ibq41a8(A_0, nsoftware.core.j2cs.ibq41n.a(""), nsoftware.core.j2cs.ibq41n.a("CommercialCardCode"), nsoftware.core.j2cs.ibq41n.a("CommercialCardCode"), 1, 2, 2, 0);
-    resultCode=new ibq41a8(A_0, nsoftware.core.j2cs.ibq41n.a(""), nsoftware.core.j2cs.ibq41n.a("ResultCode"), nsoftware.core.j2cs.ibq41n.a("ResultCode"), 0, 2, 2, 0);
-    resultMessage=new ibq41a8(A_0, nsoftware.core.j2cs.ibq41n.a(""), nsoftware.core.j2cs.ibq41n.a("ResultMessage"), nsoftware.core.j2cs.ibq41n.a("ResultMessage"), 0, 2, 2, 0);
-    cardTransId=new ibq41a8(A_0, nsoftware.core.j2cs.ibq41n.a(""), nsoftware.core.j2cs.ibq41n.a("CreditCardTransID"), nsoftware.core.j2cs.ibq41n.a("CreditCardTransID"), 0, 2, 2, 0);
-    merchantAccountNumber=new ibq41a8(A_0, nsoftware.core.j2cs.ibq41n.a(""), nsoftware.core.j2cs.ibq41n.a("MerchantAccountNumber"), nsoftware.core.j2cs.ibq41n.a("MerchantAccountNumber"), 0, 2, 2, 0);
-    authorizationCode=new ibq41a8(A_0, nsoftware.core.j2cs.ibq41n.a(""), nsoftware.core.j2cs.ibq41n.a("AuthorizationCode"), nsoftware.core.j2cs.ibq41n.a("AuthorizationCode"), 0, 2, 2, 0);
-    avsStreet=new ibq41a8(A_0, nsoftware.core.j2cs.ibq41n.a(""), nsoftware.core.j2cs.ibq41n.a("AVSStreet"), nsoftware.core.j2cs.ibq41n.a("AVSStreet"), 0, 2, 2, 0);
-    avsZip=new ibq41a8(A_0, nsoftware.core.j2cs.ibq41n.a(""), nsoftware.core.j2cs.ibq41n.a("AVSZip"), nsoftware.core.j2cs.ibq41n.a("AVSZip"), 0, 2, 2, 0);
-    reconBatchId=new ibq41a8(A_0, nsoftware.core.j2cs.ibq41n.a(""), nsoftware.core.j2cs.ibq41n.a("ReconBatchID"), nsoftware.core.j2cs.ibq41n.a("ReconBatchID"), 0, 2, 2, 0);
-    paymentGroupingCode=new ibq41a8(A_0, nsoftware.core.j2cs.ibq41n.a(""), nsoftware.core.j2cs.ibq41n.a("PaymentGroupingCode"), nsoftware.core.j2cs.ibq41n.a("PaymentGroupingCode"), 0, 2, 2, 0);
-    paymentStatus=new ibq41a8(A_0, nsoftware.core.j2cs.ibq41n.a(""), nsoftware.core.j2cs.ibq41n.a("PaymentStatus"), nsoftware.core.j2cs.ibq41n.a("PaymentStatus"), 0, 2, 2, 0);
-    authorizationTime=new ibq41a8(A_0, nsoftware.core.j2cs.ibq41n.a(""), nsoftware.core.j2cs.ibq41n.a("TxnAuthorizationTime"), nsoftware.core.j2cs.ibq41n.a("TxnAuthorizationTime"), 0, 2, 2, 0);
-    authorizationStamp=new ibq41a8(A_0, nsoftware.core.j2cs.ibq41n.a(""), nsoftware.core.j2cs.ibq41n.a("TxnAuthorizationStamp"), nsoftware.core.j2cs.ibq41n.a("TxnAuthorizationStamp"), 0, 2, 2, 0);
+    cardNumber=new TextField(A_0, nsoftware.core.j2cs.ibq41n.a(""), nsoftware.core.j2cs.ibq41n.a("CreditCardNumber"), nsoftware.core.j2cs.ibq41n.a("CreditCardNumber"), 0, 2, 2, 0);
+    expirationMonth=new TextField(A_0, nsoftware.core.j2cs.ibq41n.a(""), nsoftware.core.j2cs.ibq41n.a("ExpirationMonth"), nsoftware.core.j2cs.ibq41n.a("ExpirationMonth"), 0, 2, 2, 0);
+    expirationYear=new TextField(A_0, nsoftware.core.j2cs.ibq41n.a(""), nsoftware.core.j2cs.ibq41n.a("ExpirationYear"), nsoftware.core.j2cs.ibq41n.a("ExpirationYear"), 0, 2, 2, 0);
+    nameOnCard=new TextField(A_0, nsoftware.core.j2cs.ibq41n.a(""), nsoftware.core.j2cs.ibq41n.a("NameOnCard"), nsoftware.core.j2cs.ibq41n.a("NameOnCard"), 0, 2, 2, 0);
+    cardAddress=new TextField(A_0, nsoftware.core.j2cs.ibq41n.a(""), nsoftware.core.j2cs.ibq41n.a("CreditCardAddress"), nsoftware.core.j2cs.ibq41n.a("CreditCardAddress"), 1, 2, 2, 0);
+    cardPostalCode=new TextField(A_0, nsoftware.core.j2cs.ibq41n.a(""), nsoftware.core.j2cs.ibq41n.a("CreditCardPostalCode"), nsoftware.core.j2cs.ibq41n.a("CreditCardPostalCode"), 0, 2, 2, 0);
+    commercialCardCode=new TextField(A_0, nsoftware.core.j2cs.ibq41n.a(""), nsoftware.core.j2cs.ibq41n.a("CommercialCardCode"), nsoftware.core.j2cs.ibq41n.a("CommercialCardCode"), 1, 2, 2, 0);
+    resultCode=new TextField(A_0, nsoftware.core.j2cs.ibq41n.a(""), nsoftware.core.j2cs.ibq41n.a("ResultCode"), nsoftware.core.j2cs.ibq41n.a("ResultCode"), 0, 2, 2, 0);
+    resultMessage=new TextField(A_0, nsoftware.core.j2cs.ibq41n.a(""), nsoftware.core.j2cs.ibq41n.a("ResultMessage"), nsoftware.core.j2cs.ibq41n.a("ResultMessage"), 0, 2, 2, 0);
+    cardTransId=new TextField(A_0, nsoftware.core.j2cs.ibq41n.a(""), nsoftware.core.j2cs.ibq41n.a("CreditCardTransID"), nsoftware.core.j2cs.ibq41n.a("CreditCardTransID"), 0, 2, 2, 0);
+    merchantAccountNumber=new TextField(A_0, nsoftware.core.j2cs.ibq41n.a(""), nsoftware.core.j2cs.ibq41n.a("MerchantAccountNumber"), nsoftware.core.j2cs.ibq41n.a("MerchantAccountNumber"), 0, 2, 2, 0);
+    authorizationCode=new TextField(A_0, nsoftware.core.j2cs.ibq41n.a(""), nsoftware.core.j2cs.ibq41n.a("AuthorizationCode"), nsoftware.core.j2cs.ibq41n.a("AuthorizationCode"), 0, 2, 2, 0);
+    avsStreet=new TextField(A_0, nsoftware.core.j2cs.ibq41n.a(""), nsoftware.core.j2cs.ibq41n.a("AVSStreet"), nsoftware.core.j2cs.ibq41n.a("AVSStreet"), 0, 2, 2, 0);
+    avsZip=new TextField(A_0, nsoftware.core.j2cs.ibq41n.a(""), nsoftware.core.j2cs.ibq41n.a("AVSZip"), nsoftware.core.j2cs.ibq41n.a("AVSZip"), 0, 2, 2, 0);
+    reconBatchId=new TextField(A_0, nsoftware.core.j2cs.ibq41n.a(""), nsoftware.core.j2cs.ibq41n.a("ReconBatchID"), nsoftware.core.j2cs.ibq41n.a("ReconBatchID"), 0, 2, 2, 0);
+    paymentGroupingCode=new TextField(A_0, nsoftware.core.j2cs.ibq41n.a(""), nsoftware.core.j2cs.ibq41n.a("PaymentGroupingCode"), nsoftware.core.j2cs.ibq41n.a("PaymentGroupingCode"), 0, 2, 2, 0);
+    paymentStatus=new TextField(A_0, nsoftware.core.j2cs.ibq41n.a(""), nsoftware.core.j2cs.ibq41n.a("PaymentStatus"), nsoftware.core.j2cs.ibq41n.a("PaymentStatus"), 0, 2, 2, 0);
+    authorizationTime=new TextField(A_0, nsoftware.core.j2cs.ibq41n.a(""), nsoftware.core.j2cs.ibq41n.a("TxnAuthorizationTime"), nsoftware.core.j2cs.ibq41n.a("TxnAuthorizationTime"), 0, 2, 2, 0);
+    authorizationStamp=new TextField(A_0, nsoftware.core.j2cs.ibq41n.a(""), nsoftware.core.j2cs.ibq41n.a("TxnAuthorizationStamp"), nsoftware.core.j2cs.ibq41n.a("TxnAuthorizationStamp"), 0, 2, 2, 0);
     // The size 19 must match pv and the loop bound in ParseXml. A new field needs all three
     // changed and must be added to the correct group.
     base.a=new QBElement[19];

@@ -2,17 +2,17 @@ namespace nsoftware.core
 {
 	internal partial class DepositCore : ibq41ex
 	{
-		private ibq41a8 idField;
-		private ibq41a8 timeCreatedField;
-		private ibq41a8 timeModifiedField;
-		private ibq41a8 editSequenceField;
-		private ibq41bp transactionNumberField;
-		private ibq41b7 transactionDateField;
-		private ibq41a8 memoField;
+		private TextField idField;
+		private TextField timeCreatedField;
+		private TextField timeModifiedField;
+		private TextField editSequenceField;
+		private IntField transactionNumberField;
+		private DateField transactionDateField;
+		private TextField memoField;
 		private ibq41bx depositLines;
 		private ListReferenceField depositToAccountField;
 		private ibq41dc cashBack;
-		private ibq41cr depositTotalField;
+		private MoneyField depositTotalField;
 		private int lastFieldIndex;
 
 		internal override nsoftware.core.j2cs.ibq41n c1()
@@ -33,14 +33,14 @@ namespace nsoftware.core
 		{
 			base.k = new QBElement[11];
 
-			idField = new ibq41a8(this, nsoftware.core.j2cs.ibq41n.a(nsoftware.core.ibitzouta.ibq41b[100]), nsoftware.core.j2cs.ibq41n.a("Id"), nsoftware.core.j2cs.ibq41n.a(nsoftware.core.ibitzouta.ibq41b[102]), 2, 2, 0);
-			timeCreatedField = new ibq41a8(this, nsoftware.core.j2cs.ibq41n.a(nsoftware.core.ibitzouta.ibq41b[100]), nsoftware.core.j2cs.ibq41n.a("TimeCreated"), nsoftware.core.j2cs.ibq41n.a("TimeCreated"), 2, 2, 0);
-			timeModifiedField = new ibq41a8(this, nsoftware.core.j2cs.ibq41n.a(nsoftware.core.ibitzouta.ibq41b[100]), nsoftware.core.j2cs.ibq41n.a("TimeModified"), nsoftware.core.j2cs.ibq41n.a("TimeModified"), 2, 2, 0);
-			editSequenceField = new ibq41a8(this, nsoftware.core.j2cs.ibq41n.a(nsoftware.core.ibitzouta.ibq41b[100]), nsoftware.core.j2cs.ibq41n.a("EditSequence"), nsoftware.core.j2cs.ibq41n.a("EditSequence"), 2, 2, 2, 16);
-			transactionNumberField = new ibq41bp(this, 0, nsoftware.core.j2cs.ibq41n.a("TransactionNumber"), nsoftware.core.j2cs.ibq41n.a("TxnNumber"), 2, 2, 0);
-			transactionDateField = new ibq41b7(this, nsoftware.core.j2cs.ibq41n.a(nsoftware.core.ibitzouta.ibq41b[100]), nsoftware.core.j2cs.ibq41n.a("TransactionDate"), nsoftware.core.j2cs.ibq41n.a("TxnDate"), 1, 2, 2);
-			memoField = new ibq41a8(this, nsoftware.core.j2cs.ibq41n.a(nsoftware.core.ibitzouta.ibq41b[100]), nsoftware.core.j2cs.ibq41n.a("Memo"), nsoftware.core.j2cs.ibq41n.a("Memo"), 1, 2, 2, 4095);
-			depositTotalField = new ibq41cr(this, 0, nsoftware.core.j2cs.ibq41n.a("DepositTotal"), nsoftware.core.j2cs.ibq41n.a("DepositTotal"), 2, 2, 0);
+			idField = new TextField(this, nsoftware.core.j2cs.ibq41n.a(nsoftware.core.ibitzouta.ibq41b[100]), nsoftware.core.j2cs.ibq41n.a("Id"), nsoftware.core.j2cs.ibq41n.a(nsoftware.core.ibitzouta.ibq41b[102]), 2, 2, 0);
+			timeCreatedField = new TextField(this, nsoftware.core.j2cs.ibq41n.a(nsoftware.core.ibitzouta.ibq41b[100]), nsoftware.core.j2cs.ibq41n.a("TimeCreated"), nsoftware.core.j2cs.ibq41n.a("TimeCreated"), 2, 2, 0);
+			timeModifiedField = new TextField(this, nsoftware.core.j2cs.ibq41n.a(nsoftware.core.ibitzouta.ibq41b[100]), nsoftware.core.j2cs.ibq41n.a("TimeModified"), nsoftware.core.j2cs.ibq41n.a("TimeModified"), 2, 2, 0);
+			editSequenceField = new TextField(this, nsoftware.core.j2cs.ibq41n.a(nsoftware.core.ibitzouta.ibq41b[100]), nsoftware.core.j2cs.ibq41n.a("EditSequence"), nsoftware.core.j2cs.ibq41n.a("EditSequence"), 2, 2, 2, 16);
+			transactionNumberField = new IntField(this, 0, nsoftware.core.j2cs.ibq41n.a("TransactionNumber"), nsoftware.core.j2cs.ibq41n.a("TxnNumber"), 2, 2, 0);
+			transactionDateField = new DateField(this, nsoftware.core.j2cs.ibq41n.a(nsoftware.core.ibitzouta.ibq41b[100]), nsoftware.core.j2cs.ibq41n.a("TransactionDate"), nsoftware.core.j2cs.ibq41n.a("TxnDate"), 1, 2, 2);
+			memoField = new TextField(this, nsoftware.core.j2cs.ibq41n.a(nsoftware.core.ibitzouta.ibq41b[100]), nsoftware.core.j2cs.ibq41n.a("Memo"), nsoftware.core.j2cs.ibq41n.a("Memo"), 1, 2, 2, 4095);
+			depositTotalField = new MoneyField(this, 0, nsoftware.core.j2cs.ibq41n.a("DepositTotal"), nsoftware.core.j2cs.ibq41n.a("DepositTotal"), 2, 2, 0);
 			depositToAccountField = new ListReferenceField(this, nsoftware.core.j2cs.ibq41n.a(nsoftware.core.ibitzouta.ibq41b[100]), nsoftware.core.j2cs.ibq41n.a("DepositToAccount"), nsoftware.core.j2cs.ibq41n.a("DepositToAccountRef"), 0, 2, 2);
 			cashBack = new ibq41dc(this, nsoftware.core.j2cs.ibq41n.a("CashBackInfo"), nsoftware.core.j2cs.ibq41n.a("CashBackInfo"), 1, 2, 2);
 			depositLines = new ibq41bx(this, nsoftware.core.j2cs.ibq41n.a("DepositLine"), nsoftware.core.j2cs.ibq41n.a("DepositLine"), 1, 2, 2);
@@ -464,7 +464,7 @@ namespace nsoftware.core
 			base.ci(value);
 		}
 
-		protected internal override nsoftware.core.j2cs.ibq41n dc(ibq41ei request)
+		protected internal override nsoftware.core.j2cs.ibq41n dc(ConfigSetting request)
 		{
 			nsoftware.core.j2cs.ibq41n result;
 

@@ -721,15 +721,15 @@ namespace nsoftware.core
 	/// <summary>The fields of the vendor-transaction base under the names VendorcreditCore.cs uses.</summary>
 	internal partial class VendorcreditCore
 	{
-		internal ibq41a8 np { get { return idField; } }
-		internal ibq41a8 nr { get { return timeCreatedField; } }
-		internal ibq41a8 ns { get { return timeModifiedField; } }
-		internal ibq41a8 nt { get { return editSequenceField; } }
-		internal ibq41bp nq { get { return txnNumberField; } }
-		internal ibq41b7 nu { get { return txnDateField; } }
-		internal ibq41cr nw { get { return amountField; } set { amountField = value; } }
-		internal ibq41a8 nx { get { return refNumberField; } }
-		internal ibq41a8 nv { get { return memoField; } }
+		internal TextField np { get { return idField; } }
+		internal TextField nr { get { return timeCreatedField; } }
+		internal TextField ns { get { return timeModifiedField; } }
+		internal TextField nt { get { return editSequenceField; } }
+		internal IntField nq { get { return txnNumberField; } }
+		internal DateField nu { get { return txnDateField; } }
+		internal MoneyField nw { get { return amountField; } set { amountField = value; } }
+		internal TextField nx { get { return refNumberField; } }
+		internal TextField nv { get { return memoField; } }
 		internal ExpenseLineList ny { get { return expensesField; } }
 	}
 

@@ -29,25 +29,25 @@ internal class PurchaseOrderLineItems : ibq41ee {
 /// non-null fields, because they are dereferenced without a check.
 /// </summary>
 internal class NameParts : ibq41d2 {
-  internal ibq41a8 fullName
+  internal TextField fullName
   = null;
 
-  internal ibq41a8 firstName
+  internal TextField firstName
   = null;
 
-  internal ibq41a8 middleName
+  internal TextField middleName
   = null;
 
-  internal ibq41a8 lastName
+  internal TextField lastName
   = null;
 
-  internal ibq41a8 salutation
+  internal TextField salutation
   = null;
 
   /// <summary>
   /// Argument order is full, salutation, first, middle, last. This differs from the field order.
   /// </summary>
-  internal NameParts(ibq41a8 A_0, ibq41a8 A_1, ibq41a8 A_2, ibq41a8 A_3, ibq41a8 A_4) {
+  internal NameParts(TextField A_0, TextField A_1, TextField A_2, TextField A_3, TextField A_4) {
     fullName=A_0;
     firstName=A_2;
     middleName=A_3;

@@ -2,28 +2,28 @@ namespace nsoftware.core {
   using nsoftware.core.j2cs;
 
   internal partial class PurchaseorderCore : ibq41e5 {
-    internal ibq41a8 yb;
-    internal ibq41bp yc;
-    internal ibq41a8 yd;
-    internal ibq41a8 ye;
-    internal ibq41a8 yf;
+    internal TextField yb;
+    internal IntField yc;
+    internal TextField yd;
+    internal TextField ye;
+    internal TextField yf;
     internal ListReferenceField yg;
     internal ListReferenceField yh;
-    internal ibq41a8 yi;
-    internal ibq41b7 yj;
-    internal ibq41b7 yk;
-    internal ibq41b7 yl;
+    internal TextField yi;
+    internal DateField yj;
+    internal DateField yk;
+    internal DateField yl;
     internal ibq41ar ym;
     internal ibq41ar yn;
     internal ListReferenceField yo;
-    internal ibq41cr yp;
-    internal ibq41a8 yq;
-    internal ibq41a8 yr;
-    internal ibq41dx ys;
+    internal MoneyField yp;
+    internal TextField yq;
+    internal TextField yr;
+    internal BoolField ys;
     internal ListReferenceField yt;
     internal ListReferenceField u;
 
-    internal ibq41a8 t;
+    internal TextField t;
     internal override j2cs.ibq41n c1() {
       j2cs.ibq41n result;
       result = j2cs.ibq41n.a("PurchaseOrder");
@@ -45,39 +45,39 @@ namespace nsoftware.core {
     
     
     protected internal override void c6() {
-      ibq41a2 table = this;
+      QBProtocol table = this;
       ibq41ex totals = this;
       table.k = new QBElement[27];
       table.l = 27;
-      yb = new ibq41a8(this, j2cs.ibq41n.a(""), j2cs.ibq41n.a("Id"), j2cs.ibq41n.a(""), 2, 0, 2);
-      yc = new ibq41bp(this, 0, j2cs.ibq41n.a("TransactionNumber"), j2cs.ibq41n.a("TxnNumber"), 2, 2, 0);
+      yb = new TextField(this, j2cs.ibq41n.a(""), j2cs.ibq41n.a("Id"), j2cs.ibq41n.a(""), 2, 0, 2);
+      yc = new IntField(this, 0, j2cs.ibq41n.a("TransactionNumber"), j2cs.ibq41n.a("TxnNumber"), 2, 2, 0);
       yg = new ListReferenceField(this, j2cs.ibq41n.a(""), j2cs.ibq41n.a("Vendor"), j2cs.ibq41n.a("VendorRef"), 1, 1, 2);
       yh = new ListReferenceField(this, j2cs.ibq41n.a(""), j2cs.ibq41n.a("ShipTo"), j2cs.ibq41n.a("ShipToEntityRef"), 1, 1, 2);
-      yi = new ibq41a8(this, j2cs.ibq41n.a(""), j2cs.ibq41n.a("RefNumber"), j2cs.ibq41n.a("RefNumber"), 1, 1, 2, 20);
-      yj = new ibq41b7(this, j2cs.ibq41n.a(""), j2cs.ibq41n.a("TransactionDate"), j2cs.ibq41n.a("TxnDate"), 1, 1, 2);
-      yk = new ibq41b7(this, j2cs.ibq41n.a(""), j2cs.ibq41n.a("ExpectedDate"), j2cs.ibq41n.a("ExpectedDate"), 1, 1, 2);
-      yl = new ibq41b7(this, j2cs.ibq41n.a(""), j2cs.ibq41n.a("DueDate"), j2cs.ibq41n.a("DueDate"), 1, 1, 2);
+      yi = new TextField(this, j2cs.ibq41n.a(""), j2cs.ibq41n.a("RefNumber"), j2cs.ibq41n.a("RefNumber"), 1, 1, 2, 20);
+      yj = new DateField(this, j2cs.ibq41n.a(""), j2cs.ibq41n.a("TransactionDate"), j2cs.ibq41n.a("TxnDate"), 1, 1, 2);
+      yk = new DateField(this, j2cs.ibq41n.a(""), j2cs.ibq41n.a("ExpectedDate"), j2cs.ibq41n.a("ExpectedDate"), 1, 1, 2);
+      yl = new DateField(this, j2cs.ibq41n.a(""), j2cs.ibq41n.a("DueDate"), j2cs.ibq41n.a("DueDate"), 1, 1, 2);
       base.a = new PurchaseOrderLineItems(this, j2cs.ibq41n.a("Items"), j2cs.ibq41n.a("Items Tag Undefined"), 0, 0, 2);
       ym = new ibq41ar(this, j2cs.ibq41n.a(""), j2cs.ibq41n.a("ShippingAddress"), j2cs.ibq41n.a("ShipAddress"), 1, 1, 2);
       yn = new ibq41ar(this, j2cs.ibq41n.a(""), j2cs.ibq41n.a("VendorAddress"), j2cs.ibq41n.a("VendorAddress"), 1, 1, 2);
       yo = new ListReferenceField(this, j2cs.ibq41n.a(""), j2cs.ibq41n.a("ShipMethod"), j2cs.ibq41n.a("ShipMethodRef"), 1, 1, 2);
-      yp = new ibq41cr(this, 0, j2cs.ibq41n.a("TotalAmount"), j2cs.ibq41n.a("TotalAmount"), 2, 2, 0);
-      yq = new ibq41a8(this, j2cs.ibq41n.a(""), j2cs.ibq41n.a("Memo"), j2cs.ibq41n.a("Memo"), 1, 1, 2, 4095);
-      yr = new ibq41a8(this, j2cs.ibq41n.a(""), j2cs.ibq41n.a("VendorMessage"), j2cs.ibq41n.a("VendorMsg"), 1, 1, 2, 99);
-      ys = new ibq41dx(this, true, j2cs.ibq41n.a("IsToBePrinted"), j2cs.ibq41n.a("IsToBePrinted"), 1, 1, 2);
+      yp = new MoneyField(this, 0, j2cs.ibq41n.a("TotalAmount"), j2cs.ibq41n.a("TotalAmount"), 2, 2, 0);
+      yq = new TextField(this, j2cs.ibq41n.a(""), j2cs.ibq41n.a("Memo"), j2cs.ibq41n.a("Memo"), 1, 1, 2, 4095);
+      yr = new TextField(this, j2cs.ibq41n.a(""), j2cs.ibq41n.a("VendorMessage"), j2cs.ibq41n.a("VendorMsg"), 1, 1, 2, 99);
+      ys = new BoolField(this, true, j2cs.ibq41n.a("IsToBePrinted"), j2cs.ibq41n.a("IsToBePrinted"), 1, 1, 2);
       yt = new ListReferenceField(this, j2cs.ibq41n.a(""), j2cs.ibq41n.a("Terms"), j2cs.ibq41n.a("TermsRef"), 1, 1, 2);
-      yd = new ibq41a8(this, j2cs.ibq41n.a(""), j2cs.ibq41n.a("TimeCreated"), j2cs.ibq41n.a("TimeCreated"), 2, 2, 0);
-      ye = new ibq41a8(this, j2cs.ibq41n.a(""), j2cs.ibq41n.a("TimeModified"), j2cs.ibq41n.a("TimeModified"), 2, 2, 0);
-      yf = new ibq41a8(this, j2cs.ibq41n.a(""), j2cs.ibq41n.a("EditSequence"), j2cs.ibq41n.a("EditSequence"), 2, 0, 2, 16);
+      yd = new TextField(this, j2cs.ibq41n.a(""), j2cs.ibq41n.a("TimeCreated"), j2cs.ibq41n.a("TimeCreated"), 2, 2, 0);
+      ye = new TextField(this, j2cs.ibq41n.a(""), j2cs.ibq41n.a("TimeModified"), j2cs.ibq41n.a("TimeModified"), 2, 2, 0);
+      yf = new TextField(this, j2cs.ibq41n.a(""), j2cs.ibq41n.a("EditSequence"), j2cs.ibq41n.a("EditSequence"), 2, 0, 2, 16);
 
 
-      t = new ibq41a8(this, j2cs.ibq41n.a(""), j2cs.ibq41n.a("FOB"), j2cs.ibq41n.a("FOB"), 1, 1, 2, 13);
+      t = new TextField(this, j2cs.ibq41n.a(""), j2cs.ibq41n.a("FOB"), j2cs.ibq41n.a("FOB"), 1, 1, 2, 13);
       u = new ListReferenceField(this, j2cs.ibq41n.a(""), j2cs.ibq41n.a("Class"), j2cs.ibq41n.a("ClassRef"), 1, 1, 2);
 
       nn = new LinkedTransactionList(this, j2cs.ibq41n.a("LinkedTxnList"), j2cs.ibq41n.a("LinkedTxn"), 2, 2, 0);
-      totals.b = new ibq41cr(this, 0, j2cs.ibq41n.a("Tax1Total"), j2cs.ibq41n.a("Tax1Total"), 1, 1, 2);
-      nb = new ibq41cr(this, 0, j2cs.ibq41n.a("Tax2Total"), j2cs.ibq41n.a("Tax2Total"), 1, 1, 2);
-      totals.d = new ibq41a8(this, j2cs.ibq41n.a(""), j2cs.ibq41n.a("ExchangeRate"), j2cs.ibq41n.a("ExchangeRate"), 1, 1, 2);
+      totals.b = new MoneyField(this, 0, j2cs.ibq41n.a("Tax1Total"), j2cs.ibq41n.a("Tax1Total"), 1, 1, 2);
+      nb = new MoneyField(this, 0, j2cs.ibq41n.a("Tax2Total"), j2cs.ibq41n.a("Tax2Total"), 1, 1, 2);
+      totals.d = new TextField(this, j2cs.ibq41n.a(""), j2cs.ibq41n.a("ExchangeRate"), j2cs.ibq41n.a("ExchangeRate"), 1, 1, 2);
       no = new ListReferenceField(this, j2cs.ibq41n.a(""), j2cs.ibq41n.a("Template"), j2cs.ibq41n.a("TemplateRef"), 1, 1, 2);
       no.p(j2cs.ibq41n.a("3.0"));
       totals.b.p(j2cs.ibq41n.a("CA2.0"));

@@ -20,7 +20,7 @@ namespace nsoftware.core {
 
         protected internal bool mf;
 
-        ibq41a2 parent = null;
+        QBProtocol parent = null;
 
         protected internal int me = -1;
 
@@ -39,8 +39,8 @@ namespace nsoftware.core {
 
         internal QBElement(object owner, ibq41n publicName, ibq41n qbName, int addAvailability, int defaultAvailability, int index) {
             parent = null;
-            if (owner is ibq41a2) {
-                parent = (ibq41a2)owner;
+            if (owner is QBProtocol) {
+                parent = (QBProtocol)owner;
             }
             i = 1;
             mc = ibq41n.a("");
@@ -158,8 +158,8 @@ namespace nsoftware.core {
 
         internal abstract ibq41n ca();
 
-        public ibq41a2 ae() {
-            ibq41a2 result = parent;
+        public QBProtocol ae() {
+            QBProtocol result = parent;
             return result;
         }
 

@@ -4,20 +4,20 @@ using nsoftware.core.j2cs;
 namespace nsoftware.core  {
 internal partial class TimetrackingCore : ibq41ex
 {
-	internal ibq41a8 id;
-	internal ibq41a8 timeCreated;
-	internal ibq41a8 timeModified;
-	internal ibq41a8 editSequence;
-	internal ibq41b7 transactionDate;
+	internal TextField id;
+	internal TextField timeCreated;
+	internal TextField timeModified;
+	internal TextField editSequence;
+	internal DateField transactionDate;
 	internal ListReferenceField employee;
 	internal ListReferenceField customer;
 	internal ListReferenceField serviceItem;
-	internal ibq41cy duration;
+	internal DurationField duration;
 	internal ListReferenceField classRef;
 	internal ListReferenceField payrollWageItem;
-	internal ibq41a8 notes;
-	internal ibq41dx isBillable;
-	internal ibq41dx isBilled;
+	internal TextField notes;
+	internal BoolField isBillable;
+	internal BoolField isBilled;
 
 	internal override ibq41n c3()
 	{
@@ -47,20 +47,20 @@ internal partial class TimetrackingCore : ibq41ex
 	{
 		base.k = new QBElement[14];
 		base.l = 14;
-		this.id = new ibq41a8(this, ibq41n.a(""), ibq41n.a("Id"), ibq41n.a(""), 2, 2, 0);
-		this.timeCreated = new ibq41a8(this, ibq41n.a(""), ibq41n.a("TimeCreated"), ibq41n.a("TimeCreated"), 2, 2, 0);
-		this.timeModified = new ibq41a8(this, ibq41n.a(""), ibq41n.a("TimeModified"), ibq41n.a("TimeModified"), 2, 2, 0);
-		this.editSequence = new ibq41a8(this, ibq41n.a(""), ibq41n.a("EditSequence"), ibq41n.a("EditSequence"), 2, 2, 0, 16);
-		this.transactionDate = new ibq41b7(this, ibq41n.a(""), ibq41n.a("TransactionDate"), ibq41n.a("TxnDate"), 0, 2, 2);
+		this.id = new TextField(this, ibq41n.a(""), ibq41n.a("Id"), ibq41n.a(""), 2, 2, 0);
+		this.timeCreated = new TextField(this, ibq41n.a(""), ibq41n.a("TimeCreated"), ibq41n.a("TimeCreated"), 2, 2, 0);
+		this.timeModified = new TextField(this, ibq41n.a(""), ibq41n.a("TimeModified"), ibq41n.a("TimeModified"), 2, 2, 0);
+		this.editSequence = new TextField(this, ibq41n.a(""), ibq41n.a("EditSequence"), ibq41n.a("EditSequence"), 2, 2, 0, 16);
+		this.transactionDate = new DateField(this, ibq41n.a(""), ibq41n.a("TransactionDate"), ibq41n.a("TxnDate"), 0, 2, 2);
 		this.employee = new ListReferenceField(this, ibq41n.a(""), ibq41n.a("Employee"), ibq41n.a("EntityRef"), 0, 2, 2);
 		this.customer = new ListReferenceField(this, ibq41n.a(""), ibq41n.a("Customer"), ibq41n.a("CustomerRef"), 3, 2, 2);
 		this.serviceItem = new ListReferenceField(this, ibq41n.a(""), ibq41n.a("ServiceItem"), ibq41n.a("ItemServiceRef"), 3, 2, 2);
-		this.duration = new ibq41cy(this, 0, ibq41n.a("Duration"), ibq41n.a("Duration"), 0, 2, 2);
+		this.duration = new DurationField(this, 0, ibq41n.a("Duration"), ibq41n.a("Duration"), 0, 2, 2);
 		this.classRef = new ListReferenceField(this, ibq41n.a(""), ibq41n.a("Class"), ibq41n.a("ClassRef"), 1, 2, 2);
 		this.payrollWageItem = new ListReferenceField(this, ibq41n.a(""), ibq41n.a("PayrollWageItem"), ibq41n.a("PayrollItemWageRef"), 1, 2, 2);
-		this.notes = new ibq41a8(this, ibq41n.a(""), ibq41n.a("Notes"), ibq41n.a("Notes"), 1, 2, 2, 4095);
-		this.isBillable = new ibq41dx(this, true, ibq41n.a("IsBillable"), ibq41n.a("IsBillable"), 1, 2, 2);
-		this.isBilled = new ibq41dx(this, false, ibq41n.a("IsBilled"), ibq41n.a("IsBilled"), 2, 2, 0);
+		this.notes = new TextField(this, ibq41n.a(""), ibq41n.a("Notes"), ibq41n.a("Notes"), 1, 2, 2, 4095);
+		this.isBillable = new BoolField(this, true, ibq41n.a("IsBillable"), ibq41n.a("IsBillable"), 1, 2, 2);
+		this.isBilled = new BoolField(this, false, ibq41n.a("IsBilled"), ibq41n.a("IsBilled"), 2, 2, 0);
 		base.k[0] = this.id;
 		base.k[1] = this.timeCreated;
 		base.k[2] = this.timeModified;

@@ -25,31 +25,31 @@ internal partial class VendorcreditCore : VendorBillBase {
   /// </summary>
   protected internal override void c6 () {
     base.c6();
-    ((ibq41a2)this).k = new QBElement[17];
-    ((ibq41a2)this).l = 17;
+    ((QBProtocol)this).k = new QBElement[17];
+    ((QBProtocol)this).l = 17;
 
     // Amount and LinkedTxnList use access code 0, like TimeCreated and TimeModified in the vendor
     // table.
-    nw = new ibq41cr((object)this, 0, nsoftware.core.j2cs.ibq41n.a("Amount"), nsoftware.core.j2cs.ibq41n.a("CreditAmount"), 2, 2, 0);
+    nw = new MoneyField((object)this, 0, nsoftware.core.j2cs.ibq41n.a("Amount"), nsoftware.core.j2cs.ibq41n.a("CreditAmount"), 2, 2, 0);
     nn = new LinkedTransactionList(this, nsoftware.core.j2cs.ibq41n.a("LinkedTxnList"), nsoftware.core.j2cs.ibq41n.a("LinkedTxn"), 2, 2, 0);
 
-    ((ibq41a2)this).k[0] = np;
-    ((ibq41a2)this).k[1] = nr;
-    ((ibq41a2)this).k[2] = ns;
-    ((ibq41a2)this).k[3] = nt;
-    ((ibq41a2)this).k[4] = nq;
-    ((ibq41a2)this).k[5] = vendorField;
-    ((ibq41a2)this).k[6] = apAccountField;
-    ((ibq41a2)this).k[7] = nu;
-    ((ibq41a2)this).k[8] = nw;
-    ((ibq41a2)this).k[9] = nx;
-    ((ibq41a2)this).k[10] = nv;
-    ((ibq41a2)this).k[12] = ((ibq41e5)this).a;
-    ((ibq41a2)this).k[11] = ny;
-    ((ibq41a2)this).k[13] = nn;
-    ((ibq41a2)this).k[14] = ((ibq41ex)this).b;
-    ((ibq41a2)this).k[15] = nb;
-    ((ibq41a2)this).k[16] = ((ibq41ex)this).d;
+    ((QBProtocol)this).k[0] = np;
+    ((QBProtocol)this).k[1] = nr;
+    ((QBProtocol)this).k[2] = ns;
+    ((QBProtocol)this).k[3] = nt;
+    ((QBProtocol)this).k[4] = nq;
+    ((QBProtocol)this).k[5] = vendorField;
+    ((QBProtocol)this).k[6] = apAccountField;
+    ((QBProtocol)this).k[7] = nu;
+    ((QBProtocol)this).k[8] = nw;
+    ((QBProtocol)this).k[9] = nx;
+    ((QBProtocol)this).k[10] = nv;
+    ((QBProtocol)this).k[12] = ((ibq41e5)this).a;
+    ((QBProtocol)this).k[11] = ny;
+    ((QBProtocol)this).k[13] = nn;
+    ((QBProtocol)this).k[14] = ((ibq41ex)this).b;
+    ((QBProtocol)this).k[15] = nb;
+    ((QBProtocol)this).k[16] = ((ibq41ex)this).d;
   }
 
   public VendorcreditCore (object parent, object component) : base(component) {

@@ -4,32 +4,32 @@ namespace nsoftware.core
 {
   internal abstract class PurchaseTransaction : ibq41e5, ibq41bm
   {
-    internal ibq41a8 idField;
-    internal ibq41bp txnNumberField;
-    internal ibq41a8 timeCreatedField;
-    internal ibq41a8 timeModifiedField;
-    internal ibq41a8 editSequenceField;
-    internal ibq41b7 txnDateField;
-    internal ibq41a8 memoField;
-    internal ibq41cr amountField;
-    internal ibq41a8 refNumberField;
+    internal TextField idField;
+    internal IntField txnNumberField;
+    internal TextField timeCreatedField;
+    internal TextField timeModifiedField;
+    internal TextField editSequenceField;
+    internal DateField txnDateField;
+    internal TextField memoField;
+    internal MoneyField amountField;
+    internal TextField refNumberField;
     internal ExpenseLineList expensesField;
     public PurchaseTransaction(object owner) : base(owner) {}
 
     protected internal override void c6()
     {
-       idField = new ibq41a8(this, nsoftware.core.j2cs.ibq41n.a(""), nsoftware.core.j2cs.ibq41n.a("Id"), nsoftware.core.j2cs.ibq41n.a(""), 2, 0, 2 );
-       timeCreatedField = new ibq41a8(this, nsoftware.core.j2cs.ibq41n.a(""), nsoftware.core.j2cs.ibq41n.a("TimeCreated"), nsoftware.core.j2cs.ibq41n.a("TimeCreated"), 2, 2, 0 );
-       timeModifiedField = new ibq41a8(this, nsoftware.core.j2cs.ibq41n.a(""), nsoftware.core.j2cs.ibq41n.a("TimeModified"), nsoftware.core.j2cs.ibq41n.a("TimeModified"), 2, 2, 0 );
-       editSequenceField = new ibq41a8(this, nsoftware.core.j2cs.ibq41n.a(""), nsoftware.core.j2cs.ibq41n.a("EditSequence"), nsoftware.core.j2cs.ibq41n.a("EditSequence"), 2, 0, 2, 16 );
-       txnNumberField = new ibq41bp(this, 0, nsoftware.core.j2cs.ibq41n.a("TransactionNumber"), nsoftware.core.j2cs.ibq41n.a("TxnNumber"), 2, 2, 0 );
-       refNumberField = new ibq41a8(this, nsoftware.core.j2cs.ibq41n.a(""), nsoftware.core.j2cs.ibq41n.a("RefNumber"), nsoftware.core.j2cs.ibq41n.a("RefNumber"), 1, 1, 2, 20 );
+       idField = new TextField(this, nsoftware.core.j2cs.ibq41n.a(""), nsoftware.core.j2cs.ibq41n.a("Id"), nsoftware.core.j2cs.ibq41n.a(""), 2, 0, 2 );
+       timeCreatedField = new TextField(this, nsoftware.core.j2cs.ibq41n.a(""), nsoftware.core.j2cs.ibq41n.a("TimeCreated"), nsoftware.core.j2cs.ibq41n.a("TimeCreated"), 2, 2, 0 );
+       timeModifiedField = new TextField(this, nsoftware.core.j2cs.ibq41n.a(""), nsoftware.core.j2cs.ibq41n.a("TimeModified"), nsoftware.core.j2cs.ibq41n.a("TimeModified"), 2, 2, 0 );
+       editSequenceField = new TextField(this, nsoftware.core.j2cs.ibq41n.a(""), nsoftware.core.j2cs.ibq41n.a("EditSequence"), nsoftware.core.j2cs.ibq41n.a("EditSequence"), 2, 0, 2, 16 );
+       txnNumberField = new IntField(this, 0, nsoftware.core.j2cs.ibq41n.a("TransactionNumber"), nsoftware.core.j2cs.ibq41n.a("TxnNumber"), 2, 2, 0 );
+       refNumberField = new TextField(this, nsoftware.core.j2cs.ibq41n.a(""), nsoftware.core.j2cs.ibq41n.a("RefNumber"), nsoftware.core.j2cs.ibq41n.a("RefNumber"), 1, 1, 2, 20 );
        base.a = new ItemLineList(this, nsoftware.core.j2cs.ibq41n.a("Items"), nsoftware.core.j2cs.ibq41n.a("Items Tag Undefined"),  1, 1, 2 );
        expensesField = new ExpenseLineList(this, nsoftware.core.j2cs.ibq41n.a("Expenses"), nsoftware.core.j2cs.ibq41n.a("Expenses Tag Undefined"),  1, 1, 2 );
-       memoField = new ibq41a8(this, nsoftware.core.j2cs.ibq41n.a(""), nsoftware.core.j2cs.ibq41n.a("Memo"), nsoftware.core.j2cs.ibq41n.a("Memo"), 1, 1, 2, 4095 );
-       ((ibq41ex)this).b = new ibq41cr(this, 0, nsoftware.core.j2cs.ibq41n.a("Tax1Total"), nsoftware.core.j2cs.ibq41n.a("Tax1Total"), 1, 1, 2 );
-       nb = new ibq41cr(this, 0, nsoftware.core.j2cs.ibq41n.a("Tax2Total"), nsoftware.core.j2cs.ibq41n.a("Tax2Total"), 1, 1, 2 );
-       ((ibq41ex)this).d = new ibq41a8(this, nsoftware.core.j2cs.ibq41n.a(""), nsoftware.core.j2cs.ibq41n.a("ExchangeRate"), nsoftware.core.j2cs.ibq41n.a("ExchangeRate"), 1, 1, 2 );
+       memoField = new TextField(this, nsoftware.core.j2cs.ibq41n.a(""), nsoftware.core.j2cs.ibq41n.a("Memo"), nsoftware.core.j2cs.ibq41n.a("Memo"), 1, 1, 2, 4095 );
+       ((ibq41ex)this).b = new MoneyField(this, 0, nsoftware.core.j2cs.ibq41n.a("Tax1Total"), nsoftware.core.j2cs.ibq41n.a("Tax1Total"), 1, 1, 2 );
+       nb = new MoneyField(this, 0, nsoftware.core.j2cs.ibq41n.a("Tax2Total"), nsoftware.core.j2cs.ibq41n.a("Tax2Total"), 1, 1, 2 );
+       ((ibq41ex)this).d = new TextField(this, nsoftware.core.j2cs.ibq41n.a(""), nsoftware.core.j2cs.ibq41n.a("ExchangeRate"), nsoftware.core.j2cs.ibq41n.a("ExchangeRate"), 1, 1, 2 );
        ((ibq41ex)this).b.p(nsoftware.core.j2cs.ibq41n.a("CA2.0"));
        nb.p(nsoftware.core.j2cs.ibq41n.a("CA2.0"));
        ((ibq41ex)this).d.p(nsoftware.core.j2cs.ibq41n.a("CA2.0"));
@@ -205,7 +205,7 @@ namespace nsoftware.core
       base.c6();
       vendorField = new ListReferenceField(this, nsoftware.core.j2cs.ibq41n.a(""), nsoftware.core.j2cs.ibq41n.a("Vendor"), nsoftware.core.j2cs.ibq41n.a("VendorRef"), 0, 1, 2 );
       apAccountField = new ListReferenceField(this, nsoftware.core.j2cs.ibq41n.a(""), nsoftware.core.j2cs.ibq41n.a("APAccount"), nsoftware.core.j2cs.ibq41n.a("APAccountRef"), 1, 1, 2 );
-      txnDateField = new ibq41b7(this, nsoftware.core.j2cs.ibq41n.a(""), nsoftware.core.j2cs.ibq41n.a("TransactionDate"), nsoftware.core.j2cs.ibq41n.a("TxnDate"), 0, 1, 2 );
+      txnDateField = new DateField(this, nsoftware.core.j2cs.ibq41n.a(""), nsoftware.core.j2cs.ibq41n.a("TransactionDate"), nsoftware.core.j2cs.ibq41n.a("TxnDate"), 0, 1, 2 );
       apAccountField.p(nsoftware.core.j2cs.ibq41n.a("2.0"));
     }
     public nsoftware.core.j2cs.ibq41n e()
@@ -248,10 +248,10 @@ namespace nsoftware.core
 
   internal partial class BillCore : VendorBillBase
   {
-    internal ibq41b7 dueDateField;
+    internal DateField dueDateField;
     internal ListReferenceField termsField;
-    internal ibq41a8 linkToTxnIdField;
-    internal ibq41dx isPaidField;
+    internal TextField linkToTxnIdField;
+    internal BoolField isPaidField;
     internal override nsoftware.core.j2cs.ibq41n c1()
     {
        nsoftware.core.j2cs.ibq41n result = nsoftware.core.j2cs.ibq41n.a("Bill");
@@ -270,37 +270,37 @@ namespace nsoftware.core
     protected internal override void c6()
     {
       base.c6();
-      ((ibq41a2)this).k = new QBElement[21];
-      ((ibq41a2)this).l = 21;
-       dueDateField = new ibq41b7(this, nsoftware.core.j2cs.ibq41n.a(""), nsoftware.core.j2cs.ibq41n.a("DueDate"), nsoftware.core.j2cs.ibq41n.a("DueDate"), 1, 1, 2 );
-       amountField = new ibq41cr(this, 0, nsoftware.core.j2cs.ibq41n.a("Amount"), nsoftware.core.j2cs.ibq41n.a("AmountDue"), 2, 2, 0 );
-       linkToTxnIdField = new ibq41a8(this, nsoftware.core.j2cs.ibq41n.a(""), nsoftware.core.j2cs.ibq41n.a("LinkToTxnID"), nsoftware.core.j2cs.ibq41n.a("LinkToTxnID"), 1, 2, 2 );
+      ((QBProtocol)this).k = new QBElement[21];
+      ((QBProtocol)this).l = 21;
+       dueDateField = new DateField(this, nsoftware.core.j2cs.ibq41n.a(""), nsoftware.core.j2cs.ibq41n.a("DueDate"), nsoftware.core.j2cs.ibq41n.a("DueDate"), 1, 1, 2 );
+       amountField = new MoneyField(this, 0, nsoftware.core.j2cs.ibq41n.a("Amount"), nsoftware.core.j2cs.ibq41n.a("AmountDue"), 2, 2, 0 );
+       linkToTxnIdField = new TextField(this, nsoftware.core.j2cs.ibq41n.a(""), nsoftware.core.j2cs.ibq41n.a("LinkToTxnID"), nsoftware.core.j2cs.ibq41n.a("LinkToTxnID"), 1, 2, 2 );
        termsField = new ListReferenceField(this, nsoftware.core.j2cs.ibq41n.a(""), nsoftware.core.j2cs.ibq41n.a("Terms"), nsoftware.core.j2cs.ibq41n.a("TermsRef"), 1, 1, 2 );
        nn = new LinkedTransactionList(this, nsoftware.core.j2cs.ibq41n.a("LinkedTxnList"), nsoftware.core.j2cs.ibq41n.a("LinkedTxn"),  2, 2, 0 );
-       isPaidField = new ibq41dx(this, false, nsoftware.core.j2cs.ibq41n.a("IsPaid"), nsoftware.core.j2cs.ibq41n.a("IsPaid"), 2, 2, 0 );
+       isPaidField = new BoolField(this, false, nsoftware.core.j2cs.ibq41n.a("IsPaid"), nsoftware.core.j2cs.ibq41n.a("IsPaid"), 2, 2, 0 );
        linkToTxnIdField.p(nsoftware.core.j2cs.ibq41n.a("4.0"));
        linkToTxnIdField.ad();
-       ((ibq41a2)this).k[0] = idField;
-       ((ibq41a2)this).k[1] = timeCreatedField;
-       ((ibq41a2)this).k[2] = timeModifiedField;
-       ((ibq41a2)this).k[3] = editSequenceField;
-       ((ibq41a2)this).k[4] = txnNumberField;
-       ((ibq41a2)this).k[5] = vendorField;
-       ((ibq41a2)this).k[7] = txnDateField;
-       ((ibq41a2)this).k[6] = apAccountField;
-       ((ibq41a2)this).k[8] = dueDateField;
-       ((ibq41a2)this).k[9] = amountField;
-       ((ibq41a2)this).k[14] = linkToTxnIdField;
-       ((ibq41a2)this).k[10] = refNumberField;
-       ((ibq41a2)this).k[11] = termsField;
-       ((ibq41a2)this).k[12] = memoField;
-       ((ibq41a2)this).k[16] = ((ibq41e5)this).a;
-       ((ibq41a2)this).k[15] = expensesField;
-       ((ibq41a2)this).k[17] = nn;
-       ((ibq41a2)this).k[13] = isPaidField;
-       ((ibq41a2)this).k[18] = ((ibq41ex)this).b;
-       ((ibq41a2)this).k[19] = nb;
-       ((ibq41a2)this).k[20] = ((ibq41ex)this).d;
+       ((QBProtocol)this).k[0] = idField;
+       ((QBProtocol)this).k[1] = timeCreatedField;
+       ((QBProtocol)this).k[2] = timeModifiedField;
+       ((QBProtocol)this).k[3] = editSequenceField;
+       ((QBProtocol)this).k[4] = txnNumberField;
+       ((QBProtocol)this).k[5] = vendorField;
+       ((QBProtocol)this).k[7] = txnDateField;
+       ((QBProtocol)this).k[6] = apAccountField;
+       ((QBProtocol)this).k[8] = dueDateField;
+       ((QBProtocol)this).k[9] = amountField;
+       ((QBProtocol)this).k[14] = linkToTxnIdField;
+       ((QBProtocol)this).k[10] = refNumberField;
+       ((QBProtocol)this).k[11] = termsField;
+       ((QBProtocol)this).k[12] = memoField;
+       ((QBProtocol)this).k[16] = ((ibq41e5)this).a;
+       ((QBProtocol)this).k[15] = expensesField;
+       ((QBProtocol)this).k[17] = nn;
+       ((QBProtocol)this).k[13] = isPaidField;
+       ((QBProtocol)this).k[18] = ((ibq41ex)this).b;
+       ((QBProtocol)this).k[19] = nb;
+       ((QBProtocol)this).k[20] = ((ibq41ex)this).d;
     }
     public BillCore(object component, object owner) : base(owner)
     {
@@ -367,29 +367,29 @@ namespace nsoftware.core
     }
     protected internal override void c6()
     {
-      ((ibq41a2)this).k = new QBElement[16];
-      ((ibq41a2)this).l = 16;
+      ((QBProtocol)this).k = new QBElement[16];
+      ((QBProtocol)this).l = 16;
       base.c6();
        payeeField = new ListReferenceField(this, nsoftware.core.j2cs.ibq41n.a(""), nsoftware.core.j2cs.ibq41n.a("Payee"), nsoftware.core.j2cs.ibq41n.a("PayeeEntityRef"), 0, 2, 2 );
        accountField = new ListReferenceField(this, nsoftware.core.j2cs.ibq41n.a(""), nsoftware.core.j2cs.ibq41n.a("Account"), nsoftware.core.j2cs.ibq41n.a("AccountRef"), 0, 2, 2 );
-       txnDateField = new ibq41b7(this, nsoftware.core.j2cs.ibq41n.a(""), nsoftware.core.j2cs.ibq41n.a("TransactionDate"), nsoftware.core.j2cs.ibq41n.a("TxnDate"), 0, 2, 2 );
-       amountField = new ibq41cr(this, 0, nsoftware.core.j2cs.ibq41n.a("Amount"), nsoftware.core.j2cs.ibq41n.a("Amount"), 2, 2, 0 );
-       ((ibq41a2)this).k[0] = idField;
-       ((ibq41a2)this).k[4] = txnNumberField;
-       ((ibq41a2)this).k[6] = payeeField;
-       ((ibq41a2)this).k[5] = accountField;
-       ((ibq41a2)this).k[9] = refNumberField;
-       ((ibq41a2)this).k[7] = txnDateField;
-       ((ibq41a2)this).k[11] = expensesField;
-       ((ibq41a2)this).k[12] = ((ibq41e5)this).a;
-       ((ibq41a2)this).k[8] = amountField;
-       ((ibq41a2)this).k[10] = memoField;
-       ((ibq41a2)this).k[1] = timeCreatedField;
-       ((ibq41a2)this).k[2] = timeModifiedField;
-       ((ibq41a2)this).k[3] = editSequenceField;
-       ((ibq41a2)this).k[13] = ((ibq41ex)this).b;
-       ((ibq41a2)this).k[14] = nb;
-       ((ibq41a2)this).k[15] = ((ibq41ex)this).d;
+       txnDateField = new DateField(this, nsoftware.core.j2cs.ibq41n.a(""), nsoftware.core.j2cs.ibq41n.a("TransactionDate"), nsoftware.core.j2cs.ibq41n.a("TxnDate"), 0, 2, 2 );
+       amountField = new MoneyField(this, 0, nsoftware.core.j2cs.ibq41n.a("Amount"), nsoftware.core.j2cs.ibq41n.a("Amount"), 2, 2, 0 );
+       ((QBProtocol)this).k[0] = idField;
+       ((QBProtocol)this).k[4] = txnNumberField;
+       ((QBProtocol)this).k[6] = payeeField;
+       ((QBProtocol)this).k[5] = accountField;
+       ((QBProtocol)this).k[9] = refNumberField;
+       ((QBProtocol)this).k[7] = txnDateField;
+       ((QBProtocol)this).k[11] = expensesField;
+       ((QBProtocol)this).k[12] = ((ibq41e5)this).a;
+       ((QBProtocol)this).k[8] = amountField;
+       ((QBProtocol)this).k[10] = memoField;
+       ((QBProtocol)this).k[1] = timeCreatedField;
+       ((QBProtocol)this).k[2] = timeModifiedField;
+       ((QBProtocol)this).k[3] = editSequenceField;
+       ((QBProtocol)this).k[13] = ((ibq41ex)this).b;
+       ((QBProtocol)this).k[14] = nb;
+       ((QBProtocol)this).k[15] = ((ibq41ex)this).d;
     }
     public CreditCardTransaction(object owner) : base(owner)
     {
@@ -458,7 +458,7 @@ namespace nsoftware.core
     internal ListReferenceField payeeField;
     internal ListReferenceField accountField;
     internal ibq41ar addressField;
-    internal ibq41dx isToBePrintedField;
+    internal BoolField isToBePrintedField;
     internal override nsoftware.core.j2cs.ibq41n c1()
     {
        nsoftware.core.j2cs.ibq41n result = nsoftware.core.j2cs.ibq41n.a("Check");
@@ -477,33 +477,33 @@ namespace nsoftware.core
     protected internal override void c6()
     {
       base.c6();
-      ((ibq41a2)this).k = new QBElement[18];
-      ((ibq41a2)this).l = 18;
+      ((QBProtocol)this).k = new QBElement[18];
+      ((QBProtocol)this).l = 18;
        payeeField = new ListReferenceField(this, nsoftware.core.j2cs.ibq41n.a(""), nsoftware.core.j2cs.ibq41n.a("Payee"), nsoftware.core.j2cs.ibq41n.a("PayeeEntityRef"), 1, 2, 2 );
        accountField = new ListReferenceField(this, nsoftware.core.j2cs.ibq41n.a(""), nsoftware.core.j2cs.ibq41n.a("Account"), nsoftware.core.j2cs.ibq41n.a("AccountRef"), 0, 2, 2 );
-       amountField = new ibq41cr(this, 0, nsoftware.core.j2cs.ibq41n.a("Amount"), nsoftware.core.j2cs.ibq41n.a("Amount"), 2, 2, 0 );
+       amountField = new MoneyField(this, 0, nsoftware.core.j2cs.ibq41n.a("Amount"), nsoftware.core.j2cs.ibq41n.a("Amount"), 2, 2, 0 );
        addressField = new ibq41ar(this, nsoftware.core.j2cs.ibq41n.a(""), nsoftware.core.j2cs.ibq41n.a("Address"), nsoftware.core.j2cs.ibq41n.a("Address"), 1, 2, 2 );
        addressField.ad();
-       isToBePrintedField = new ibq41dx(this, false, nsoftware.core.j2cs.ibq41n.a("IsToBePrinted"), nsoftware.core.j2cs.ibq41n.a("IsToBePrinted"), 1, 2, 2 );
-       txnDateField = new ibq41b7(this, nsoftware.core.j2cs.ibq41n.a(""), nsoftware.core.j2cs.ibq41n.a("TransactionDate"), nsoftware.core.j2cs.ibq41n.a("TxnDate"), 0, 2, 2 );
-       ((ibq41a2)this).k[0] = idField;
-       ((ibq41a2)this).k[1] = timeCreatedField;
-       ((ibq41a2)this).k[2] = timeModifiedField;
-       ((ibq41a2)this).k[3] = editSequenceField;
-       ((ibq41a2)this).k[4] = txnNumberField;
-       ((ibq41a2)this).k[6] = payeeField;
-       ((ibq41a2)this).k[8] = txnDateField;
-       ((ibq41a2)this).k[5] = accountField;
-       ((ibq41a2)this).k[9] = amountField;
-       ((ibq41a2)this).k[13] = expensesField;
-       ((ibq41a2)this).k[14] = ((ibq41e5)this).a;
-       ((ibq41a2)this).k[11] = addressField;
-       ((ibq41a2)this).k[10] = memoField;
-       ((ibq41a2)this).k[7] = refNumberField;
-       ((ibq41a2)this).k[12] = isToBePrintedField;
-       ((ibq41a2)this).k[15] = ((ibq41ex)this).b;
-       ((ibq41a2)this).k[16] = nb;
-       ((ibq41a2)this).k[17] = ((ibq41ex)this).d;
+       isToBePrintedField = new BoolField(this, false, nsoftware.core.j2cs.ibq41n.a("IsToBePrinted"), nsoftware.core.j2cs.ibq41n.a("IsToBePrinted"), 1, 2, 2 );
+       txnDateField = new DateField(this, nsoftware.core.j2cs.ibq41n.a(""), nsoftware.core.j2cs.ibq41n.a("TransactionDate"), nsoftware.core.j2cs.ibq41n.a("TxnDate"), 0, 2, 2 );
+       ((QBProtocol)this).k[0] = idField;
+       ((QBProtocol)this).k[1] = timeCreatedField;
+       ((QBProtocol)this).k[2] = timeModifiedField;
+       ((QBProtocol)this).k[3] = editSequenceField;
+       ((QBProtocol)this).k[4] = txnNumberField;
+       ((QBProtocol)this).k[6] = payeeField;
+       ((QBProtocol)this).k[8] = txnDateField;
+       ((QBProtocol)this).k[5] = accountField;
+       ((QBProtocol)this).k[9] = amountField;
+       ((QBProtocol)this).k[13] = expensesField;
+       ((QBProtocol)this).k[14] = ((ibq41e5)this).a;
+       ((QBProtocol)this).k[11] = addressField;
+       ((QBProtocol)this).k[10] = memoField;
+       ((QBProtocol)this).k[7] = refNumberField;
+       ((QBProtocol)this).k[12] = isToBePrintedField;
+       ((QBProtocol)this).k[15] = ((ibq41ex)this).b;
+       ((QBProtocol)this).k[16] = nb;
+       ((QBProtocol)this).k[17] = ((ibq41ex)this).d;
     }
     public Check(object component, object owner) : base(owner)
     {

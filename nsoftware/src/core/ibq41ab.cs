@@ -7,7 +7,7 @@ namespace nsoftware.core {
     /// The online edition's HTTP client: posts requests (ibq41cz.f) with the content type set by aw,
     /// and fetches the session ticket with a GET (a5, ibq41ep.getFinalSessionTicket).
     /// </summary>
-    internal class ibq41ab : ibq41ek {
+    internal class ibq41ab : HttpEngine {
         public ibq41ab(Object owner, Object parent) : base(owner, parent) {
         }
 

@@ -4,7 +4,7 @@ namespace nsoftware.core {
     /// Builds the fixed XML around a list query by ListID, a query by FullName and a list delete,
     /// all keyed on the element name that c1 returns.
     /// </summary>
-    abstract class ibq41aj : ibq41a2 {
+    abstract class ibq41aj : QBProtocol {
         internal override ibq41n c2() {
             ibq41n request = ibq41n.a(ibq41n.a(ibq41n.a("<"), c1()), ibq41n.a("QueryRq><ListID>"));
             return request;
@@ -97,7 +97,7 @@ namespace nsoftware.core {
             return request;
         }
 
-        protected internal override ibq41n dc(ibq41ei call) {
+        protected internal override ibq41n dc(ConfigSetting call) {
             ibq41n result;
             if (call.a(ibq41n.a("GetByName"))) {
                 if (call.a()) {

@@ -22,17 +22,17 @@ namespace nsoftware.core
 		protected internal override void c6()
 		{
 			base.k = new QBElement[12];
-			this.transactionId = new ibq41a8(this, nsoftware.core.j2cs.ibq41n.a(""), nsoftware.core.j2cs.ibq41n.a("Id"), nsoftware.core.j2cs.ibq41n.a(""), 2, 2, 0);
-			this.timeCreated = new ibq41a8(this, nsoftware.core.j2cs.ibq41n.a(""), nsoftware.core.j2cs.ibq41n.a("TimeCreated"), nsoftware.core.j2cs.ibq41n.a("TimeCreated"), 2, 2, 0);
-			this.timeModified = new ibq41a8(this, nsoftware.core.j2cs.ibq41n.a(""), nsoftware.core.j2cs.ibq41n.a("TimeModified"), nsoftware.core.j2cs.ibq41n.a("TimeModified"), 2, 2, 0);
-			this.editSequence = new ibq41a8(this, nsoftware.core.j2cs.ibq41n.a(""), nsoftware.core.j2cs.ibq41n.a("EditSequence"), nsoftware.core.j2cs.ibq41n.a("EditSequence"), 2, 2, 2, 16);
-			this.transactionNumber = new ibq41bp(this, 0, nsoftware.core.j2cs.ibq41n.a("TransactionNumber"), nsoftware.core.j2cs.ibq41n.a("TxnNumber"), 2, 2, 0);
+			this.transactionId = new TextField(this, nsoftware.core.j2cs.ibq41n.a(""), nsoftware.core.j2cs.ibq41n.a("Id"), nsoftware.core.j2cs.ibq41n.a(""), 2, 2, 0);
+			this.timeCreated = new TextField(this, nsoftware.core.j2cs.ibq41n.a(""), nsoftware.core.j2cs.ibq41n.a("TimeCreated"), nsoftware.core.j2cs.ibq41n.a("TimeCreated"), 2, 2, 0);
+			this.timeModified = new TextField(this, nsoftware.core.j2cs.ibq41n.a(""), nsoftware.core.j2cs.ibq41n.a("TimeModified"), nsoftware.core.j2cs.ibq41n.a("TimeModified"), 2, 2, 0);
+			this.editSequence = new TextField(this, nsoftware.core.j2cs.ibq41n.a(""), nsoftware.core.j2cs.ibq41n.a("EditSequence"), nsoftware.core.j2cs.ibq41n.a("EditSequence"), 2, 2, 2, 16);
+			this.transactionNumber = new IntField(this, 0, nsoftware.core.j2cs.ibq41n.a("TransactionNumber"), nsoftware.core.j2cs.ibq41n.a("TxnNumber"), 2, 2, 0);
 			this.account = new ListReferenceField(this, nsoftware.core.j2cs.ibq41n.a(""), nsoftware.core.j2cs.ibq41n.a("Account"), nsoftware.core.j2cs.ibq41n.a("AccountRef"), 0, 2, 2);
-			this.transactionDate = new ibq41b7(this, nsoftware.core.j2cs.ibq41n.a(""), nsoftware.core.j2cs.ibq41n.a("TransactionDate"), nsoftware.core.j2cs.ibq41n.a("TxnDate"), 1, 2, 2);
-			this.refNumber = new ibq41a8(this, nsoftware.core.j2cs.ibq41n.a(""), nsoftware.core.j2cs.ibq41n.a("RefNumber"), nsoftware.core.j2cs.ibq41n.a("RefNumber"), 1, 2, 2, 20);
+			this.transactionDate = new DateField(this, nsoftware.core.j2cs.ibq41n.a(""), nsoftware.core.j2cs.ibq41n.a("TransactionDate"), nsoftware.core.j2cs.ibq41n.a("TxnDate"), 1, 2, 2);
+			this.refNumber = new TextField(this, nsoftware.core.j2cs.ibq41n.a(""), nsoftware.core.j2cs.ibq41n.a("RefNumber"), nsoftware.core.j2cs.ibq41n.a("RefNumber"), 1, 2, 2, 20);
 			this.customer = new ListReferenceField(this, nsoftware.core.j2cs.ibq41n.a(""), nsoftware.core.j2cs.ibq41n.a("Customer"), nsoftware.core.j2cs.ibq41n.a("CustomerRef"), 1, 2, 2);
 			this.itemClass = new ListReferenceField(this, nsoftware.core.j2cs.ibq41n.a(""), nsoftware.core.j2cs.ibq41n.a("Class"), nsoftware.core.j2cs.ibq41n.a("ClassRef"), 1, 2, 2);
-			this.memo = new ibq41a8(this, nsoftware.core.j2cs.ibq41n.a(""), nsoftware.core.j2cs.ibq41n.a("Memo"), nsoftware.core.j2cs.ibq41n.a("Memo"), 1, 2, 2, 4095);
+			this.memo = new TextField(this, nsoftware.core.j2cs.ibq41n.a(""), nsoftware.core.j2cs.ibq41n.a("Memo"), nsoftware.core.j2cs.ibq41n.a("Memo"), 1, 2, 2, 4095);
 			this.items = new ibq41eo(this, nsoftware.core.j2cs.ibq41n.a("InventoryAdjustment"), nsoftware.core.j2cs.ibq41n.a("InventoryAdjustment"), 0, 2, 2);
 			base.l = 0;
 			int index;
@@ -283,7 +283,7 @@ namespace nsoftware.core
 		}
 		
 		
-		protected internal override nsoftware.core.j2cs.ibq41n dc(ibq41ei element)
+		protected internal override nsoftware.core.j2cs.ibq41n dc(ConfigSetting element)
 		{
 			nsoftware.core.j2cs.ibq41n result;
 			if (element.a(nsoftware.core.j2cs.ibq41n.a("ItemsAggregate")))
@@ -307,17 +307,17 @@ namespace nsoftware.core
 		
 		
 		
-		private ibq41a8 transactionId;
-		private ibq41a8 timeCreated;
-		private ibq41a8 timeModified;
-		private ibq41a8 editSequence;
-		private ibq41bp transactionNumber;
+		private TextField transactionId;
+		private TextField timeCreated;
+		private TextField timeModified;
+		private TextField editSequence;
+		private IntField transactionNumber;
 		private ListReferenceField account;
-		private ibq41b7 transactionDate;
-		private ibq41a8 refNumber;
+		private DateField transactionDate;
+		private TextField refNumber;
 		private ListReferenceField customer;
 		private ListReferenceField itemClass;
-		private ibq41a8 memo;
+		private TextField memo;
 		private ibq41eo items;
 		private int itemsFieldIndex;
 	}

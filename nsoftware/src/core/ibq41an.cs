@@ -2,34 +2,34 @@ using nsoftware.core;
 
 namespace nsoftware.core {
 	internal class ibq41an : ibq41aj {
-		internal ibq41a8 listId;
-		internal ibq41dx isActive;
+		internal TextField listId;
+		internal BoolField isActive;
 		internal NameParts fullName;
 		internal ibq41ar address;
-		internal ibq41a8 phone;
-		internal ibq41a8 mobile;
-		internal ibq41a8 pager;
-		internal ibq41a8 pagerPin;
-		internal ibq41a8 altPhone;
-		internal ibq41a8 fax;
-		internal ibq41a8 email;
-		internal ibq41a8 ssn;
-		internal ibq41at employeeType;
-		internal ibq41at gender;
-		internal ibq41b7 hiredDate;
-		internal ibq41b7 releasedDate;
-		internal ibq41b7 birthDate;
-		internal ibq41a8 accountNumber;
-		internal ibq41a8 timeCreated;
-		internal ibq41a8 timeModified;
-		internal ibq41a8 editSequence;
-		internal ibq41a8 employeeName;
-		internal ibq41a8 salutation;
-		internal ibq41a8 firstName;
-		internal ibq41a8 middleInitial;
-		internal ibq41a8 lastName;
-		internal ibq41a8 printAs;
-		internal ibq41a8 notes;
+		internal TextField phone;
+		internal TextField mobile;
+		internal TextField pager;
+		internal TextField pagerPin;
+		internal TextField altPhone;
+		internal TextField fax;
+		internal TextField email;
+		internal TextField ssn;
+		internal EnumField employeeType;
+		internal EnumField gender;
+		internal DateField hiredDate;
+		internal DateField releasedDate;
+		internal DateField birthDate;
+		internal TextField accountNumber;
+		internal TextField timeCreated;
+		internal TextField timeModified;
+		internal TextField editSequence;
+		internal TextField employeeName;
+		internal TextField salutation;
+		internal TextField firstName;
+		internal TextField middleInitial;
+		internal TextField lastName;
+		internal TextField printAs;
+		internal TextField notes;
 		internal ibq41dj payrollInfo;
 		internal override nsoftware.core.j2cs.ibq41n c1() {
 			nsoftware.core.j2cs.ibq41n result = nsoftware.core.j2cs.ibq41n.a("Employee");
@@ -42,63 +42,63 @@ namespace nsoftware.core {
 			// size and the count kept in l.
 			base.k = new QBElement[28];
 			base.l = 28;
-			listId = new ibq41a8((object)this, nsoftware.core.j2cs.ibq41n.a(""), nsoftware.core.j2cs.ibq41n.a("Id"
+			listId = new TextField((object)this, nsoftware.core.j2cs.ibq41n.a(""), nsoftware.core.j2cs.ibq41n.a("Id"
 				), nsoftware.core.j2cs.ibq41n.a("ListID"), 2, 0, 2);
-			timeCreated = new ibq41a8((object)this, nsoftware.core.j2cs.ibq41n.a(""), nsoftware.core.j2cs.ibq41n.a("TimeCreated"
+			timeCreated = new TextField((object)this, nsoftware.core.j2cs.ibq41n.a(""), nsoftware.core.j2cs.ibq41n.a("TimeCreated"
 				), nsoftware.core.j2cs.ibq41n.a("TimeCreated"), 2, 2, 0);
-			timeModified = new ibq41a8((object)this, nsoftware.core.j2cs.ibq41n.a(""), nsoftware.core.j2cs.ibq41n.a("TimeModified"
+			timeModified = new TextField((object)this, nsoftware.core.j2cs.ibq41n.a(""), nsoftware.core.j2cs.ibq41n.a("TimeModified"
 				), nsoftware.core.j2cs.ibq41n.a("TimeModified"), 2, 2, 0);
-			editSequence = new ibq41a8((object)this, nsoftware.core.j2cs.ibq41n.a(""), nsoftware.core.j2cs.ibq41n.a("EditSequence"
+			editSequence = new TextField((object)this, nsoftware.core.j2cs.ibq41n.a(""), nsoftware.core.j2cs.ibq41n.a("EditSequence"
 				), nsoftware.core.j2cs.ibq41n.a("EditSequence"), 2, 0, 2, 16);
-			employeeName = new ibq41a8((object)this, nsoftware.core.j2cs.ibq41n.a(""), nsoftware.core.j2cs.ibq41n.a("EmployeeName"
+			employeeName = new TextField((object)this, nsoftware.core.j2cs.ibq41n.a(""), nsoftware.core.j2cs.ibq41n.a("EmployeeName"
 				), nsoftware.core.j2cs.ibq41n.a("Name"), 2, 2, 0, 41);
-			isActive = new ibq41dx(this, true, nsoftware.core.j2cs.ibq41n.a("IsActive"), nsoftware.core.j2cs.ibq41n.a("IsActive"
+			isActive = new BoolField(this, true, nsoftware.core.j2cs.ibq41n.a("IsActive"), nsoftware.core.j2cs.ibq41n.a("IsActive"
 				), 1, 1, 2);
-			salutation = new ibq41a8((object)this, nsoftware.core.j2cs.ibq41n.a(""), nsoftware.core.j2cs.ibq41n.a("Salutation"
+			salutation = new TextField((object)this, nsoftware.core.j2cs.ibq41n.a(""), nsoftware.core.j2cs.ibq41n.a("Salutation"
 				), nsoftware.core.j2cs.ibq41n.a("Salutation"), 1, 1, 2, 15);
-			firstName = new ibq41a8((object)this, nsoftware.core.j2cs.ibq41n.a(""), nsoftware.core.j2cs.ibq41n.a("FirstName"
+			firstName = new TextField((object)this, nsoftware.core.j2cs.ibq41n.a(""), nsoftware.core.j2cs.ibq41n.a("FirstName"
 				), nsoftware.core.j2cs.ibq41n.a("FirstName"), 1, 1, 2, 25);
-			middleInitial = new ibq41a8((object)this, nsoftware.core.j2cs.ibq41n.a(""), nsoftware.core.j2cs.ibq41n.a("MiddleInitial"
+			middleInitial = new TextField((object)this, nsoftware.core.j2cs.ibq41n.a(""), nsoftware.core.j2cs.ibq41n.a("MiddleInitial"
 				), nsoftware.core.j2cs.ibq41n.a("MiddleName"), 1, 1, 2, 5);
-			lastName = new ibq41a8((object)this, nsoftware.core.j2cs.ibq41n.a(""), nsoftware.core.j2cs.ibq41n.a("LastName"
+			lastName = new TextField((object)this, nsoftware.core.j2cs.ibq41n.a(""), nsoftware.core.j2cs.ibq41n.a("LastName"
 				), nsoftware.core.j2cs.ibq41n.a("LastName"), 1, 1, 2, 25);
 			address = new ibq41ar((object)this, nsoftware.core.j2cs.ibq41n.a(""), nsoftware.core.j2cs.ibq41n.a("Address"
 				), nsoftware.core.j2cs.ibq41n.a("EmployeeAddress"), 1, 1, 2);
-			printAs = new ibq41a8((object)this, nsoftware.core.j2cs.ibq41n.a(""), nsoftware.core.j2cs.ibq41n.a("PrintAs"
+			printAs = new TextField((object)this, nsoftware.core.j2cs.ibq41n.a(""), nsoftware.core.j2cs.ibq41n.a("PrintAs"
 				), nsoftware.core.j2cs.ibq41n.a("PrintAs"), 1, 1, 2, 41);
-			phone = new ibq41a8((object)this, nsoftware.core.j2cs.ibq41n.a(""), nsoftware.core.j2cs.ibq41n.a("Phone"
+			phone = new TextField((object)this, nsoftware.core.j2cs.ibq41n.a(""), nsoftware.core.j2cs.ibq41n.a("Phone"
 				), nsoftware.core.j2cs.ibq41n.a("Phone"), 1, 1, 2, 21);
-			mobile = new ibq41a8((object)this, nsoftware.core.j2cs.ibq41n.a(""), nsoftware.core.j2cs.ibq41n.a("Mobile"
+			mobile = new TextField((object)this, nsoftware.core.j2cs.ibq41n.a(""), nsoftware.core.j2cs.ibq41n.a("Mobile"
 				), nsoftware.core.j2cs.ibq41n.a("Mobile"), 1, 1, 2, 21);
-			pager = new ibq41a8((object)this, nsoftware.core.j2cs.ibq41n.a(""), nsoftware.core.j2cs.ibq41n.a("Pager"
+			pager = new TextField((object)this, nsoftware.core.j2cs.ibq41n.a(""), nsoftware.core.j2cs.ibq41n.a("Pager"
 				), nsoftware.core.j2cs.ibq41n.a("Pager"), 1, 1, 2, 21);
-			pagerPin = new ibq41a8((object)this, nsoftware.core.j2cs.ibq41n.a(""), nsoftware.core.j2cs.ibq41n.a("PagerPIN"
+			pagerPin = new TextField((object)this, nsoftware.core.j2cs.ibq41n.a(""), nsoftware.core.j2cs.ibq41n.a("PagerPIN"
 				), nsoftware.core.j2cs.ibq41n.a("PagerPIN"), 1, 1, 2, 10);
-			altPhone = new ibq41a8((object)this, nsoftware.core.j2cs.ibq41n.a(""), nsoftware.core.j2cs.ibq41n.a("AltPhone"
+			altPhone = new TextField((object)this, nsoftware.core.j2cs.ibq41n.a(""), nsoftware.core.j2cs.ibq41n.a("AltPhone"
 				), nsoftware.core.j2cs.ibq41n.a("AltPhone"), 1, 1, 2, 21);
-			fax = new ibq41a8((object)this, nsoftware.core.j2cs.ibq41n.a(""), nsoftware.core.j2cs.ibq41n.a("Fax"), 
+			fax = new TextField((object)this, nsoftware.core.j2cs.ibq41n.a(""), nsoftware.core.j2cs.ibq41n.a("Fax"), 
 				nsoftware.core.j2cs.ibq41n.a("Fax"), 1, 1, 2, 21);
-			ssn = new ibq41a8((object)this, nsoftware.core.j2cs.ibq41n.a(""), nsoftware.core.j2cs.ibq41n.a("SSN"), 
+			ssn = new TextField((object)this, nsoftware.core.j2cs.ibq41n.a(""), nsoftware.core.j2cs.ibq41n.a("SSN"), 
 				nsoftware.core.j2cs.ibq41n.a("SSN"), 1, 2, 2, 15);
-			email = new ibq41a8((object)this, nsoftware.core.j2cs.ibq41n.a(""), nsoftware.core.j2cs.ibq41n.a("Email"
+			email = new TextField((object)this, nsoftware.core.j2cs.ibq41n.a(""), nsoftware.core.j2cs.ibq41n.a("Email"
 				), nsoftware.core.j2cs.ibq41n.a("Email"), 1, 1, 2, 99);
-			employeeType = new ibq41at(this, 0, nsoftware.core.j2cs.ibq41n.a("EmployeeType"), nsoftware.core.j2cs.ibq41n.a("EmployeeType"
+			employeeType = new EnumField(this, 0, nsoftware.core.j2cs.ibq41n.a("EmployeeType"), nsoftware.core.j2cs.ibq41n.a("EmployeeType"
 				), 1, 2, 2, 4);
-			gender = new ibq41at(this, 0, nsoftware.core.j2cs.ibq41n.a("Gender"), nsoftware.core.j2cs.ibq41n.a("Gender"
+			gender = new EnumField(this, 0, nsoftware.core.j2cs.ibq41n.a("Gender"), nsoftware.core.j2cs.ibq41n.a("Gender"
 				), 1, 2, 2, 2);
-			hiredDate = new ibq41b7((object)this, nsoftware.core.j2cs.ibq41n.a(""), nsoftware.core.j2cs.ibq41n.a("HiredDate"
+			hiredDate = new DateField((object)this, nsoftware.core.j2cs.ibq41n.a(""), nsoftware.core.j2cs.ibq41n.a("HiredDate"
 				), nsoftware.core.j2cs.ibq41n.a("HiredDate"), 1, 2, 2);
-			releasedDate = new ibq41b7((object)this, nsoftware.core.j2cs.ibq41n.a(""), nsoftware.core.j2cs.ibq41n.a("ReleasedDate"
+			releasedDate = new DateField((object)this, nsoftware.core.j2cs.ibq41n.a(""), nsoftware.core.j2cs.ibq41n.a("ReleasedDate"
 				), nsoftware.core.j2cs.ibq41n.a("ReleasedDate"), 1, 2, 2);
-			birthDate = new ibq41b7((object)this, nsoftware.core.j2cs.ibq41n.a(""), nsoftware.core.j2cs.ibq41n.a("BirthDate"
+			birthDate = new DateField((object)this, nsoftware.core.j2cs.ibq41n.a(""), nsoftware.core.j2cs.ibq41n.a("BirthDate"
 				), nsoftware.core.j2cs.ibq41n.a("BirthDate"), 1, 1, 2);
-			accountNumber = new ibq41a8((object)this, nsoftware.core.j2cs.ibq41n.a(""), nsoftware.core.j2cs.ibq41n.a("AccountNumber"
+			accountNumber = new TextField((object)this, nsoftware.core.j2cs.ibq41n.a(""), nsoftware.core.j2cs.ibq41n.a("AccountNumber"
 				), nsoftware.core.j2cs.ibq41n.a("AccountNumber"), 1, 1, 2, 99);
 			// The full name is built from the five name fields already made above, so it must be
 			// created after them and reads and writes through them rather than holding its own
 			// value.
 			fullName = new NameParts(employeeName, salutation, firstName, middleInitial, lastName);
-			notes = new ibq41a8((object)this, nsoftware.core.j2cs.ibq41n.a(""), nsoftware.core.j2cs.ibq41n.a("Notes"
+			notes = new TextField((object)this, nsoftware.core.j2cs.ibq41n.a(""), nsoftware.core.j2cs.ibq41n.a("Notes"
 				), nsoftware.core.j2cs.ibq41n.a("Notes"), 1, 1, 2);
 			payrollInfo = new ibq41dj(this, nsoftware.core.j2cs.ibq41n.a("PayrollInfo"), nsoftware.core.j2cs.ibq41n.a("EmployeePayrollInfo"
 				), 1, 1, 2);
@@ -514,7 +514,7 @@ namespace nsoftware.core {
 		/// true the current flag is returned as the text True or False. Every other name falls
 		/// through to the base handling.
 		/// </summary>
-		protected internal override nsoftware.core.j2cs.ibq41n dc(ibq41ei request) {
+		protected internal override nsoftware.core.j2cs.ibq41n dc(ConfigSetting request) {
 			nsoftware.core.j2cs.ibq41n result;
 			if (request.a(nsoftware.core.j2cs.ibq41n.a("ClearEarningsFlag"))) {
 				if (!request.a()) {

@@ -7,14 +7,14 @@ namespace nsoftware.core {
         : ibq41da
     {
         //!descr:[Read-only] The total amount applied.
-        internal ibq41cr ue;
+        internal MoneyField ue;
         public int d()
         {
             return ue.a();
         }
 
         //!descr:[Read-only] Balance Remaining.
-        internal ibq41cr uf;
+        internal MoneyField uf;
         public int a()
         {
             return uf.a();
@@ -22,35 +22,35 @@ namespace nsoftware.core {
 
         //!descr:[Read-only] Is finance charge.
         //!descr:This will indicate if this invoice is a finance charge invoice.
-        internal ibq41dx ug;
+        internal BoolField ug;
         public bool c()
         {
             return ug.a();
         }
 
         //!descr:[Read-only] The suggested payment discount amount. 
-        internal ibq41cr uh;
+        internal MoneyField uh;
 
         //!descr:[Read-only] The suggested discount date.
-        internal ibq41b7 e;
+        internal DateField e;
 
         //!descr:[Read-only] Is invoice paid.
         //!descr:True: Invoice is paid,<br> False: Invoice is not paid.
-        internal ibq41dx f;
+        internal BoolField f;
         public bool b()
         {
             return f.a();
         }
 
         //!descr:Originating sales order transaction id.
-        internal ibq41a8 g;
+        internal TextField g;
 
         //!descr:Other.
-        internal ibq41a8 h;
+        internal TextField h;
 
         //!descr:Is invoice sent by email?.
         //!descr:True: Invoice is sent by e-mail,<br> False: Invoice is not sent.
-        internal ibq41dx i;
+        internal BoolField i;
 
         internal override j2cs.ibq41n c1()
         {
@@ -68,21 +68,21 @@ namespace nsoftware.core {
         {
             base.c6();
 
-            ibq41a2 table = this;
+            QBProtocol table = this;
             ibq41cb record = this;
             ibq41ex totals = this;
             table.k = new QBElement[43]; table.l = 43;
-            ue = new ibq41cr(this, 0, j2cs.ibq41n.a("AppliedAmount"), j2cs.ibq41n.a("AppliedAmount"), 2, 2, 0);
-            uf = new ibq41cr(this, 0, j2cs.ibq41n.a("BalanceRemaining"), j2cs.ibq41n.a("BalanceRemaining"), 2, 2, 0);
-            ug = new ibq41dx(this, false, j2cs.ibq41n.a("IsFinanceCharge"), j2cs.ibq41n.a("IsFinanceCharge"), 2, 2, 2);
-            uh = new ibq41cr(this, 0, j2cs.ibq41n.a("SuggestedDiscountAmount"), j2cs.ibq41n.a("SuggestedDiscountAmount"), 2, 2, 0);
-            e = new ibq41b7(this, j2cs.ibq41n.a(""), j2cs.ibq41n.a("SuggestedDiscountDate"), j2cs.ibq41n.a("SuggestedDiscountDate"), 2, 2, 0);
+            ue = new MoneyField(this, 0, j2cs.ibq41n.a("AppliedAmount"), j2cs.ibq41n.a("AppliedAmount"), 2, 2, 0);
+            uf = new MoneyField(this, 0, j2cs.ibq41n.a("BalanceRemaining"), j2cs.ibq41n.a("BalanceRemaining"), 2, 2, 0);
+            ug = new BoolField(this, false, j2cs.ibq41n.a("IsFinanceCharge"), j2cs.ibq41n.a("IsFinanceCharge"), 2, 2, 2);
+            uh = new MoneyField(this, 0, j2cs.ibq41n.a("SuggestedDiscountAmount"), j2cs.ibq41n.a("SuggestedDiscountAmount"), 2, 2, 0);
+            e = new DateField(this, j2cs.ibq41n.a(""), j2cs.ibq41n.a("SuggestedDiscountDate"), j2cs.ibq41n.a("SuggestedDiscountDate"), 2, 2, 0);
             nn = new LinkedTransactionList(this, j2cs.ibq41n.a("LinkedTxnList"), j2cs.ibq41n.a("LinkedTxn"), 2, 2, 0);
-            f = new ibq41dx(this, false, j2cs.ibq41n.a("IsPaid"), j2cs.ibq41n.a("IsPaid"), 2, 2, 0);
+            f = new BoolField(this, false, j2cs.ibq41n.a("IsPaid"), j2cs.ibq41n.a("IsPaid"), 2, 2, 0);
             no = new ListReferenceField(this, j2cs.ibq41n.a(""), j2cs.ibq41n.a("Template"), j2cs.ibq41n.a("TemplateRef"), 1, 1, 2);
-            g = new ibq41a8(this, j2cs.ibq41n.a(""), j2cs.ibq41n.a("LinkToTxnID"), j2cs.ibq41n.a("LinkToTxnID"), 1, 2, 2);
-            h = new ibq41a8(this, j2cs.ibq41n.a(""), j2cs.ibq41n.a("Other"), j2cs.ibq41n.a("Other"), 1, 1, 2);
-            i = new ibq41dx(this, false, j2cs.ibq41n.a("IsToBeEmailed"), j2cs.ibq41n.a("IsToBeEmailed"), 1, 1, 2);
+            g = new TextField(this, j2cs.ibq41n.a(""), j2cs.ibq41n.a("LinkToTxnID"), j2cs.ibq41n.a("LinkToTxnID"), 1, 2, 2);
+            h = new TextField(this, j2cs.ibq41n.a(""), j2cs.ibq41n.a("Other"), j2cs.ibq41n.a("Other"), 1, 1, 2);
+            i = new BoolField(this, false, j2cs.ibq41n.a("IsToBeEmailed"), j2cs.ibq41n.a("IsToBeEmailed"), 1, 1, 2);
 
             g.p(j2cs.ibq41n.a("6.0"));
             h.p(j2cs.ibq41n.a("6.0"));

@@ -476,7 +476,7 @@ using nsoftware.core.j2cs;
 
 		ibq41n formatDate(ibq41n date)
 		{
-			ibq41b7 formatter = new ibq41b7();
+			DateField formatter = new DateField();
 			formatter.cb(date);
 			ibq41n result = formatter.a();
 			return result;
@@ -734,7 +734,7 @@ using nsoftware.core.j2cs;
 
 		ibq41n formatAmount(int amount)
 		{
-			ibq41cr formatter = new ibq41cr();
+			MoneyField formatter = new MoneyField();
 			formatter.b(amount);
 			ibq41n result = formatter.az();
 			return result;
@@ -894,7 +894,7 @@ using nsoftware.core.j2cs;
 			j(handler.xq);
 		}
 
-		protected internal override ibq41n dc(ibq41ei setting)
+		protected internal override ibq41n dc(ConfigSetting setting)
 		{
 			if (setting.a("SearchAggregate")) {
 				if (setting.a())

@@ -3,7 +3,7 @@ namespace nsoftware.core
 {
 using System.Runtime.CompilerServices;
 
-	internal class ibq41b6 : ibq41a2
+	internal class ibq41b6 : QBProtocol
 	{
 		internal override ibq41n c1()
 		{
@@ -33,43 +33,43 @@ using System.Runtime.CompilerServices;
 
 		protected internal override void c6()
 		{
-			((ibq41a2) this).l = (checked((short) 16));
-			((ibq41a2) this).k = new QBElement[(checked((int) (unchecked((uint) ((ibq41a2) this).l))))];
+			((QBProtocol) this).l = (checked((short) 16));
+			((QBProtocol) this).k = new QBElement[(checked((int) (unchecked((uint) ((QBProtocol) this).l))))];
 			checked
 			{
 				int index = default(int);
-				pa = new ibq41dx(this, false, ibq41n.a("IsSampleCompany"), ibq41n.a("IsSampleCompany"), 2, 2, 0);
-				((ibq41a2) this).k[index++] = pa;
-				oj = new ibq41a8(this, ibq41n.a(""), ibq41n.a("CompanyName"), ibq41n.a("CompanyName"), 2, 2, 0);
-				((ibq41a2) this).k[index++] = oj;
-				ok = new ibq41a8(this, ibq41n.a(""), ibq41n.a("LegalName"), ibq41n.a("LegalCompanyName"), 2, 2, 0);
-				((ibq41a2) this).k[index++] = ok;
+				pa = new BoolField(this, false, ibq41n.a("IsSampleCompany"), ibq41n.a("IsSampleCompany"), 2, 2, 0);
+				((QBProtocol) this).k[index++] = pa;
+				oj = new TextField(this, ibq41n.a(""), ibq41n.a("CompanyName"), ibq41n.a("CompanyName"), 2, 2, 0);
+				((QBProtocol) this).k[index++] = oj;
+				ok = new TextField(this, ibq41n.a(""), ibq41n.a("LegalName"), ibq41n.a("LegalCompanyName"), 2, 2, 0);
+				((QBProtocol) this).k[index++] = ok;
 				ol = new ibq41ar(this, ibq41n.a(""), ibq41n.a("Address"), ibq41n.a("Address"), 2, 2, 0);
-				((ibq41a2) this).k[index++] = ol;
+				((QBProtocol) this).k[index++] = ol;
 				om = new ibq41ar(this, ibq41n.a(""), ibq41n.a("LegalAddress"), ibq41n.a("LegalAddress"), 2, 2, 0);
-				((ibq41a2) this).k[index++] = om;
+				((QBProtocol) this).k[index++] = om;
 				oo = new ibq41ar(this, ibq41n.a(""), ibq41n.a("ShipToAddress"), ibq41n.a("CompanyAddressForCustomer"), 2, 2, 0);
-				((ibq41a2) this).k[index++] = oo;
-				op = new ibq41a8(this, ibq41n.a(""), ibq41n.a("Phone"), ibq41n.a("Phone"), 2, 2, 0);
-				((ibq41a2) this).k[index++] = op;
-				oq = new ibq41a8(this, ibq41n.a(""), ibq41n.a("Fax"), ibq41n.a("Fax"), 2, 2, 0);
-				((ibq41a2) this).k[index++] = oq;
-				os = new ibq41a8(this, ibq41n.a(""), ibq41n.a("Email"), ibq41n.a("Email"), 2, 2, 0);
-				((ibq41a2) this).k[index++] = os;
-				ot = new ibq41a8(this, ibq41n.a(""), ibq41n.a("Website"), ibq41n.a("CompanyWebSite"), 2, 2, 0);
-				((ibq41a2) this).k[index++] = ot;
-				ou = new ibq41a8(this, ibq41n.a(""), ibq41n.a("FirstMonthFiscal"), ibq41n.a("FirstMonthFiscalYear"), 2, 2, 0);
-				((ibq41a2) this).k[index++] = ou;
-				ov = new ibq41a8(this, ibq41n.a(""), ibq41n.a("FirstMonthTax"), ibq41n.a("FirstMonthIncomeTaxYear"), 2, 2, 0);
-				((ibq41a2) this).k[index++] = ov;
-				ow = new ibq41a8(this, ibq41n.a(""), ibq41n.a("CompanyType"), ibq41n.a("CompanyType"), 2, 2, 0);
-				((ibq41a2) this).k[index++] = ow;
-				ox = new ibq41a8(this, ibq41n.a(""), ibq41n.a("EIN"), ibq41n.a("EIN"), 2, 2, 0);
-				((ibq41a2) this).k[index++] = ox;
-				oy = new ibq41a8(this, ibq41n.a(""), ibq41n.a("SSN"), ibq41n.a("SSN"), 2, 2, 0);
-				((ibq41a2) this).k[index++] = oy;
-				oz = new ibq41a8(this, ibq41n.a(""), ibq41n.a("TaxForm"), ibq41n.a("TaxForm"), 2, 2, 0);
-				((ibq41a2) this).k[index++] = oz;
+				((QBProtocol) this).k[index++] = oo;
+				op = new TextField(this, ibq41n.a(""), ibq41n.a("Phone"), ibq41n.a("Phone"), 2, 2, 0);
+				((QBProtocol) this).k[index++] = op;
+				oq = new TextField(this, ibq41n.a(""), ibq41n.a("Fax"), ibq41n.a("Fax"), 2, 2, 0);
+				((QBProtocol) this).k[index++] = oq;
+				os = new TextField(this, ibq41n.a(""), ibq41n.a("Email"), ibq41n.a("Email"), 2, 2, 0);
+				((QBProtocol) this).k[index++] = os;
+				ot = new TextField(this, ibq41n.a(""), ibq41n.a("Website"), ibq41n.a("CompanyWebSite"), 2, 2, 0);
+				((QBProtocol) this).k[index++] = ot;
+				ou = new TextField(this, ibq41n.a(""), ibq41n.a("FirstMonthFiscal"), ibq41n.a("FirstMonthFiscalYear"), 2, 2, 0);
+				((QBProtocol) this).k[index++] = ou;
+				ov = new TextField(this, ibq41n.a(""), ibq41n.a("FirstMonthTax"), ibq41n.a("FirstMonthIncomeTaxYear"), 2, 2, 0);
+				((QBProtocol) this).k[index++] = ov;
+				ow = new TextField(this, ibq41n.a(""), ibq41n.a("CompanyType"), ibq41n.a("CompanyType"), 2, 2, 0);
+				((QBProtocol) this).k[index++] = ow;
+				ox = new TextField(this, ibq41n.a(""), ibq41n.a("EIN"), ibq41n.a("EIN"), 2, 2, 0);
+				((QBProtocol) this).k[index++] = ox;
+				oy = new TextField(this, ibq41n.a(""), ibq41n.a("SSN"), ibq41n.a("SSN"), 2, 2, 0);
+				((QBProtocol) this).k[index++] = oy;
+				oz = new TextField(this, ibq41n.a(""), ibq41n.a("TaxForm"), ibq41n.a("TaxForm"), 2, 2, 0);
+				((QBProtocol) this).k[index++] = oz;
 			}
 		}
 
@@ -178,9 +178,9 @@ using System.Runtime.CompilerServices;
 			return result;
 		}
 
-		internal ibq41a8 oj;
+		internal TextField oj;
 
-		internal ibq41a8 ok;
+		internal TextField ok;
 
 		internal ibq41ar ol;
 
@@ -188,26 +188,26 @@ using System.Runtime.CompilerServices;
 
 		internal ibq41ar oo;
 
-		internal ibq41a8 op;
+		internal TextField op;
 
-		internal ibq41a8 oq;
+		internal TextField oq;
 
-		internal ibq41a8 os;
+		internal TextField os;
 
-		internal ibq41a8 ot;
+		internal TextField ot;
 
-		internal ibq41a8 ou;
+		internal TextField ou;
 
-		internal ibq41a8 ov;
+		internal TextField ov;
 
-		internal ibq41a8 ow;
+		internal TextField ow;
 
-		internal ibq41a8 ox;
+		internal TextField ox;
 
-		internal ibq41a8 oy;
+		internal TextField oy;
 
-		internal ibq41a8 oz;
+		internal TextField oz;
 
-		internal ibq41dx pa;
+		internal BoolField pa;
 	}
 }

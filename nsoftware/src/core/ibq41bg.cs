@@ -4,11 +4,11 @@ using nsoftware.core.j2cs;
 namespace nsoftware.core  {
 internal class ibq41bg : ibq41cb
 {
-	internal ibq41dx isManuallyClosed;
-	internal ibq41dx isFullyInvoiced;
-	internal ibq41a8 poNumber;
+	internal BoolField isManuallyClosed;
+	internal BoolField isFullyInvoiced;
+	internal TextField poNumber;
 	internal ListReferenceField terms;
-	internal ibq41cr totalAmount;
+	internal MoneyField totalAmount;
 
 	internal override ibq41n c1()
 	{
@@ -31,55 +31,55 @@ internal class ibq41bg : ibq41cb
 	protected internal override void c6()
 	{
 		base.c6();
-		((ibq41a2)this).k = new QBElement[35];
-		((ibq41a2)this).l = 35;
+		((QBProtocol)this).k = new QBElement[35];
+		((QBProtocol)this).l = 35;
 		base.f = new ListReferenceField(this, ibq41n.a(""), ibq41n.a("Customer"), ibq41n.a("CustomerRef"), 0, 1, 2);
-		this.isManuallyClosed = new ibq41dx(this, false, ibq41n.a("IsManuallyClosed"), ibq41n.a("IsManuallyClosed"), 1, 1, 2);
-		this.isFullyInvoiced = new ibq41dx(this, false, ibq41n.a("IsFullyInvoiced"), ibq41n.a("IsFullyInvoiced"), 2, 2, 0);
-		this.poNumber = new ibq41a8(this, ibq41n.a(""), ibq41n.a("PONumber"), ibq41n.a("PONumber"), 1, 1, 2);
+		this.isManuallyClosed = new BoolField(this, false, ibq41n.a("IsManuallyClosed"), ibq41n.a("IsManuallyClosed"), 1, 1, 2);
+		this.isFullyInvoiced = new BoolField(this, false, ibq41n.a("IsFullyInvoiced"), ibq41n.a("IsFullyInvoiced"), 2, 2, 0);
+		this.poNumber = new TextField(this, ibq41n.a(""), ibq41n.a("PONumber"), ibq41n.a("PONumber"), 1, 1, 2);
 		this.terms = new ListReferenceField(this, ibq41n.a(""), ibq41n.a("Terms"), ibq41n.a("TermsRef"), 1, 1, 2);
-		this.totalAmount = new ibq41cr(this, 0, ibq41n.a("Amount"), ibq41n.a("TotalAmount"), 2, 2, 0);
+		this.totalAmount = new MoneyField(this, 0, ibq41n.a("Amount"), ibq41n.a("TotalAmount"), 2, 2, 0);
 		this.nn = new LinkedTransactionList(this, ibq41n.a("LinkedTxnList"), ibq41n.a("LinkedTxn"), 2, 2, 0);
 		((ibq41e5)this).a = new SalesOrderLineItems(this, ibq41n.a("Items"), ibq41n.a("Items Tag Undefined"), 0, 0, 2);
 		this.no = new ListReferenceField(this, ibq41n.a(""), ibq41n.a("Template"), ibq41n.a("TemplateRef"), 1, 1, 2);
 		((ibq41e5)this).a.c(ibq41n.a("SalesOrderLine"));
 		((ibq41e5)this).a.d(ibq41n.a("SalesOrderLineGroup"));
 		this.no.p(ibq41n.a("3.0"));
-		((ibq41a2)this).k[24] = this.isManuallyClosed;
-		((ibq41a2)this).k[25] = this.isFullyInvoiced;
-		((ibq41a2)this).k[23] = this.totalAmount;
-		((ibq41a2)this).k[0] = base.a;
-		((ibq41a2)this).k[1] = base.c;
-		((ibq41a2)this).k[2] = base.d;
-		((ibq41a2)this).k[3] = base.e;
-		((ibq41a2)this).k[4] = this.pb;
-		((ibq41a2)this).k[5] = base.f;
-		((ibq41a2)this).k[9] = this.g;
-		((ibq41a2)this).k[8] = this.h;
-		((ibq41a2)this).k[17] = this.pc;
-		((ibq41a2)this).k[14] = this.pd;
-		((ibq41a2)this).k[30] = ((ibq41e5)this).a;
-		((ibq41a2)this).k[11] = this.pe;
-		((ibq41a2)this).k[10] = this.pf;
-		((ibq41a2)this).k[18] = this.pg;
-		((ibq41a2)this).k[19] = this.ph;
-		((ibq41a2)this).k[20] = this.pi;
-		((ibq41a2)this).k[22] = this.pj;
-		((ibq41a2)this).k[26] = this.pk;
-		((ibq41a2)this).k[27] = this.pl;
-		((ibq41a2)this).k[28] = this.pm;
-		((ibq41a2)this).k[15] = this.pn;
-		((ibq41a2)this).k[12] = this.poNumber;
-		((ibq41a2)this).k[13] = this.terms;
-		((ibq41a2)this).k[29] = this.po;
-		((ibq41a2)this).k[21] = this.pp;
-		((ibq41a2)this).k[16] = this.pq;
-		((ibq41a2)this).k[6] = this.pr;
-		((ibq41a2)this).k[31] = this.nn;
-		((ibq41a2)this).k[32] = ((ibq41ex)this).b;
-		((ibq41a2)this).k[33] = this.nb;
-		((ibq41a2)this).k[34] = ((ibq41ex)this).d;
-		((ibq41a2)this).k[7] = this.no;
+		((QBProtocol)this).k[24] = this.isManuallyClosed;
+		((QBProtocol)this).k[25] = this.isFullyInvoiced;
+		((QBProtocol)this).k[23] = this.totalAmount;
+		((QBProtocol)this).k[0] = base.a;
+		((QBProtocol)this).k[1] = base.c;
+		((QBProtocol)this).k[2] = base.d;
+		((QBProtocol)this).k[3] = base.e;
+		((QBProtocol)this).k[4] = this.pb;
+		((QBProtocol)this).k[5] = base.f;
+		((QBProtocol)this).k[9] = this.g;
+		((QBProtocol)this).k[8] = this.h;
+		((QBProtocol)this).k[17] = this.pc;
+		((QBProtocol)this).k[14] = this.pd;
+		((QBProtocol)this).k[30] = ((ibq41e5)this).a;
+		((QBProtocol)this).k[11] = this.pe;
+		((QBProtocol)this).k[10] = this.pf;
+		((QBProtocol)this).k[18] = this.pg;
+		((QBProtocol)this).k[19] = this.ph;
+		((QBProtocol)this).k[20] = this.pi;
+		((QBProtocol)this).k[22] = this.pj;
+		((QBProtocol)this).k[26] = this.pk;
+		((QBProtocol)this).k[27] = this.pl;
+		((QBProtocol)this).k[28] = this.pm;
+		((QBProtocol)this).k[15] = this.pn;
+		((QBProtocol)this).k[12] = this.poNumber;
+		((QBProtocol)this).k[13] = this.terms;
+		((QBProtocol)this).k[29] = this.po;
+		((QBProtocol)this).k[21] = this.pp;
+		((QBProtocol)this).k[16] = this.pq;
+		((QBProtocol)this).k[6] = this.pr;
+		((QBProtocol)this).k[31] = this.nn;
+		((QBProtocol)this).k[32] = ((ibq41ex)this).b;
+		((QBProtocol)this).k[33] = this.nb;
+		((QBProtocol)this).k[34] = ((ibq41ex)this).d;
+		((QBProtocol)this).k[7] = this.no;
 	}
 
 	public ibq41bg(object owner, object context) : base(context)

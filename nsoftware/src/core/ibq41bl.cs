@@ -2,23 +2,23 @@ namespace nsoftware.core
 {
 	internal class ibq41bl : Aggregate
 	{
-		internal ibq41cy ry;
-		internal ibq41at b;
-		internal ibq41cy c;
-		internal ibq41cy d;
-		internal ibq41dx e;
-		internal ibq41cy f;
-		internal ibq41b7 g;
+		internal DurationField ry;
+		internal EnumField b;
+		internal DurationField c;
+		internal DurationField d;
+		internal BoolField e;
+		internal DurationField f;
+		internal DateField g;
 
 		internal ibq41bl(object owner, nsoftware.core.j2cs.ibq41n name, nsoftware.core.j2cs.ibq41n xmlName, int option1, int option2, int option3) : base(owner,name,xmlName,option1,option2,option3)
 		{
-			ry = new ibq41cy(owner,0,nsoftware.core.j2cs.ibq41n.a("HoursAvailable"),nsoftware.core.j2cs.ibq41n.a("HoursAvailable"),1,1,2);
-			b = new ibq41at(owner,0,nsoftware.core.j2cs.ibq41n.a("AccrualPeriod"),nsoftware.core.j2cs.ibq41n.a("AccrualPeriod"),1,0,2,3);
-			c = new ibq41cy(owner,0,nsoftware.core.j2cs.ibq41n.a("HoursAccrued"),nsoftware.core.j2cs.ibq41n.a("HoursAccrued"),1,1,2);
-			d = new ibq41cy(owner,0,nsoftware.core.j2cs.ibq41n.a("MaximumHours"),nsoftware.core.j2cs.ibq41n.a("MaximumHours"),1,1,2);
-			e = new ibq41dx(owner,false,nsoftware.core.j2cs.ibq41n.a("HoursResetEachYear"),nsoftware.core.j2cs.ibq41n.a("IsResettingHoursEachNewYear"),1,0,2);
-			f = new ibq41cy(owner,0,nsoftware.core.j2cs.ibq41n.a("HoursUsed"),nsoftware.core.j2cs.ibq41n.a("HoursUsed"),1,1,2);
-			g = new ibq41b7(owner,nsoftware.core.j2cs.ibq41n.a(nsoftware.core.ibitzouta.ibq41b[100]),nsoftware.core.j2cs.ibq41n.a("AccrualStartDate"),nsoftware.core.j2cs.ibq41n.a("AccrualStartDate"),1,1,2);
+			ry = new DurationField(owner,0,nsoftware.core.j2cs.ibq41n.a("HoursAvailable"),nsoftware.core.j2cs.ibq41n.a("HoursAvailable"),1,1,2);
+			b = new EnumField(owner,0,nsoftware.core.j2cs.ibq41n.a("AccrualPeriod"),nsoftware.core.j2cs.ibq41n.a("AccrualPeriod"),1,0,2,3);
+			c = new DurationField(owner,0,nsoftware.core.j2cs.ibq41n.a("HoursAccrued"),nsoftware.core.j2cs.ibq41n.a("HoursAccrued"),1,1,2);
+			d = new DurationField(owner,0,nsoftware.core.j2cs.ibq41n.a("MaximumHours"),nsoftware.core.j2cs.ibq41n.a("MaximumHours"),1,1,2);
+			e = new BoolField(owner,false,nsoftware.core.j2cs.ibq41n.a("HoursResetEachYear"),nsoftware.core.j2cs.ibq41n.a("IsResettingHoursEachNewYear"),1,0,2);
+			f = new DurationField(owner,0,nsoftware.core.j2cs.ibq41n.a("HoursUsed"),nsoftware.core.j2cs.ibq41n.a("HoursUsed"),1,1,2);
+			g = new DateField(owner,nsoftware.core.j2cs.ibq41n.a(nsoftware.core.ibitzouta.ibq41b[100]),nsoftware.core.j2cs.ibq41n.a("AccrualStartDate"),nsoftware.core.j2cs.ibq41n.a("AccrualStartDate"),1,1,2);
 
 			b.a(nsoftware.core.j2cs.ibq41n.a(nsoftware.core.ibitzouta.ibq41b[100]), 0);
 			b.a(nsoftware.core.j2cs.ibq41n.a("BeginningOfYear"), 1);
@@ -46,9 +46,9 @@ namespace nsoftware.core
 			{
 				if (fieldName.c(nsoftware.core.j2cs.ibq41n.a(base.a[i].ah())))
 				{
-					if (base.a[i] is ibq41cy)
+					if (base.a[i] is DurationField)
 					{
-						return ((ibq41cy) base.a[i]).a();
+						return ((DurationField) base.a[i]).a();
 					}
 					else
 					{
@@ -66,9 +66,9 @@ namespace nsoftware.core
 			{
 				if (fieldName.c(nsoftware.core.j2cs.ibq41n.a(base.a[i].ah())))
 				{
-					if (base.a[i] is ibq41cy)
+					if (base.a[i] is DurationField)
 					{
-						((ibq41cy) base.a[i]).a(value);
+						((DurationField) base.a[i]).a(value);
 					}
 					else
 					{

@@ -1,5 +1,5 @@
 namespace nsoftware.core {
-internal class ibq41bt : ibq41a8 {
+internal class ibq41bt : TextField {
 
   /// <summary>
   /// Tax ID field; the length limit is forced off and the format is checked in ab.

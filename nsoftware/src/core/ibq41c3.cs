@@ -4,11 +4,11 @@ using nsoftware.core.j2cs;
 namespace nsoftware.core  {
 internal class ibq41c3 : ibq41cb
 {
-	internal ibq41cr totalAmount;
+	internal MoneyField totalAmount;
 	internal ListReferenceField depositToAccount;
-	internal ibq41a8 checkNumber;
+	internal TextField checkNumber;
 	internal ListReferenceField paymentMethod;
-	internal ibq41dx isPending;
+	internal BoolField isPending;
 	internal CreditCardTxnInfo creditCardTxnInfo;
 
 	internal override ibq41n c1()
@@ -32,14 +32,14 @@ internal class ibq41c3 : ibq41cb
 	protected internal override void c6()
 	{
 		base.c6();
-		((ibq41a2)this).k = new QBElement[35];
-		((ibq41a2)this).l = 35;
+		((QBProtocol)this).k = new QBElement[35];
+		((QBProtocol)this).l = 35;
 		base.f = new ListReferenceField(this, ibq41n.a(""), ibq41n.a("Customer"), ibq41n.a("CustomerRef"), 1, 1, 2);
-		this.totalAmount = new ibq41cr(this, 0, ibq41n.a("TotalAmount"), ibq41n.a("TotalAmount"), 2, 2, 0);
+		this.totalAmount = new MoneyField(this, 0, ibq41n.a("TotalAmount"), ibq41n.a("TotalAmount"), 2, 2, 0);
 		this.depositToAccount = new ListReferenceField(this, ibq41n.a(""), ibq41n.a("DepositToAccount"), ibq41n.a("DepositToAccountRef"), 1, 1, 2);
-		this.checkNumber = new ibq41a8(this, ibq41n.a(""), ibq41n.a("CheckNumber"), ibq41n.a("CheckNumber"), 1, 1, 2, 25);
+		this.checkNumber = new TextField(this, ibq41n.a(""), ibq41n.a("CheckNumber"), ibq41n.a("CheckNumber"), 1, 1, 2, 25);
 		this.paymentMethod = new ListReferenceField(this, ibq41n.a(""), ibq41n.a("PaymentMethod"), ibq41n.a("PaymentMethodRef"), 1, 1, 2);
-		this.isPending = new ibq41dx(this, false, ibq41n.a("IsPending"), ibq41n.a("IsPending"), 1, 1, 2);
+		this.isPending = new BoolField(this, false, ibq41n.a("IsPending"), ibq41n.a("IsPending"), 1, 1, 2);
 		((ibq41e5)this).a = new SalesLineItems(this, ibq41n.a("Items"), ibq41n.a("Items Tag Undefined"), 0, 0, 2);
 		this.creditCardTxnInfo = new CreditCardTxnInfo(this, ibq41n.a("CreditCardTxnInfo"), ibq41n.a("CreditCardTxnInfo"), 1, 2, 2);
 		this.no = new ListReferenceField(this, ibq41n.a(""), ibq41n.a("Template"), ibq41n.a("TemplateRef"), 1, 1, 2);
@@ -50,41 +50,41 @@ internal class ibq41c3 : ibq41cb
 		((SalesLineItems)((ibq41e5)this).a).c(ibq41n.a("SalesReceiptLine"));
 		((SalesLineItems)((ibq41e5)this).a).d(ibq41n.a("SalesReceiptLineGroup"));
 		((SalesLineItems)((ibq41e5)this).a).useLineCount = true;
-		((ibq41a2)this).k[0] = base.a;
-		((ibq41a2)this).k[1] = base.c;
-		((ibq41a2)this).k[2] = base.d;
-		((ibq41a2)this).k[3] = base.e;
-		((ibq41a2)this).k[4] = this.pb;
-		((ibq41a2)this).k[5] = base.f;
-		((ibq41a2)this).k[29] = this.depositToAccount;
-		((ibq41a2)this).k[9] = base.g;
-		((ibq41a2)this).k[8] = base.h;
-		((ibq41a2)this).k[17] = this.pc;
-		((ibq41a2)this).k[15] = this.pd;
-		((ibq41a2)this).k[31] = ((ibq41e5)this).a;
-		((ibq41a2)this).k[11] = this.pe;
-		((ibq41a2)this).k[10] = this.pf;
-		((ibq41a2)this).k[18] = this.pg;
-		((ibq41a2)this).k[20] = this.ph;
-		((ibq41a2)this).k[21] = this.pi;
-		((ibq41a2)this).k[23] = this.pj;
-		((ibq41a2)this).k[24] = this.totalAmount;
-		((ibq41a2)this).k[25] = this.pk;
-		((ibq41a2)this).k[26] = this.pl;
-		((ibq41a2)this).k[27] = this.pm;
-		((ibq41a2)this).k[16] = this.pn;
-		((ibq41a2)this).k[12] = this.isPending;
-		((ibq41a2)this).k[13] = this.checkNumber;
-		((ibq41a2)this).k[14] = this.paymentMethod;
-		((ibq41a2)this).k[28] = this.po;
-		((ibq41a2)this).k[22] = this.pp;
-		((ibq41a2)this).k[19] = this.pq;
-		((ibq41a2)this).k[6] = this.pr;
-		((ibq41a2)this).k[30] = this.creditCardTxnInfo;
-		((ibq41a2)this).k[32] = ((ibq41ex)this).b;
-		((ibq41a2)this).k[33] = this.nb;
-		((ibq41a2)this).k[34] = ((ibq41ex)this).d;
-		((ibq41a2)this).k[7] = this.no;
+		((QBProtocol)this).k[0] = base.a;
+		((QBProtocol)this).k[1] = base.c;
+		((QBProtocol)this).k[2] = base.d;
+		((QBProtocol)this).k[3] = base.e;
+		((QBProtocol)this).k[4] = this.pb;
+		((QBProtocol)this).k[5] = base.f;
+		((QBProtocol)this).k[29] = this.depositToAccount;
+		((QBProtocol)this).k[9] = base.g;
+		((QBProtocol)this).k[8] = base.h;
+		((QBProtocol)this).k[17] = this.pc;
+		((QBProtocol)this).k[15] = this.pd;
+		((QBProtocol)this).k[31] = ((ibq41e5)this).a;
+		((QBProtocol)this).k[11] = this.pe;
+		((QBProtocol)this).k[10] = this.pf;
+		((QBProtocol)this).k[18] = this.pg;
+		((QBProtocol)this).k[20] = this.ph;
+		((QBProtocol)this).k[21] = this.pi;
+		((QBProtocol)this).k[23] = this.pj;
+		((QBProtocol)this).k[24] = this.totalAmount;
+		((QBProtocol)this).k[25] = this.pk;
+		((QBProtocol)this).k[26] = this.pl;
+		((QBProtocol)this).k[27] = this.pm;
+		((QBProtocol)this).k[16] = this.pn;
+		((QBProtocol)this).k[12] = this.isPending;
+		((QBProtocol)this).k[13] = this.checkNumber;
+		((QBProtocol)this).k[14] = this.paymentMethod;
+		((QBProtocol)this).k[28] = this.po;
+		((QBProtocol)this).k[22] = this.pp;
+		((QBProtocol)this).k[19] = this.pq;
+		((QBProtocol)this).k[6] = this.pr;
+		((QBProtocol)this).k[30] = this.creditCardTxnInfo;
+		((QBProtocol)this).k[32] = ((ibq41ex)this).b;
+		((QBProtocol)this).k[33] = this.nb;
+		((QBProtocol)this).k[34] = ((ibq41ex)this).d;
+		((QBProtocol)this).k[7] = this.no;
 	}
 
 	public ibq41c3(object owner, object context) : base(context)
@@ -179,7 +179,7 @@ internal class ibq41c3 : ibq41cb
 		this.creditCardTxnInfo.a(value);
 	}
 
-	protected internal override ibq41n dc(ibq41ei request)
+	protected internal override ibq41n dc(ConfigSetting request)
 	{
 		if (request.a(ibq41n.a("CreditCardTxnInfo")))
 		{

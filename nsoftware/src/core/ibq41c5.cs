@@ -1,6 +1,6 @@
 namespace nsoftware.core {
     using nsoftware.core.j2cs;
-    internal class ibq41c5 : ibq41a2 {
+    internal class ibq41c5 : QBProtocol {
         internal ibq41n ri;
         internal ibq41n b;
         internal int c = 

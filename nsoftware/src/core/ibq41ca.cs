@@ -1,35 +1,35 @@
 namespace nsoftware.core {
     using nsoftware.core.j2cs;
     internal class ibq41ca : ibq41aj {
-        internal ibq41a8 pw;
-        internal ibq41a8 px;
-        internal ibq41a8 py;
-        internal ibq41a8 pz;
-        internal ibq41a8 qa;
-        internal ibq41a8 qb;
-        internal ibq41a8 qc;
-        internal ibq41a8 qd;
-        internal ibq41a8 qe;
-        internal ibq41a8 qf;
-        internal ibq41a8 qg;
-        internal ibq41a8 qh;
-        internal ibq41a8 qi;
-        internal ibq41a8 qj;
-        internal ibq41a8 qk;
-        internal ibq41a8 ql;
-        internal ibq41a8 qm;
-        internal ibq41a8 qn;
-        internal ibq41a8 qo;
-        internal ibq41a8 qp;
-        internal ibq41a8 qq;
-        internal ibq41cr qr;
-        internal ibq41cr qs;
-        internal ibq41cr qt;
-        internal ibq41cr qu;
-        internal ibq41b7 qv;
-        internal ibq41b7 qw;
-        internal ibq41b7 qx;
-        internal ibq41b7 qy;
+        internal TextField pw;
+        internal TextField px;
+        internal TextField py;
+        internal TextField pz;
+        internal TextField qa;
+        internal TextField qb;
+        internal TextField qc;
+        internal TextField qd;
+        internal TextField qe;
+        internal TextField qf;
+        internal TextField qg;
+        internal TextField qh;
+        internal TextField qi;
+        internal TextField qj;
+        internal TextField qk;
+        internal TextField ql;
+        internal TextField qm;
+        internal TextField qn;
+        internal TextField qo;
+        internal TextField qp;
+        internal TextField qq;
+        internal MoneyField qr;
+        internal MoneyField qs;
+        internal MoneyField qt;
+        internal MoneyField qu;
+        internal DateField qv;
+        internal DateField qw;
+        internal DateField qx;
+        internal DateField qy;
         internal ibq41ar qz;
         internal ibq41ar ra;
         internal ListReferenceField rb;
@@ -41,11 +41,11 @@ namespace nsoftware.core {
         internal ListReferenceField al;
         internal ListReferenceField re;
         internal ListReferenceField rf;
-        internal ibq41dx rg;
-        internal ibq41at rh;
+        internal BoolField rg;
+        internal EnumField rh;
         internal CreditCardInfoAggregate aq;
         internal NameParts ar;
-        internal ibq41bp @as;
+        internal IntField @as;
         internal override ibq41n c1() {
             ibq41n result = 
             ibq41n.a(
@@ -58,7 +58,7 @@ namespace nsoftware.core {
             base.l = 
             44;
             pw = 
-            new ibq41a8(this, ibq41n.a(
+            new TextField(this, ibq41n.a(
             ""), ibq41n.a(
             "Id"), ibq41n.a(
             "ListID"), 
@@ -68,7 +68,7 @@ namespace nsoftware.core {
             base.k[
             0] = pw;
             px = 
-            new ibq41a8(this, ibq41n.a(
+            new TextField(this, ibq41n.a(
             ""), ibq41n.a(
             "TimeCreated"), ibq41n.a(
             "TimeCreated"), 
@@ -78,7 +78,7 @@ namespace nsoftware.core {
             base.k[
             1] = px;
             py = 
-            new ibq41a8(this, ibq41n.a(
+            new TextField(this, ibq41n.a(
             ""), ibq41n.a(
             "TimeModified"), ibq41n.a(
             "TimeModified"), 
@@ -88,7 +88,7 @@ namespace nsoftware.core {
             base.k[
             2] = py;
             pz = 
-            new ibq41a8(this, ibq41n.a(
+            new TextField(this, ibq41n.a(
             ""), ibq41n.a(
             "EditSequence"), ibq41n.a(
             "EditSequence"), 
@@ -99,7 +99,7 @@ namespace nsoftware.core {
             base.k[
             3] = pz;
             qa = 
-            new ibq41a8(this, ibq41n.a(
+            new TextField(this, ibq41n.a(
             ""), ibq41n.a(
             "CustomerName"), ibq41n.a(
             "Name"), 
@@ -122,7 +122,7 @@ namespace nsoftware.core {
             aj.q(ibq41n.a(
             "3.0"));
             qb = 
-            new ibq41a8(this, ibq41n.a(
+            new TextField(this, ibq41n.a(
             ""), ibq41n.a(
             "FullName"), ibq41n.a(
             "FullName"), 
@@ -133,7 +133,7 @@ namespace nsoftware.core {
             base.k[
             5] = qb;
             rg = 
-            new ibq41dx(this, 
+            new BoolField(this, 
             true, ibq41n.a(
             "IsActive"), ibq41n.a(
             "IsActive"), 
@@ -145,7 +145,7 @@ namespace nsoftware.core {
             rg.q(ibq41n.a(
             "3.0"));
             @as = 
-            new ibq41bp(this, 
+            new IntField(this, 
             0, ibq41n.a(
             "Sublevel"), ibq41n.a(
             "Sublevel"), 
@@ -155,7 +155,7 @@ namespace nsoftware.core {
             base.k[
             8] = @as;
             qc = 
-            new ibq41a8(this, ibq41n.a(
+            new TextField(this, ibq41n.a(
             ""), ibq41n.a(
             "CompanyName"), ibq41n.a(
             "CompanyName"), 
@@ -166,7 +166,7 @@ namespace nsoftware.core {
             base.k[
             9] = qc;
             qd = 
-            new ibq41a8(this, ibq41n.a(
+            new TextField(this, ibq41n.a(
             ""), ibq41n.a(
             "Salutation"), ibq41n.a(
             "Salutation"), 
@@ -177,7 +177,7 @@ namespace nsoftware.core {
             base.k[
             10] = qd;
             qe = 
-            new ibq41a8(this, ibq41n.a(
+            new TextField(this, ibq41n.a(
             ""), ibq41n.a(
             "FirstName"), ibq41n.a(
             "FirstName"), 
@@ -188,7 +188,7 @@ namespace nsoftware.core {
             base.k[
             11] = qe;
             qf = 
-            new ibq41a8(this, ibq41n.a(
+            new TextField(this, ibq41n.a(
             ""), ibq41n.a(
             "MiddleInitial"), ibq41n.a(
             "MiddleName"), 
@@ -199,7 +199,7 @@ namespace nsoftware.core {
             base.k[
             12] = qf;
             qg = 
-            new ibq41a8(this, ibq41n.a(
+            new TextField(this, ibq41n.a(
             ""), ibq41n.a(
             "LastName"), ibq41n.a(
             "LastName"), 
@@ -230,7 +230,7 @@ namespace nsoftware.core {
             base.k[
             15] = ra;
             qj = 
-            new ibq41a8(this, ibq41n.a(
+            new TextField(this, ibq41n.a(
             ""), ibq41n.a(
             "Phone"), ibq41n.a(
             "Phone"), 
@@ -241,7 +241,7 @@ namespace nsoftware.core {
             base.k[
             16] = qj;
             qk = 
-            new ibq41a8(this, ibq41n.a(
+            new TextField(this, ibq41n.a(
             ""), ibq41n.a(
             "AltPhone"), ibq41n.a(
             "AltPhone"), 
@@ -252,7 +252,7 @@ namespace nsoftware.core {
             base.k[
             17] = qk;
             ql = 
-            new ibq41a8(this, ibq41n.a(
+            new TextField(this, ibq41n.a(
             ""), ibq41n.a(
             "Fax"), ibq41n.a(
             "Fax"), 
@@ -263,7 +263,7 @@ namespace nsoftware.core {
             base.k[
             18] = ql;
             qm = 
-            new ibq41a8(this, ibq41n.a(
+            new TextField(this, ibq41n.a(
             ""), ibq41n.a(
             "Email"), ibq41n.a(
             "Email"), 
@@ -274,7 +274,7 @@ namespace nsoftware.core {
             base.k[
             19] = qm;
             qn = 
-            new ibq41a8(this, ibq41n.a(
+            new TextField(this, ibq41n.a(
             ""), ibq41n.a(
             "SeparateContact"), ibq41n.a(
             "Contact"), 
@@ -285,7 +285,7 @@ namespace nsoftware.core {
             base.k[
             20] = qn;
             qo = 
-            new ibq41a8(this, ibq41n.a(
+            new TextField(this, ibq41n.a(
             ""), ibq41n.a(
             "AltContactName"), ibq41n.a(
             "AltContact"), 
@@ -332,7 +332,7 @@ namespace nsoftware.core {
             re.q(ibq41n.a(
             "3.0"));
             qr = 
-            new ibq41cr(this, 
+            new MoneyField(this, 
             0, ibq41n.a(
             "NonInclusiveBalance"), ibq41n.a(
             "Balance"), 
@@ -342,7 +342,7 @@ namespace nsoftware.core {
             base.k[
             25] = qr;
             qs = 
-            new ibq41cr(this, 
+            new MoneyField(this, 
             0, ibq41n.a(
             "OpeningBalance"), ibq41n.a(
             "OpenBalance"), 
@@ -352,7 +352,7 @@ namespace nsoftware.core {
             base.k[
             26] = qs;
             qy = 
-            new ibq41b7(this, ibq41n.a(
+            new DateField(this, ibq41n.a(
             ""), ibq41n.a(
             "OpeningBalanceDate"), ibq41n.a(
             "OpenBalanceDate"), 
@@ -362,7 +362,7 @@ namespace nsoftware.core {
             base.k[
             27] = qy;
             qt = 
-            new ibq41cr(this, 
+            new MoneyField(this, 
             0, ibq41n.a(
             "Balance"), ibq41n.a(
             "TotalBalance"), 
@@ -400,7 +400,7 @@ namespace nsoftware.core {
             ai.q(ibq41n.a(
             "3.0"));
             qp = 
-            new ibq41a8(this, ibq41n.a(
+            new TextField(this, ibq41n.a(
             ""), ibq41n.a(
             "ResaleNumber"), ibq41n.a(
             "ResaleNumber"), 
@@ -413,7 +413,7 @@ namespace nsoftware.core {
             qp.q(ibq41n.a(
             "3.0"));
             qq = 
-            new ibq41a8(this, ibq41n.a(
+            new TextField(this, ibq41n.a(
             ""), ibq41n.a(
             "AccountNumber"), ibq41n.a(
             "AccountNumber"), 
@@ -424,7 +424,7 @@ namespace nsoftware.core {
             base.k[
             32] = qq;
             qu = 
-            new ibq41cr(this, 
+            new MoneyField(this, 
             0, ibq41n.a(
             "CreditLimit"), ibq41n.a(
             "CreditLimit"), 
@@ -449,7 +449,7 @@ namespace nsoftware.core {
             base.k[
             43] = rc;
             rh = 
-            new ibq41at(this, 
+            new EnumField(this, 
             0, ibq41n.a(
             "JobStatus"), ibq41n.a(
             "JobStatus"), 
@@ -480,7 +480,7 @@ namespace nsoftware.core {
             rh.q(ibq41n.a(
             "3.0"));
             qv = 
-            new ibq41b7(this, ibq41n.a(
+            new DateField(this, ibq41n.a(
             ""), ibq41n.a(
             "JobStartDate"), ibq41n.a(
             "JobStartDate"), 
@@ -492,7 +492,7 @@ namespace nsoftware.core {
             qv.q(ibq41n.a(
             "3.0"));
             qw = 
-            new ibq41b7(this, ibq41n.a(
+            new DateField(this, ibq41n.a(
             ""), ibq41n.a(
             "JobProjectedEndDate"), ibq41n.a(
             "JobProjectedEndDate"), 
@@ -504,7 +504,7 @@ namespace nsoftware.core {
             qw.q(ibq41n.a(
             "3.0"));
             qx = 
-            new ibq41b7(this, ibq41n.a(
+            new DateField(this, ibq41n.a(
             ""), ibq41n.a(
             "JobEndDate"), ibq41n.a(
             "JobEndDate"), 
@@ -516,7 +516,7 @@ namespace nsoftware.core {
             qx.q(ibq41n.a(
             "3.0"));
             qh = 
-            new ibq41a8(this, ibq41n.a(
+            new TextField(this, ibq41n.a(
             ""), ibq41n.a(
             "JobDescription"), ibq41n.a(
             "JobDesc"), 
@@ -543,7 +543,7 @@ namespace nsoftware.core {
             ar = 
             new NameParts(qn, qd, qe, qf, qg);
             qi = 
-            new ibq41a8(this, ibq41n.a(
+            new TextField(this, ibq41n.a(
             ""), ibq41n.a(
             "Notes"), ibq41n.a(
             "Notes"), 

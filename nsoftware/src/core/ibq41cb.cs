@@ -9,32 +9,32 @@ using System.Runtime.CompilerServices;
 		{
 			checked
 			{
-				a = new ibq41a8(this, ibq41n.a(""), ibq41n.a("Id"), ibq41n.a(""), 2, 0, 2);
-				c = new ibq41a8(this, ibq41n.a(""), ibq41n.a("TimeCreated"), ibq41n.a("TimeCreated"), 2, 2, 0);
-				d = new ibq41a8(this, ibq41n.a(""), ibq41n.a("TimeModified"), ibq41n.a("TimeModified"), 2, 2, 0);
-				e = new ibq41a8(this, ibq41n.a(""), ibq41n.a("EditSequence"), ibq41n.a("EditSequence"), 2, 0, 2, 16);
-				pb = new ibq41bp(this, (short) 0, ibq41n.a("TransactionNumber"), ibq41n.a("TxnNumber"), 2, 2, 0);
-				g = new ibq41a8(this, ibq41n.a(""), ibq41n.a("RefNumber"), ibq41n.a("RefNumber"), 1, 1, 2, 20);
-				h = new ibq41b7(this, ibq41n.a(""), ibq41n.a("TransactionDate"), ibq41n.a("TxnDate"), 1, 1, 2);
-				pc = new ibq41b7(this, ibq41n.a(""), ibq41n.a("ShipDate"), ibq41n.a("ShipDate"), 1, 1, 2);
-				pd = new ibq41b7(this, ibq41n.a(""), ibq41n.a("DueDate"), ibq41n.a("DueDate"), 1, 1, 2);
+				a = new TextField(this, ibq41n.a(""), ibq41n.a("Id"), ibq41n.a(""), 2, 0, 2);
+				c = new TextField(this, ibq41n.a(""), ibq41n.a("TimeCreated"), ibq41n.a("TimeCreated"), 2, 2, 0);
+				d = new TextField(this, ibq41n.a(""), ibq41n.a("TimeModified"), ibq41n.a("TimeModified"), 2, 2, 0);
+				e = new TextField(this, ibq41n.a(""), ibq41n.a("EditSequence"), ibq41n.a("EditSequence"), 2, 0, 2, 16);
+				pb = new IntField(this, (short) 0, ibq41n.a("TransactionNumber"), ibq41n.a("TxnNumber"), 2, 2, 0);
+				g = new TextField(this, ibq41n.a(""), ibq41n.a("RefNumber"), ibq41n.a("RefNumber"), 1, 1, 2, 20);
+				h = new DateField(this, ibq41n.a(""), ibq41n.a("TransactionDate"), ibq41n.a("TxnDate"), 1, 1, 2);
+				pc = new DateField(this, ibq41n.a(""), ibq41n.a("ShipDate"), ibq41n.a("ShipDate"), 1, 1, 2);
+				pd = new DateField(this, ibq41n.a(""), ibq41n.a("DueDate"), ibq41n.a("DueDate"), 1, 1, 2);
 				pe = new ibq41ar(this, ibq41n.a(""), ibq41n.a("ShippingAddress"), ibq41n.a("ShipAddress"), 1, 1, 2);
 				pf = new ibq41ar(this, ibq41n.a(""), ibq41n.a("BillingAddress"), ibq41n.a("BillAddress"), 1, 1, 2);
 				pg = new ListReferenceField(this, ibq41n.a(""), ibq41n.a("ShipMethod"), ibq41n.a("ShipMethodRef"), 1, 1, 2);
-				ph = new ibq41cr(this, (short) 0, ibq41n.a("Subtotal"), ibq41n.a("Subtotal"), 2, 2, 0);
-				pj = new ibq41cr(this, (short) 0, ibq41n.a("SalesTaxTotal"), ibq41n.a("SalesTaxTotal"), 2, 2, 0);
+				ph = new MoneyField(this, (short) 0, ibq41n.a("Subtotal"), ibq41n.a("Subtotal"), 2, 2, 0);
+				pj = new MoneyField(this, (short) 0, ibq41n.a("SalesTaxTotal"), ibq41n.a("SalesTaxTotal"), 2, 2, 0);
 				pi = new ListReferenceField(this, ibq41n.a(""), ibq41n.a("TaxItem"), ibq41n.a("ItemSalesTaxRef"), 1, 1, 2);
-				pk = new ibq41a8(this, ibq41n.a(""), ibq41n.a("Memo"), ibq41n.a("Memo"), 1, 1, 2, 4095);
+				pk = new TextField(this, ibq41n.a(""), ibq41n.a("Memo"), ibq41n.a("Memo"), 1, 1, 2, 4095);
 				pl = new ListReferenceField(this, ibq41n.a(""), ibq41n.a("CustomerMessage"), ibq41n.a("CustomerMsgRef"), 1, 1, 2);
-				pm = new ibq41dx(this, false, ibq41n.a("IsToBePrinted"), ibq41n.a("IsToBePrinted"), 1, 1, 2);
+				pm = new BoolField(this, false, ibq41n.a("IsToBePrinted"), ibq41n.a("IsToBePrinted"), 1, 1, 2);
 				pn = new ListReferenceField(this, ibq41n.a(""), ibq41n.a("SalesRep"), ibq41n.a("SalesRepRef"), 1, 1, 2);
 				po = new ListReferenceField(this, ibq41n.a(""), ibq41n.a("CustomerSalesTax"), ibq41n.a("CustomerSalesTaxCodeRef"), 1, 1, 2);
-				pp = new ibq41a1(this, (short) 0, ibq41n.a("SalesTaxPercentage"), ibq41n.a("SalesTaxPercentage"), 2, 2, 2);
-				pq = new ibq41a8(this, ibq41n.a(""), ibq41n.a("FOB"), ibq41n.a("FOB"), 1, 1, 2, 13);
+				pp = new FloatField(this, (short) 0, ibq41n.a("SalesTaxPercentage"), ibq41n.a("SalesTaxPercentage"), 2, 2, 2);
+				pq = new TextField(this, ibq41n.a(""), ibq41n.a("FOB"), ibq41n.a("FOB"), 1, 1, 2, 13);
 				pr = new ListReferenceField(this, ibq41n.a(""), ibq41n.a("Class"), ibq41n.a("ClassRef"), 1, 1, 2);
-				((ibq41ex) this).b = new ibq41cr(this, (short) 0, ibq41n.a("Tax1Total"), ibq41n.a("Tax1Total"), 1, 1, 2);
-				nb = new ibq41cr(this, (short) 0, ibq41n.a("Tax2Total"), ibq41n.a("Tax2Total"), 1, 1, 2);
-				((ibq41ex) this).d = new ibq41a8(this, ibq41n.a(""), ibq41n.a("ExchangeRate"), ibq41n.a("ExchangeRate"), 1, 1, 2);
+				((ibq41ex) this).b = new MoneyField(this, (short) 0, ibq41n.a("Tax1Total"), ibq41n.a("Tax1Total"), 1, 1, 2);
+				nb = new MoneyField(this, (short) 0, ibq41n.a("Tax2Total"), ibq41n.a("Tax2Total"), 1, 1, 2);
+				((ibq41ex) this).d = new TextField(this, ibq41n.a(""), ibq41n.a("ExchangeRate"), ibq41n.a("ExchangeRate"), 1, 1, 2);
 				((ibq41ex) this).b.p(ibq41n.a("CA2.0"));
 				nb.p(ibq41n.a("CA2.0"));
 				((ibq41ex) this).d.p(ibq41n.a("CA2.0"));
@@ -265,25 +265,25 @@ using System.Runtime.CompilerServices;
 		{
 		}
 
-		internal ibq41a8 a;
+		internal TextField a;
 
-		internal ibq41bp pb;
+		internal IntField pb;
 
-		internal ibq41a8 c;
+		internal TextField c;
 
-		internal ibq41a8 d;
+		internal TextField d;
 
-		internal ibq41a8 e;
+		internal TextField e;
 
 		internal ListReferenceField f;
 
-		internal ibq41a8 g;
+		internal TextField g;
 
-		internal ibq41b7 h;
+		internal DateField h;
 
-		internal ibq41b7 pc;
+		internal DateField pc;
 
-		internal ibq41b7 pd;
+		internal DateField pd;
 
 		internal ibq41ar pe;
 
@@ -291,25 +291,25 @@ using System.Runtime.CompilerServices;
 
 		internal ListReferenceField pg;
 
-		internal ibq41cr ph;
+		internal MoneyField ph;
 
 		internal ListReferenceField pi;
 
-		internal ibq41cr pj;
+		internal MoneyField pj;
 
-		internal ibq41a8 pk;
+		internal TextField pk;
 
 		internal ListReferenceField pl;
 
-		internal ibq41dx pm;
+		internal BoolField pm;
 
 		internal ListReferenceField pn;
 
 		internal ListReferenceField po;
 
-		internal ibq41a1 pp;
+		internal FloatField pp;
 
-		internal ibq41a8 pq;
+		internal TextField pq;
 
 		internal ListReferenceField pr;
 	}

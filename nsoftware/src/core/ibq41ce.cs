@@ -20,26 +20,26 @@ namespace nsoftware.core
 
 		private int itemType = 0;
 
-		internal ibq41a8 idField;
-		internal ibq41a8 timeCreatedField;
-		internal ibq41a8 timeModifiedField;
-		internal ibq41a8 editSequenceField;
-		internal ibq41a8 nameField;
+		internal TextField idField;
+		internal TextField timeCreatedField;
+		internal TextField timeModifiedField;
+		internal TextField editSequenceField;
+		internal TextField nameField;
 		internal ListReferenceField parentField;
 		internal ListReferenceField salesTaxCodeField;
-		internal ibq41a8 descriptionField;
-		internal ibq41cr priceField;
-		internal ibq41a1 pricePercentField;
+		internal TextField descriptionField;
+		internal MoneyField priceField;
+		internal FloatField pricePercentField;
 		internal ListReferenceField accountField;
-		internal ibq41a8 purchaseDescriptionField;
-		internal ibq41cr purchaseCostField;
+		internal TextField purchaseDescriptionField;
+		internal MoneyField purchaseCostField;
 		internal ListReferenceField cogsAccountField;
 		internal ListReferenceField expenseAccountField;
 		internal ListReferenceField preferredVendorField;
 		internal ListReferenceField assetAccountField;
-		internal ibq41a1 reorderPointField;
-		internal ibq41a1 quantityOnHandField;
-		internal ibq41cr totalValueField;
+		internal FloatField reorderPointField;
+		internal FloatField quantityOnHandField;
+		internal MoneyField totalValueField;
 		internal ibq41dr groupLines;
 		internal ibq41dr assemblyLines;
 		internal ibq41dv salesTaxItems;
@@ -63,27 +63,27 @@ namespace nsoftware.core
 
 		protected internal override void c6()
 		{
-			idField = new ibq41a8(this, ibq41n.a(""), ibq41n.a("Id"), ibq41n.a("ListID"), 2, 0, 2);
-			timeCreatedField = new ibq41a8(this, ibq41n.a(""), ibq41n.a("TimeCreated"), ibq41n.a("TimeCreated"), 2, 2, 0);
-			timeModifiedField = new ibq41a8(this, ibq41n.a(""), ibq41n.a("TimeModified"), ibq41n.a("TimeModified"), 2, 2, 0);
-			editSequenceField = new ibq41a8(this, ibq41n.a(""), ibq41n.a("EditSequence"), ibq41n.a("EditSequence"), 2, 0, 2, 16);
-			nameField = new ibq41a8(this, ibq41n.a(""), ibq41n.a("ItemName"), ibq41n.a("Name"), 0, 1, 2, 31);
+			idField = new TextField(this, ibq41n.a(""), ibq41n.a("Id"), ibq41n.a("ListID"), 2, 0, 2);
+			timeCreatedField = new TextField(this, ibq41n.a(""), ibq41n.a("TimeCreated"), ibq41n.a("TimeCreated"), 2, 2, 0);
+			timeModifiedField = new TextField(this, ibq41n.a(""), ibq41n.a("TimeModified"), ibq41n.a("TimeModified"), 2, 2, 0);
+			editSequenceField = new TextField(this, ibq41n.a(""), ibq41n.a("EditSequence"), ibq41n.a("EditSequence"), 2, 0, 2, 16);
+			nameField = new TextField(this, ibq41n.a(""), ibq41n.a("ItemName"), ibq41n.a("Name"), 0, 1, 2, 31);
 			parentField = new ListReferenceField(this, ibq41n.a(""), ibq41n.a("Parent"), ibq41n.a("ParentRef"), 1, 1, 2);
 			salesTaxCodeField = new ListReferenceField(this, ibq41n.a(""), ibq41n.a("SalesTaxCode"), ibq41n.a("SalesTaxCodeRef"), 1, 1, 2);
-			descriptionField = new ibq41a8(this, ibq41n.a(""), ibq41n.a("Description"), ibq41n.a("Desc"), 1, 1, 2, 4095);
-			priceField = new ibq41cr(this, 0, ibq41n.a("Price"), ibq41n.a("Price"), 1, 1, 2);
-			pricePercentField = new ibq41a1(this, 0, ibq41n.a("PricePercent"), ibq41n.a("PricePercent"), 1, 1, 2);
+			descriptionField = new TextField(this, ibq41n.a(""), ibq41n.a("Description"), ibq41n.a("Desc"), 1, 1, 2, 4095);
+			priceField = new MoneyField(this, 0, ibq41n.a("Price"), ibq41n.a("Price"), 1, 1, 2);
+			pricePercentField = new FloatField(this, 0, ibq41n.a("PricePercent"), ibq41n.a("PricePercent"), 1, 1, 2);
 			accountField = new ListReferenceField(this, ibq41n.a(""), ibq41n.a("Account"), ibq41n.a("AccountRef"), 1, 1, 2);
-			purchaseDescriptionField = new ibq41a8(this, ibq41n.a(""), ibq41n.a("PurchaseDescription"), ibq41n.a("PurchaseDesc"), 1, 1, 2, 4095);
-			purchaseCostField = new ibq41cr(this, 0, ibq41n.a("PurchaseCost"), ibq41n.a("PurchaseCost"), 1, 1, 2);
+			purchaseDescriptionField = new TextField(this, ibq41n.a(""), ibq41n.a("PurchaseDescription"), ibq41n.a("PurchaseDesc"), 1, 1, 2, 4095);
+			purchaseCostField = new MoneyField(this, 0, ibq41n.a("PurchaseCost"), ibq41n.a("PurchaseCost"), 1, 1, 2);
 			cogsAccountField = new ListReferenceField(this, ibq41n.a(""), ibq41n.a("PurchaseCOGSAccount"), ibq41n.a("COGSAccountRef"), 1, 1, 2);
 			expenseAccountField = new ListReferenceField(this, ibq41n.a(""), ibq41n.a("PurchaseExpenseAccount"), ibq41n.a("ExpenseAccountRef"), 1, 1, 2);
 			preferredVendorField = new ListReferenceField(this, ibq41n.a(""), ibq41n.a("PurchasePreferredVendor"), ibq41n.a("PrefVendorRef"), 1, 1, 2);
 			assetAccountField = new ListReferenceField(this, ibq41n.a(""), ibq41n.a("PurchaseAssetAccount"), ibq41n.a("AssetAccountRef"), 1, 1, 2);
-			reorderPointField = new ibq41a1(this, 0, ibq41n.a("InventoryReorderPoint"), ibq41n.a("ReorderPoint"), 1, 1, 2);
+			reorderPointField = new FloatField(this, 0, ibq41n.a("InventoryReorderPoint"), ibq41n.a("ReorderPoint"), 1, 1, 2);
 			// The quantity and value on hand are given when the item is created only.
-			quantityOnHandField = new ibq41a1(this, 0, ibq41n.a("InventoryQuantityOnHand"), ibq41n.a("QuantityOnHand"), 1, 2, 2);
-			totalValueField = new ibq41cr(this, 0, ibq41n.a("InventoryTotalValue"), ibq41n.a("TotalValue"), 1, 2, 2);
+			quantityOnHandField = new FloatField(this, 0, ibq41n.a("InventoryQuantityOnHand"), ibq41n.a("QuantityOnHand"), 1, 2, 2);
+			totalValueField = new MoneyField(this, 0, ibq41n.a("InventoryTotalValue"), ibq41n.a("TotalValue"), 1, 2, 2);
 
 			groupLines = new ibq41dr(this, ibq41n.a("LineItems"), ibq41n.a("ItemGroupLine"), 1, 1, 2);
 			groupLines.a(ibq41d2.a, ibq41n.a("Item"), ibq41n.a("ItemRef"), 0, 0, 2, 0);

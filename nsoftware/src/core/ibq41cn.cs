@@ -8,24 +8,24 @@ namespace nsoftware.core {
     {
         //!descr:[Read-only] Unique identifier.
         //!descr:The assigned unique identifier.
-        internal ibq41a8 tk;
+        internal TextField tk;
         public j2cs.ibq41n c()
         {
             return tk.a();
         }
 
         //!descr:[Read-only] Transaction number.
-        internal ibq41bp tl;
+        internal IntField tl;
 
         //!descr:[Read-only] Time created.
-        internal ibq41a8 tm;
+        internal TextField tm;
 
         //!descr:[Read-only] Time modified.
-        internal ibq41a8 tn;
+        internal TextField tn;
 
         //!descr:Edit sequence.
         //!descr:Max Length: 16
-        internal ibq41a8 to;
+        internal TextField to;
 
         protected internal override void dd()
         {
@@ -56,7 +56,7 @@ namespace nsoftware.core {
 
         //!descr:Reference number.
         //!descr:Max Length: 20
-        internal ibq41a8 tq;
+        internal TextField tq;
         public j2cs.ibq41n l()
         {
             return tq.a();
@@ -68,7 +68,7 @@ namespace nsoftware.core {
 
         //!descr:Transaction date.
         //!descr:The date the estimate was created.
-        internal ibq41b7 tr;
+        internal DateField tr;
         public j2cs.ibq41n d()
         {
             return tr.a();
@@ -79,7 +79,7 @@ namespace nsoftware.core {
         }
 
         //!descr:The date the estimate expires.
-        internal ibq41b7 ts;
+        internal DateField ts;
         public j2cs.ibq41n a()
         {
             return ts.a();
@@ -102,7 +102,7 @@ namespace nsoftware.core {
         }
 
         //!descr:[Read-only] Subtotal.
-        internal ibq41cr tu;
+        internal MoneyField tu;
         public int k()
         {
             return tu.a();
@@ -129,7 +129,7 @@ namespace nsoftware.core {
         }
 
         //!descr:[Read-only] Sales Tax total.
-        internal ibq41cr tw;
+        internal MoneyField tw;
         public int e()
         {
             return tw.a();
@@ -138,7 +138,7 @@ namespace nsoftware.core {
         //!descr:Memo.
         //!descr:Free text up to 4095 characters.
         //!descr:Max Length: 4095
-        internal ibq41a8 tx;
+        internal TextField tx;
         public j2cs.ibq41n p()
         {
             return tx.a();
@@ -192,18 +192,18 @@ namespace nsoftware.core {
         internal ListReferenceField ua;
 
         //!descr:Sales tax percentage.
-        internal ibq41a1 ub;
+        internal FloatField ub;
 
         //!descr:FOB.
         //!descr:Max Length: 13
-        internal ibq41a8 uc;
+        internal TextField uc;
 
         //!descr:Class.
         internal ListReferenceField ud;
 
         //!descr:Purchase order number.
         //!descr:Max Length: 25
-        internal ibq41a8 u;
+        internal TextField u;
         public j2cs.ibq41n h()
         {
             return u.a();
@@ -233,14 +233,14 @@ namespace nsoftware.core {
         }
 
         //!descr:[Read-only] Total amount.
-        internal ibq41cr w;
+        internal MoneyField w;
         public int n()
         {
             return w.a();
         }
 
         //!descr:Is estimate active?.
-        internal ibq41dx x;
+        internal BoolField x;
 
         internal override j2cs.ibq41n c1()
         {
@@ -256,40 +256,40 @@ namespace nsoftware.core {
         }
         protected internal override void c6()
         {
-            ibq41a2 table = this;
+            QBProtocol table = this;
             ibq41ex totals = this;
             table.k = new QBElement[30]; table.l = 30;
-            tk = new ibq41a8(this, j2cs.ibq41n.a(""), j2cs.ibq41n.a("Id"), j2cs.ibq41n.a(""), 2, 0, 2);
-            tm = new ibq41a8(this, j2cs.ibq41n.a(""), j2cs.ibq41n.a("TimeCreated"), j2cs.ibq41n.a("TimeCreated"), 2, 2, 0);
-            tn = new ibq41a8(this, j2cs.ibq41n.a(""), j2cs.ibq41n.a("TimeModified"), j2cs.ibq41n.a("TimeModified"), 2, 2, 0);
-            to = new ibq41a8(this, j2cs.ibq41n.a(""), j2cs.ibq41n.a("EditSequence"), j2cs.ibq41n.a("EditSequence"), 2, 0, 2, 16);
-            tl = new ibq41bp(this, 0, j2cs.ibq41n.a("TransactionNumber"), j2cs.ibq41n.a("TxnNumber"), 2, 2, 0);
+            tk = new TextField(this, j2cs.ibq41n.a(""), j2cs.ibq41n.a("Id"), j2cs.ibq41n.a(""), 2, 0, 2);
+            tm = new TextField(this, j2cs.ibq41n.a(""), j2cs.ibq41n.a("TimeCreated"), j2cs.ibq41n.a("TimeCreated"), 2, 2, 0);
+            tn = new TextField(this, j2cs.ibq41n.a(""), j2cs.ibq41n.a("TimeModified"), j2cs.ibq41n.a("TimeModified"), 2, 2, 0);
+            to = new TextField(this, j2cs.ibq41n.a(""), j2cs.ibq41n.a("EditSequence"), j2cs.ibq41n.a("EditSequence"), 2, 0, 2, 16);
+            tl = new IntField(this, 0, j2cs.ibq41n.a("TransactionNumber"), j2cs.ibq41n.a("TxnNumber"), 2, 2, 0);
             tp = new ListReferenceField(this, j2cs.ibq41n.a(""), j2cs.ibq41n.a("Customer"), j2cs.ibq41n.a("CustomerRef"), 0, 1, 2);
-            tq = new ibq41a8(this, j2cs.ibq41n.a(""), j2cs.ibq41n.a("RefNumber"), j2cs.ibq41n.a("RefNumber"), 1, 1, 2, 20);
-            tr = new ibq41b7(this, j2cs.ibq41n.a(""), j2cs.ibq41n.a("TransactionDate"), j2cs.ibq41n.a("TxnDate"), 1, 1, 2);
-            ts = new ibq41b7(this, j2cs.ibq41n.a(""), j2cs.ibq41n.a("DueDate"), j2cs.ibq41n.a("DueDate"), 1, 1, 2);
+            tq = new TextField(this, j2cs.ibq41n.a(""), j2cs.ibq41n.a("RefNumber"), j2cs.ibq41n.a("RefNumber"), 1, 1, 2, 20);
+            tr = new DateField(this, j2cs.ibq41n.a(""), j2cs.ibq41n.a("TransactionDate"), j2cs.ibq41n.a("TxnDate"), 1, 1, 2);
+            ts = new DateField(this, j2cs.ibq41n.a(""), j2cs.ibq41n.a("DueDate"), j2cs.ibq41n.a("DueDate"), 1, 1, 2);
             tt = new ibq41ar(this, j2cs.ibq41n.a(""), j2cs.ibq41n.a("BillingAddress"), j2cs.ibq41n.a("BillAddress"), 1, 1, 2);
-            w = new ibq41cr(this, 0, j2cs.ibq41n.a("Amount"), j2cs.ibq41n.a("TotalAmount"), 2, 2, 0);
-            tu = new ibq41cr(this, 0, j2cs.ibq41n.a("Subtotal"), j2cs.ibq41n.a("Subtotal"), 2, 2, 0);
+            w = new MoneyField(this, 0, j2cs.ibq41n.a("Amount"), j2cs.ibq41n.a("TotalAmount"), 2, 2, 0);
+            tu = new MoneyField(this, 0, j2cs.ibq41n.a("Subtotal"), j2cs.ibq41n.a("Subtotal"), 2, 2, 0);
             tv = new ListReferenceField(this, j2cs.ibq41n.a(""), j2cs.ibq41n.a("TaxItem"), j2cs.ibq41n.a("ItemSalesTaxRef"), 1, 1, 2);
-            tw = new ibq41cr(this, 0, j2cs.ibq41n.a("SalesTaxTotal"), j2cs.ibq41n.a("SalesTaxTotal"), 2, 2, 0);
+            tw = new MoneyField(this, 0, j2cs.ibq41n.a("SalesTaxTotal"), j2cs.ibq41n.a("SalesTaxTotal"), 2, 2, 0);
             EstimateLineItems items = new EstimateLineItems(this, j2cs.ibq41n.a("Items"), j2cs.ibq41n.a("Items Tag Undefined"), 0, 1, 2);
             base.a = items;
-            tx = new ibq41a8(this, j2cs.ibq41n.a(""), j2cs.ibq41n.a("Memo"), j2cs.ibq41n.a("Memo"), 1, 1, 2, 4095);
+            tx = new TextField(this, j2cs.ibq41n.a(""), j2cs.ibq41n.a("Memo"), j2cs.ibq41n.a("Memo"), 1, 1, 2, 4095);
             ty = new ListReferenceField(this, j2cs.ibq41n.a(""), j2cs.ibq41n.a("CustomerMessage"), j2cs.ibq41n.a("CustomerMsgRef"), 1, 1, 2);
             tz = new ListReferenceField(this, j2cs.ibq41n.a(""), j2cs.ibq41n.a("SalesRep"), j2cs.ibq41n.a("SalesRepRef"), 1, 1, 2);
             ua = new ListReferenceField(this, j2cs.ibq41n.a(""), j2cs.ibq41n.a("CustomerSalesTax"), j2cs.ibq41n.a("CustomerSalesTaxCodeRef"), 1, 1, 2);
-            uc = new ibq41a8(this, j2cs.ibq41n.a(""), j2cs.ibq41n.a("FOB"), j2cs.ibq41n.a("FOB"), 1, 1, 2, 13);
+            uc = new TextField(this, j2cs.ibq41n.a(""), j2cs.ibq41n.a("FOB"), j2cs.ibq41n.a("FOB"), 1, 1, 2, 13);
             ud = new ListReferenceField(this, j2cs.ibq41n.a(""), j2cs.ibq41n.a("Class"), j2cs.ibq41n.a("ClassRef"), 1, 1, 2);
-            u = new ibq41a8(this, j2cs.ibq41n.a(""), j2cs.ibq41n.a("PONumber"), j2cs.ibq41n.a("PONumber"), 1, 1, 2, 25);
+            u = new TextField(this, j2cs.ibq41n.a(""), j2cs.ibq41n.a("PONumber"), j2cs.ibq41n.a("PONumber"), 1, 1, 2, 25);
             v = new ListReferenceField(this, j2cs.ibq41n.a(""), j2cs.ibq41n.a("Terms"), j2cs.ibq41n.a("TermsRef"), 1, 1, 2);
             nn = new LinkedTransactionList(this, j2cs.ibq41n.a("LinkedTxnList"), j2cs.ibq41n.a("LinkedTxn"), 2, 2, 0);
-            x = new ibq41dx(this, true, j2cs.ibq41n.a("IsActive"), j2cs.ibq41n.a("IsActive"), 1, 1, 2);
+            x = new BoolField(this, true, j2cs.ibq41n.a("IsActive"), j2cs.ibq41n.a("IsActive"), 1, 1, 2);
 
             // Versioned elements
-            totals.b = new ibq41cr(this, 0, j2cs.ibq41n.a("Tax1Total"), j2cs.ibq41n.a("Tax1Total"), 1, 1, 2);
-            nb = new ibq41cr(this, 0, j2cs.ibq41n.a("Tax2Total"), j2cs.ibq41n.a("Tax2Total"), 1, 1, 2);
-            totals.d = new ibq41a8(this, j2cs.ibq41n.a(""), j2cs.ibq41n.a("ExchangeRate"), j2cs.ibq41n.a("ExchangeRate"), 1, 1, 2);
+            totals.b = new MoneyField(this, 0, j2cs.ibq41n.a("Tax1Total"), j2cs.ibq41n.a("Tax1Total"), 1, 1, 2);
+            nb = new MoneyField(this, 0, j2cs.ibq41n.a("Tax2Total"), j2cs.ibq41n.a("Tax2Total"), 1, 1, 2);
+            totals.d = new TextField(this, j2cs.ibq41n.a(""), j2cs.ibq41n.a("ExchangeRate"), j2cs.ibq41n.a("ExchangeRate"), 1, 1, 2);
             no = new ListReferenceField(this, j2cs.ibq41n.a(""), j2cs.ibq41n.a("Template"), j2cs.ibq41n.a("TemplateRef"), 1, 1, 2);
 
             totals.b.p(j2cs.ibq41n.a("CA2.0"));
@@ -303,7 +303,7 @@ namespace nsoftware.core {
             ua.o(j2cs.ibq41n.a("CustomerTaxCodeRef"));
 
             // Unversioned OUT elements
-            ub = new ibq41a1(this, 0, j2cs.ibq41n.a("SalesTaxPercentage"), j2cs.ibq41n.a("SalesTaxPercentage"), 2, 2, 2);
+            ub = new FloatField(this, 0, j2cs.ibq41n.a("SalesTaxPercentage"), j2cs.ibq41n.a("SalesTaxPercentage"), 2, 2, 2);
 
             ub.o(j2cs.ibq41n.a("EXCLUDE"));
 
@@ -351,17 +351,17 @@ namespace nsoftware.core {
         }
 
         // Maps transaction id settings onto the id element.
-        protected internal override j2cs.ibq41n dc(ibq41ei setting)
+        protected internal override j2cs.ibq41n dc(ConfigSetting setting)
         {
             if (setting.a(j2cs.ibq41n.a("TransactionId"))) {
                 if (setting.a())
-                    return base.dc(new ibq41ei(j2cs.ibq41n.a("Id")));
-                return base.dc(new ibq41ei(j2cs.ibq41n.a(j2cs.ibq41n.a("Id="), setting.b())));
+                    return base.dc(new ConfigSetting(j2cs.ibq41n.a("Id")));
+                return base.dc(new ConfigSetting(j2cs.ibq41n.a(j2cs.ibq41n.a("Id="), setting.b())));
             }
             if (setting.a(j2cs.ibq41n.a("ro-TransactionId"))) {
                 if (setting.a())
-                    return base.dc(new ibq41ei(j2cs.ibq41n.a("ro-Id")));
-                return base.dc(new ibq41ei(j2cs.ibq41n.a(j2cs.ibq41n.a("ro-Id="), setting.b())));
+                    return base.dc(new ConfigSetting(j2cs.ibq41n.a("ro-Id")));
+                return base.dc(new ConfigSetting(j2cs.ibq41n.a(j2cs.ibq41n.a("ro-Id="), setting.b())));
             }
             return base.dc(setting);
         }

@@ -7,11 +7,11 @@ using System.Runtime.CompilerServices;
 	{
 		internal ListReferenceField ps;
 
-		internal ibq41a8 b;
+		internal TextField b;
 
 		internal ListReferenceField c;
 
-		internal ibq41dx pt;
+		internal BoolField pt;
 
 		public ibq41da(object parent) : base(parent)
 		{
@@ -24,10 +24,10 @@ using System.Runtime.CompilerServices;
 			{
 				base.f = new ListReferenceField(this, ibq41n.a(""), ibq41n.a("Customer"), ibq41n.a("CustomerRef"), 0, 1, 2);
 				ps = new ListReferenceField(this, ibq41n.a(""), ibq41n.a("ARAccount"), ibq41n.a("ARAccountRef"), 1, 1, 2);
-				b = new ibq41a8(this, ibq41n.a(""), ibq41n.a("PONumber"), ibq41n.a("PONumber"), 1, 1, 2, 25);
+				b = new TextField(this, ibq41n.a(""), ibq41n.a("PONumber"), ibq41n.a("PONumber"), 1, 1, 2, 25);
 				c = new ListReferenceField(this, ibq41n.a(""), ibq41n.a("Terms"), ibq41n.a("TermsRef"), 1, 1, 2);
 				((ibq41e5) this).a = new SalesLineItems(this, ibq41n.a("Items"), ibq41n.a("Items Tag Undefined"), (short) 0, 0, 2);
-				pt = new ibq41dx(this, false, ibq41n.a("IsPending"), ibq41n.a("IsPending"), 1, 1, 2);
+				pt = new BoolField(this, false, ibq41n.a("IsPending"), ibq41n.a("IsPending"), 1, 1, 2);
 			}
 		}
 

@@ -7,21 +7,21 @@ namespace  nsoftware.core {
 // This class represents a QBXML message with a ReceivePayment
 internal class ibq41db :ibq41ex 
 {
-	internal ibq41a8 id;
-	internal ibq41bp transactionNumber;
-	internal ibq41a8 timeCreated;
-	internal ibq41a8 timeModified;
-	internal ibq41a8 editSequence;
+	internal TextField id;
+	internal IntField transactionNumber;
+	internal TextField timeCreated;
+	internal TextField timeModified;
+	internal TextField editSequence;
 	internal ListReferenceField customer;
 	internal ListReferenceField arAccount;
-	internal ibq41b7 transactionDate;
-	internal ibq41a8 refNumber;
-	internal ibq41cr amount;
+	internal DateField transactionDate;
+	internal TextField refNumber;
+	internal MoneyField amount;
 	internal ListReferenceField paymentMethod;
-	internal ibq41a8 memo;
+	internal TextField memo;
 	internal ListReferenceField depositToAccount;
-	internal ibq41cr unusedPayment;
-	internal ibq41cr unusedCredits;
+	internal MoneyField unusedPayment;
+	internal MoneyField unusedCredits;
 	internal ibq41bo autoApply;
 
 	internal AppliedToTransactionList appliedToTransactions;
@@ -49,19 +49,19 @@ internal class ibq41db :ibq41ex
 		base.k = new QBElement[18];
 		base.l = 18;
 		
-		id = new ibq41a8((Object) (this), ibq41n.a(""), ibq41n.a("Id"), ibq41n.a(""), 2, 2, (int) (0));
+		id = new TextField((Object) (this), ibq41n.a(""), ibq41n.a("Id"), ibq41n.a(""), 2, 2, (int) (0));
 		
-		transactionNumber = new ibq41bp(this, (int) (0), ibq41n.a("TransactionNumber"), ibq41n.a("TxnNumber"), 2, 2, (int) (0));
+		transactionNumber = new IntField(this, (int) (0), ibq41n.a("TransactionNumber"), ibq41n.a("TxnNumber"), 2, 2, (int) (0));
 		
-		refNumber = new ibq41a8((Object) (this), ibq41n.a(""), ibq41n.a("RefNumber"), ibq41n.a("RefNumber"), 1, 2, (int) (2), 20);
+		refNumber = new TextField((Object) (this), ibq41n.a(""), ibq41n.a("RefNumber"), ibq41n.a("RefNumber"), 1, 2, (int) (2), 20);
 		
-		transactionDate = new ibq41b7((Object) (this), ibq41n.a(""), ibq41n.a("TransactionDate"), ibq41n.a("TxnDate"), 1, 2, (int) (2));
+		transactionDate = new DateField((Object) (this), ibq41n.a(""), ibq41n.a("TransactionDate"), ibq41n.a("TxnDate"), 1, 2, (int) (2));
 		
-		timeCreated = new ibq41a8((Object) (this), ibq41n.a(""), ibq41n.a("TimeCreated"), ibq41n.a("TimeCreated"), 2, 2, (int) (0));
+		timeCreated = new TextField((Object) (this), ibq41n.a(""), ibq41n.a("TimeCreated"), ibq41n.a("TimeCreated"), 2, 2, (int) (0));
 		
-		timeModified = new ibq41a8((Object) (this), ibq41n.a(""), ibq41n.a("TimeModified"), ibq41n.a("TimeModified"), 2, 2, (int) (0));
+		timeModified = new TextField((Object) (this), ibq41n.a(""), ibq41n.a("TimeModified"), ibq41n.a("TimeModified"), 2, 2, (int) (0));
 		
-		editSequence = new ibq41a8((Object) (this), ibq41n.a(""), ibq41n.a("EditSequence"), ibq41n.a("EditSequence"), 2, 2, (int) (0), 16);
+		editSequence = new TextField((Object) (this), ibq41n.a(""), ibq41n.a("EditSequence"), ibq41n.a("EditSequence"), 2, 2, (int) (0), 16);
 		
 		customer = new ListReferenceField(this, ibq41n.a(""), ibq41n.a("Customer"), ibq41n.a("CustomerRef"), 0, 2, 2);
 		
@@ -69,15 +69,15 @@ internal class ibq41db :ibq41ex
 		
 		paymentMethod = new ListReferenceField(this, ibq41n.a(""), ibq41n.a("PaymentMethod"), ibq41n.a("PaymentMethodRef"), 1, 2, 2);
 		
-		memo = new ibq41a8((Object) (this), ibq41n.a(""), ibq41n.a("Memo"), ibq41n.a("Memo"), 1, 2, (int) (2), 4095);
+		memo = new TextField((Object) (this), ibq41n.a(""), ibq41n.a("Memo"), ibq41n.a("Memo"), 1, 2, (int) (2), 4095);
 		
 		depositToAccount = new ListReferenceField(this, ibq41n.a(""), ibq41n.a("DepositToAccount"), ibq41n.a("DepositToAccountRef"), 1, 2, 2);
 		
-		amount = new ibq41cr((Object)(this), (int) (0), ibq41n.a("Amount"), ibq41n.a("TotalAmount"), 1, 2, (int) (2));
+		amount = new MoneyField((Object)(this), (int) (0), ibq41n.a("Amount"), ibq41n.a("TotalAmount"), 1, 2, (int) (2));
 		
-		unusedPayment = new ibq41cr((Object)(this), (int) (0), ibq41n.a("UnusedPayment"), ibq41n.a("UnusedPayment"), 2, 2, (int) (0));
+		unusedPayment = new MoneyField((Object)(this), (int) (0), ibq41n.a("UnusedPayment"), ibq41n.a("UnusedPayment"), 2, 2, (int) (0));
 		
-		unusedCredits = new ibq41cr((Object)(this), (int) (0), ibq41n.a("UnusedCredits"), ibq41n.a("UnusedCredits"), 2, 2, (int) (0));
+		unusedCredits = new MoneyField((Object)(this), (int) (0), ibq41n.a("UnusedCredits"), ibq41n.a("UnusedCredits"), 2, 2, (int) (0));
 		
 		creditCardTxnInfo = new CreditCardTxnInfo(this, ibq41n.a("CreditCardTxnInfo"), ibq41n.a("CreditCardTxnInfo"), 1, 2, 2);
 		creditCardTxnInfo.p(ibq41n.a("4.1"));
@@ -235,7 +235,7 @@ internal class ibq41db :ibq41ex
 
 
 
-	protected internal override nsoftware.core.j2cs.ibq41n dc(ibq41ei property) {
+	protected internal override nsoftware.core.j2cs.ibq41n dc(ConfigSetting property) {
 		nsoftware.core.j2cs.ibq41n result;
 		if (property.a(nsoftware.core.j2cs.ibq41n.a("AppliedToTransactionDetails"))) {
 			if (!property.a()) {

@@ -7,14 +7,14 @@ namespace nsoftware.core
 	/// </summary>
 	internal class ibq41dd : ibq41aj
 	{
-		private ibq41a8 idField;
-		private ibq41a8 timeCreatedField;
-		private ibq41a8 timeModifiedField;
-		private ibq41a8 editSequenceField;
-		private ibq41a8 nameField;
-		private ibq41dx isActiveField;
-		private ibq41at priceLevelTypeField;
-		private ibq41a8 fixedPercentageField;
+		private TextField idField;
+		private TextField timeCreatedField;
+		private TextField timeModifiedField;
+		private TextField editSequenceField;
+		private TextField nameField;
+		private BoolField isActiveField;
+		private EnumField priceLevelTypeField;
+		private TextField fixedPercentageField;
 		private ibq41c9 perItemField;
 		private int lastFieldIndex;
 		internal override nsoftware.core.j2cs.ibq41n c1()
@@ -37,14 +37,14 @@ namespace nsoftware.core
 			// Array size must match the nine fields added below; adding a field without growing it
 			// overflows the array.
 			k = new QBElement[9];
-			idField = new ibq41a8(this, nsoftware.core.j2cs.ibq41n.a(""), nsoftware.core.j2cs.ibq41n.a("Id"), nsoftware.core.j2cs.ibq41n.a("ListID"), 2, 0, 2);
-			timeCreatedField = new ibq41a8(this, nsoftware.core.j2cs.ibq41n.a(""), nsoftware.core.j2cs.ibq41n.a("TimeCreated"), nsoftware.core.j2cs.ibq41n.a("TimeCreated"), 2, 2, 0);
-			timeModifiedField = new ibq41a8(this, nsoftware.core.j2cs.ibq41n.a(""), nsoftware.core.j2cs.ibq41n.a("TimeModified"), nsoftware.core.j2cs.ibq41n.a("TimeModified"), 2, 2, 0);
-			editSequenceField = new ibq41a8(this, nsoftware.core.j2cs.ibq41n.a(""), nsoftware.core.j2cs.ibq41n.a("EditSequence"), nsoftware.core.j2cs.ibq41n.a("EditSequence"), 2, 0, 2);
-			nameField = new ibq41a8(this, nsoftware.core.j2cs.ibq41n.a(""), nsoftware.core.j2cs.ibq41n.a("Name"), nsoftware.core.j2cs.ibq41n.a("Name"), 0, 1, 2);
-			isActiveField = new ibq41dx(this, true, nsoftware.core.j2cs.ibq41n.a("IsActive"), nsoftware.core.j2cs.ibq41n.a("IsActive"), 1, 1, 2);
-			priceLevelTypeField = new ibq41at(this, 0, nsoftware.core.j2cs.ibq41n.a("PriceLevelType"), nsoftware.core.j2cs.ibq41n.a("PriceLevelType"), 2, 2, 0, 2);
-			fixedPercentageField = new ibq41a8(this, nsoftware.core.j2cs.ibq41n.a(""), nsoftware.core.j2cs.ibq41n.a("FixedPercentage"), nsoftware.core.j2cs.ibq41n.a("PriceLevelFixedPercentage"), 1, 1, 2);
+			idField = new TextField(this, nsoftware.core.j2cs.ibq41n.a(""), nsoftware.core.j2cs.ibq41n.a("Id"), nsoftware.core.j2cs.ibq41n.a("ListID"), 2, 0, 2);
+			timeCreatedField = new TextField(this, nsoftware.core.j2cs.ibq41n.a(""), nsoftware.core.j2cs.ibq41n.a("TimeCreated"), nsoftware.core.j2cs.ibq41n.a("TimeCreated"), 2, 2, 0);
+			timeModifiedField = new TextField(this, nsoftware.core.j2cs.ibq41n.a(""), nsoftware.core.j2cs.ibq41n.a("TimeModified"), nsoftware.core.j2cs.ibq41n.a("TimeModified"), 2, 2, 0);
+			editSequenceField = new TextField(this, nsoftware.core.j2cs.ibq41n.a(""), nsoftware.core.j2cs.ibq41n.a("EditSequence"), nsoftware.core.j2cs.ibq41n.a("EditSequence"), 2, 0, 2);
+			nameField = new TextField(this, nsoftware.core.j2cs.ibq41n.a(""), nsoftware.core.j2cs.ibq41n.a("Name"), nsoftware.core.j2cs.ibq41n.a("Name"), 0, 1, 2);
+			isActiveField = new BoolField(this, true, nsoftware.core.j2cs.ibq41n.a("IsActive"), nsoftware.core.j2cs.ibq41n.a("IsActive"), 1, 1, 2);
+			priceLevelTypeField = new EnumField(this, 0, nsoftware.core.j2cs.ibq41n.a("PriceLevelType"), nsoftware.core.j2cs.ibq41n.a("PriceLevelType"), 2, 2, 0, 2);
+			fixedPercentageField = new TextField(this, nsoftware.core.j2cs.ibq41n.a(""), nsoftware.core.j2cs.ibq41n.a("FixedPercentage"), nsoftware.core.j2cs.ibq41n.a("PriceLevelFixedPercentage"), 1, 1, 2);
 			perItemField = new ibq41c9(this, nsoftware.core.j2cs.ibq41n.a("PriceLevelPerItem"), nsoftware.core.j2cs.ibq41n.a("PriceLevelPerItem"), 1, 1, 2);
 			// Type values map "" to 0, FixedPercentage to 1 and PerItem to 2.
 			priceLevelTypeField.a(nsoftware.core.j2cs.ibq41n.a(""), 0);

@@ -5,21 +5,21 @@ using nsoftware.core.j2cs;
 namespace nsoftware.core {
 	
 	class ibq41dj : Aggregate {
-		internal ibq41at rz;
+		internal EnumField rz;
 		internal ListReferenceField sa;
 		internal ibq41dw sb;
-		internal ibq41at sd;
-		internal ibq41dx se;
+		internal EnumField sd;
+		internal BoolField se;
 		internal ibq41bl sf;
 		internal ibq41bl sg;
 		internal ibq41dj(Object owner, ibq41n name, ibq41n tag, int option1, int option2, int option3) : base(owner, name, tag, option1, option2, option3) {			
-			rz = new ibq41at(owner, 0, ibq41n.a("PayPeriod"), ibq41n.a("PayPeriod"), 1, 1, 2, 7);
+			rz = new EnumField(owner, 0, ibq41n.a("PayPeriod"), ibq41n.a("PayPeriod"), 1, 1, 2, 7);
 			sa = new ListReferenceField(owner, ibq41n.a(""), ibq41n.a("PayrollClass"), ibq41n.a("ClassRef"), 1, 1, 2);
 			sb = new ibq41dw(owner, ibq41n.a("Earnings"), ibq41n.a("Earnings"), 1, 1, 2);
-			sd = new ibq41at(owner, 0, ibq41n.a("UseTimeDataToCreatePaychecks"), ibq41n.a("UseTimeDataToCreatePaychecks"), 1, 1, 2, 2);
+			sd = new EnumField(owner, 0, ibq41n.a("UseTimeDataToCreatePaychecks"), ibq41n.a("UseTimeDataToCreatePaychecks"), 1, 1, 2, 2);
 			sf = new ibq41bl(owner, ibq41n.a("SickHours"), ibq41n.a("SickHours"), 1, 1, 2);
 			sg = new ibq41bl(owner, ibq41n.a("VacationHours"), ibq41n.a("VacationHours"), 1, 1, 2);
-			se = new ibq41dx(owner, false, ibq41n.a("IsUsingTimeDataToCreatePaychecks"), ibq41n.a("IsUsingTimeDataToCreatePaychecks"), 1, 1, 2);
+			se = new BoolField(owner, false, ibq41n.a("IsUsingTimeDataToCreatePaychecks"), ibq41n.a("IsUsingTimeDataToCreatePaychecks"), 1, 1, 2);
 			// Seven slots, one per child field below. Adding a field means growing this array and
 			// adding another assignment, or the extra one overflows it.
 			base.a = new QBElement[7];

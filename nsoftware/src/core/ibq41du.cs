@@ -173,7 +173,7 @@ internal abstract class ibq41du : QBElement
   /// </summary>
   internal ibq41n e(int lineIndex, ibq41n tag) {
     ibq41n raw = c(lineIndex, tag);
-    ibq41a8 field = new ibq41a8(null, ibq41n.a(""), ibq41n.a(""), ibq41n.a(""), 0, 0, 0);
+    TextField field = new TextField(null, ibq41n.a(""), ibq41n.a(""), ibq41n.a(""), 0, 0, 0);
     field.cb(raw);
     ibq41n result = field.a();
     return result;
@@ -182,7 +182,7 @@ internal abstract class ibq41du : QBElement
   internal int d(int lineIndex, ibq41n tag) 
   {
     ibq41n raw = c(lineIndex, tag);
-    ibq41cr field = new ibq41cr(null, 0, ibq41n.a(""), ibq41n.a(""), 0, 0, 0);
+    MoneyField field = new MoneyField(null, 0, ibq41n.a(""), ibq41n.a(""), 0, 0, 0);
     field.cb(raw);
     int result = field.a();
     return result;
@@ -200,10 +200,10 @@ internal abstract class ibq41du : QBElement
   internal int g(int lineIndex, ibq41n tag) 
   {
     ibq41n raw = c(lineIndex, tag);
-    // Only the tag "Quantity" passes 1 to ibq41a1, so quantities are parsed differently from other
+    // Only the tag "Quantity" passes 1 to FloatField, so quantities are parsed differently from other
     // numbers.
     int isQuantity = tag.c("Quantity") ? 1 : 0;
-    ibq41a1 field = new ibq41a1(null, isQuantity, ibq41n.a(""), ibq41n.a(""), 0, 0, 0);
+    FloatField field = new FloatField(null, isQuantity, ibq41n.a(""), ibq41n.a(""), 0, 0, 0);
     field.cb(raw);
     int result = field.ax();
     return result;
@@ -299,7 +299,7 @@ internal abstract class ibq41du : QBElement
 
   internal void a(int lineIndex, ibq41n tag, ibq41n value) 
   {
-    ibq41a8 field = new ibq41a8(null, ibq41n.a(""), ibq41n.a(""), ibq41n.a(""), 0, 0, 0);
+    TextField field = new TextField(null, ibq41n.a(""), ibq41n.a(""), ibq41n.a(""), 0, 0, 0);
     field.ab(value);
     this.b(lineIndex, tag, field.az());
   }
@@ -313,7 +313,7 @@ internal abstract class ibq41du : QBElement
     if (c(lineIndex, tag).c("") && value == 0) {
       return;
     }
-    ibq41cr field = new ibq41cr(null, 0, ibq41n.a(""), ibq41n.a(""), 0, 0, 0);
+    MoneyField field = new MoneyField(null, 0, ibq41n.a(""), ibq41n.a(""), 0, 0, 0);
     field.b(value);
     this.b(lineIndex, tag, field.az());
   }
@@ -347,7 +347,7 @@ internal abstract class ibq41du : QBElement
 
   internal void a(int lineIndex, ibq41n tag, int value) 
   {
-    ibq41a1 field = new ibq41a1(null, 0, tag, ibq41n.a(""), 0, 0, 0);
+    FloatField field = new FloatField(null, 0, tag, ibq41n.a(""), 0, 0, 0);
     field.ay(value);
     this.b(lineIndex, tag, field.az());
   }

@@ -38,7 +38,7 @@ namespace nsoftware.core
 		{
 			if (configurationString == null)
 				configurationString = ibq41n.a("");
-			ibq41ei setting = new ibq41ei(configurationString);
+			ConfigSetting setting = new ConfigSetting(configurationString);
 			ibq41n result = dc(setting);
 			if (result == null)
 				result = ibq41d8.d;
@@ -48,7 +48,7 @@ namespace nsoftware.core
 		/// <summary>
 		/// End of the dc chain: a name no engine knows is an error.
 		/// </summary>
-		protected internal virtual ibq41n dc(ibq41ei setting)
+		protected internal virtual ibq41n dc(ConfigSetting setting)
 		{
 			throw new ComponentException(401, ibq41n.a(ibq41n.a(ibq41n.a("Unknown configuration setting: "), setting.f()), ibq41n.a(".")));
 		}

@@ -319,7 +319,7 @@ namespace nsoftware.core
 			return result;
 		}
 		
-		protected internal override nsoftware.core.j2cs.ibq41n dc(ibq41ei element)
+		protected internal override nsoftware.core.j2cs.ibq41n dc(ConfigSetting element)
 		{
 			nsoftware.core.j2cs.ibq41n result;
 			if (element.a(nsoftware.core.j2cs.ibq41n.a("ItemsAggregate")))

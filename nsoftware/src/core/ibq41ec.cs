@@ -7,7 +7,7 @@ namespace nsoftware.core
 	/// Float field that takes and returns whole cents: ay(1234) holds 12.34, and ax turns it back
 	/// into 1234.
 	/// </summary>
-	internal class ibq41ec : ibq41a1
+	internal class ibq41ec : FloatField
 	{
 		internal ibq41ec(Object owner, int defaultValue, ibq41n name, ibq41n label, int option1, int option2, int option3) : base(owner, defaultValue, name, label, option1, option2, option3) 
 		{

@@ -3,16 +3,16 @@ using nsoftware.core.j2cs;
 
 namespace nsoftware.core {
   internal class ibq41ef : ibq41ex {
-    internal ibq41a8 id;
-    internal ibq41bp transactionNumber;
-    internal ibq41a8 timeCreated;
-    internal ibq41a8 timeModified;
-    internal ibq41a8 editSequence;
-    internal ibq41b7 transactionDate;
-    internal ibq41a8 refNumber;
+    internal TextField id;
+    internal IntField transactionNumber;
+    internal TextField timeCreated;
+    internal TextField timeModified;
+    internal TextField editSequence;
+    internal DateField transactionDate;
+    internal TextField refNumber;
     internal JournalLineList debitLines;
     internal JournalLineList creditLines;
-    internal ibq41dx isAdjustment;
+    internal BoolField isAdjustment;
 
     internal override j2cs.ibq41n c1() {
       j2cs.ibq41n result = j2cs.ibq41n.a("JournalEntry");
@@ -32,16 +32,16 @@ namespace nsoftware.core {
     protected internal override void c6() {
       base.k = new QBElement[10];
       base.l = 10;
-      this.id = new ibq41a8(this, j2cs.ibq41n.a(""), j2cs.ibq41n.a("Id"), j2cs.ibq41n.a(""), 2, 2, 0);
-      this.transactionNumber = new ibq41bp(this, 0, j2cs.ibq41n.a("TransactionNumber"), j2cs.ibq41n.a("TxnNumber"), 2, 2, 0);
-      this.refNumber = new ibq41a8(this, j2cs.ibq41n.a(""), j2cs.ibq41n.a("RefNumber"), j2cs.ibq41n.a("RefNumber"), 1, 2, 2, 20);
-      this.transactionDate = new ibq41b7(this, j2cs.ibq41n.a(""), j2cs.ibq41n.a("TransactionDate"), j2cs.ibq41n.a("TxnDate"), 3, 2, 2);
-      this.timeCreated = new ibq41a8(this, j2cs.ibq41n.a(""), j2cs.ibq41n.a("TimeCreated"), j2cs.ibq41n.a("TimeCreated"), 2, 2, 0);
-      this.timeModified = new ibq41a8(this, j2cs.ibq41n.a(""), j2cs.ibq41n.a("TimeModified"), j2cs.ibq41n.a("TimeModified"), 2, 2, 0);
-      this.editSequence = new ibq41a8(this, j2cs.ibq41n.a(""), j2cs.ibq41n.a("EditSequence"), j2cs.ibq41n.a("EditSequence"), 2, 2, 2, 16);
+      this.id = new TextField(this, j2cs.ibq41n.a(""), j2cs.ibq41n.a("Id"), j2cs.ibq41n.a(""), 2, 2, 0);
+      this.transactionNumber = new IntField(this, 0, j2cs.ibq41n.a("TransactionNumber"), j2cs.ibq41n.a("TxnNumber"), 2, 2, 0);
+      this.refNumber = new TextField(this, j2cs.ibq41n.a(""), j2cs.ibq41n.a("RefNumber"), j2cs.ibq41n.a("RefNumber"), 1, 2, 2, 20);
+      this.transactionDate = new DateField(this, j2cs.ibq41n.a(""), j2cs.ibq41n.a("TransactionDate"), j2cs.ibq41n.a("TxnDate"), 3, 2, 2);
+      this.timeCreated = new TextField(this, j2cs.ibq41n.a(""), j2cs.ibq41n.a("TimeCreated"), j2cs.ibq41n.a("TimeCreated"), 2, 2, 0);
+      this.timeModified = new TextField(this, j2cs.ibq41n.a(""), j2cs.ibq41n.a("TimeModified"), j2cs.ibq41n.a("TimeModified"), 2, 2, 0);
+      this.editSequence = new TextField(this, j2cs.ibq41n.a(""), j2cs.ibq41n.a("EditSequence"), j2cs.ibq41n.a("EditSequence"), 2, 2, 2, 16);
       this.debitLines = new JournalLineList(this, j2cs.ibq41n.a("JournalDebitLines"), j2cs.ibq41n.a("JournalDebitLines"), 0, 1, 2, j2cs.ibq41n.a("Debit"));
       this.creditLines = new JournalLineList(this, j2cs.ibq41n.a("JournalCreditLines"), j2cs.ibq41n.a("JournalCreditLines"), 0, 1, 2, j2cs.ibq41n.a("Credit"));
-      this.isAdjustment = new ibq41dx(this, false, j2cs.ibq41n.a("IsAdjustment"), j2cs.ibq41n.a("IsAdjustment"), 1, 2, 2);
+      this.isAdjustment = new BoolField(this, false, j2cs.ibq41n.a("IsAdjustment"), j2cs.ibq41n.a("IsAdjustment"), 1, 2, 2);
       this.isAdjustment.p(j2cs.ibq41n.a("2.0"));
       base.k[0] = this.id;
       base.k[1] = this.timeCreated;

@@ -7,7 +7,7 @@ namespace nsoftware.core {
     /// The remote connector's HTTP client (ibq41cz.l): the HTTP engine with an Accept header, a user
     /// and password sent as Basic authorization, and further header lines ("Name: value\r\n").
     /// </summary>
-    internal class ibq41el : ibq41ek {
+    internal class ibq41el : HttpEngine {
         public ibq41el(Object owner, Object parent) : base(owner, parent) {
         }
 

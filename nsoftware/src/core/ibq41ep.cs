@@ -1129,7 +1129,7 @@ namespace nsoftware.core
 			}
 		}
 
-		protected internal override ibq41n dc(ibq41ei setting)
+		protected internal override ibq41n dc(ConfigSetting setting)
 		{
 			ibq41n c;
 			if (setting.a(ibq41n.a("IgnoreQBOEWarnings")) || setting.a(ibq41n.a("QBOEIgnoreUnsupportedFields")))

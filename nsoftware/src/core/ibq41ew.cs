@@ -4,7 +4,7 @@ using nsoftware.core.j2cs;
 
 namespace nsoftware.core {
     /// <summary>
-    /// What an HTTP engine (ibq41ek) reports to its owner: cc an SSL status message, cd the server
+    /// What an HTTP engine (HttpEngine) reports to its owner: cc an SSL status message, cd the server
     /// certificate for approval. accept[0] carries the engine's own verdict in and the owner's out.
     /// </summary>
     internal interface ibq41ew {

@@ -3,11 +3,11 @@ namespace nsoftware.core
 using nsoftware.core.j2cs;
 
 /// <summary>Children of TxnVoid and TxnDeleted, such as TxnVoid_PurchaseOrder</summary>
-internal abstract class ibq41ex : ibq41a2
+internal abstract class ibq41ex : QBProtocol
 {
-     public ibq41cr b;
-     public ibq41cr nb;
-     public ibq41a8 d;
+     public MoneyField b;
+     public MoneyField nb;
+     public TextField d;
      public bool na = false;  // include linked transactions in queries
 
 	public ibq41ex(object owner) : base(owner)
@@ -106,27 +106,27 @@ internal abstract class ibq41ex : ibq41a2
 	/// <summary>the set method used to input attribute values - for indiviudal fields of query objects -- NOTE:  assumption, the only member that needs
 	/// to be passed down thru an ARGin object is TransactionID (for query AND modify ops)</summary>
 	/// <param name="arg">value to set</param>
-	protected internal override ibq41n dc(ibq41ei arg)
+	protected internal override ibq41n dc(ConfigSetting arg)
 	{
 		ibq41n result;
 		if (arg.a(ibq41n.a("TransactionId"))) {  // special case
 			if (arg.a()) {
-				arg = new ibq41ei(ibq41n.a("Id"));
+				arg = new ConfigSetting(ibq41n.a("Id"));
 				result = base.dc(arg);
 			}
 			else {
-				arg = new ibq41ei(ibq41n.a(ibq41n.a("Id="), arg.b()));
+				arg = new ConfigSetting(ibq41n.a(ibq41n.a("Id="), arg.b()));
 				result = base.dc(arg);
 			}
 			return result;
 		}
 		else if (arg.a(ibq41n.a("ro-TransactionId"))) { // relative owner special case for PaymentToDeposit
 			if (arg.a()) {
-				arg = new ibq41ei(ibq41n.a("ro-Id"));
+				arg = new ConfigSetting(ibq41n.a("ro-Id"));
 				result = base.dc(arg);
 			}
 			else {
-				arg = new ibq41ei(ibq41n.a(ibq41n.a("ro-Id="), arg.b()));
+				arg = new ConfigSetting(ibq41n.a(ibq41n.a("ro-Id="), arg.b()));
 				result = base.dc(arg);
 			}
 			return result;

@@ -4,35 +4,35 @@ using System.ComponentModel;
 namespace nsoftware.core {
 	internal class ibq41f : nsoftware.core.ibq41aj {
 		
-		private nsoftware.core.ibq41a8 listId;
+		private nsoftware.core.TextField listId;
 		
-		private nsoftware.core.ibq41a8 timeCreated;
+		private nsoftware.core.TextField timeCreated;
 		
-		private nsoftware.core.ibq41a8 timeModified;
+		private nsoftware.core.TextField timeModified;
 		
-		private nsoftware.core.ibq41a8 editSequence;
+		private nsoftware.core.TextField editSequence;
 		
-		private nsoftware.core.ibq41a8 name;
+		private nsoftware.core.TextField name;
 		
-		private nsoftware.core.ibq41a8 fullName;
+		private nsoftware.core.TextField fullName;
 		
-		private nsoftware.core.ibq41dx isActive;
+		private nsoftware.core.BoolField isActive;
 		
-		private nsoftware.core.ibq41bp sublevel;
+		private nsoftware.core.IntField sublevel;
 		
 		private nsoftware.core.ListReferenceField parent;
 
 		private int listType = 0;
 		
-		private nsoftware.core.ibq41dx isTaxable;
+		private nsoftware.core.BoolField isTaxable;
 		
-		private nsoftware.core.ibq41a8 description;
+		private nsoftware.core.TextField description;
 		
 		private nsoftware.core.ListReferenceField salesRepEntity;
 		
-		private nsoftware.core.ibq41a8 initial;
+		private nsoftware.core.TextField initial;
 		
-		private nsoftware.core.ibq41a8 wageType;
+		private nsoftware.core.TextField wageType;
 		
 		private nsoftware.core.ListReferenceField expenseAccount;
 		
@@ -54,33 +54,33 @@ namespace nsoftware.core {
 		protected internal override void c6() {
 			base.k = new nsoftware.core.QBElement[15];
 			
-			listId = new nsoftware.core.ibq41a8(this, j2cs.ibq41n.a(""), j2cs.ibq41n.a("Id"), j2cs.ibq41n.a("ListID"), 2, 0, 2);
+			listId = new nsoftware.core.TextField(this, j2cs.ibq41n.a(""), j2cs.ibq41n.a("Id"), j2cs.ibq41n.a("ListID"), 2, 0, 2);
 			
-			timeCreated = new nsoftware.core.ibq41a8(this, j2cs.ibq41n.a(""), j2cs.ibq41n.a("TimeCreated"), j2cs.ibq41n.a("TimeCreated"), 2, 2, 0);
+			timeCreated = new nsoftware.core.TextField(this, j2cs.ibq41n.a(""), j2cs.ibq41n.a("TimeCreated"), j2cs.ibq41n.a("TimeCreated"), 2, 2, 0);
 			
-			timeModified = new nsoftware.core.ibq41a8(this, j2cs.ibq41n.a(""), j2cs.ibq41n.a("TimeModified"), j2cs.ibq41n.a("TimeModified"), 2, 2, 0);
+			timeModified = new nsoftware.core.TextField(this, j2cs.ibq41n.a(""), j2cs.ibq41n.a("TimeModified"), j2cs.ibq41n.a("TimeModified"), 2, 2, 0);
 			
-			editSequence = new nsoftware.core.ibq41a8(this, j2cs.ibq41n.a(""), j2cs.ibq41n.a("EditSequence"), j2cs.ibq41n.a("EditSequence"), 2, 0, 2);
+			editSequence = new nsoftware.core.TextField(this, j2cs.ibq41n.a(""), j2cs.ibq41n.a("EditSequence"), j2cs.ibq41n.a("EditSequence"), 2, 0, 2);
 			
-			name = new nsoftware.core.ibq41a8(this, j2cs.ibq41n.a(""), j2cs.ibq41n.a("Name"), j2cs.ibq41n.a("Name"), 0, 2, 2);
+			name = new nsoftware.core.TextField(this, j2cs.ibq41n.a(""), j2cs.ibq41n.a("Name"), j2cs.ibq41n.a("Name"), 0, 2, 2);
 			
-			fullName = new nsoftware.core.ibq41a8(this, j2cs.ibq41n.a(""), j2cs.ibq41n.a("FullName"), j2cs.ibq41n.a("FullName"), 2, 2, 0);
+			fullName = new nsoftware.core.TextField(this, j2cs.ibq41n.a(""), j2cs.ibq41n.a("FullName"), j2cs.ibq41n.a("FullName"), 2, 2, 0);
 			
-			isActive = new nsoftware.core.ibq41dx(this, true, j2cs.ibq41n.a("IsActive"), j2cs.ibq41n.a("IsActive"), 1, 1, 2);
+			isActive = new nsoftware.core.BoolField(this, true, j2cs.ibq41n.a("IsActive"), j2cs.ibq41n.a("IsActive"), 1, 1, 2);
 
 			parent = new nsoftware.core.ListReferenceField(this, j2cs.ibq41n.a(""), j2cs.ibq41n.a("Parent"), j2cs.ibq41n.a("ParentRef"), 2, 2, 2);
 
-			sublevel = new nsoftware.core.ibq41bp(this, 0, j2cs.ibq41n.a("Sublevel"), j2cs.ibq41n.a("Sublevel"), 2, 2, 0);
+			sublevel = new nsoftware.core.IntField(this, 0, j2cs.ibq41n.a("Sublevel"), j2cs.ibq41n.a("Sublevel"), 2, 2, 0);
 			
-			isTaxable = new nsoftware.core.ibq41dx(this, false, j2cs.ibq41n.a("IsTaxable"), j2cs.ibq41n.a("IsTaxable"), 2, 2, 2);
+			isTaxable = new nsoftware.core.BoolField(this, false, j2cs.ibq41n.a("IsTaxable"), j2cs.ibq41n.a("IsTaxable"), 2, 2, 2);
 			
-			description = new nsoftware.core.ibq41a8(this, j2cs.ibq41n.a(""), j2cs.ibq41n.a("Description"), j2cs.ibq41n.a("Desc"), 2, 2, 2);
+			description = new nsoftware.core.TextField(this, j2cs.ibq41n.a(""), j2cs.ibq41n.a("Description"), j2cs.ibq41n.a("Desc"), 2, 2, 2);
 			
 			salesRepEntity = new nsoftware.core.ListReferenceField(this, j2cs.ibq41n.a(""), j2cs.ibq41n.a("SalesRepEntity"), j2cs.ibq41n.a("SalesRepEntityRef"), 2, 1, 2);
 			
-			initial = new nsoftware.core.ibq41a8(this, j2cs.ibq41n.a(""), j2cs.ibq41n.a("Initial"), j2cs.ibq41n.a("Initial"), 2, 1, 2);
+			initial = new nsoftware.core.TextField(this, j2cs.ibq41n.a(""), j2cs.ibq41n.a("Initial"), j2cs.ibq41n.a("Initial"), 2, 1, 2);
 			
-			wageType = new nsoftware.core.ibq41a8(this, j2cs.ibq41n.a(""), j2cs.ibq41n.a("WageType"), j2cs.ibq41n.a("WageType"), 2, 2, 2);
+			wageType = new nsoftware.core.TextField(this, j2cs.ibq41n.a(""), j2cs.ibq41n.a("WageType"), j2cs.ibq41n.a("WageType"), 2, 2, 2);
 			
 			expenseAccount = new nsoftware.core.ListReferenceField(this, j2cs.ibq41n.a(""), j2cs.ibq41n.a("ExpenseAccount"), j2cs.ibq41n.a("ExpenseAccountRef"), 2, 2, 2);
 			

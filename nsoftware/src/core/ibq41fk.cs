@@ -5,7 +5,7 @@ using nsoftware.core.j2cs;
 namespace  nsoftware.core {
 
 // This class represents any QBXML object which has a QueryRq command.
-internal class ibq41fk :ibq41a2 
+internal class ibq41fk :QBProtocol 
 {
 	// Private fields of the QueryRq
 
@@ -387,7 +387,7 @@ internal class ibq41fk :ibq41a2
 			c7(xml, false);
 		}
 	}
-	protected internal override ibq41n dc(ibq41ei property) {
+	protected internal override ibq41n dc(ConfigSetting property) {
 		ibq41n result;
 		if (property.a(nsoftware.core.j2cs.ibq41n.a("QueueAggregate")) && property.a()) {
 			result= h();

@@ -6,13 +6,13 @@ namespace nsoftware.core
 	/// <summary>
 	/// Decimal field held as a float; changed means it differs from the construction default.
 	/// </summary>
-	internal class ibq41a1 : QBElement
+	internal class FloatField : QBElement
 	{
 		protected internal float aeb;
 
 		protected internal float b;
 
-		internal ibq41a1(Object owner, int defaultValue, ibq41n name, ibq41n label, int option1, int option2, int option3) : base(owner, name, label, option1, option2, option3) 
+		internal FloatField(Object owner, int defaultValue, ibq41n name, ibq41n label, int option1, int option2, int option3) : base(owner, name, label, option1, option2, option3) 
 		{
 			aeb = defaultValue;
 			b = defaultValue;

@@ -7,14 +7,14 @@ namespace nsoftware.core
 	/// Date field that accepts M/D/YY-style input and stores it as YYYY-MM-DD; anything else that
 	/// is not exactly that shape is rejected.
 	/// </summary>
-	internal class ibq41b7 : ibq41a8
+	internal class DateField : TextField
 	{
-		internal ibq41b7() 
+		internal DateField() 
 		{
 			adu = ibq41n.a("");
 		}
 
-		internal ibq41b7(Object owner, ibq41n value, ibq41n name, ibq41n label, int option1, int option2, int option3) : base(owner, value, name, label, option1, option2, option3) 
+		internal DateField(Object owner, ibq41n value, ibq41n name, ibq41n label, int option1, int option2, int option3) : base(owner, value, name, label, option1, option2, option3) 
 		{
 			c = 0;
 		}

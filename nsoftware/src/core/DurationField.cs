@@ -7,11 +7,11 @@ namespace nsoftware.core
 	/// Time-span field stored as whole minutes; aea records whether a value has been given, and
 	/// only that counts as changed.
 	/// </summary>
-	internal class ibq41cy : ibq41bp
+	internal class DurationField : IntField
 	{
 		internal bool aea = false;
 
-		internal ibq41cy(Object owner, int defaultValue, ibq41n name, ibq41n label, int option1, int option2, int option3) : base(owner, defaultValue, name, label, option1, option2, option3) 
+		internal DurationField(Object owner, int defaultValue, ibq41n name, ibq41n label, int option1, int option2, int option3) : base(owner, defaultValue, name, label, option1, option2, option3) 
 		{
 		}
 

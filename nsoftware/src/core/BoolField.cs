@@ -6,7 +6,7 @@ namespace nsoftware.core
 	/// <summary>
 	/// Yes/no field; changed-ness means a value was given at all, even if it equals the default.
 	/// </summary>
-	internal class ibq41dx : QBElement
+	internal class BoolField : QBElement
 	{
 		private bool currentValue;
 
@@ -14,7 +14,7 @@ namespace nsoftware.core
 
 		private bool isSet;
 
-		internal ibq41dx(Object owner, bool initialValue, ibq41n name, ibq41n label, int option1, int option2, int option3) : base(owner, name, label, option1, option2, option3) 
+		internal BoolField(Object owner, bool initialValue, ibq41n name, ibq41n label, int option1, int option2, int option3) : base(owner, name, label, option1, option2, option3) 
 		{
 			currentValue = initialValue;
 			defaultValue = initialValue;

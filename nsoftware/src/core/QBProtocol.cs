@@ -7,7 +7,7 @@ namespace nsoftware.core
 	/// <summary>
 	/// Summary description for QBProtocol.
 	/// </summary>
-	internal abstract class ibq41a2 : ibq41ep
+	internal abstract class QBProtocol : ibq41ep
 	{
 		/// <summary>
 		/// Object element of the last response.
@@ -153,7 +153,7 @@ namespace nsoftware.core
 		ibq41n senderName = ibq41n.a("");
 		ibq41n senderAddress = ibq41n.a("");
 		bool forceLineItemUpdate = true; // Any pending ModRq changes to linked items should be sent
-		internal ibq41a2(Object owner) : base(owner)
+		internal QBProtocol(Object owner) : base(owner)
 		{
 			lo = ibq41n.a("");
 			importAttrNames = new ibq41a();
@@ -671,10 +671,10 @@ namespace nsoftware.core
 
 		protected internal void a(ibq41n request, int operation)
 		{
-            if (ibq41a2.q)
+            if (QBProtocol.q)
 				ax(ibq41n.a(ibq41n.a(ibq41n.a(ibq41n.a("\n\n*** DEBUGGING INFO --- Outgoing To QB: \n"), request))));
 			ibq41n response = av((request));
-            if (ibq41a2.q)
+            if (QBProtocol.q)
 				ax(ibq41n.a(ibq41n.a(ibq41n.a(ibq41n.a("\n\n*** DEBUGGING INFO --- Incoming From QB: \n"), response))));
 			ibq41n X = b((response), (operation));
 
@@ -762,7 +762,7 @@ namespace nsoftware.core
 			throw new ComponentException(401, ibq41n.a(ibq41n.a(ibq41n.a(ibq41n.a(ibq41n.a(ibq41n.a(ibq41n.a("The field does not exist: "), component), ibq41n.a(".")), field), ibq41n.a("["))) + index + "]"));
 		}
 
-		void setLinkedField(ibq41ei setting)
+		void setLinkedField(ConfigSetting setting)
 		{
 			ibq41n fromCompName, fromFieldName, val,name;
 			int lkID = -1;
@@ -797,7 +797,7 @@ namespace nsoftware.core
 			cg((fromCompName), (fromFieldName), (val), (lkID));
 		}
 
-		ibq41n getLinkedField(ibq41ei setting)
+		ibq41n getLinkedField(ConfigSetting setting)
 		{
 			ibq41n fromCompName, fromFieldName, val;
 			int lkID = -1;
@@ -882,7 +882,7 @@ namespace nsoftware.core
 			cf_request.d(c1());
 
 			// Get the object's id
-			ibq41ei idSetting = new ibq41ei(ibq41n.a("Id"));
+			ConfigSetting idSetting = new ConfigSetting(ibq41n.a("Id"));
 			ibq41n ownerID = this.dc(idSetting);
 			if ((ownerID == null) || (ownerID.c(ibq41n.a(""))))
 			{
@@ -955,7 +955,7 @@ namespace nsoftware.core
 			b3();
 		}
 
-		protected internal override ibq41n dc(ibq41ei setting)
+		protected internal override ibq41n dc(ConfigSetting setting)
 		{
 			bool reqOnly = true;
 			if ((setting.f().a('.') != -1))

@@ -1,4 +1,3 @@
-global using ConfigSetting = nsoftware.core.ibq41ei;
 using System;
 using nsoftware.core.j2cs;
 
@@ -8,14 +7,14 @@ namespace nsoftware.core
 	/// One Config setting: "name=value" writes, "name" alone reads. A name may carry an index,
 	/// as in "Items.ItemName[2]=value"; the index is taken out of the name.
 	/// </summary>
-	internal class ibq41ei
+	internal class ConfigSetting
 	{
 		private ibq41n name;
 		private ibq41n value;
 		private bool query;
 		private int index = -1;
 
-		public ibq41ei(ibq41n setting)
+		public ConfigSetting(ibq41n setting)
 		{
 			string text = ibq41n.a(setting) ?? "";
 			int eq = text.IndexOf('=');

@@ -1,5 +1,3 @@
-global using HttpEngine = nsoftware.core.ibq41ek;
-
 using System;
 using System.IO;
 using System.Net;
@@ -11,12 +9,12 @@ using nsoftware.core.j2cs;
 
 namespace nsoftware.core {
     /// <summary>
-    /// The HTTP engine (also named HttpEngine) on System.Net: a URL, post data, a timeout, the response
+    /// The HTTP engine on System.Net: a URL, post data, a timeout, the response
     /// body, GET and POST, firewall and proxy, the client certificate and the server certificate, which
     /// the owner (an ibq41ew) may accept through cd. An HTTP error status throws ComponentException with the status
     /// code and line; the body stays readable.
     /// </summary>
-    internal class ibq41ek : ibq41e0 {
+    internal class HttpEngine : ibq41e0 {
         private ibq41ew events;
         private String url = "";
         private byte[] postData = new byte[0];
@@ -54,7 +52,7 @@ namespace nsoftware.core {
         protected internal String password = "";
         protected internal String otherHeaders = "";
 
-        public ibq41ek(Object owner, Object parent) : base(owner) {
+        public HttpEngine(Object owner, Object parent) : base(owner) {
             events = owner as ibq41ew;
         }
 
@@ -90,7 +88,7 @@ namespace nsoftware.core {
         public int GetTimeout() { return base.c; }
         public void SetTimeout(int seconds) { base.c = seconds; }
 
-        protected internal override ibq41n dc(ibq41ei setting) { return Config(setting); }
+        protected internal override ibq41n dc(ConfigSetting setting) { return Config(setting); }
 
         /// <summary>The merchant-service engine's settings come here first; the rest go down the dc chain.</summary>
         protected internal virtual JString Config(ConfigSetting setting) { return base.dc(setting); }

@@ -7,13 +7,13 @@ namespace nsoftware.core
 	/// Enumerated field: the int value indexes a table of names from 0 to the given maximum, and
 	/// the name is what gets written out.
 	/// </summary>
-	internal class ibq41at : ibq41bp
+	internal class EnumField : IntField
 	{
 		internal ibq41n[] adz;
 
 		internal int b;
 
-		internal ibq41at(Object owner, int defaultValue, ibq41n name, ibq41n label, int option1, int option2, int option3, int maxValue) : base(owner, defaultValue, name, label, option1, option2, option3) 
+		internal EnumField(Object owner, int defaultValue, ibq41n name, ibq41n label, int option1, int option2, int option3, int maxValue) : base(owner, defaultValue, name, label, option1, option2, option3) 
 		{
 			// One slot per value 0..maxValue inclusive; only slot 0 is filled here, the rest
 			// through a(text, index).

@@ -1,14 +1,14 @@
 using System;
 namespace nsoftware.core {
-internal class ibq41a8 : QBElement {
+internal class TextField : QBElement {
    protected internal nsoftware.core.j2cs.ibq41n adt;
    protected internal nsoftware.core.j2cs.ibq41n adu;
    protected internal int c;
 
-  internal ibq41a8 () {
+  internal TextField () {
   }
 
-  internal ibq41a8 (object owner, nsoftware.core.j2cs.ibq41n defaultValue, nsoftware.core.j2cs.ibq41n name, nsoftware.core.j2cs.ibq41n tagName, int fieldType, int usage, int access) : base(owner, name, tagName, fieldType, usage, access) {
+  internal TextField (object owner, nsoftware.core.j2cs.ibq41n defaultValue, nsoftware.core.j2cs.ibq41n name, nsoftware.core.j2cs.ibq41n tagName, int fieldType, int usage, int access) : base(owner, name, tagName, fieldType, usage, access) {
     adt = defaultValue;
     adu = defaultValue;
     c = 0;
@@ -17,7 +17,7 @@ internal class ibq41a8 : QBElement {
   /// <summary>
   /// A maxLength of 0 means no length limit.
   /// </summary>
-  internal ibq41a8 (object owner, nsoftware.core.j2cs.ibq41n defaultValue, nsoftware.core.j2cs.ibq41n name, nsoftware.core.j2cs.ibq41n tagName, int fieldType, int usage, int access, int maxLength) : base(owner, name, tagName, fieldType, usage, access) {
+  internal TextField (object owner, nsoftware.core.j2cs.ibq41n defaultValue, nsoftware.core.j2cs.ibq41n name, nsoftware.core.j2cs.ibq41n tagName, int fieldType, int usage, int access, int maxLength) : base(owner, name, tagName, fieldType, usage, access) {
     adt = defaultValue;
     adu = defaultValue;
     c = maxLength;

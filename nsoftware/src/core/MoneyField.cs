@@ -7,13 +7,13 @@ namespace nsoftware.core
 	/// Money field stored as text in whole cents, with no dot: "12.3" is stored as "1230", "5" as
 	/// "500".
 	/// </summary>
-	internal class ibq41cr : ibq41dl
+	internal class MoneyField : ibq41dl
 	{
-		internal ibq41cr() 
+		internal MoneyField() 
 		{
 		}
 
-		internal ibq41cr(Object owner, int defaultValue, ibq41n name, ibq41n label, int option1, int option2, int option3) : base(owner, defaultValue, name, label, option1, option2, option3) 
+		internal MoneyField(Object owner, int defaultValue, ibq41n name, ibq41n label, int option1, int option2, int option3) : base(owner, defaultValue, name, label, option1, option2, option3) 
 		{
 		}
 

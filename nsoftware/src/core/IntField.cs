@@ -6,13 +6,13 @@ namespace nsoftware.core
 	/// <summary>
 	/// Integer field held as an int; changed means the value differs from the construction default.
 	/// </summary>
-	internal class ibq41bp : QBElement
+	internal class IntField : QBElement
 	{
 		protected internal int adx;
 
 		protected internal int ady;
 
-		internal ibq41bp(Object owner, int defaultValue, ibq41n name, ibq41n label, int option1, int option2, int option3) : base(owner, name, label, option1, option2, option3) 
+		internal IntField(Object owner, int defaultValue, ibq41n name, ibq41n label, int option1, int option2, int option3) : base(owner, name, label, option1, option2, option3) 
 		{
 			adx = defaultValue;
 			ady = defaultValue;
