@@ -100,7 +100,7 @@ namespace nsoftware.IBizQB {
    // other components.
    if (container != null) container.Add(this);
    try {
-    obj = (CreditCardCredit) (new CreditCardCredit(this, this));
+    obj = new CreditCardCredit(this, this);
     ExpenseAccountName = new ExpenseAccountNameIndexer(obj);
     ExpenseAccountId = new ExpenseAccountIdIndexer(obj);
     ExpenseAmount = new ExpenseAmountIndexer(obj);
