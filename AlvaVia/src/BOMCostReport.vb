@@ -74,7 +74,7 @@ Public Class BOMCostReport
             ReportProcessQueue.SetReport_Name("BOMReport")
             ReportProcessQueue.SetReport_Setup(MDI.AlvaViaReportingSetup)
             ReportProcessQueue.SetReport_Preview(True)
-            ReportProcessQueue.SetReport_ReturnObjectType(2)
+            ReportProcessQueue.SetReport_ReturnObjectType(SV_ReportObjectType.Document)
             ' The master kit ID is passed as the report ID; the location is sent separately.
             ReportProcessQueue.SetReport_ID(CType(cmbMasterKit.SelectedItem, ListItem).ID.ToString)
             ReportProcessQueue.SetReport_LocationID(CType(cmbLocation.SelectedItem, ListItem).ID.ToString)

@@ -323,7 +323,7 @@ Public Class MDI
         CurrentReportProcessQueue.SetReport_Preview(True)
 
 
-        CurrentReportProcessQueue.SetReport_ReturnObjectType(2)
+        CurrentReportProcessQueue.SetReport_ReturnObjectType(SV_ReportObjectType.Document)
         ' The report is processed before the window is parented and shown, so the window opens
         ' with the processing already done.
         CurrentReportProcessQueue.ProcessReport()
@@ -344,7 +344,7 @@ Public Class MDI
         CurrentReportProcessQueue.SetReport_ShowDetails(False)
 
 
-        CurrentReportProcessQueue.SetReport_ReturnObjectType(2)
+        CurrentReportProcessQueue.SetReport_ReturnObjectType(SV_ReportObjectType.Document)
         CurrentReportProcessQueue.ProcessReport()
 
         CurrentReportProcessQueue.MdiParent = Me
@@ -359,7 +359,7 @@ Public Class MDI
         CurrentReportProcessQueue.SetReport_Preview(True)
 
 
-        CurrentReportProcessQueue.SetReport_ReturnObjectType(2)
+        CurrentReportProcessQueue.SetReport_ReturnObjectType(SV_ReportObjectType.Document)
         CurrentReportProcessQueue.ProcessReport()
 
         CurrentReportProcessQueue.MdiParent = Me
@@ -374,7 +374,7 @@ Public Class MDI
         CurrentReportProcessQueue.SetReport_Preview(True)
 
 
-        CurrentReportProcessQueue.SetReport_ReturnObjectType(2)
+        CurrentReportProcessQueue.SetReport_ReturnObjectType(SV_ReportObjectType.Document)
         CurrentReportProcessQueue.ProcessReport()
 
         CurrentReportProcessQueue.MdiParent = Me
@@ -389,7 +389,7 @@ Public Class MDI
         CurrentReportProcessQueue.SetReport_Preview(True)
 
 
-        CurrentReportProcessQueue.SetReport_ReturnObjectType(2)
+        CurrentReportProcessQueue.SetReport_ReturnObjectType(SV_ReportObjectType.Document)
         CurrentReportProcessQueue.ProcessReport()
 
         CurrentReportProcessQueue.MdiParent = Me
@@ -490,7 +490,7 @@ Public Class MDI
         CurrentReportProcessQueue.SetReport_ShowDetails(True)
 
 
-        CurrentReportProcessQueue.SetReport_ReturnObjectType(2)
+        CurrentReportProcessQueue.SetReport_ReturnObjectType(SV_ReportObjectType.Document)
         CurrentReportProcessQueue.ProcessReport()
 
         CurrentReportProcessQueue.MdiParent = Me

@@ -8,7 +8,7 @@ Public Class ReportProcessQueue
     Private _Setup As GalvaRia.SetupClass
     Private _Preview As Boolean = True
     Private _ShowDetails As Boolean = False
-    Private _ReturnObjectType As Integer = 2
+    Private _ReturnObjectType As Integer = SV_ReportObjectType.Document
     Private _ID As String = "0"
     Private _LocationID As String = "0"
     Private _ScheduleLineID As String = "0"

@@ -1,6 +1,5 @@
 ''' <summary>
-''' What ReportProcessQueue asks GalvaRia.Reporting to return: Document is code 2, the bound report,
-''' which every other caller passes as the number.
+''' What ReportProcessQueue asks GalvaRia.Reporting to return: Document is code 2, the bound report.
 ''' </summary>
 Public Enum SV_ReportObjectType
     Document = 2

@@ -173,7 +173,7 @@ Public Class ScheduleNavigator
         CurrentReportProcessQueue.SetReport_EndDate(dtEnd.Value.Date)
         CurrentReportProcessQueue.SetReport_ID(_FilterID(cmbSchedule))
         CurrentReportProcessQueue.SetReport_ScheduleLineID(_FilterID(cmbScheduleLine))
-        CurrentReportProcessQueue.SetReport_ReturnObjectType(2)
+        CurrentReportProcessQueue.SetReport_ReturnObjectType(SV_ReportObjectType.Document)
         CurrentReportProcessQueue.ProcessReport()
 
         CurrentReportProcessQueue.MdiParent = MDI
