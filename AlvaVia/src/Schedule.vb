@@ -61,7 +61,7 @@ Public Class Schedule
     End Sub
     Public Sub New(ID As Integer)
         _id = 0
-        ' The left joins keep the schedule even when its line row is missing; the line name then
+        ' The left joins keep the schedule even when its location or line row is missing; that name then
         ' loads as an empty string.
         Dim sql As String = <![CDATA[
             SELECT Schedule.*,ISNULL(Location.Name,'') AS LocationName,ISNULL(ScheduleLine.Name,'') AS ScheduleLineName,ISNULL(DateBlock.Name,'') AS DateBlockName
