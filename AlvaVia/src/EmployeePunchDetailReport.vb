@@ -96,6 +96,9 @@ Public Class EmployeePunchDetailReport
                     ' The time of day is dropped, so both dates are passed as midnight.
                     myReport.SetReport_StartDate(dtStart.Value.Date)
                     myReport.SetReport_EndDate(dtEnd.Value.Date)
+                    If chkDepartment.Checked Then myReport.SetReport_DepartmentID(CType(cmbDepartment.SelectedItem, ListItem).ID)
+                    If chkSupervisor.Checked Then myReport.SetReport_SupervisorID(CType(cmbSupervisor.SelectedItem, ListItem).ID)
+                    If chkEmployee.Checked Then myReport.SetReport_EmployeeID(CType(cmbEmployee.SelectedItem, ListItem).ID)
                     myReport.SetReport_Preview(True)
                     myReport.SetReport_ReturnObjectType(SV_ReportObjectType.Document)
                     myReport.ProcessReport()

@@ -12,6 +12,9 @@ Public Class ReportProcessQueue
     Private _ID As String = "0"
     Private _LocationID As String = "0"
     Private _ScheduleLineID As String = "0"
+    Private _DepartmentID As String = "0"
+    Private _SupervisorID As String = "0"
+    Private _EmployeeID As String = "0"
     Private _CurrentUser As String = ""
     Private _StartDate As Date = Now.Date
     Private _EndDate As Date = Now.Date
@@ -50,6 +53,18 @@ Public Class ReportProcessQueue
 
     Public Sub SetReport_ScheduleLineID(ByVal ScheduleLineID As String)
         _ScheduleLineID = ScheduleLineID
+    End Sub
+
+    Public Sub SetReport_DepartmentID(ByVal DepartmentID As String)
+        _DepartmentID = DepartmentID
+    End Sub
+
+    Public Sub SetReport_SupervisorID(ByVal SupervisorID As String)
+        _SupervisorID = SupervisorID
+    End Sub
+
+    Public Sub SetReport_EmployeeID(ByVal EmployeeID As String)
+        _EmployeeID = EmployeeID
     End Sub
 
     Public Sub SetReport_CurrentUser(ByVal CurrentUser As String)
@@ -96,7 +111,7 @@ Public Class ReportProcessQueue
                 Case "ProductionScheduleLaborReport"
                     ReportObject = GalvaRia.Reporting.ProductionScheduleLaborPrint(_Setup, _ReturnObjectType, CLng(_LocationID), _StartDate, _EndDate, CLng(_ID), CLng(_ScheduleLineID), _Preview)
                 Case "EmployeePunchDetailReportPrint"
-                    ReportObject = GalvaRia.Reporting.EmployeePunchDetailReportPrint(_Setup, _ReturnObjectType, _StartDate, _EndDate, _CurrentUser, _Preview)
+                    ReportObject = GalvaRia.Reporting.EmployeePunchDetailReportPrint(_Setup, _ReturnObjectType, _StartDate, _EndDate, CLng(_DepartmentID), CLng(_SupervisorID), CLng(_EmployeeID), _CurrentUser, _Preview)
             End Select
             CrystalReportViewer1.ReportSource = ReportObject
         Catch ex As Exception

@@ -74,8 +74,12 @@ Public Class ReportTests
     Public Sub EmployeePunchDetailOpensFromTheReportsMenu()
         Dim t As String = Tag()
         Dim dept As Long = Insert("EmployeeDepartments", "Name", "Dept" & t)
-        Dim emp As Long = Insert("LineEmployees", "Name", "Emp" & t, "IsSupervisor", False, "InActive", False)
+        Dim otherDept As Long = Insert("EmployeeDepartments", "Name", "Yard" & t)
+        Dim boss As Long = Insert("LineEmployees", "Name", "Boss" & t, "IsSupervisor", True, "InActive", False)
+        Dim emp As Long = Insert("LineEmployees", "Name", "Emp" & t, "IsSupervisor", False, "InActive", False, "SupervisorID", boss)
+        Dim other As Long = Insert("LineEmployees", "Name", "Other" & t, "IsSupervisor", False, "InActive", False)
         Insert("EmployeePunches", "EmployeeID", emp, "DepartmentID", dept, "PunchDate", New Date(2030, 5, 6), "PunchIn", New Date(2030, 5, 6, 7, 0, 0), "PunchOut", New Date(2030, 5, 6, 15, 30, 0))
+        Insert("EmployeePunches", "EmployeeID", other, "DepartmentID", otherDept, "PunchDate", New Date(2030, 5, 6), "PunchIn", New Date(2030, 5, 6, 7, 0, 0), "PunchOut", New Date(2030, 5, 6, 15, 30, 0))
         AppHarness.UI(Sub() AppHarness.Mdi.optReportEmployeePunchDetail.PerformClick())
         Dim f As EmployeePunchDetailReport = AppHarness.Child(Of EmployeePunchDetailReport)()
         Dim shown = OpenReport(Sub()
@@ -85,6 +89,20 @@ Public Class ReportTests
                                End Sub)
         Assert.IsType(Of GalvaRia.crptEmployeePunchDetailReport)(shown.Item1)
         Assert.Contains("Emp" & t, shown.Item2)
+        Assert.Contains("Other" & t, shown.Item2)
+        ' A ticked filter keeps its department, supervisor's employees or employee alone.
+        For Each c In {Tuple.Create(f.chkDepartment, f.cmbDepartment, dept, "Emp", "Other"),
+                       Tuple.Create(f.chkSupervisor, f.cmbSupervisor, boss, "Emp", "Other"),
+                       Tuple.Create(f.chkEmployee, f.cmbEmployee, other, "Other", "Emp")}
+            Dim filtered = OpenReport(Sub()
+                                          c.Item1.Checked = True
+                                          Pick(c.Item2, c.Item3)
+                                          f.btnPrint.PerformClick()
+                                          c.Item1.Checked = False
+                                      End Sub)
+            Assert.Contains(c.Item4 & t, filtered.Item2)
+            Assert.DoesNotContain(c.Item5 & t, filtered.Item2)
+        Next
         AppHarness.UI(Sub() f.Dispose())
     End Sub
 

@@ -692,13 +692,17 @@ Public Class Reporting
     End Function
 
     ''' <summary>
-    ''' Lists the employees' punches, by department and employee, dated SD to ED inclusive. It
-    ''' uses codes 0 to 3. UserName is the user the report is run for; it selects no rows.
+    ''' Lists the employees' punches, by department and employee, dated SD to ED inclusive, of
+    ''' one department, supervisor's employees or employee where its ID is not 0. It uses codes 0
+    ''' to 3. UserName is the user the report is run for; it selects no rows.
     ''' </summary>
     Public Shared Function EmployeePunchDetailReportPrint(ByRef Setup As SetupClass, _
                                                           ByVal ReturnObject As Integer, _
                                                           ByVal SD As Date, _
                                                           ByVal ED As Date, _
+                                                          ByVal DepartmentID As Long, _
+                                                          ByVal SupervisorID As Long, _
+                                                          ByVal EmployeeID As Long, _
                                                           ByVal UserName As String, _
                                                           ByVal Preview As Boolean) As Object
         'Get Data
@@ -708,7 +712,7 @@ Public Class Reporting
 
         DA.Connection.ConnectionString = Setup.CS
 
-        DA.Fill(DS.EmployeePunchDetailDataTable, SD, ED)
+        DA.Fill(DS.EmployeePunchDetailDataTable, SD, ED, DepartmentID, SupervisorID, EmployeeID)
 
         'report
         CR.SetDataSource(DS)

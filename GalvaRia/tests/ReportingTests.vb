@@ -109,7 +109,7 @@ Public Class ReportingTests
             Case "OperationListing" : Return GalvaRia.Reporting.OperationListingPrint(Setup(), code, True)
             Case "RawMaterialListing" : Return GalvaRia.Reporting.RawMaterialListingPrint(Setup(), code, True)
             Case "VendorListing" : Return GalvaRia.Reporting.VendorListingPrint(Setup(), code, True)
-            Case "EmployeePunchDetail" : Return GalvaRia.Reporting.EmployeePunchDetailReportPrint(Setup(), code, d.Day, d.Day.AddDays(1), d.UserName, True)
+            Case "EmployeePunchDetail" : Return GalvaRia.Reporting.EmployeePunchDetailReportPrint(Setup(), code, d.Day, d.Day.AddDays(1), 0, 0, 0, d.UserName, True)
         End Select
         Throw New ArgumentException(job)
     End Function

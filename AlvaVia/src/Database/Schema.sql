@@ -410,7 +410,8 @@ CREATE TABLE LineEmployees (
     ID bigint IDENTITY(1,1) NOT NULL PRIMARY KEY,
     Name varchar(100) NOT NULL,
     IsSupervisor bit NULL,
-    InActive bit NULL
+    InActive bit NULL,
+    SupervisorID bigint NULL
 );
 
 -- Punches for the employee punch detail report (GalvaRia EmployeePunchDetailReportPrint): one row a punch in and out.

@@ -115,20 +115,29 @@ Namespace dsEmployeePunchDetailTableAdapters
                 "LEFT JOIN LineEmployees ON EmployeePunches.EmployeeID=LineEmployees.ID" & vbCrLf & _
                 "LEFT JOIN EmployeeDepartments ON EmployeePunches.DepartmentID=EmployeeDepartments.ID" & vbCrLf & _
                 "WHERE EmployeePunches.PunchDate BETWEEN @SD AND @ED" & vbCrLf & _
+                "AND (@DepartmentID=0 OR EmployeePunches.DepartmentID=@DepartmentID)" & vbCrLf & _
+                "AND (@SupervisorID=0 OR LineEmployees.SupervisorID=@SupervisorID)" & vbCrLf & _
+                "AND (@EmployeeID=0 OR EmployeePunches.EmployeeID=@EmployeeID)" & vbCrLf & _
                 "ORDER BY EmployeeDepartments.Name,LineEmployees.Name,EmployeePunches.PunchDate,EmployeePunches.PunchIn"
             Me._commandCollection(0).CommandType = Global.System.Data.CommandType.Text
             Me._commandCollection(0).Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@SD", Global.System.Data.SqlDbType.[Date], 3, Global.System.Data.ParameterDirection.Input, 0, 0, "PunchDate", Global.System.Data.DataRowVersion.Current, false, Nothing, "", "", ""))
             Me._commandCollection(0).Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@ED", Global.System.Data.SqlDbType.[Date], 3, Global.System.Data.ParameterDirection.Input, 0, 0, "PunchDate", Global.System.Data.DataRowVersion.Current, false, Nothing, "", "", ""))
+            Me._commandCollection(0).Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@DepartmentID", Global.System.Data.SqlDbType.BigInt, 8, Global.System.Data.ParameterDirection.Input, 0, 0, "DepartmentID", Global.System.Data.DataRowVersion.Current, false, Nothing, "", "", ""))
+            Me._commandCollection(0).Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@SupervisorID", Global.System.Data.SqlDbType.BigInt, 8, Global.System.Data.ParameterDirection.Input, 0, 0, "SupervisorID", Global.System.Data.DataRowVersion.Current, false, Nothing, "", "", ""))
+            Me._commandCollection(0).Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@EmployeeID", Global.System.Data.SqlDbType.BigInt, 8, Global.System.Data.ParameterDirection.Input, 0, 0, "EmployeeID", Global.System.Data.DataRowVersion.Current, false, Nothing, "", "", ""))
         End Sub
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0"),  _
          Global.System.ComponentModel.Design.HelpKeywordAttribute("vs.data.TableAdapter"),  _
          Global.System.ComponentModel.DataObjectMethodAttribute(Global.System.ComponentModel.DataObjectMethodType.Fill, true)>  _
-        Public Overloads Overridable Function Fill(ByVal dataTable As dsEmployeePunchDetail.EmployeePunchDetailDataTableDataTable, ByVal SD As Date, ByVal ED As Date) As Integer
+        Public Overloads Overridable Function Fill(ByVal dataTable As dsEmployeePunchDetail.EmployeePunchDetailDataTableDataTable, ByVal SD As Date, ByVal ED As Date, ByVal DepartmentID As Long, ByVal SupervisorID As Long, ByVal EmployeeID As Long) As Integer
             Me.Adapter.SelectCommand = Me.CommandCollection(0)
             Me.Adapter.SelectCommand.Parameters(0).Value = CType(SD,Date)
             Me.Adapter.SelectCommand.Parameters(1).Value = CType(ED,Date)
+            Me.Adapter.SelectCommand.Parameters(2).Value = CType(DepartmentID,Long)
+            Me.Adapter.SelectCommand.Parameters(3).Value = CType(SupervisorID,Long)
+            Me.Adapter.SelectCommand.Parameters(4).Value = CType(EmployeeID,Long)
             If (Me.ClearBeforeFill = true) Then
                 dataTable.Clear
             End If
