@@ -131,6 +131,11 @@ namespace nsoftware.Tests {
             Assert.Contains("TransactionDate", noDate.Message);
 
             Assert.Equal(999, Assert.Throws<ComponentException>(() => new DepositCore(null, new object()).ak(N("1.1"))).q());
+            Assert.Equal(999, Assert.Throws<ComponentException>(() => new ibq41bg(null, new object()).ak(N("2.0"))).q());
+            // A version is read by its leading number: 11.0 is above 2.0 and 3.0.
+            var adjust = new ibq41ak(null, new object());
+            adjust.ak(N("11.0"));
+            Assert.True(adjust.ap(N("3.0")));
         }
     }
 }

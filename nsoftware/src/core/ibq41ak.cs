@@ -84,7 +84,7 @@ namespace nsoftware.core
 		}	
 		public override void ak(nsoftware.core.j2cs.ibq41n version)
 		{
-		    if (version.f("1.") != -1)
+		    if (nsoftware.core.j2cs.ibq41n.a(version).TrimStart("CAOZUK".ToCharArray()).StartsWith("1."))
 			{
 				throw new ComponentException(999, nsoftware.core.j2cs.ibq41n.a("The AdjustInventory component requires that QBXMLVersion be 2.0 or higher."));
 			}

@@ -108,9 +108,8 @@ internal class ibq41bg : ibq41cb
 
 	public override void ak(ibq41n version)
 	{
-		long oneIndex = version.f("1.");
-		long twoZeroIndex = version.f("2.0");
-		if (oneIndex != -1 && twoZeroIndex != -1)
+		ibq41n number = ibq41n.a(ibq41n.a(version).TrimStart("CAOZUK".ToCharArray()));
+		if (number.g("1.") || number.c("2.0"))
 		{
 			throw new ComponentException(999, ibq41n.a("The SalesOrder component requires that QBXMLVersion be 2.1 or higher."));
 		}

@@ -227,15 +227,15 @@ namespace nsoftware.core
 				else if (xmlver.c("2.0"))
 					u = (!version.c("1.0") && !version.c("1.1"));
 				else if (xmlver.c("2.1"))
-					u = (version.f("1.") == -1 && version.f("2.0") == -1);
+					u = (!version.g("1.") && !version.g("2.0"));
 				else if (xmlver.c("3.0"))
-					u = (version.f("1.") == -1 && version.f("2.") == -1);
+					u = (!version.g("1.") && !version.g("2."));
 				else if (xmlver.c("4.0"))
-					u = (version.f("1.") == -1 && version.f("2.") == -1 && version.f("3.") == -1);
+					u = (!version.g("1.") && !version.g("2.") && !version.g("3."));
 				else if (xmlver.c("4.1"))
-					u = (version.f("1.") == -1 && version.f("2.") == -1 && version.f("3.") == -1 && version.f("4.0") == -1);
+					u = (!version.g("1.") && !version.g("2.") && !version.g("3.") && !version.g("4.0"));
 				else if (xmlver.c("5.0"))
-					u = (version.f("1.") == -1 && version.f("2.") == -1 && version.f("3.") == -1 && version.f("4.") == -1);
+					u = (!version.g("1.") && !version.g("2.") && !version.g("3.") && !version.g("4."));
 				else
 					u = false;
 			}
