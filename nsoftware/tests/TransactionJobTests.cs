@@ -137,5 +137,13 @@ namespace nsoftware.Tests {
             adjust.ak(N("11.0"));
             Assert.True(adjust.ap(N("3.0")));
         }
+
+        [Fact]
+        public void ItemLine_CostKeepsItsCentsAboveSevenDigits() {
+            var bill = new BillCore(null, new object());
+            bill.m(1);
+            bill.g(0, 50000001);
+            Assert.Equal(50000001, bill.ac(0));
+        }
     }
 }

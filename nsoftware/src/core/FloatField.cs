@@ -4,13 +4,13 @@ using System;
 namespace nsoftware.core
 {
 	/// <summary>
-	/// Decimal field held as a float; changed means it differs from the construction default.
+	/// Decimal field held as a double; changed means it differs from the construction default.
 	/// </summary>
 	internal class FloatField : QBElement
 	{
-		protected internal float aeb;
+		protected internal double aeb;
 
-		protected internal float b;
+		protected internal double b;
 
 		internal FloatField(Object owner, int defaultValue, ibq41n name, ibq41n label, int option1, int option2, int option3) : base(owner, name, label, option1, option2, option3) 
 		{
@@ -35,10 +35,10 @@ namespace nsoftware.core
 			{
 				return;
 			}
-			float parsed;
+			double parsed;
 			try 
 			{
-				parsed = Single.Parse((ibq41n.a(value)), System.Globalization.CultureInfo.InvariantCulture);
+				parsed = Double.Parse((ibq41n.a(value)), System.Globalization.CultureInfo.InvariantCulture);
 			}
 			catch (System.FormatException)
 			{
@@ -54,7 +54,7 @@ namespace nsoftware.core
 		}
 
 		/// <summary>
-		/// Text from a float that has a fractional part fails int parsing and gives 0.
+		/// Text from a double that has a fractional part fails int parsing and gives 0.
 		/// </summary>
 		internal virtual int ax() 
 		{

@@ -38,7 +38,7 @@ namespace nsoftware.core
 
 		internal override void ay(int value) 
 		{
-			aeb = value / 100f;
+			aeb = value / 100.0;
 		}
 
 		/// <summary>
