@@ -496,7 +496,6 @@ namespace nsoftware.core
 				else if (connectionString.f("QBConnectionTicket") != -1)
 				{
 					b4();
-					return;
 				}
 			}
 
