@@ -126,6 +126,14 @@ namespace nsoftware.Tests {
             // goes through and fills the engine's session ticket.
             Assert.ThrowsAny<ibq41ea>(() => engine.Charge());
             Assert.StartsWith("V1-", JString.Str(engine.GetSessionTicket()));
+
+            // A session ticket given directly is kept, with no desktop sign-on before the request.
+            var given = new QBMerchantSvcsEngine(null, new object());
+            given.bj(ibq41n.a("QBMSServer=" + MerchantService));
+            given.SetApplicationId(JString.Of("host-tests"));
+            given.SetSessionTicket(JString.Of("V1-given"));
+            Assert.DoesNotContain("Application Login", Assert.ThrowsAny<ibq41ea>(() => given.Charge()).Message);
+            Assert.Equal("V1-given", JString.Str(given.GetSessionTicket()));
         }
 
         [Fact]

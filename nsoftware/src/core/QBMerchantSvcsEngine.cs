@@ -579,7 +579,7 @@ namespace nsoftware.core {
         }
         private void AppendSignon(nsoftware.core.j2cs.JStringBuilder request) {
             this.FireStatus(nsoftware.core.j2cs.JString.Of("Generating Signon."));
-            if (GetPreliminarySessionTicket().Length() == 0) {
+            if (GetSessionTicket().Length() == 0 && GetPreliminarySessionTicket().Length() == 0) {
                 RequestSessionTicket();
             } else if (GetSessionTicket().Length() == 0) {
                 this.UpdateSessionTicket();
