@@ -64,15 +64,15 @@ namespace nsoftware.Tests {
             ibq41ca customer = Customer("");
             customer.ae(N("ACME <West>"));
             customer.h(N("555-1212"));
-            customer.bj(N("SenderName=Head office"));
+            customer.bj(N("SenderName=Head & office"));
             string export = S(customer.ae());
             Assert.StartsWith("<?xml version=\"1.0\" ?><AcctSync-Export Version=\"1.0.2\" MIC=\"", export);
-            Assert.EndsWith("\"><SenderName>Head office</SenderName><Customer><Name>ACME &lt;West&gt;</Name><Phone>555-1212</Phone></Customer></AcctSync-Export>", export);
+            Assert.EndsWith("\"><SenderName>Head &amp; office</SenderName><Customer><Name>ACME &lt;West&gt;</Name><Phone>555-1212</Phone></Customer></AcctSync-Export>", export);
 
             ibq41ca imported = Customer("");
             imported.am(N(export));
             Assert.Equal("ACME <West>", S(imported.an()));
-            Assert.Equal("Head office", S(imported.bj(N("SenderName"))));
+            Assert.Equal("Head & office", S(imported.bj(N("SenderName"))));
             Assert.Equal("1.0.2", S(imported.bj(N("import-Version"))));
             Assert.Equal("<CustomerAddRq><CustomerAdd><Name>ACME &lt;West&gt;</Name><Phone>555-1212</Phone></CustomerAdd></CustomerAddRq>", S(imported.a0()));
 

@@ -347,7 +347,7 @@ namespace nsoftware.core
 			ibq41n middle = ibq41n.a("");
 			if (!senderName.c(ibq41n.a("")))
 			{
-				middle = ibq41n.a(middle, ibq41n.a(ibq41n.a(ibq41n.a(ibq41n.a(ibq41n.a("<SenderName>"), senderName), ibq41n.a("</SenderName>")))));
+				middle = ibq41n.a(middle, ibq41n.a(ibq41n.a(ibq41n.a(ibq41n.a(ibq41n.a("<SenderName>"), XmlUtil.Escape(senderName)), ibq41n.a("</SenderName>")))));
 			}
 			if (!senderAddress.c(ibq41n.a("")))
 			{
@@ -379,7 +379,7 @@ namespace nsoftware.core
 			HttpContext.Current.Response.ContentType = "application/force-download";
 			HttpContext.Current.Response.AppendHeader("Content-Disposition", "inline; filename=QBImport.axm");
 
-			HttpContext.Current.Response.AppendHeader("Content-Length", (msg).b().ToString());
+			HttpContext.Current.Response.AppendHeader("Content-Length", HttpContext.Current.Response.ContentEncoding.GetByteCount(ibq41n.a(msg)).ToString());
 			HttpContext.Current.Response.AppendHeader("Connection", "close");
 			HttpContext.Current.Response.Write(ibq41n.a(msg));
 
