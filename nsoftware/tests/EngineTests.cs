@@ -115,6 +115,15 @@ namespace nsoftware.Tests {
         }
 
         [Fact]
+        public void Employee_SendsAnAccrualStartDateSetAlone() {
+            ibq41an employee = new ibq41an(null, new object());
+            employee.ak(N("5.0"));
+            employee.payrollInfo.l(N("2024-01-02"));
+            employee.bj(N("FirstName=Pat"));
+            Assert.Contains("<SickHours><AccrualStartDate>2024-01-02</AccrualStartDate>", S(employee.a0()));
+        }
+
+        [Fact]
         public void Licence_ComponentWithoutAValidKeyIsRefused() {
             Assert.Throws<LicenseException>(() => new nsoftware.IBizQB.Item());
             Assert.Contains("not valid", Assert.Throws<LicenseException>(() => new nsoftware.IBizQB.Item(new string('A', 128))).Message);

@@ -92,7 +92,7 @@ namespace nsoftware.core
 
 		internal override bool a9()
 		{
-			for (int i = 0; i < pv - 1; i++)
+			for (int i = 0; i < pv; i++)
 			{
 				if (base.a[i].a9())
 				{
