@@ -367,7 +367,7 @@ Public Class User
         state = dReader("State")
         zip = dReader("Zip")
         email = dReader("Email")
-        inactive = dReader("Inactive")
+        inactive = Not IsDBNull(dReader("Inactive")) AndAlso dReader("Inactive")
         _userType = dReader("UserType")
 
         _username = dReader("Username")
