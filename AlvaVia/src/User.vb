@@ -367,7 +367,7 @@ Public Class User
         state = dReader("State")
         zip = dReader("Zip")
         email = dReader("Email")
-        inactive = Not IsDBNull(dReader("Inactive")) AndAlso dReader("Inactive")
+        inactive = If(IsDBNull(dReader("Inactive")), False, dReader("Inactive"))
         _userType = dReader("UserType")
 
         _username = dReader("Username")

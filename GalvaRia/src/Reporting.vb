@@ -692,9 +692,10 @@ Public Class Reporting
     End Function
 
     ''' <summary>
-    ''' Lists the employees' punches, by department and employee, dated SD to ED inclusive, of
-    ''' one department, supervisor's employees or employee where its ID is not 0. It uses codes 0
-    ''' to 3. UserName is the user the report is run for; it selects no rows.
+    ''' Lists the employees' punches, by department and employee, dated SD to ED inclusive. A
+    ''' DepartmentID, SupervisorID or EmployeeID other than 0 keeps only that department, that
+    ''' supervisor's employees or that employee. It uses codes 0 to 3. UserName is the user the
+    ''' report is run for; it selects no rows.
     ''' </summary>
     Public Shared Function EmployeePunchDetailReportPrint(ByRef Setup As SetupClass, _
                                                           ByVal ReturnObject As Integer, _

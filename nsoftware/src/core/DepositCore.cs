@@ -71,7 +71,7 @@ namespace nsoftware.core
 
 		public override void ak(nsoftware.core.j2cs.ibq41n version)
 		{
-			if (nsoftware.core.j2cs.ibq41n.a(version).TrimStart("CAOZUK".ToCharArray()).StartsWith("1."))
+			if (!ibq41ep.b(version, nsoftware.core.j2cs.ibq41n.a("2.0")))
 			{
 				throw new ComponentException(999, nsoftware.core.j2cs.ibq41n.a("The Deposit component requires that QBXMLVersion be 2.0 or higher."));
 			}

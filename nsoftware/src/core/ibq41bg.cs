@@ -108,8 +108,7 @@ internal class ibq41bg : ibq41cb
 
 	public override void ak(ibq41n version)
 	{
-		ibq41n number = ibq41n.a(ibq41n.a(version).TrimStart("CAOZUK".ToCharArray()));
-		if (number.g("1.") || number.c("2.0"))
+		if (!ibq41ep.b(version, ibq41n.a("2.1")))
 		{
 			throw new ComponentException(999, ibq41n.a("The SalesOrder component requires that QBXMLVersion be 2.1 or higher."));
 		}
